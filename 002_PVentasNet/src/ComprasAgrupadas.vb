@@ -1,0 +1,1169 @@
+Imports System.Data.OleDb
+''' <summary>
+''' Screen that lists purchases grouped by article. It offers filter controls, a paginated printed
+''' report with totals, Excel export, and links to the detail viewers.
+''' </summary>
+Public Class ComprasAgrupadas
+
+    Private ApaisadaNO_SI As Boolean
+    ''' <summary>
+    ''' MC is read from My.Settings.MC on every printed page. It widens the printed description by
+    ''' MC characters and moves the other columns right by MC * 5.
+    ''' </summary>
+    Private MC As Integer
+
+    Private PagosdbAdapter As OleDbDataAdapter
+    Private PagosdbDataset As DataSet
+    Private PagosdbDatatable As DataTable
+    Private PagosdbDataRow As DataRow
+
+    Private HistoricodbAdapter As OleDbDataAdapter
+    Private HistoricodbDataset As DataSet
+    Private HistoricodbDatatable As DataTable
+    Private HistoricodbDataRow As DataRow
+
+    Private HistoricdbAdapter As OleDbDataAdapter
+    Private HistoricdbDataset As DataSet
+    Private HistoricdbDatatable As DataTable
+    Private HistoricdbDataRow As DataRow
+
+    Private SumaTotalAdapter As OleDbDataAdapter
+    Private SumaTotalDataTable As DataTable
+
+    Private RestaTotalAdapter As OleDbDataAdapter
+    Private RestaTotalDataTable As DataTable
+
+    Private TotalItemsAdapter As OleDbDataAdapter
+    Private TotalItemsDataTable As DataTable
+
+
+    Private TotalArticulosAdapter As OleDbDataAdapter
+    Private TotalArticulosDataTable As DataTable
+
+    Private Descuento As Decimal
+
+    Private ArticulosUnitarios As Single
+    Private ArticulosAGranel As Single
+
+    Private SeccionesdbAdapter As OleDbDataAdapter
+    Private SeccionesdbDataset As DataSet
+    Private SeccionesdbDatatable As DataTable
+    Private SeccionesdbDataRow As DataRow
+
+    Private SelSeccionesdbAdapter As OleDbDataAdapter
+    Private SelSeccionesdbDataset As DataSet
+    Private SelSeccionesdbDatatable As DataTable
+    Private SelSeccionesdbDataRow As DataRow
+
+    Private SelDescripciondbAdapter As OleDbDataAdapter
+    Private SelDescripciondbDataset As DataSet
+    Private SelDescripciondbDatatable As DataTable
+    Private SelDescripciondbDataRow As DataRow
+
+    Private CodigoSeccion As String
+
+    Public Detalle As Boolean
+
+    Private ConfiguracionCajadbAdapter As OleDbDataAdapter
+    Private ConfiguracionCajadbDataset As DataSet
+    Private ConfiguracionCajadbDataTable As DataTable
+    Private ConfiguracionCajadbDataRow As DataRow
+
+    Private DocumentosCajadbAdapter As OleDbDataAdapter
+    Private DocumentosCajadbDataSet As DataSet
+    Private DocumentosCajadbDataTable As DataTable
+    Private DocumentosCajadbDataRow As DataRow
+
+    Private DocumentosCajadbAdapter2 As OleDbDataAdapter
+    Private DocumentosCajadbDataSet2 As DataSet
+    Private DocumentosCajadbDataTable2 As DataTable
+    Private DocumentosCajadbDataRow2 As DataRow
+
+    Private CajadbAdapter As OleDbDataAdapter
+    Private CajadbDataset As DataSet
+    Private CajadbDatatable As DataTable
+    Private CajadbDataRow As DataRow
+
+    Private ConfigComerciodbAdapter As OleDbDataAdapter
+    Private ConfigComerciodbDataset As DataSet
+    Private ConfigComerciodbDatatable As DataTable
+    Private ConfigComerciodbDataRow As DataRow
+
+    Private CommandSQL As OleDbCommand
+    Private ProveedoresdbAdapter As OleDbDataAdapter
+    Private ProveedoresdbDataset As DataSet
+    Private ProveedoresdbDatatable As DataTable
+    Private ProveedoresdbDataRow As DataRow
+
+    Private TPagosdbAdapter As OleDbDataAdapter
+    Private TPagosdbDataset As DataSet
+    Private TPagosdbDatatable As DataTable
+    Private TPagosdbDataRow As DataRow
+    ''' <summary>
+    ''' linea, copias and nroPagina carry the print position between PrintPage calls.
+    ''' </summary>
+    Private linea As Integer
+    Private copias As Integer
+    Private nroPagina As Integer
+    Private RegPrecioTotal2 As Decimal
+    Private Compras, Recargo, Bonificacion, DevEnv As Decimal
+    Private TotalVenta As Decimal
+    Private VueltoEfectivo As Decimal
+    Private NumTicket As String
+    Private Pago, Vuelto As Decimal
+    Private ImpreEpson(), ImpreHasar(), ImpreNCR(), Puertos() As String
+    Private Velocidades() As Integer
+    Private TotalNeto As Decimal
+    Private TotalIVA As Decimal
+    Private CantArticulos As Single
+    Private PagoRows() As DataRow
+    Private DocRows() As DataRow
+    Public Tpago As Byte()
+    Public TpagoCadena() As String
+    Public Pagos() As Decimal
+    Public Saldos() As Decimal
+    Public TotalVentas() As Decimal
+    Public Ventas2() As Decimal
+    Public FechaRegistro As Date
+    Public CodTipopagos() As Integer
+    Public Vueltos() As Decimal
+    Public CodTipoFactura As Integer
+    Private SaldoClienteActual As String
+    Private dbAdapter As OleDbDataAdapter
+    Private dbDataSet As DataSet
+    Private dbDataTable As DataTable
+    Private Totalregistros As Long
+    Private RegistroActual As Long
+    Dim vali As Validar
+    Private RubrosdbAdapter As OleDbDataAdapter
+    Private RubrosdbDataset As DataSet
+    Private RubrosdbDatatable As DataTable
+    Private RubrosdbDataRow As DataRow
+
+    Private MarcasdbAdapter As OleDbDataAdapter
+    Private MarcasdbDataset As DataSet
+    Private MarcasdbDatatable As DataTable
+    Private MarcasdbDataRow As DataRow
+
+    Private EnvasesdbAdapter As OleDbDataAdapter
+    Private EnvasesdbDataset As DataSet
+    Private EnvasesdbDatatable As DataTable
+    Private EnvasesdbDataRow As DataRow
+
+    Private DescripciondbAdapter As OleDbDataAdapter
+    Private DescripciondbDataset As DataSet
+    Private DescripciondbDatatable As DataTable
+    Private DescripciondbDataRow As DataRow
+
+
+    Private cmd As OleDbCommand
+    Private linea_actual As Integer
+    Private linea_producto As Integer
+    Private pagina As Integer
+    ''' <summary>
+    ''' Running totals across all pages of a print job. Both print buttons zero them before
+    ''' starting.
+    ''' </summary>
+    Dim Preciototal, Cantidad As Decimal
+
+    Dim img As Bitmap
+    Dim Total As Decimal
+    Dim Stock As Single
+    Dim Precio As Decimal
+
+    Dim Dia1 As Date
+    Dim Dia2 As Date
+    ''' <summary>
+    ''' Amount subtotal for the current printed page. It is zeroed after each page break.
+    ''' </summary>
+    Dim SubTotal As Decimal
+    ''' <summary>
+    ''' Fills every filter combo from its table and applies the printer options, then clears the
+    ''' filters and loads the grid.
+    ''' </summary>
+    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        RubrosdbAdapter.FillSchema(RubrosdbDataset, SchemaType.Source, "Rubros")
+        RubrosdbAdapter.Fill(RubrosdbDatatable)
+        Rubro.DataSource = RubrosdbDatatable
+        Rubro.DisplayMember = "Rubro"
+        Rubro.AutoCompleteSource = AutoCompleteSource.ListItems
+        Rubro.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+        ' Binding a DataSource selects the first row. Clearing Text afterwards makes the form open
+        ' with this filter empty.
+        Rubro.Text = ""
+
+        MarcasdbAdapter.FillSchema(MarcasdbDataset, SchemaType.Source, "Marcas")
+        MarcasdbAdapter.Fill(MarcasdbDatatable)
+        Marca.DataSource = MarcasdbDatatable
+        Marca.DisplayMember = "Marca"
+        Marca.AutoCompleteSource = AutoCompleteSource.ListItems
+        Marca.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+        Marca.Text = ""
+
+        EnvasesdbAdapter.FillSchema(EnvasesdbDataset, SchemaType.Source, "Envases")
+        EnvasesdbAdapter.Fill(EnvasesdbDatatable)
+        Envase.DataSource = EnvasesdbDatatable
+        Envase.DisplayMember = "Envase"
+        Envase.AutoCompleteSource = AutoCompleteSource.ListItems
+        Envase.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+        Envase.Text = ""
+
+        DescripciondbAdapter.FillSchema(DescripciondbDataset, SchemaType.Source, "Descripcion")
+        DescripciondbAdapter.Fill(DescripciondbDatatable)
+        Descripcion.DataSource = DescripciondbDatatable
+        Descripcion.DisplayMember = "Descripcion"
+        Descripcion.AutoCompleteSource = AutoCompleteSource.ListItems
+        Descripcion.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+        Descripcion.Text = ""
+
+        SeccionesdbAdapter.FillSchema(SeccionesdbDataset, SchemaType.Source, "Secciones")
+        SeccionesdbAdapter.Fill(SeccionesdbDatatable)
+        Seccion.DataSource = SeccionesdbDatatable
+        Seccion.DisplayMember = "Seccion"
+        Seccion.AutoCompleteSource = AutoCompleteSource.ListItems
+        Seccion.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+        Seccion.Text = ""
+
+        ConfiguracionCajadbDataTable.Clear()
+        ConfiguracionCajadbAdapter.FillSchema(ConfiguracionCajadbDataset, SchemaType.Source, "ConfiguracionCaja")
+        ConfiguracionCajadbAdapter.Fill(ConfiguracionCajadbDataTable)
+        Cajas.DataSource = ConfiguracionCajadbDataTable
+        Cajas.DisplayMember = "NroCaja"
+        Cajas.AutoCompleteSource = AutoCompleteSource.ListItems
+        Cajas.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+        Cajas.Text = ""
+
+        TPagosdbAdapter.FillSchema(TPagosdbDataset, SchemaType.Source, "TiposDePagos")
+        TPagosdbAdapter.Fill(TPagosdbDatatable)
+        TipoPago.DataSource = TPagosdbDatatable
+        TipoPago.DisplayMember = "TiposDePago"
+        TipoPago.AutoCompleteSource = AutoCompleteSource.ListItems
+        TipoPago.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+        TipoPago.Text = ""
+
+        Cargaropciones()
+
+        Limpiar()
+        CargarGrilla()
+    End Sub
+
+    ''' <summary>
+    ''' Reads this till's printer configuration into InicioCarga, then fills ComboDoc with the
+    ''' document types that fit that printer type.
+    ''' </summary>
+    Sub Cargaropciones()
+        Try
+            ConfiguracionCajadbDataTable.Clear()
+            ConfiguracionCajadbAdapter.FillSchema(ConfiguracionCajadbDataset, SchemaType.Source, "ConfiguracionCaja")
+            ConfiguracionCajadbAdapter.Fill(ConfiguracionCajadbDataTable)
+
+            If ConfiguracionCajadbDataTable.Rows.Count = 0 Then
+            Else
+                ' Rows.Find needs a primary key, so NroCaja is made the key before looking up
+                ' InicioCarga.NroCaja.
+                Dim columns(1) As DataColumn
+                columns(0) = ConfiguracionCajadbDataTable.Columns("NroCaja")
+                ConfiguracionCajadbDataTable.PrimaryKey = columns
+
+                Dim FilaCaja As DataRowCollection = ConfiguracionCajadbDataTable.Rows
+                ConfiguracionCajadbDataRow = FilaCaja.Find(InicioCarga.NroCaja)
+                FilaCaja = Nothing
+                If Not IsNothing(ConfiguracionCajadbDataRow) Then
+                    ' Missing values fall back to 0, and NomDocImpreso falls back to "Ticket". IIf
+                    ' evaluates both branches, which is harmless here because both only read the
+                    ' row.
+                    InicioCarga.Impresora = IIf(IsDBNull(ConfiguracionCajadbDataRow("Impresora")) = True, 0, ConfiguracionCajadbDataRow("Impresora"))
+                    InicioCarga.Modelo = IIf(IsDBNull(ConfiguracionCajadbDataRow("Modelo")) = True, 0, ConfiguracionCajadbDataRow("Modelo"))
+                    InicioCarga.Puerto = IIf(IsDBNull(ConfiguracionCajadbDataRow("Puerto")) = True, 0, ConfiguracionCajadbDataRow("Puerto"))
+                    InicioCarga.Velocidad = IIf(IsDBNull(ConfiguracionCajadbDataRow("Velocidad")) = True, 0, ConfiguracionCajadbDataRow("Velocidad"))
+                    InicioCarga.ImprimeTicket = IIf(IsDBNull(ConfiguracionCajadbDataRow("ImprimeTicket")) = True, 0, ConfiguracionCajadbDataRow("ImprimeTicket"))
+                    InicioCarga.ImprimeListado = IIf(IsDBNull(ConfiguracionCajadbDataRow("ImprimeListado")) = True, 0, ConfiguracionCajadbDataRow("ImprimeListado"))
+                    InicioCarga.TipoDocImpreso = IIf(IsDBNull(ConfiguracionCajadbDataRow("TipoDocImpreso")) = True, 0, ConfiguracionCajadbDataRow("TipoDocImpreso"))
+                    InicioCarga.NomDocImpreso = IIf(IsDBNull(ConfiguracionCajadbDataRow("NomDocImpreso")) = True, "Ticket", ConfiguracionCajadbDataRow("NomDocImpreso"))
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            MsgBox("No se puede leer la configuración de Impresión, reinicie el formulario")
+        End Try
+        Try
+            ' Printer types 1 and 3 to 6 take their document list from the database. Type 2 takes
+            ' it from the fiscal library's enum.
+            Select Case InicioCarga.Impresora
+                Case 1
+
+                    Try
+
+                        Me.DocumentosCajadbDataSet2.Clear()
+                        Me.DocumentosCajadbAdapter2.Fill(Me.DocumentosCajadbDataSet2)
+
+                        ComboDoc.DataSource = DocumentosCajadbDataSet2.Tables(0)
+                        ComboDoc.DisplayMember = DocumentosCajadbDataSet2.Tables(0).Columns(0).Caption.ToString
+                        ComboDoc.Text = ""
+
+                        InicioCarga.TipoDocImpreso = ComboDoc.SelectedValue
+                    Catch ex As Exception
+                        MsgBox(ex.Message)
+                    End Try
+
+                Case 2
+
+                    ComboDoc.DataSource = System.Enum.GetValues(GetType(FiscalPrinterLib.DocumentosFiscales))
+                    ComboDoc.Text = ""
+
+                Case 3, 4, 5, 6
+
+                    Try
+                        Me.DocumentosCajadbDataSet2.Clear()
+                        Me.DocumentosCajadbAdapter2.Fill(Me.DocumentosCajadbDataSet2)
+
+                        ComboDoc.DataSource = DocumentosCajadbDataSet2.Tables(0)
+                        ComboDoc.DisplayMember = DocumentosCajadbDataSet2.Tables(0).Columns(0).Caption.ToString
+
+                    Catch ex As Exception
+                        MsgBox(ex.Message)
+                    End Try
+
+            End Select
+            Try
+                ' TipoDocImpreso is recomputed from the combo. Type 2 stores the enum value, types
+                ' 1, 3 and 4 store the list position, and every other type keeps 0.
+                InicioCarga.TipoDocImpreso = 0
+                Select Case InicioCarga.Impresora
+                    Case 0
+                        InicioCarga.TipoDocImpreso = 0
+                    Case 2
+                        InicioCarga.TipoDocImpreso = ComboDoc.SelectedValue
+                    Case 1, 3, 4
+                        InicioCarga.TipoDocImpreso = ComboDoc.SelectedIndex
+                End Select
+
+            Catch
+                MsgBox(Err.Description)
+            End Try
+        Catch
+            MsgBox(Err.Description)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Rebuilds the grid columns. Each column binds by DataPropertyName to the query's field of the
+    ''' same role.
+    ''' </summary>
+    Sub ConfigGrid()
+        DataGridCompras.Columns.Clear()
+        DataGridCompras.AutoGenerateColumns = True
+        DataGridCompras.AutoResizeColumns()
+        DataGridCompras.AutoResizeRows()
+        DataGridCompras.ScrollBars = ScrollBars.Both
+        ' Only the last of these three assignments lasts: the grid font ends up as the bold form
+        ' of the default cell font.
+        DataGridCompras.Font = New Font("Microsof Sans Serif", 12)
+        DataGridCompras.Font = New Font(DataGridCompras.DefaultCellStyle.Font.Size, 12)
+        DataGridCompras.Font = New Font(DataGridCompras.DefaultCellStyle.Font, FontStyle.Bold)
+
+        DataGridCompras.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+
+        DataGridCompras.Columns.Add("Decripcion", "Rubro - Marca - Decripción - Envase - Contenido")
+        ' The column is added under the name "Decripcion" and renamed here. The print routine
+        ' reads Cells("Descripcion"), so this rename must stay.
+        DataGridCompras.Columns(0).Name = "Descripcion"
+        DataGridCompras.Columns(0).DataPropertyName = "Descripcion2"
+        DataGridCompras.Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+        DataGridCompras.Columns(0).Visible = True
+        DataGridCompras.Columns(0).AutoSizeMode = DataGridViewAutoSizeColumnMode.NotSet
+        DataGridCompras.Columns(0).Width = 450
+        DataGridCompras.Columns(0).ReadOnly = False
+
+
+        DataGridCompras.Columns.Add("Codigo", "Código")
+        DataGridCompras.Columns("Codigo").Name = "Codigo"
+        DataGridCompras.Columns("Codigo").DataPropertyName = "Codigo"
+        DataGridCompras.Columns("Codigo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        DataGridCompras.Columns("Codigo").Visible = True
+        DataGridCompras.Columns("Codigo").Width = 150
+        DataGridCompras.Columns("Codigo").ReadOnly = False
+
+        DataGridCompras.Columns.Add("Cantidad", "Cantidad Compras")
+        DataGridCompras.Columns("Cantidad").Name = "Cantidad"
+        DataGridCompras.Columns("Cantidad").DataPropertyName = "Cantidad"
+        DataGridCompras.Columns("Cantidad").DefaultCellStyle.Format = "0.000"
+        DataGridCompras.Columns("Cantidad").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        DataGridCompras.Columns("Cantidad").Visible = True
+        DataGridCompras.Columns("Cantidad").ReadOnly = False
+        DataGridCompras.Columns("Cantidad").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+
+        DataGridCompras.Columns.Add("Precio", "Compra " & InicioCarga.Divisa())
+        DataGridCompras.Columns("Precio").Name = "Precio"
+        DataGridCompras.Columns("Precio").DataPropertyName = "Precio"
+        ' The format is currency with InicioCarga.D decimals; for example, D = 2 gives "C2".
+        DataGridCompras.Columns("Precio").DefaultCellStyle.Format = "C" & InicioCarga.D
+        DataGridCompras.Columns("Precio").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        DataGridCompras.Columns("Precio").Visible = True
+        DataGridCompras.Columns("Precio").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        DataGridCompras.Columns("Precio").ReadOnly = True
+
+
+
+        DataGridCompras.Columns.Add("Stock", "Stock")
+        DataGridCompras.Columns("Stock").Name = "Stock"
+        DataGridCompras.Columns("Stock").DataPropertyName = "Stock"
+        DataGridCompras.Columns("Stock").DefaultCellStyle.Format = "0.000"
+        DataGridCompras.Columns("Stock").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        DataGridCompras.Columns("Stock").Visible = True
+        DataGridCompras.Columns("Stock").ReadOnly = False
+        DataGridCompras.Columns("Stock").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        ' The printed report walks the grid rows in display order, so this sort also sets the
+        ' print order (largest quantity first).
+        DataGridCompras.Sort(DataGridCompras.Columns("Cantidad"), System.ComponentModel.ListSortDirection.Descending)
+
+
+    End Sub
+
+    Private Sub DataGrid1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridCompras.CellContentClick
+
+    End Sub
+
+    Private Sub DataGrid1_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridCompras.CellEnter
+
+    End Sub
+
+    Private Sub DataGrid1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridCompras.KeyDown
+
+    End Sub
+
+    ''' <summary>
+    ''' Opens the item selector in supplier mode (Sel = 9). The code is copied only if the selector
+    ''' closed with Salida set, and Sel is restored to 0 afterwards.
+    ''' </summary>
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        InicioCarga.Sel = 9
+        ItemSel.ShowDialog()
+        ItemSel.Dispose()
+        If InicioCarga.Salida Then
+            Proveedor.Text = InicioCarga.NroItem
+        End If
+        InicioCarga.Sel = 0
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Limpiar()
+        CargarGrilla()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        CargarGrilla()
+
+    End Sub
+
+    Private Sub JrBtnNet17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub Proveedor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        Me.Close()
+    End Sub
+    Private Sub JrBtnNet14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+    Private Sub ImprimirArticulos_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirArticulos.PrintPage
+        ImprimeArticulos(e)
+    End Sub
+    ''' <summary>
+    ''' Returns the shop data through the ByRef arguments, using only the first row ordered by
+    ''' RazonSocial. The Descripcion argument receives the text of the shop's IVA condition.
+    ''' </summary>
+    Sub BuscarConfiguracionComercio(ByRef Razonsocial As String, ByRef Direccion As String, ByRef Localidad As String, ByRef Provincia As String, ByRef CodPostal As String, ByRef Telefono As String, ByRef CondIVA As String, ByRef NroDeCUIT As String, ByRef NroIngresosBrutos As String, ByRef Email As String, ByRef Sucursal As String, ByRef DigitosInicioCodLocal As String, ByRef Descripcion As String, ByRef CodImp As String)
+        Dim ConfiguracionComercio As New OleDbDataAdapter("Select * from ConfigComercio order by RazonSocial", dbConnection)
+        Dim ConfiguracionRows() As DataRow
+        Dim ConfiguracionDataset As New DataSet
+        Dim ConfiguracionDatatable As New DataTable
+        Dim CondivaVendedordbAdapter As OleDbDataAdapter
+        Dim CondivaVendedorRow As DataRow
+        Try
+            ConfiguracionDatatable.Clear()
+            ConfiguracionComercio.Fill(ConfiguracionDatatable)
+            ' An empty table gives an empty array, not Nothing, so Rows(0) raises and the Catch
+            ' shows the messages. Arguments assigned before a failure keep their new values.
+            ConfiguracionRows = ConfiguracionDatatable.Select()
+            If Not ConfiguracionRows Is Nothing Then
+                Razonsocial = ConfiguracionRows(0)("RazonSocial")
+                Direccion = ConfiguracionRows(0)("Direccion")
+                Localidad = ConfiguracionRows(0)("Localidad")
+                Provincia = ConfiguracionRows(0)("Provincia")
+                CodPostal = ConfiguracionRows(0)("CodPostal")
+                Telefono = ConfiguracionRows(0)("Telefono")
+                CondIVA = ConfiguracionRows(0)("CondIVA")
+                NroDeCUIT = ConfiguracionRows(0)("NroDeCUIT")
+                NroIngresosBrutos = ConfiguracionRows(0)("NroIngresosBrutos")
+                Email = ConfiguracionRows(0)("Email")
+                Sucursal = ConfiguracionRows(0)("Sucursal")
+                DigitosInicioCodLocal = ConfiguracionRows(0)("DigitosInicioCodLocal")
+                CondivaVendedordbAdapter = New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
+                Dim CondivaVendedordbDataset As New DataSet
+                Dim CondivaVendedordbDatatable As New DataTable
+                CondivaVendedordbDatatable.Clear()
+                CondivaVendedordbAdapter.Fill(CondivaVendedordbDatatable)
+                ' Create an array for DataColumn objects.
+                Dim columns(1) As DataColumn
+                columns(0) = CondivaVendedordbDatatable.Columns("Codigo")
+                ' Set the PrimaryKey property to the
+                ' array that contains the DataColumn.
+                CondivaVendedordbDatatable.PrimaryKey = columns
+                Dim Fila As DataRowCollection = CondivaVendedordbDatatable.Rows
+                ' CondIVA holds a code. Its description and CodImp come from IVAVendedor, keyed by
+                ' Codigo; if no row matches, both are left unchanged.
+                CondivaVendedorRow = Fila.Find(CondIVA)
+                Fila = Nothing
+                If Not IsNothing(CondivaVendedorRow) Then
+                    With CondivaVendedorRow
+                        Descripcion = .Item("Descripcion").ToString
+                        CodImp = .Item("CodImp")
+                    End With
+                End If
+
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            MsgBox("Error en datos de Comercio")
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Draws one page of the grouped purchases report per PrintPage call. The position in the grid,
+    ''' the page number, the copy count and the running totals live in form fields, so each call
+    ''' continues where the previous one stopped.
+    ''' </summary>
+    Sub ImprimeArticulos(ByVal e As Printing.PrintPageEventArgs)
+        Dim AnchoLinea As Integer
+        Dim FuenteDescripcion As Integer
+        Dim LimiteBoder As Integer
+        Dim BrushTicket As SolidBrush
+        Dim TicketLineas As StringFormat
+        Dim FuenteBase As New Font("arial", 10, FontStyle.Regular)
+        Dim Ticket0001, Ticket0002, Ticket0003, Ticket0004, Ticket0005 As Font
+        Dim LeftMargin As Single
+        Dim PVenta As Integer
+        Dim Ppag As Integer
+        Dim Vertical As Single
+        Dim VerticalLineas As Single
+        Dim CantLinPie As Integer
+        Dim FuenteLineas As Integer
+        Dim NombreCliente As String
+        Dim TopMargin As Integer
+        Dim Grilla As Integer
+        Dim Niveles As Integer
+        Dim Inch As Integer = FuenteBase.GetHeight(e.Graphics)
+        Dim Continuar As Boolean
+        Dim TamañoFuente As Integer
+        Dim Izquierda As Integer
+        Dim MargenSuperior As Single
+        Dim AnchoTituloString As Single
+        Dim CodImp, DescripcionIVAProveedor, condIva, Localidad As String
+        Dim FacturaLetra As Boolean
+        Dim Email, CodPostal, NroInicCod, IngBrutos, Cuit As String
+        Dim CuitProveedor, DomicilioProveedor, Provincia As String
+        Dim LogoImagen As Image
+        Dim CodLetraComp, Localidad2 As String
+        Dim Marco As Boolean
+        Dim CondIVAProveedor, ApeNomComprador, DireccionLocal, LetraComp, Orden, Telefono, Comercio, SaldoProveedor, Sucursal, TipoOperacion, Titulo, CodAutVenta, DiasSaldo As String
+        Dim h, w As Integer
+        Dim jm As Imaging.ColorMatrix
+        Dim Matriz As Single()()
+        Dim ia As Imaging.ImageAttributes
+        Dim k As Integer
+        Dim BrushLogo As Brush
+        Dim CantidadSB As Decimal
+        Dim Fila As Long
+
+        MargenSuperior = e.MarginBounds.Top
+        LeftMargin = e.MarginBounds.Left
+        NombreCliente = ""
+        Grilla = 0
+        PVenta = 1
+        Niveles = 0
+        TamañoFuente = My.Settings.TamañoFuente.SizeInPoints
+        CantLinPie = 15
+        'MAPEO LA VARIBLE GRILLA CON EL VALOR DE LINEAS DE LA GRILLA
+        Grilla = DataGridCompras.RowCount()
+        ' Niveles is the maximum number of rows per page. It follows My.Settings.Apaisada, not the
+        ' Landscape flag that the print buttons set on the page. CantLinPie is the space reserved
+        ' below the footer.
+        If My.Settings.Apaisada Then
+            Niveles = 18
+            CantLinPie = 50
+        Else
+            If My.Settings.MediaHoja Then
+                ' A half-sheet layout (two reports per page, PVenta = 2) is used only when the
+                ' grid is short. For example, with TamañoFuente = 10, up to 10 rows fit in 9-row
+                ' half pages; more rows fall back to full pages of 30.
+                If Grilla <= (20 - TamañoFuente) Then
+                    PVenta = 2
+                    Niveles = 9
+                    CantLinPie = 15
+                Else
+                    Niveles = 30
+                    CantLinPie = 50
+                End If
+            Else
+                Niveles = 30
+                CantLinPie = 50
+            End If
+        End If
+        TopMargin = e.MarginBounds.Top 'Top de Página
+        Ppag = 0
+        Continuar = False
+        'LIMITE DE IMPRESION
+        LimiteBoder = e.PageSettings.Bounds.Width - 15
+        ' AnchoLinea is the bottom of the usable area, and the footer boxes and totals are placed
+        ' relative to it. For example, a page 1100 high in portrait gives 1100 / 1 - 50 = 1050; a
+        ' half sheet gives 1100 / 2 - 15 = 535.
+        AnchoLinea = e.PageSettings.Bounds.Height / PVenta - CantLinPie
+        BrushTicket = New SolidBrush(Color.Black)
+
+        Ticket0001 = New Font("arial", 10, FontStyle.Regular)
+        Ticket0002 = New Font("arial", 7, FontStyle.Regular)
+        Ticket0003 = New Font("arial", 9, FontStyle.Bold)
+        Ticket0004 = New Font("arial", 10, FontStyle.Regular)
+        Ticket0005 = New Font("arial", 20, FontStyle.Bold)
+        TicketLineas = New StringFormat
+
+        ' LETRAS
+        Vertical = Ticket0001.GetHeight(e.Graphics)
+        VerticalLineas = Ticket0003.GetHeight(e.Graphics)
+
+        MC = My.Settings.MC 'LEO EL VALOR DE MC
+        ' FuenteDescripcion is 10 / 2 = 5 for the 10-point font. With MC = 4, the Código, Stock,
+        ' Compra and Cantidad columns shift right by 20, and the description gets 34 characters.
+        FuenteDescripcion = Ticket0001.SizeInPoints / 2
+        FuenteLineas = MC * FuenteDescripcion
+
+        Izquierda = LimiteBoder / 2
+
+        Try
+            ' Ppag has just been set to 0, so this block runs on every call. The logo, title, shop
+            ' data, supplier data and column headings repeat on every page, not only the first.
+            If Ppag = 0 Then
+                LogoImagen = Nothing
+                ' The logo image is drawn only when SeleccionLogo is on and the temporary file
+                ' exists. If SeleccionLogo is on but the file is missing, nothing is drawn,
+                ' because the Else branch acts only when SeleccionLogo is off.
+                If My.Settings.SeleccionLogo And My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath.ToString & "/" & "ImagenLogo.tmp") Then
+                    LogoImagen = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath.ToString & "/" & "ImagenLogo.tmp")
+                    If Not IsNothing(LogoImagen) Then
+
+                        e.Graphics.DrawImage(LogoImagen, Izquierda - 150, 50, 300, 100)
+                        If My.Settings.MarcadeAgua Then
+                            ia = New Imaging.ImageAttributes()
+
+                            ' The fourth row scales alpha to 0.5. The last row adds 0.5 to red,
+                            ' green and blue, so the watermark comes out half transparent and
+                            ' lightened.
+                            Matriz = New Single()() {New Single() {1, 0, 0, 0, 0}, New Single() {0, 1, 0, 0, 0}, New Single() {0, 0, 1, 0, 0}, New Single() {0, 0, 0, 0.5F, 0}, New Single() {0.5F, 0.5F, 0.5F, 0, 0}}
+                            jm = New Imaging.ColorMatrix(Matriz)
+                            ia.SetColorMatrix(jm, Imaging.ColorMatrixFlag.[Default], Imaging.ColorAdjustType.[Default])
+                            w = LogoImagen.Width
+                            h = LogoImagen.Height
+                            ' The watermark starts a sixth of the page height plus 150 from the
+                            ' top. Its height is cut back so it ends above the footer boxes.
+                            k = e.PageBounds.Height / 6
+                            ' Draw image to screen.
+                            e.Graphics.DrawImage(LogoImagen, New Rectangle(40, k + 150, (LimiteBoder - 75), (AnchoLinea - k - 250)), 0, 0, w, h, GraphicsUnit.Pixel, ia)
+                        End If
+                    End If
+                Else
+                    If My.Settings.SeleccionLogo = False Then
+                        If My.Settings.Logo <> "" And Not IsNothing(My.Settings.FuenteLogo) Then
+                            BrushLogo = New SolidBrush(My.Settings.ColorLogoFore)
+                            ' Centring is approximate: half the text length times the font size is
+                            ' subtracted from the page centre.
+                            e.Graphics.DrawString(My.Settings.Logo, My.Settings.FuenteLogo, BrushLogo, Izquierda - (My.Settings.Logo.Length / 2) * (My.Settings.FuenteLogo).SizeInPoints, 80)
+                        Else
+                            e.Graphics.DrawString(NOMBREPrograma, FuenteBase, BrushTicket, Izquierda - (NOMBREPrograma.Length / 2) * (FuenteBase).SizeInPoints, 100)
+                            TopMargin = TopMargin + Vertical
+                        End If
+                    End If
+                End If
+                Titulo = ("Compras Agrupadas por Artículo")
+                ' The title width is estimated rather than measured. For 30 characters at 20
+                ' points, 30 * 20 * 3 / 8 = 225, so the title starts 225 left of the centre.
+                AnchoTituloString = Titulo.Length * Ticket0005.SizeInPoints * 3 / 8
+                e.Graphics.DrawString(Titulo, Ticket0005, Brushes.Black, (LimiteBoder / 2) - AnchoTituloString, 250) '1 PARA ARRIBA ABAJO 2 IZQUIERDA DERECHA
+
+                Comercio = ""
+                DireccionLocal = ""
+                Localidad = ""
+                Provincia = ""
+                CodPostal = ""
+                Telefono = ""
+                condIva = ""
+                Cuit = ""
+                IngBrutos = ""
+                Email = ""
+                Sucursal = ""
+                NroInicCod = ""
+                Localidad2 = ""
+                CodImp = ""
+
+                'LEO DATOS DEL COMERCIO
+                BuscarConfiguracionComercio(Comercio, DireccionLocal, Localidad, Provincia, CodPostal, Telefono, condIva, Cuit, IngBrutos, Email, Sucursal, NroInicCod, Localidad2, CodImp)
+
+                TopMargin = 40
+                Izquierda = LimiteBoder - 270
+                e.Graphics.DrawString("Compras Agrupadas N°:" & My.Settings.NCF & "-" & InicioCarga.NroCompra.ToString, FuenteBase, BrushTicket, Izquierda, TopMargin)
+                TopMargin = TopMargin + VerticalLineas
+                e.Graphics.DrawString("Caja Nº " & InicioCarga.NroCaja.ToString & " Nro. Empleado: " & InicioCarga.NroCodVendedor.ToString, Ticket0004, BrushTicket, Izquierda, TopMargin)
+                TopMargin = TopMargin + VerticalLineas
+                e.Graphics.DrawString("Fecha: " & Format(Now, "dd/MM/yyyy") & "  Hora: " & Format(Now, "HH:mm:ss"), Ticket0004, BrushTicket, Izquierda, TopMargin)
+                TopMargin = TopMargin + VerticalLineas
+                e.Graphics.DrawString("Nro CUIT:" & Cuit, Ticket0003, Brushes.Black, Izquierda, TopMargin)
+                TopMargin = TopMargin + VerticalLineas
+                e.Graphics.DrawString("Ing. Brutos:" & IngBrutos, Ticket0003, Brushes.Black, Izquierda, TopMargin)
+                TopMargin = TopMargin + VerticalLineas
+
+                e.Graphics.DrawString("Cond. IVA:" & condIva & " " & Localidad2, Ticket0003, Brushes.Black, Izquierda, TopMargin)
+                TopMargin = TopMargin + VerticalLineas
+                e.Graphics.DrawString("Página Nro:" & CStr(nroPagina) & " Copia Nro: " & CStr(copias), Ticket0003, Brushes.Black, Izquierda, TopMargin)
+
+                TopMargin = 40
+                TopMargin = 60
+                e.Graphics.DrawString(Comercio, Ticket0003, Brushes.Black, 35, TopMargin) '1 PARA ARRIBA ABAJO 2 IZQUIERDA DERECHA
+                TopMargin = TopMargin + VerticalLineas
+                e.Graphics.DrawString(DireccionLocal, Ticket0003, Brushes.Black, 35, TopMargin)
+                TopMargin = TopMargin + VerticalLineas
+                e.Graphics.DrawString("(" & CodPostal & ") " & Localidad & " " & Provincia, Ticket0003, Brushes.Black, 35, TopMargin)
+                TopMargin = TopMargin + VerticalLineas
+                e.Graphics.DrawString("Tél: " & Telefono, Ticket0003, Brushes.Black, 35, TopMargin)
+                TopMargin = TopMargin + VerticalLineas
+                e.Graphics.DrawString("Email: " & Email, Ticket0003, Brushes.Black, 35, TopMargin)
+
+                If Not My.Settings.MatrizPuntosInforme Then
+
+                    e.Graphics.DrawRectangle(System.Drawing.Pens.Black, 20, 20, LimiteBoder - 40, 150)
+                    e.Graphics.DrawRectangle(System.Drawing.Pens.Black, 20, 170, LimiteBoder - 40, 60)
+                    e.Graphics.DrawRectangle(System.Drawing.Pens.Black, 20, 230, LimiteBoder - 40, 60)
+                    e.Graphics.FillRectangle(Brushes.LightBlue, 20, 290, LimiteBoder - 40, 20)
+                    e.Graphics.DrawRectangle(System.Drawing.Pens.Black, 20, 290, LimiteBoder - 40, 20)
+                    e.Graphics.FillRectangle(Brushes.LightBlue, 20, AnchoLinea - 70, LimiteBoder - 40, 20)
+                    e.Graphics.DrawRectangle(System.Drawing.Pens.Black, 20, AnchoLinea - 70, LimiteBoder - 40, 20)
+                    e.Graphics.DrawRectangle(System.Drawing.Pens.Black, 20, AnchoLinea - 50, LimiteBoder - 40, 20)
+                    e.Graphics.DrawRectangle(System.Drawing.Pens.Black, 20, AnchoLinea - 30, LimiteBoder - 40, 20)
+                End If
+
+                'LEO DATOS DEL PROVEEDOR
+                DomicilioProveedor = ""
+                CondIVAProveedor = ""
+                CuitProveedor = ""
+                LetraComp = ""
+                CodLetraComp = ""
+                SaldoProveedor = ""
+                DiasSaldo = ""
+                ApeNomComprador = ""
+                TipoOperacion = ""
+                CodAutVenta = ""
+                FacturaLetra = False
+                Marco = False
+                Orden = ""
+                DescripcionIVAProveedor = ""
+
+                ' The supplier block is printed only for a code above 0. Otherwise the band from
+                ' 175 to 230 stays empty.
+                If Val(Proveedor.Text) > 0 Then
+                    BuscarProveedor(CInt(Val(Proveedor.Text)), NombreCliente, DomicilioProveedor, Localidad, Provincia, Telefono, CondIVAProveedor, CuitProveedor, Email, SaldoProveedor, DiasSaldo, Orden, DescripcionIVAProveedor, CodImp)
+                    TopMargin = 175
+                    e.Graphics.DrawString("Proveedor: " & Proveedor.Text & " " & NombreCliente, Ticket0004, BrushTicket, 35, TopMargin)
+                    TopMargin = TopMargin + VerticalLineas
+                    e.Graphics.DrawString(My.Settings.IT & ": " & CuitProveedor & "  Cond. " & My.Settings.IVA & ": " & DescripcionIVAProveedor, Ticket0004, BrushTicket, 35, TopMargin) 'SE DEBE MOSTRAR CUIT
+                    TopMargin = TopMargin + VerticalLineas
+                    e.Graphics.DrawString("Domicilio: " & DomicilioProveedor & "  Localidad: " & Localidad & " Provincia: " & Provincia, Ticket0004, BrushTicket, 35, TopMargin)
+                    TopMargin = TopMargin + VerticalLineas
+
+                    TopMargin = TopMargin + VerticalLineas
+                    TopMargin = TopMargin + VerticalLineas
+                End If
+                ' The default is a single page. The row loop switches this to True when it breaks
+                ' to a new page.
+                e.HasMorePages = False
+                TopMargin = 175 + 5 * VerticalLineas
+                e.Graphics.DrawString("gestioncomercial.example", Ticket0002, BrushTicket, LimiteBoder - 150, AnchoLinea - 10)
+                TopMargin = 295
+                e.Graphics.DrawString("Descripción", FuenteBase, Brushes.Black, 35, TopMargin)
+                e.Graphics.DrawString("Código", FuenteBase, Brushes.Black, 360 + FuenteLineas, TopMargin)
+                e.Graphics.DrawString("Stock", FuenteBase, Brushes.Black, 500 + FuenteLineas, TopMargin)
+                e.Graphics.DrawString("Compra " & InicioCarga.Divisa, FuenteBase, Brushes.Black, 560 + FuenteLineas, TopMargin)
+                e.Graphics.DrawString("Cantidad", FuenteBase, Brushes.Black, 700 + FuenteLineas, TopMargin)
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        Try
+            CantidadSB = 0
+            ' Rows start just below the column heading band, which is drawn from 290 to 310.
+            TopMargin = 315
+            ' The loop starts at linea, the first grid row not yet printed. With an empty grid
+            ' (Grilla = 0) the body never runs, no footer totals are drawn, and the copy logic
+            ' below finishes the job.
+            For Fila = linea To Grilla - 1
+                ' Keeps Fila equal to linea, which is the counter that survives between PrintPage
+                ' calls.
+                Fila = linea
+                If Not My.Settings.MatrizPuntosInforme Then
+                    e.Graphics.DrawRectangle(System.Drawing.Pens.Black, 20, TopMargin, LimiteBoder - 40, Math.Round(CDec(Vertical), 0))
+                End If
+
+                ' This reads the cell by column name, so it depends on ConfigGrid renaming the
+                ' first column to "Descripcion".
+                e.Graphics.DrawString(Mid(DataGridCompras.Rows(Fila).Cells("Descripcion").Value.ToString, 1, 30 + MC), Ticket0004, Brushes.Black, 35, TopMargin)
+                e.Graphics.DrawString(Mid(DataGridCompras.Rows(Fila).Cells("codigo").Value.ToString, 1, 20), Ticket0004, Brushes.Black, 360 + FuenteLineas, TopMargin)
+
+                e.Graphics.DrawString(Format(DataGridCompras.Rows(Fila).Cells("Stock").Value, "0.#"), Ticket0004, Brushes.Black, 500 + FuenteLineas, TopMargin)
+                e.Graphics.DrawString(Format(DataGridCompras.Rows(Fila).Cells("Precio").Value, "C" & InicioCarga.D), Ticket0004, Brushes.Black, 560 + FuenteLineas, TopMargin)
+                e.Graphics.DrawString(Format(DataGridCompras.Rows(Fila).Cells("Cantidad").Value, "0.#"), Ticket0004, Brushes.Black, 700 + FuenteLineas, TopMargin)
+                ' Preciototal and Cantidad run over the whole job. SubTotal is for the current
+                ' page only. CantidadSB is reset at the top of each call, so it too covers only
+                ' this page.
+                Preciototal = Preciototal + DataGridCompras.Rows(Fila).Cells("Precio").Value
+                Cantidad = Cantidad + DataGridCompras.Rows(Fila).Cells("Cantidad").Value
+                CantidadSB = CantidadSB + DataGridCompras.Rows(Fila).Cells("Cantidad").Value
+                SubTotal = SubTotal + DataGridCompras.Rows(Fila).Cells("Precio").Value
+                Ppag = Ppag + 1
+                TopMargin = TopMargin + Vertical
+                linea = linea + 1
+                Continuar = False
+                'CARGAR DATOS DE PIE DE COMPROBANTE
+
+                If TopMargin >= (AnchoLinea - 90) Or Ppag >= Niveles Then
+
+                    Ppag = 0
+                    nroPagina = nroPagina + 1
+                    ' The footer texts sit at AnchoLinea - 70, -47 and -27. These line up with the
+                    ' three footer boxes drawn at -70, -50 and -30.
+                    e.Graphics.DrawString("SubTotal: " & Format(SubTotal, "C" & InicioCarga.D), FuenteBase, Brushes.Black, LimiteBoder - 200, AnchoLinea - 70) '2 IZQUIERDA DERECHA 1 PARA ARRIBA ABAJO 
+                    e.Graphics.DrawString("Total: " & Format(Preciototal, "C" & InicioCarga.D), FuenteBase, Brushes.Black, LimiteBoder - 200, AnchoLinea - 47) '2 IZQUIERDA DERECHA 1 PARA ARRIBA ABAJO 
+                    e.Graphics.DrawString("Cantidad: " & Format(Cantidad, "0.#"), FuenteBase, Brushes.Black, LimiteBoder - 400, AnchoLinea - 47) '2 IZQUIERDA DERECHA 1 PARA ARRIBA ABAJO 
+                    e.Graphics.DrawString("SubTotal Cantidad: " & Format(CantidadSB, "0.#"), FuenteBase, Brushes.Black, LimiteBoder - 400, AnchoLinea - 70) '2 IZQUIERDA DERECHA 1 PARA ARRIBA ABAJO 
+
+                    e.Graphics.DrawString("Sigue en Pagina " & CStr(nroPagina) & "...", FuenteBase, BrushTicket, LimiteBoder - 200, AnchoLinea - 27)
+                    SubTotal = 0
+                    TopMargin = 0
+                    ' Setting HasMorePages to True makes the print engine call PrintPage again.
+                    ' The next call resumes at linea, which already points past the last row
+                    ' printed.
+                    e.HasMorePages = True
+                    Exit For
+                Else
+                    ' The last row fit on this page. The final footer is drawn, the running amount
+                    ' total and quantity are zeroed, and nroPagina goes back to 1.
+                    If linea >= Grilla Then 'SI ES DEL ULTIMO CORTE SIN NADA DE SOBRE
+
+                        e.HasMorePages = False
+                        linea = 0
+                        e.Graphics.DrawString("SubTotal: " & Format(SubTotal, "C" & InicioCarga.D), FuenteBase, Brushes.Black, LimiteBoder - 200, AnchoLinea - 70) '2 IZQUIERDA DERECHA 1 PARA ARRIBA ABAJO 
+                        e.Graphics.DrawString("Total: " & Format(Preciototal, "C" & InicioCarga.D), FuenteBase, Brushes.Black, LimiteBoder - 200, AnchoLinea - 47) '2 IZQUIERDA DERECHA 1 PARA ARRIBA ABAJO 
+                        e.Graphics.DrawString("Cantidad: " & Format(Cantidad, "0.#"), FuenteBase, Brushes.Black, LimiteBoder - 400, AnchoLinea - 47) '2 IZQUIERDA DERECHA 1 PARA ARRIBA ABAJO 
+                        e.Graphics.DrawString("SubTotal Cantidad: " & Format(CantidadSB, "0.#"), FuenteBase, Brushes.Black, LimiteBoder - 400, AnchoLinea - 70) '2 IZQUIERDA DERECHA 1 PARA ARRIBA ABAJO 
+
+                        Preciototal = 0
+                        nroPagina = 1
+                        SubTotal = 0
+                        Cantidad = 0
+                        Exit For
+                    End If
+                End If
+            Next
+
+            ' Once every row is printed, another copy is produced as extra pages by restarting at
+            ' row 0, until copias reaches PrinterSettings.Copies.
+            If linea >= Grilla And copias < ImprimirArticulos.PrinterSettings.Copies Then
+
+                copias = copias + 1
+                nroPagina = 1
+                linea = 0
+                Total = 0
+                SubTotal = 0
+                e.HasMorePages = True
+            Else
+
+
+                ' This is the end of the whole job. Page, row and copy counters go back to their
+                ' starting values so the next print or preview starts from the top.
+                If linea >= Grilla Then
+
+                    e.HasMorePages = False
+                    nroPagina = 1
+                    linea = 0
+                    Total = 0
+                    SubTotal = 0
+                    copias = 1
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Loads the whole Proveedores table and finds the supplier by Codigo. Results come back
+    ''' through the ByRef arguments, and the IVA description is looked up as for the shop.
+    ''' </summary>
+    Sub BuscarProveedor(ByVal Codigo As Integer, ByRef Nombre As String, ByRef Domicilio As String, ByRef Localidad As String, ByRef Provincia As String, ByRef Telefono As String, ByRef CondicionIVA As String, ByRef NroCUIT As String, ByRef Email As String, ByRef Saldo As String, ByRef FechaSaldo As String, ByRef Observaciones As String, ByRef Descripcion As String, ByRef CodImp As String)
+        Dim ProveedoresdbAdapter As New OleDbDataAdapter("Select * from Proveedores order by codigo", dbConnection)
+        Dim ProveedoresdbDataRow As DataRow
+        Dim ProveedoresdbDataset As New DataSet
+        Dim ProveedoresdbDatatable As New DataTable
+        Dim CondivaVendedordbAdapter As OleDbDataAdapter
+        Dim CondivaVendedorRow As DataRow
+        Dim CondivaVendedordbDataset As DataSet
+        Dim CondivaVendedordbDatatable As DataTable
+        Try
+            ProveedoresdbDatatable.Clear()
+            ProveedoresdbAdapter.Fill(ProveedoresdbDatatable)
+            ' Create an array for DataColumn objects.
+            Dim columns(1) As DataColumn
+            columns(0) = ProveedoresdbDatatable.Columns("Codigo")
+            ' Set the PrimaryKey property to the
+            ' array that contains the DataColumn.
+            ProveedoresdbDatatable.PrimaryKey = columns
+
+            Dim FilaCaja As DataRowCollection = ProveedoresdbDatatable.Rows
+            ' If the code is not found, every ByRef argument keeps the value the caller passed in;
+            ' ImprimeArticulos passes empty strings.
+            ProveedoresdbDataRow = FilaCaja.Find(Codigo)
+            FilaCaja = Nothing
+            If Not ProveedoresdbDataRow Is Nothing Then
+                Nombre = ProveedoresdbDataRow("Denominacion") + " " + ProveedoresdbDataRow("NombreContacto")
+                Domicilio = ProveedoresdbDataRow("Domicilio")
+                Localidad = ProveedoresdbDataRow("Localidad")
+                Provincia = ProveedoresdbDataRow("Provincia")
+                Telefono = ProveedoresdbDataRow("Telefono")
+                CondicionIVA = ProveedoresdbDataRow("CondIVA")
+                NroCUIT = ProveedoresdbDataRow("NroDeCUIT")
+                Saldo = ProveedoresdbDataRow("Saldo").ToString
+                FechaSaldo = ProveedoresdbDataRow("FechaSaldo").ToString
+                Email = ProveedoresdbDataRow("Email")
+                Observaciones = ProveedoresdbDataRow("Observaciones")
+
+                'SE CARGA LA DESCRIPCION DE CONIVA 
+                CondivaVendedordbAdapter = New OleDbDataAdapter("Select * from IVAVendedor order by codigo", dbConnection)
+                CondivaVendedordbDataset = New DataSet
+                CondivaVendedordbDatatable = New DataTable
+                CondivaVendedordbDatatable.Clear()
+                CondivaVendedordbAdapter.Fill(CondivaVendedordbDatatable)
+                ' Create an array for DataColumn objects.
+                Dim columns2(1) As DataColumn
+                columns2(0) = CondivaVendedordbDatatable.Columns("Codigo")
+                ' Set the PrimaryKey property to the
+                ' array that contains the DataColumn.
+                CondivaVendedordbDatatable.PrimaryKey = columns2
+                Dim FilaCaja2 As DataRowCollection = CondivaVendedordbDatatable.Rows
+                CondivaVendedorRow = FilaCaja2.Find(CondicionIVA)
+                FilaCaja2 = Nothing
+                If Not IsNothing(CondivaVendedorRow) Then
+                    With CondivaVendedorRow
+                        Descripcion = .Item("Descripcion").ToString
+                        CodImp = .Item("CodImp")
+
+                    End With
+                End If
+            End If
+
+
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            MsgBox("Error en datos Proveedores")
+        End Try
+
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Prints the report after the printer dialog. The page is always set to landscape.
+    ''' </summary>
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+
+        PrintDialog1.AllowSomePages = True
+        PrintDialog1.ShowHelp = True
+
+        PrintDialog1.Document = ImprimirArticulos
+        ImprimirArticulos.DefaultPageSettings.Landscape = True
+        PrintDialog1.PrinterSettings = ImprimirArticulos.PrinterSettings
+        linea_actual = 0
+        pagina = 1
+        ' The running totals live in fields, so they must be zeroed before a new job or the
+        ' previous job's totals would carry over.
+        Preciototal = 0
+        Cantidad = 0
+        Dim result As DialogResult = PrintDialog1.ShowDialog()
+        If result = DialogResult.OK Then
+            linea_producto = 0
+            pagina = 1
+            ImprimirArticulos.PrinterSettings.PrinterName = My.Settings.Impresora
+            ' This replaces the whole PrinterSettings object, so the printer chosen in the dialog
+            ' is the one used.
+            ImprimirArticulos.PrinterSettings = PrintDialog1.PrinterSettings
+            ImprimirArticulos.DefaultPageSettings.Landscape = True
+            ImprimirArticulos.Print()
+        End If
+    End Sub
+
+    Private Sub serie_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    ''' <summary>
+    ''' Turns the section name typed in Seccion into its code. Empty text or no match leaves
+    ''' CodigoSeccion empty.
+    ''' </summary>
+    Sub CargaCodSecciones()
+        On Error GoTo L0
+        Dim i As Long
+
+        If Seccion.Text = "" Then
+            CodigoSeccion = ""
+            Exit Sub
+        End If
+
+        SelSeccionesdbDatatable.Clear()
+        SelSeccionesdbAdapter.Fill(SelSeccionesdbDatatable)
+
+        For i = 0 To SelSeccionesdbDatatable.Rows.Count - 1
+
+            With SelSeccionesdbDatatable.Rows
+                ' The comparison ignores case, and the first matching row wins.
+                If UCase(SelSeccionesdbDatatable.Rows(i).Item("Seccion").ToString) = UCase(Seccion.Text.ToString) Then
+                    CodigoSeccion = SelSeccionesdbDatatable.Rows(i).Item("Codigo").ToString
+                    Exit For
+                Else
+                    CodigoSeccion = ""
+                End If
+            End With
+        Next
+
+        Exit Sub
+L0:
+        MsgBox(Err.Description)
+
+    End Sub
+
+    ''' <summary>
+    ''' Shows the report in the preview window, which raises the same PrintPage events as printing.
+    ''' linea, nroPagina and copias are not reset here; they depend on the previous run having
+    ''' finished and reset them.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+
+        Try
+            linea_actual = 0
+            pagina = 1
+            Preciototal = 0
+            Cantidad = 0
+            ImprimirArticulos.PrinterSettings.PrinterName = My.Settings.Impresora
+            PrintPreviewDialog1.Document = ImprimirArticulos
+            ImprimirArticulos.DefaultPageSettings.Landscape = True
+            PrintPreviewDialog1.ShowDialog()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+
+        End Try
+    End Sub
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        InicioCarga.Sel = 4
+        ItemSel.ShowDialog()
+        ItemSel.Dispose()
+        If InicioCarga.Salida Then
+        End If
+    End Sub
+
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        InicioCarga.Sel = 2
+        ItemSel.ShowDialog()
+        ItemSel.Dispose()
+        If InicioCarga.Salida Then
+            Vendedores.Text = InicioCarga.NroItem
+        End If
+
+    End Sub
+
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        verdetalleventas()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the payments viewer with the same date, time, till and seller filters. The article,
+    ''' supplier, payment and document filters are not passed.
+    ''' </summary>
+    Sub verdetalleventas()
+        InicioCarga.CambiarCursor()
+        VisorPagosCompras.Fecha1.Value = Fecha1.Value
+        VisorPagosCompras.Fecha2.Value = Fecha2.Value
+        VisorPagosCompras.Hora1.Value = Hora1.Value
+        VisorPagosCompras.Hora2.Value = Hora2.Value
+        VisorPagosCompras.Cajas.Text = Cajas.Text
+        VisorPagosCompras.Vendedores.Text = Vendedores.Text
+
+        ' The cursor is restored before the prompt and changed again only if the user continues.
+        InicioCarga.MOk()
+        Dim result As MsgBoxResult = MsgBox("Este listado puede tardar mucho tiempo dependiendo del las fechas seleccionadas, ¿Continuar?", MsgBoxStyle.YesNo)
+        ' On No, the viewer's filter controls have already been filled, but the viewer is not
+        ' shown.
+        If result = MsgBoxResult.No Then
+            Exit Sub
+        End If
+        InicioCarga.CambiarCursor()
+        VisorPagosCompras.MdiParent = Principal
+        VisorPagosCompras.Show()
+        InicioCarga.MOk()
+
+    End Sub
+
+    Sub verdetallesProductos()
+        InicioCarga.CambiarCursor()
+        VisorDetallesCompras.Fecha1.Value = Fecha1.Value
+        VisorDetallesCompras.Fecha2.Value = Fecha2.Value
+        VisorDetallesCompras.Hora1.Value = Hora1.Value
+        VisorDetallesCompras.Hora2.Value = Hora2.Value
+        VisorDetallesCompras.Cajas.Text = Cajas.Text
+        VisorDetallesCompras.Vendedores.Text = Vendedores.Text
+
+        InicioCarga.MOk()
+        Dim result As MsgBoxResult = MsgBox("Este listado puede tardar mucho tiempo dependiendo del las fechas seleccionadas, ¿Continuar?", MsgBoxStyle.YesNo)
+        If result = MsgBoxResult.No Then
+            Exit Sub
+        End If
+        InicioCarga.CambiarCursor()
+        VisorDetallesCompras.MdiParent = Principal
+        VisorDetallesCompras.Show()
+        InicioCarga.MOk()
+
+    End Sub
+
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+        verdetallesProductos()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the item selector in product mode (Sel = 1). For this filter the description is
+    ''' copied, not the item number.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        InicioCarga.Sel = 1
+        ItemSel.ShowDialog()
+        ItemSel.Dispose()
+        If InicioCarga.Salida Then
+            Producto.Text = InicioCarga.DescripcionItem
+        End If
+        InicioCarga.Sel = 0
+    End Sub
+
+    Private Sub ExportarAExcel_Click(sender As Object, e As EventArgs) Handles ExportarAExcel.Click
+        GenerarExcel(DataGridCompras)
+    End Sub
+End Class

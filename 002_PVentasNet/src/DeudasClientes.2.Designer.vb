@@ -1,0 +1,49 @@
+Partial Class DeudasClientes
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents grdDataGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents JrBtnNet13 As JRBtnNets.JRBtnNet
+    Friend WithEvents JrBtnNet14 As JRBtnNets.JRBtnNet
+    Public WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Public WithEvents cmdPago As System.Windows.Forms.Button
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents cmdRefresh As System.Windows.Forms.Button
+    Public WithEvents cmdUpdate As System.Windows.Forms.Button
+    Public WithEvents TDirecc As System.Windows.Forms.TextBox
+    Public WithEvents TNombre As System.Windows.Forms.TextBox
+    Public WithEvents TCodigo As System.Windows.Forms.TextBox
+    Public WithEvents lblLabels2 As System.Windows.Forms.Label
+    Public WithEvents lblLabels1 As System.Windows.Forms.Label
+    Public WithEvents lblLabels0 As System.Windows.Forms.Label
+    Public WithEvents TSaldo As System.Windows.Forms.TextBox
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Clientes As System.Windows.Forms.TextBox
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents JRBtnNet6 As JRBtnNets.JRBtnNet
+    Friend WithEvents ComboDoc As System.Windows.Forms.ComboBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents NroCopias As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Comprobante As System.Windows.Forms.CheckBox
+    Friend WithEvents ImprimirTicket As System.Drawing.Printing.PrintDocument
+    Friend WithEvents ImprimirFacturaA As System.Drawing.Printing.PrintDocument
+    Friend WithEvents ImprimirFacturaBCX As System.Drawing.Printing.PrintDocument
+    Friend WithEvents SerialPort1 As System.IO.Ports.SerialPort
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents ImprimirPrecios As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Public WithEvents Borrar As System.Windows.Forms.Button
+    Friend WithEvents Nota As System.Windows.Forms.RichTextBox
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents TipoPago As System.Windows.Forms.ComboBox
+    Public WithEvents Label5 As System.Windows.Forms.Label
+End Class
