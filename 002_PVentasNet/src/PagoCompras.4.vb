@@ -5,11 +5,6 @@ Imports System.Data.OleDb
 Partial Public Class PagoCompras
     Inherits System.Windows.Forms.Form
 
-    Private RegPrecioTotal2 As Decimal
-    Private Recargo As Decimal
-    Private Bonificacion As Decimal
-    Private Vuelto As Decimal, VueltoEfectivo As Decimal
-    Private NumTicket As String
 
     Public Sub GuardaSaldoProveedores()
         Dim GuardarCompra As Boolean

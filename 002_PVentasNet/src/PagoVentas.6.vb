@@ -12,8 +12,6 @@ Partial Public Class PagoVentas
     'Archivo Clientes tabla y objetos
     'Declaraciones de variables para imprimir
     'Declarar variables
-    Private RegPrecioTotal2 As Decimal                : Private Recargo As Decimal
-    Private Bonificacion As Decimal                   : Private DevEnv As Decimal
 
     ''' <summary>
     ''' This reloads the customer table and fills the customer fields from the code typed in. A

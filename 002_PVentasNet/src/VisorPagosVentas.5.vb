@@ -7,8 +7,6 @@ Partial Public Class VisorPagosVentas
     'configuracion para el tiket
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     'tabla para imprimir
-    Private linea As Integer
-    Private nroPagina As Integer
 
     ''' <summary>
     ''' Reprints the chosen documents of the sale selected in the grid; ReImprime is True while it
