@@ -231,7 +231,7 @@ Partial Friend Class ABMClientes
                         ' The Hasar object is created from its COM class ID. If that class is not
                         ' registered, CreateInstance throws and the catch below lets loading
                         ' continue.
-                        tp = Type.GetTypeFromCLSID(New Guid("267528BE-D4B6-4D35-93F2-A67B56AC7FF9"))
+                        tp = GetType(FiscalPrinterLib.HASAR)
                         Dim hasar320 As FiscalPrinterLib.HASAR
                         hasar320 = Activator.CreateInstance(tp)
                         hasar320.Modelo = CInt(InicioCarga.Modelo)

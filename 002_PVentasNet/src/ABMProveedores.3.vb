@@ -398,18 +398,18 @@ Partial Friend Class ABMProveedores
 
     End Sub
 
-    Private Sub TextBox1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyDown
         Teclas(12, CShort(e.KeyCode))
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
 
     End Sub
     ''' <summary>
     ''' Starts a payment for the supplier on screen and does nothing if no supplier is loaded.
     ''' ABMSel 3 marks payment mode.
     ''' </summary>
-    Private Sub CmdPago_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmdPago_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPago.Click
         Try
 
             If txtFields0.Text = "" Then Exit Sub
@@ -446,17 +446,17 @@ Partial Friend Class ABMProveedores
     ''' <summary>
     ''' Enter in the amount box moves to cmdUpdate instead of going through Teclas.
     ''' </summary>
-    Private Sub TextBox4_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox4_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox4.KeyDown
         If e.KeyCode = Keys.Enter Then
             cmdUpdate.Focus()
         End If
     End Sub
 
-    Private Sub TextBox4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox4.TextChanged
         Res = vali.ValidaDb(TextBox4)
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
             ' The time range covers the whole of a day, from midnight to 23:59:59.
             VisorPagosProveedores.Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
@@ -474,13 +474,13 @@ Partial Friend Class ABMProveedores
         End Try
     End Sub
 
-    Private Sub Borrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Borrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Borrar.Click
         Nota.Text = ""
     End Sub
     ''' <summary>
     ''' Each page of ImprimirFacturaA is drawn by ImprimeABCX.
     ''' </summary>
-    Private Sub ImprimirFacturaA_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub ImprimirFacturaA_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirFacturaA.PrintPage
         ImprimeABCX(e)
     End Sub
 

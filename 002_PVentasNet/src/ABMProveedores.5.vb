@@ -184,12 +184,12 @@ Partial Friend Class ABMProveedores
 
     End Function
 
-    Private Sub ImprimirTicket_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+    Private Sub ImprimirTicket_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles ImprimirTicket.PrintPage
         ' Ticket and invoice pages share ImprimeABCX, so any change there affects both.
         ImprimeABCX(e)
     End Sub
 
-    Private Sub ImprimirFacturaBCX_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+    Private Sub ImprimirFacturaBCX_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles ImprimirFacturaBCX.PrintPage
         ImprimeABCX(e)
     End Sub
 End Class

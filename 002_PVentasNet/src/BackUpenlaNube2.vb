@@ -59,25 +59,25 @@ Public Class BackUpenlaNube2
                 If ArchDate > CDate("1/1/2000") Then
                     Dim resp As Integer = MsgBox("El archivo ya existe. Fecha del Archivo en Servidor: " & ArchDate & " ¿Desea sobreescribirlo?", MsgBoxStyle.YesNo)
                     If resp = vbYes Then
-                        Dim tim0 As Integer = Timer
+                        Dim tim0 As Integer = DateAndTime.Timer
                         Dim Archivofb As String
                         subiendo.Visible = True
                         Archivofb = "ftp://" & InicioCarga.servidorftpText & "/" & nombrearchup.Text & ".mdb"
 
                         My.Computer.Network.UploadFile(ArchivoLocal, Archivofb, InicioCarga.usuarioftpText, InicioCarga.contraseñaftpText, True, 10000, CType(-1, Microsoft.VisualBasic.FileIO.UICancelOption))
-                        MsgBox("Subida completa en: " & Format(CLng(Timer - tim0) \ 60, "0") & " min. " & Format((Timer - tim0) Mod 60, "0") & " seg.")
+                        MsgBox("Subida completa en: " & Format(CLng(DateAndTime.Timer - tim0) \ 60, "0") & " min. " & Format((DateAndTime.Timer - tim0) Mod 60, "0") & " seg.")
                         subiendo.Visible = False
                     End If
                 End If
             Else
-                Dim tim0 As Integer = Timer
+                Dim tim0 As Integer = DateAndTime.Timer
                 Dim ArchivoFTP As String
                 subiendo.Visible = True
                 ArchivoFTP = "ftp://" & InicioCarga.servidorftpText & "/" & nombrearchup.Text & ".mdb"
 
                 My.Computer.Network.UploadFile(ArchivoLocal, ArchivoFTP, InicioCarga.usuarioftpText, InicioCarga.contraseñaftpText, True, 10000, CType(-1, Microsoft.VisualBasic.FileIO.UICancelOption))
 
-                MsgBox("Subida completa en: " & Format(CLng(Timer - tim0) \ 60, "0") & " min. " & Format((Timer - tim0) Mod 60, "0") & " seg.")
+                MsgBox("Subida completa en: " & Format(CLng(DateAndTime.Timer - tim0) \ 60, "0") & " min. " & Format((DateAndTime.Timer - tim0) Mod 60, "0") & " seg.")
                 subiendo.Visible = False
             End If
 
@@ -97,7 +97,7 @@ Public Class BackUpenlaNube2
             If InicioCarga.Res Then
                 If ArchDate > CDate("1/1/2000") Then
 
-                    Dim tim0 As Integer = Timer
+                    Dim tim0 As Integer = DateAndTime.Timer
 
                     descargando.Visible = True
 
@@ -105,7 +105,7 @@ Public Class BackUpenlaNube2
                     Else
 
                         My.Computer.Network.DownloadFile(New System.Uri(archivoHTTP), ArchivoDestino, "", "", True, 500, True)
-                        MsgBox("Descarga completa en: " & Format(CLng(Timer - tim0) \ 60, "0") & " min. " & Format((Timer - tim0) Mod 60, "0") & " seg.")
+                        MsgBox("Descarga completa en: " & Format(CLng(DateAndTime.Timer - tim0) \ 60, "0") & " min. " & Format((DateAndTime.Timer - tim0) Mod 60, "0") & " seg.")
                         Dim apppath1 As New OleDb.OleDbConnection
                         With apppath1
                             .ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ArchivoDestino &

@@ -5,8 +5,8 @@ Partial Public Class BalanceDeStock
     ''' This form filters articles, compares purchases with sales over a date and time range, and
     ''' edits Stock and StockMinimo for every listed row.
     ''' </summary>
-    Private ReadOnly dbAdapter As OleDb.OleDbDataAdapter
-    Private ReadOnly dbDataTable As DataTable
+    Private ReadOnly dbAdapter As New OleDb.OleDbDataAdapter
+    Private ReadOnly dbDataTable As New DataTable
     Private Totalregistros As Long
     ''' <summary>
     ''' This holds the zero-based row being processed, or -1 when there are no rows.
@@ -16,9 +16,9 @@ Partial Public Class BalanceDeStock
     ''' An empty value means no section filter is added.
     ''' </summary>
     Private CodigoSeccion As String
-    Private ReadOnly cmd As OleDb.OleDbCommand
-    Private ReadOnly Dia1 As Date
-    Private ReadOnly Dia2 As Date
+    Private ReadOnly cmd As New OleDb.OleDbCommand
+    Private ReadOnly Dia1 As Date = Today
+    Private ReadOnly Dia2 As Date = Today
 
     Public Sub Limpiar()
         TabControl1.TabPages(0).Show()

@@ -6,8 +6,8 @@ Partial Public Class BalanceDeStock
     Inherits System.Windows.Forms.Form
 
     Dim copias, linea, nroPagina As Integer
-    Private ReadOnly DocumentosCajadbAdapter2 As System.Data.OleDb.OleDbDataAdapter
-    Private ReadOnly DocumentosCajadbDataTable2 As System.Data.DataTable
+    Private ReadOnly DocumentosCajadbAdapter2 As New System.Data.OleDb.OleDbDataAdapter("select * from Documentos", dbConnection)
+    Private ReadOnly DocumentosCajadbDataTable2 As New System.Data.DataTable
     Private DocRows As System.Data.DataRow()
     Private SubTotal As Decimal
 

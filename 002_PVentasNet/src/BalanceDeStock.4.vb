@@ -3,18 +3,18 @@ Imports System.Data.OleDb
 Partial Public Class BalanceDeStock
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly vali As Validar
+    Private ReadOnly vali As New Validar
 
 #Region "Calculo del Saldo del Proveedor"
 
-    Private ReadOnly SelSeccionesdbAdapter As OleDbDataAdapter
-    Private ReadOnly SelSeccionesdbDatatable As DataTable
+    Private ReadOnly SelSeccionesdbAdapter As New OleDbDataAdapter("Select * from Secciones order by Seccion", dbConnection)
+    Private ReadOnly SelSeccionesdbDatatable As New DataTable
 
     Dim linea_actual As Integer
     Dim linea_producto As Integer
 
-    Private ReadOnly ProveedoresdbAdapter As OleDbDataAdapter
-    Private ReadOnly ProveedoresdbDatatable As DataTable
+    Private ReadOnly ProveedoresdbAdapter As New OleDbDataAdapter("Select * from Proveedores order by codigo", dbConnection)
+    Private ReadOnly ProveedoresdbDatatable As New DataTable
     Dim ProveedoresdbDataRow As DataRow
     '----------------
     Public Function SaldoProveedor(ByVal CodProveedor As Integer) As Decimal

@@ -91,6 +91,19 @@ Partial Public Class CierreDeCaja
     ''' and assigning a new control to JRBtnNet4 moves this handler to that control.
     ''' </summary>
     Private Sub JRBtnNet4_Click(sender As System.Object, e As System.EventArgs) Handles JRBtnNet4.Click
-        Vendedor()
+        ' The seller is chosen with the main form's Vendedor (ItemSel and password). In single-user
+        ' mode there is none, the closing is recorded with employee 0 and the totals cover the till.
+        If My.Settings.MonoUsuario = False Then
+            Fin = False
+            My.Forms.Principal.Vendedor()
+            If Fin Then Exit Sub
+            VendedorCierre = NroItem
+            JRBtnNet4.Texto = "(Cierre) Vendedor N°: " & CStr(NroItem) & " " & DescripcionItem
+        End If
+        ' As in InicioCaja and ExtraccionDeCaja, the closing is possible only after this step.
+        cmdUpdate.Enabled = True
+        cmdCancelar.Enabled = True
+        Monto.Focus()
+        CargarCierre()
     End Sub
 End Class

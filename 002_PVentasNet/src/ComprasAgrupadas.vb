@@ -45,14 +45,14 @@ Public Class ComprasAgrupadas
     Private ArticulosUnitarios As Single
     Private ArticulosAGranel As Single
 
-    Private SeccionesdbAdapter As OleDbDataAdapter
-    Private SeccionesdbDataset As DataSet
-    Private SeccionesdbDatatable As DataTable
+    Private SeccionesdbAdapter As New OleDbDataAdapter("Select * from Secciones order by Seccion", dbConnection)
+    Private SeccionesdbDataset As New DataSet
+    Private SeccionesdbDatatable As New DataTable
     Private SeccionesdbDataRow As DataRow
 
-    Private SelSeccionesdbAdapter As OleDbDataAdapter
+    Private SelSeccionesdbAdapter As New OleDbDataAdapter("Select * from Secciones order by Seccion", dbConnection)
     Private SelSeccionesdbDataset As DataSet
-    Private SelSeccionesdbDatatable As DataTable
+    Private SelSeccionesdbDatatable As New DataTable
     Private SelSeccionesdbDataRow As DataRow
 
     Private SelDescripciondbAdapter As OleDbDataAdapter
@@ -64,9 +64,9 @@ Public Class ComprasAgrupadas
 
     Public Detalle As Boolean
 
-    Private ConfiguracionCajadbAdapter As OleDbDataAdapter
-    Private ConfiguracionCajadbDataset As DataSet
-    Private ConfiguracionCajadbDataTable As DataTable
+    Private ConfiguracionCajadbAdapter As New OleDbDataAdapter("select * from ConfiguracionCaja", dbConnection)
+    Private ConfiguracionCajadbDataset As New DataSet
+    Private ConfiguracionCajadbDataTable As New DataTable
     Private ConfiguracionCajadbDataRow As DataRow
 
     Private DocumentosCajadbAdapter As OleDbDataAdapter
@@ -74,8 +74,8 @@ Public Class ComprasAgrupadas
     Private DocumentosCajadbDataTable As DataTable
     Private DocumentosCajadbDataRow As DataRow
 
-    Private DocumentosCajadbAdapter2 As OleDbDataAdapter
-    Private DocumentosCajadbDataSet2 As DataSet
+    Private DocumentosCajadbAdapter2 As New OleDbDataAdapter("select TipoDocumento from Documentos", dbConnection)
+    Private DocumentosCajadbDataSet2 As New DataSet
     Private DocumentosCajadbDataTable2 As DataTable
     Private DocumentosCajadbDataRow2 As DataRow
 
@@ -95,9 +95,9 @@ Public Class ComprasAgrupadas
     Private ProveedoresdbDatatable As DataTable
     Private ProveedoresdbDataRow As DataRow
 
-    Private TPagosdbAdapter As OleDbDataAdapter
-    Private TPagosdbDataset As DataSet
-    Private TPagosdbDatatable As DataTable
+    Private TPagosdbAdapter As New OleDbDataAdapter("Select * from TiposDePagos order by codigo", dbConnection)
+    Private TPagosdbDataset As New DataSet
+    Private TPagosdbDatatable As New DataTable
     Private TPagosdbDataRow As DataRow
     ''' <summary>
     ''' linea, copias and nroPagina carry the print position between PrintPage calls.
@@ -129,30 +129,30 @@ Public Class ComprasAgrupadas
     Public Vueltos() As Decimal
     Public CodTipoFactura As Integer
     Private SaldoClienteActual As String
-    Private dbAdapter As OleDbDataAdapter
+    Private dbAdapter As New OleDbDataAdapter
     Private dbDataSet As DataSet
-    Private dbDataTable As DataTable
+    Private dbDataTable As New DataTable
     Private Totalregistros As Long
     Private RegistroActual As Long
     Dim vali As Validar
-    Private RubrosdbAdapter As OleDbDataAdapter
-    Private RubrosdbDataset As DataSet
-    Private RubrosdbDatatable As DataTable
+    Private RubrosdbAdapter As New OleDbDataAdapter("Select * from Rubros order by rubro", dbConnection)
+    Private RubrosdbDataset As New DataSet
+    Private RubrosdbDatatable As New DataTable
     Private RubrosdbDataRow As DataRow
 
-    Private MarcasdbAdapter As OleDbDataAdapter
-    Private MarcasdbDataset As DataSet
-    Private MarcasdbDatatable As DataTable
+    Private MarcasdbAdapter As New OleDbDataAdapter("Select * from Marcas order by Marca", dbConnection)
+    Private MarcasdbDataset As New DataSet
+    Private MarcasdbDatatable As New DataTable
     Private MarcasdbDataRow As DataRow
 
-    Private EnvasesdbAdapter As OleDbDataAdapter
-    Private EnvasesdbDataset As DataSet
-    Private EnvasesdbDatatable As DataTable
+    Private EnvasesdbAdapter As New OleDbDataAdapter("Select * from Envases order by Envase", dbConnection)
+    Private EnvasesdbDataset As New DataSet
+    Private EnvasesdbDatatable As New DataTable
     Private EnvasesdbDataRow As DataRow
 
-    Private DescripciondbAdapter As OleDbDataAdapter
-    Private DescripciondbDataset As DataSet
-    Private DescripciondbDatatable As DataTable
+    Private DescripciondbAdapter As New OleDbDataAdapter("Select distinct Descripcion from Articulos order by Descripcion", dbConnection)
+    Private DescripciondbDataset As New DataSet
+    Private DescripciondbDatatable As New DataTable
     Private DescripciondbDataRow As DataRow
 
 
@@ -181,7 +181,7 @@ Public Class ComprasAgrupadas
     ''' Fills every filter combo from its table and applies the printer options, then clears the
     ''' filters and loads the grid.
     ''' </summary>
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         RubrosdbAdapter.FillSchema(RubrosdbDataset, SchemaType.Source, "Rubros")
         RubrosdbAdapter.Fill(RubrosdbDatatable)

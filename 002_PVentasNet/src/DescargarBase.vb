@@ -30,15 +30,15 @@ Public Class DescargarBase
     End Sub
     Private Sub Download(ByRef archivoHTTP As String)
         Dim DirLocal As String = Me.DirLocal
-        Dim tiempo As Integer = CInt(Timer)
+        Dim tiempo As Integer = CInt(DateAndTime.Timer)
         Try
             If DirLocal <> "" Then
                 My.Computer.Network.DownloadFile(New Uri(archivoHTTP), Me.ArchivoDestino, "", "", True, 500, True)
                 Dim CN As OleDbConnection
-                If Format$((Timer - tiempo) \ 60, "0") * 60 + Format$((Timer - tiempo) Mod 60, "0") <= 1 Then
-                    MsgBox("¡Posible Error, descarga vacia o descarga muy Rápida! Descarga completa en: " & Format$((Timer - tiempo) \ 60, "0") & " min. " & Format$((Timer - tiempo) Mod 60, "0") & " seg.")
+                If Format$((DateAndTime.Timer - tiempo) \ 60, "0") * 60 + Format$((DateAndTime.Timer - tiempo) Mod 60, "0") <= 1 Then
+                    MsgBox("¡Posible Error, descarga vacia o descarga muy Rápida! Descarga completa en: " & Format$((DateAndTime.Timer - tiempo) \ 60, "0") & " min. " & Format$((DateAndTime.Timer - tiempo) Mod 60, "0") & " seg.")
                 End If
-                MsgBox("Descarga completa en: " & Format$((Timer - tiempo) \ 60, "0") & " min. " & Format$((Timer - tiempo) Mod 60, "0") & " seg.")
+                MsgBox("Descarga completa en: " & Format$((DateAndTime.Timer - tiempo) \ 60, "0") & " min. " & Format$((DateAndTime.Timer - tiempo) Mod 60, "0") & " seg.")
                 CN = New OleDbConnection()
                 CN.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Me.ArchivoDestino & ";Persist Security Info=False;Jet OLEDB:Database Password=" & InicioCarga.Contraseña & ";"
                 InicioCarga.ActualizarBasedeDatosSQL(CN)

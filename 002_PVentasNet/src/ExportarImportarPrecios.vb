@@ -8,7 +8,7 @@ Public Class ExportarImportarPrecios
     ''' </summary>
     Private ReadOnly ArchivoLocal As String = My.Application.Info.DirectoryPath & "\ArticulosYDatos.mdb"
     Private ReadOnly DirLocal As String = My.Computer.FileSystem.SpecialDirectories.Desktop
-    Private ArchivoDestinoTemporal As String
+    Friend ArchivoDestinoTemporal As String
     Private WithEvents MFTP As New Ftp
     Private ReadOnly dbAdapter2 As New OleDbDataAdapter
     Private ReadOnly dbDataSet2 As New DataSet
@@ -34,21 +34,21 @@ Public Class ExportarImportarPrecios
                 If UltimoAcceso > "1/1/2000" Then 'le toque una fecha del qe no existe...
                     Resultado = MsgBox("El archivo ya existe. Fecha del Archivo en Servidor: " & UltimoAcceso & " ¿Desea sobreescribirlo?", MsgBoxStyle.YesNo)
                     If Resultado = MsgBoxResult.Yes Then 'si
-                        TiempoInicial = Timer
+                        TiempoInicial = DateAndTime.Timer
                         subiendo.Visible = True
                         ' The connection timeout is 10000 ms and showUI is on.
                         My.Computer.Network.UploadFile(ArchivoLocal, "ftp://" & servidorftpText & "/" & nombrearchup.Text + ".mdb", usuarioftpText, contraseñaftpText, True, 10000, CType(-1, FileIO.UICancelOption))
                         ' Timer counts seconds since midnight, and "\" is integer division.
                         ' Example: 125 elapsed seconds shows "2 min. 5 seg.".
-                        MsgBox("Subida completa en: " & Format((Timer - TiempoInicial) \ 60, "0") & " min. " & Format((Timer - TiempoInicial) Mod 60, "0") & " seg.")
+                        MsgBox("Subida completa en: " & Format((DateAndTime.Timer - TiempoInicial) \ 60, "0") & " min. " & Format((DateAndTime.Timer - TiempoInicial) Mod 60, "0") & " seg.")
                         subiendo.Visible = False
                     End If
                 End If
             Else 'No hay Archivo
-                TiempoInicial = Timer
+                TiempoInicial = DateAndTime.Timer
                 subiendo.Visible = True
                 My.Computer.Network.UploadFile(ArchivoLocal, "ftp://" & servidorftpText & "/" & nombrearchup.Text + ".mdb", usuarioftpText, contraseñaftpText, True, 10000, CType(-1, FileIO.UICancelOption))
-                MsgBox("Subida completa en: " & Format((Timer - TiempoInicial) \ 60, "0") & " min. " & Format((Timer - TiempoInicial) Mod 60, "0") & " seg.")
+                MsgBox("Subida completa en: " & Format((DateAndTime.Timer - TiempoInicial) \ 60, "0") & " min. " & Format((DateAndTime.Timer - TiempoInicial) Mod 60, "0") & " seg.")
                 subiendo.Visible = False
             End If
             subiendo.Visible = False
@@ -57,7 +57,7 @@ Public Class ExportarImportarPrecios
             subiendo.Visible = False
         End Try
     End Sub
-    Private Sub Download(ByRef archivoHTTP As String)
+    Friend Sub Download(ByRef archivoHTTP As String)
         Dim TiempoInicial As Integer
         Dim UltimoAcceso As Date
         Dim PathText As String = DirLocal
@@ -68,14 +68,14 @@ Public Class ExportarImportarPrecios
             Res = MFTP.FechaArchivo("ftp://" & servidorftpText & "/" & nombrearchdown.Text + ".mdb", usuarioftpText, contraseñaftpText, UltimoAcceso, False)
             If Res = True Then 'Existe el archivo?? exit sub
                 If UltimoAcceso > "1/1/2000" Then            'le toque una fecha del qe no existe...    
-                    TiempoInicial = Timer
+                    TiempoInicial = DateAndTime.Timer
                     descargando.Visible = True
                     If PathText <> "" Then
                         ' The file is downloaded into ArchivoDestinoTemporal with empty
                         ' credentials, a 500 ms timeout and overwrite enabled. The caller must set
                         ' that path beforehand.
                         My.Computer.Network.DownloadFile(New Uri(archivoHTTP), ArchivoDestinoTemporal, "", "", True, 500, True)
-                        MsgBox("Descarga completa en: " & Format((Timer - TiempoInicial) \ 60, "0") & " min. " & Format((Timer - TiempoInicial) Mod 60, "0") & " seg.")
+                        MsgBox("Descarga completa en: " & Format((DateAndTime.Timer - TiempoInicial) \ 60, "0") & " min. " & Format((DateAndTime.Timer - TiempoInicial) Mod 60, "0") & " seg.")
 
                         Dim DBConnection As New OleDbConnection
                         ' The downloaded copy is opened with the same Contraseña as the local
@@ -101,7 +101,7 @@ Public Class ExportarImportarPrecios
             descargando.Visible = False
         End Try
     End Sub
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Friend Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         My.Settings.NombreAchivoUPPrecios = nombrearchup.Text
         My.Settings.NombreArchivoDOWNPrecios = nombrearchdown.Text
         My.Settings.Save()
@@ -155,7 +155,7 @@ Public Class ExportarImportarPrecios
         End Try
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Friend Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Cadena = ""
         Dim d As String
         d = "C:\"

@@ -832,17 +832,17 @@ L0:
 
     Private Sub Download(ByRef archivoHTTP As String)
         Dim DirectorioBaseDatos As String = DirLocal
-        Dim tempo As Integer = Timer
+        Dim tempo As Integer = DateAndTime.Timer
         Try
             If DirectorioBaseDatos <> "" Then
                 My.Computer.Network.DownloadFile(New Uri(archivoHTTP), ArchivoDestinoTemporal, "", "", True, 500, True)
                 ' A download that takes 3 seconds or less counts as failed, and the file is not
                 ' opened.
-                If Format((Timer - tempo) \ 60, "0") * 60 + Format((Timer - tempo) Mod 60, "0") <= 3 Then
-                    MsgBox("¡¡¡Error!!! Descarga completa en: " & Format((Timer - tempo) \ 60, "0") & " min. " & Format((Timer - tempo) Mod 60, "0") & " seg.")
+                If Format((DateAndTime.Timer - tempo) \ 60, "0") * 60 + Format((DateAndTime.Timer - tempo) Mod 60, "0") <= 3 Then
+                    MsgBox("¡¡¡Error!!! Descarga completa en: " & Format((DateAndTime.Timer - tempo) \ 60, "0") & " min. " & Format((DateAndTime.Timer - tempo) Mod 60, "0") & " seg.")
                     Exit Sub
                 End If
-                MsgBox("Descarga completa en: " & Format((Timer - tempo) \ 60, "0") & " min. " & Format((Timer - tempo) Mod 60, "0") & " seg.")
+                MsgBox("Descarga completa en: " & Format((DateAndTime.Timer - tempo) \ 60, "0") & " min. " & Format((DateAndTime.Timer - tempo) Mod 60, "0") & " seg.")
 
                 Dim dbConecction2 As New OleDb.OleDbConnection
                 dbConecction2.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ArchivoDestinoTemporal & ";Persist Security Info=False;Jet OLEDB:Database Password=" & InicioCarga.Contraseña & ";"

@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 ''' (dbConnection) does not have yet. It filters and prints them and copies the checked ones,
 ''' optionally with their providers and all clients.
 ''' </summary>
-Public Class ImportarTablas
+Public Class ImportarArticulos
 
     Dim dbAdapter As New OleDb.OleDbDataAdapter
     Dim dbDataSet As New DataSet
@@ -787,7 +787,7 @@ L0:
 
         Dim dbConnection As OleDb.OleDbConnection
         ' Timer counts seconds since midnight; the value is rounded into an Integer.
-        Dim sec1 As Integer = Timer
+        Dim sec1 As Integer = DateAndTime.Timer
 
         Try
 
@@ -800,12 +800,12 @@ L0:
                 ' Elapsed seconds are minutes times 60 plus the remainder. A download that took
                 ' one second or less is reported as an error, and the downloaded file is not
                 ' processed further. Example: 75 seconds is shown as "1 min. 15 seg.".
-                If Format((Timer - sec1) \ 60, "0") * 60 + Format((Timer - sec1) Mod 60, "0") <= 1 Then
-                    MsgBox("¡¡¡Error!!! Descarga completa en: " + Format((Timer - sec1) \ 60, "0") + " min. " + Format((Timer - sec1) Mod 60, "0") + " seg.")
+                If Format((DateAndTime.Timer - sec1) \ 60, "0") * 60 + Format((DateAndTime.Timer - sec1) Mod 60, "0") <= 1 Then
+                    MsgBox("¡¡¡Error!!! Descarga completa en: " + Format((DateAndTime.Timer - sec1) \ 60, "0") + " min. " + Format((DateAndTime.Timer - sec1) Mod 60, "0") + " seg.")
                     Exit Sub
                 End If
 
-                MsgBox("Descarga completa en: " + Format((Timer - sec1) \ 60, "0") + " min. " + Format((Timer - sec1) Mod 60, "0") + " seg.")
+                MsgBox("Descarga completa en: " + Format((DateAndTime.Timer - sec1) \ 60, "0") + " min. " + Format((DateAndTime.Timer - sec1) Mod 60, "0") + " seg.")
 
                 ' A local connection on the downloaded file, separate from the form's
                 ' dbConnection2, is handed to ActualizarBasedeDatosSQL and disposed afterwards.
@@ -1082,7 +1082,7 @@ L0:
     Dim UnidadesdbDatatable1 As DataTable = New DataTable
     Dim UnidadesdbDataRow1 As DataRow
 
-    Dim ProveedoresdbAdapter1 As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter("Select * from Proveedores order by Codgo", dbConnection2)
+    Dim ProveedoresdbAdapter1 As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter("Select * from Proveedores order by Codigo", dbConnection2)
     Dim ProveedoresdbDataset1 As DataSet = New DataSet()
     Dim ProveedoresdbDatatable1 As DataTable = New DataTable
     Dim ProveedoresdbDataRow1 As DataRow

@@ -66,6 +66,9 @@ Partial Class InformeGeneral
         Me.Label10 = New System.Windows.Forms.Label
         Me.GananciaNeta = New JRBtnNets.JRBtnNet
         Me.Pagos = New JRBtnNets.JRBtnNet
+        Me.ImprimirInforme = New System.Drawing.Printing.PrintDocument
+        Me.PrintDialog1 = New System.Windows.Forms.PrintDialog
+        Me.PrintPreviewDialog1 = New System.Windows.Forms.PrintPreviewDialog
         Me.GroupBox2.SuspendLayout()
         Me.GroupBox4.SuspendLayout()
         Me.GroupBox9.SuspendLayout()
@@ -849,6 +852,19 @@ Partial Class InformeGeneral
         Me.Pagos.UpDownEfect = JRBtnNets.JRBtnNet.UpDownConstants.Normal
         Me.Pagos.Value = False
         '
+        'PrintDialog1
+        '
+        Me.PrintDialog1.UseEXDialog = True
+        '
+        'PrintPreviewDialog1
+        '
+        Me.PrintPreviewDialog1.AutoScrollMargin = New System.Drawing.Size(0, 0)
+        Me.PrintPreviewDialog1.AutoScrollMinSize = New System.Drawing.Size(0, 0)
+        Me.PrintPreviewDialog1.ClientSize = New System.Drawing.Size(400, 300)
+        Me.PrintPreviewDialog1.Enabled = True
+        Me.PrintPreviewDialog1.Name = "PrintPreviewDialog1"
+        Me.PrintPreviewDialog1.Visible = False
+        '
         'InformeGeneral
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -940,4 +956,7 @@ Partial Class InformeGeneral
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents GananciaNeta As JRBtnNets.JRBtnNet
     Friend WithEvents Pagos As JRBtnNets.JRBtnNet
+    Friend WithEvents ImprimirInforme As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
 End Class

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 Public Class InicioCaja
-    Private ReadOnly VendedoresdbAdapter As New OleDbDataAdapter("Select * from Vendedores order by NOMBREprograma", dbConnection)
+    Private ReadOnly VendedoresdbAdapter As New OleDbDataAdapter("Select * from Vendedores order by NOMBRE", dbConnection)
     Private ReadOnly VendedoresdbDataset As New System.Data.DataSet
     Private ReadOnly VendedoresdbDatatable As New System.Data.DataTable
     Private ReadOnly VendedoresdbDataRow As System.Data.DataRow
@@ -225,7 +225,7 @@ Public Class InicioCaja
                                 ' typed constructor. Any failure in this block is swallowed, so a
                                 ' missing printer does not stop the opening.
                                 Dim ii As New Guid("267528BE-D4B6-4D35-93F2-A67B56AC7FF9")
-                                Dim Hasar As FiscalPrinterLib.HASAR = CType(System.Activator.CreateInstance(System.Type.GetTypeFromCLSID(ii)), FiscalPrinterLib.HASAR)
+                                Dim Hasar As FiscalPrinterLib.HASAR = New FiscalPrinterLib.HASAR
                                 Hasar.Modelo = CType(Modelo, FiscalPrinterLib.ModelosDeImpresoras)
                                 Hasar.Puerto = Puerto
                                 Hasar.Baudios = Velocidades(Velocidad)

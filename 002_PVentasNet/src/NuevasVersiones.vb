@@ -21,11 +21,11 @@ Public Class NuevasVersiones
         On Error Resume Next
 
         Dim borrar As Integer
-        borrar = Timer
+        borrar = DateAndTime.Timer
         If DirLocal <> "" Then
 
             My.Computer.Network.DownloadFile(New Uri(archivoHTTP), ArchivoDestino, "", "", True, 500, True)
-            MsgBox("Descarga completa en: " & Format(CLng(Timer - borrar) \ 60, "0") & " min. " & Format((Timer - borrar) Mod 60, "0") & " seg.")
+            MsgBox("Descarga completa en: " & Format(CLng(DateAndTime.Timer - borrar) \ 60, "0") & " min. " & Format((DateAndTime.Timer - borrar) Mod 60, "0") & " seg.")
         End If
 
     End Sub

@@ -107,7 +107,7 @@ Partial Public Class PagoCompras
                         ' The COM object is created from its CLSID. If the component is not
                         ' registered this throws, and the silent Catch means the drawer simply
                         ' does not open.
-                        Dim nuevoObjeto As Object = Activator.CreateInstance(Type.GetTypeFromCLSID(ClsidHasar))
+                        Dim nuevoObjeto As Object = New FiscalPrinterLib.HASAR
                         'Ahora que la impresora no es un null reference le seteamos los parametros necesarios
                         ImpresoraHasar = nuevoObjeto
                         ImpresoraHasar.Modelo = Modelo

@@ -435,7 +435,7 @@ Partial Public Class PagoVentas
             Dim uuid As System.Guid = New Guid("267528BE-D4B6-4D35-93F2-A67B56AC7FF9")
             ' Created from its class id at run time, so the COM library must be registered on the
             ' machine.
-            HASAR1 = Activator.CreateInstance(System.Type.GetTypeFromCLSID(uuid))
+            HASAR1 = New FiscalPrinterLib.HASAR
             CantidadesDecimales = My.Settings.MaximoCaracteres
             IVA = 21 '  TasaIVA
 

@@ -529,4 +529,26 @@ Partial Public Class PagoVentas
     End Sub
 
 
+    ''' <summary>
+    ''' The ticket text of an article: the parts chosen in ConfiguracionTicket (rubro, marca,
+    ''' descripción, unidad, envase), each cut to its set length. An unknown code gives "".
+    ''' </summary>
+    Function LeeArticulos(ByVal CodBarras As String) As String
+        Dim dbAdapter As New OleDbDataAdapter("Select Rubros.Rubro, Marcas.Marca, Articulos.Descripcion, Unidades.Unidad, Envases.Envase from (((Articulos left join Rubros on Articulos.CodRubro = Rubros.Codigo) left join Marcas on Articulos.CodMarca = Marcas.Codigo) left join Unidades on Articulos.CodUnidad = Unidades.Codigo) left join Envases on Articulos.CodEnvase = Envases.Codigo where Articulos.CodBarras = ?", dbConnection)
+        Dim dt As New DataTable
+        Dim Partes As New List(Of String)
+        dbAdapter.SelectCommand.Parameters.Add("@CodBarras", OleDbType.WChar, 13).Value = CodBarras
+        dbAdapter.Fill(dt)
+        If dt.Rows.Count = 0 Then Return ""
+        With dt.Rows(0)
+            If My.Settings.Rubro Then Partes.Add(Mid(.Item("Rubro").ToString, 1, My.Settings.NRubro))
+            If My.Settings.Marca Then Partes.Add(Mid(.Item("Marca").ToString, 1, My.Settings.NMarca))
+            If My.Settings.Descripcion Then Partes.Add(Mid(.Item("Descripcion").ToString, 1, My.Settings.NDescripcion))
+            If My.Settings.Unidad Then Partes.Add(Mid(.Item("Unidad").ToString, 1, My.Settings.NUnidad))
+            If My.Settings.Envase Then Partes.Add(Mid(.Item("Envase").ToString, 1, My.Settings.NEnvase))
+        End With
+        Return Join(Partes.ToArray, " ")
+    End Function
+
+
 End Class

@@ -953,7 +953,7 @@ Public Class PedidosProveedores
             End With
 
             If Not r Is Nothing Then
-                NOMBREprograma = r.Item("Denominacion") + " " + r.Item("nombreprogramaContacto")
+                NOMBREprograma = r.Item("Denominacion") + " " + r.Item("nombreContacto")
                 Domicilio = r.Item("Domicilio")
                 Localidad = r.Item("Localidad")
                 Provincia = r.Item("Provincia")

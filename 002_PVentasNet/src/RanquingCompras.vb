@@ -2,35 +2,35 @@ Imports System.Data.OleDb
 
 Public Class RanquingCompras
 
-    Dim dbAdapter As OleDbDataAdapter
+    Dim dbAdapter As New OleDbDataAdapter
     Dim dbDataSet As DataSet
-    Dim dbDataTable As DataTable
+    Dim dbDataTable As New DataTable
     Dim Totalregistros As Long
     Dim RegistroActual As Long
     Dim vali As Validar
-    Dim RubrosdbAdapter As OleDbDataAdapter
-    Dim RubrosdbDataset As DataSet
-    Dim RubrosdbDatatable As DataTable
+    Dim RubrosdbAdapter As New OleDbDataAdapter("Select * from Rubros order by rubro", InicioCarga.dbConnection)
+    Dim RubrosdbDataset As New DataSet
+    Dim RubrosdbDatatable As New DataTable
     Dim RubrosdbDataRow As DataRow
-    Dim MarcasdbAdapter As OleDbDataAdapter
-    Dim MarcasdbDataset As DataSet
-    Dim MarcasdbDatatable As DataTable
+    Dim MarcasdbAdapter As New OleDbDataAdapter("Select * from Marcas order by Marca", InicioCarga.dbConnection)
+    Dim MarcasdbDataset As New DataSet
+    Dim MarcasdbDatatable As New DataTable
     Dim MarcasdbDataRow As DataRow
-    Dim EnvasesdbAdapter As OleDbDataAdapter
-    Dim EnvasesdbDataset As DataSet
-    Dim EnvasesdbDatatable As DataTable
+    Dim EnvasesdbAdapter As New OleDbDataAdapter("Select * from Envases order by Envase", InicioCarga.dbConnection)
+    Dim EnvasesdbDataset As New DataSet
+    Dim EnvasesdbDatatable As New DataTable
     Dim EnvasesdbDataRow As DataRow
-    Dim DescripciondbAdapter As OleDbDataAdapter
-    Dim DescripciondbDataset As DataSet
-    Dim DescripciondbDatatable As DataTable
+    Dim DescripciondbAdapter As New OleDbDataAdapter("Select distinct Descripcion from Articulos order by Descripcion", InicioCarga.dbConnection)
+    Dim DescripciondbDataset As New DataSet
+    Dim DescripciondbDatatable As New DataTable
     Dim DescripciondbDataRow As DataRow
-    Dim SeccionesdbAdapter As OleDbDataAdapter
-    Dim SeccionesdbDataset As DataSet
-    Dim SeccionesdbDatatable As DataTable
+    Dim SeccionesdbAdapter As New OleDbDataAdapter("Select * from Secciones order by Seccion", InicioCarga.dbConnection)
+    Dim SeccionesdbDataset As New DataSet
+    Dim SeccionesdbDatatable As New DataTable
     Dim SeccionesdbDataRow As DataRow
-    Dim SelSeccionesdbAdapter As OleDbDataAdapter
+    Dim SelSeccionesdbAdapter As New OleDbDataAdapter("Select * from Secciones order by Seccion", InicioCarga.dbConnection)
     Dim SelSeccionesdbDataset As DataSet
-    Dim SelSeccionesdbDatatable As DataTable
+    Dim SelSeccionesdbDatatable As New DataTable
     Dim SelSeccionesdbDataRow As DataRow
     Dim CodigoSeccion As String
     Dim cmd As OleDbCommand
@@ -38,9 +38,9 @@ Public Class RanquingCompras
     Dim linea_producto As Integer
     Dim pagina As Integer
     Dim copias As Integer
-    Dim ConfiguracionCajadbAdapter As OleDbDataAdapter
-    Dim ConfiguracionCajadbDataset As DataSet
-    Dim ConfiguracionCajadbDataTable As DataTable
+    Dim ConfiguracionCajadbAdapter As New OleDbDataAdapter("select * from ConfiguracionCaja", InicioCarga.dbConnection)
+    Dim ConfiguracionCajadbDataset As New DataSet
+    Dim ConfiguracionCajadbDataTable As New DataTable
     Dim ConfiguracionCajadbDataRow As DataRow
     Dim Preciototal As Decimal
     Dim Cantidad As Long
@@ -49,13 +49,13 @@ Public Class RanquingCompras
     Dim DocumentosCajadbDataSet As DataSet
     Dim DocumentosCajadbDataTable As DataTable
     Dim DocumentosCajadbDataRow As DataRow
-    Dim DocumentosCajadbAdapter2 As OleDbDataAdapter
-    Dim DocumentosCajadbDataSet2 As DataSet
+    Dim DocumentosCajadbAdapter2 As New OleDbDataAdapter("select TipoDocumento from Documentos", InicioCarga.dbConnection)
+    Dim DocumentosCajadbDataSet2 As New DataSet
     Dim DocumentosCajadbDataTable2 As DataTable
     Dim DocumentosCajadbDataRow2 As DataRow
-    Dim TPagosdbAdapter As OleDbDataAdapter
-    Dim TPagosdbDataset As DataSet
-    Dim TPagosdbDatatable As DataTable
+    Dim TPagosdbAdapter As New OleDbDataAdapter("Select * from TiposDePagos order by codigo", InicioCarga.dbConnection)
+    Dim TPagosdbDataset As New DataSet
+    Dim TPagosdbDatatable As New DataTable
     Dim TPagosdbDataRow As DataRow
     Dim Dia1 As Date
     Dim Dia2 As Date
@@ -818,7 +818,7 @@ Public Class RanquingCompras
 
 
             If rowProvee IsNot Nothing Then
-                NOMBREprograma = rowProvee("Denominacion") + " " + rowProvee("nombreprogramaContacto")
+                NOMBREprograma = rowProvee("Denominacion") + " " + rowProvee("NombreContacto")
                 Domicilio = rowProvee("Domicilio")
                 Localidad = rowProvee("Localidad")
                 Provincia = rowProvee("Provincia")

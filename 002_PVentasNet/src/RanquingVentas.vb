@@ -11,57 +11,57 @@ Imports System.Windows
 ''' </summary>
 Public Class RanquingVentas
 
-    Private ReadOnly dbAdapter As OleDbDataAdapter
+    Private ReadOnly dbAdapter As New OleDbDataAdapter
     Private ReadOnly dbDataSet As DataSet
-    Private ReadOnly dbDataTable As DataTable
+    Private ReadOnly dbDataTable As New DataTable
     Private Totalregistros As Long
     Private ReadOnly RegistroActual As Long
     Private ReadOnly vali As Validar
 
     '----Variable para el JrBtnNet2
 
-    Private ReadOnly RubrosdbAdapter As OleDbDataAdapter
-    Private ReadOnly RubrosdbDataset As DataSet
-    Private ReadOnly RubrosdbDatatable As DataTable
+    Private ReadOnly RubrosdbAdapter As New OleDbDataAdapter("Select * from Rubros order by rubro", dbConnection)
+    Private ReadOnly RubrosdbDataset As New DataSet
+    Private ReadOnly RubrosdbDatatable As New DataTable
     Private ReadOnly RubrosdbDataRow As DataRow
 
     '---- Variables para el JrBtnNet3
-    Private ReadOnly MarcasdbAdapter As OleDbDataAdapter
-    Private ReadOnly MarcasdbDataset As DataSet
-    Private ReadOnly MarcasdbDatatable As DataTable
+    Private ReadOnly MarcasdbAdapter As New OleDbDataAdapter("Select * from Marcas order by Marca", dbConnection)
+    Private ReadOnly MarcasdbDataset As New DataSet
+    Private ReadOnly MarcasdbDatatable As New DataTable
     Private ReadOnly MarcasdbDataRow As DataRow
 
     '---- Variables para el JrBtnNet4
-    Private ReadOnly EnvasesdbAdapter As OleDbDataAdapter
-    Private ReadOnly EnvasesdbDataset As DataSet
-    Private ReadOnly EnvasesdbDatatable As DataTable
+    Private ReadOnly EnvasesdbAdapter As New OleDbDataAdapter("Select * from Envases order by Envase", dbConnection)
+    Private ReadOnly EnvasesdbDataset As New DataSet
+    Private ReadOnly EnvasesdbDatatable As New DataTable
     Private ReadOnly EnvasesdbDataRow As DataRow
 
     '---- Variables para el JrBtnNet5
-    Private ReadOnly DescripciondbAdapter As OleDbDataAdapter
-    Private ReadOnly DescripciondbDataset As DataSet
-    Private ReadOnly DescripciondbDatatable As DataTable
+    Private ReadOnly DescripciondbAdapter As New OleDbDataAdapter("Select distinct Descripcion from Articulos order by Descripcion", dbConnection)
+    Private ReadOnly DescripciondbDataset As New DataSet
+    Private ReadOnly DescripciondbDatatable As New DataTable
     Private ReadOnly DescripciondbDataRow As DataRow
 
 
     '---- Variables para el JrBtnNet9
-    Private ReadOnly SeccionesdbAdapter As OleDbDataAdapter
-    Private ReadOnly SeccionesdbDataset As DataSet
-    Private ReadOnly SeccionesdbDatatable As DataTable
+    Private ReadOnly SeccionesdbAdapter As New OleDbDataAdapter("Select * from Secciones order by Seccion", dbConnection)
+    Private ReadOnly SeccionesdbDataset As New DataSet
+    Private ReadOnly SeccionesdbDatatable As New DataTable
     Private ReadOnly SeccionesdbDataRow As DataRow
 
     '---- Variables para la carga de secciones
-    Private ReadOnly SelSeccionesdbAdapter As OleDbDataAdapter
+    Private ReadOnly SelSeccionesdbAdapter As New OleDbDataAdapter("Select * from Secciones order by Seccion", dbConnection)
     Private ReadOnly SelSeccionesdbDataset As DataSet
-    Private ReadOnly SelSeccionesdbDatatable As DataTable
+    Private ReadOnly SelSeccionesdbDatatable As New DataTable
     Private ReadOnly SelSeccionesdbDataRow As DataRow
     Private CodigoSeccion As String
     Private ReadOnly cmd As OleDbCommand
 
     '--- ConfiguracionCaja
-    Private ReadOnly ConfiguracionCajadbAdapter As OleDbDataAdapter
-    Private ReadOnly ConfiguracionCajadbDataset As DataSet
-    Private ReadOnly ConfiguracionCajadbDataTable As DataTable
+    Private ReadOnly ConfiguracionCajadbAdapter As New OleDbDataAdapter("select * from ConfiguracionCaja", dbConnection)
+    Private ReadOnly ConfiguracionCajadbDataset As New DataSet
+    Private ReadOnly ConfiguracionCajadbDataTable As New DataTable
     Private ConfiguracionCajadbDataRow As DataRow
     Private linea_actual As Integer
     Private linea_producto As Integer
@@ -75,15 +75,15 @@ Public Class RanquingVentas
     Private ReadOnly DocumentosCajadbDataSet As DataSet
     Private ReadOnly DocumentosCajadbDataTable As DataTable
     Private ReadOnly DocumentosCajadbDataRow As DataRow
-    Private ReadOnly DocumentosCajadbAdapter2 As OleDbDataAdapter
-    Private ReadOnly DocumentosCajadbDataSet2 As DataSet
+    Private ReadOnly DocumentosCajadbAdapter2 As New OleDbDataAdapter("select TipoDocumento from Documentos", dbConnection)
+    Private ReadOnly DocumentosCajadbDataSet2 As New DataSet
     Private ReadOnly DocumentosCajadbDataTable2 As DataTable
     Private ReadOnly DocumentosCajadbDataRow2 As DataRow
 
     '---- Variables del TipoPago
-    Private ReadOnly TPagosdbAdapter As OleDbDataAdapter
-    Private ReadOnly TPagosdbDataset As DataSet
-    Private ReadOnly TPagosdbDatatable As DataTable
+    Private ReadOnly TPagosdbAdapter As New OleDbDataAdapter("Select * from TiposDePagos order by codigo", dbConnection)
+    Private ReadOnly TPagosdbDataset As New DataSet
+    Private ReadOnly TPagosdbDatatable As New DataTable
     Private ReadOnly TPagosdbDataRow As DataRow
 
     Private Dia1 As Date
@@ -939,7 +939,7 @@ Public Class RanquingVentas
             End With
 
             If rowQuery IsNot Nothing Then
-                NOMBREprograma = rowQuery.Item("NOMBREprograma")
+                NOMBREprograma = rowQuery.Item("Nombre")
                 Domicilio = rowQuery.Item("Domicilio")
                 Localidad = rowQuery.Item("Localidad")
                 Provincia = rowQuery.Item("Provincia")

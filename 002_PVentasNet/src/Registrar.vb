@@ -11,6 +11,14 @@ Imports System.Net.NetworkInformation
 Friend Class Registrar
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' The caption tells whether this copy is registered, as Register checks it.
+    ''' </summary>
+    Private Sub Registrar_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        InicioCarga.Register()
+        If InicioCarga.Registrado Then Label2.Text = "Programa REGISTRADO"
+    End Sub
+
     Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
 
     End Sub

@@ -238,7 +238,7 @@ Partial Public Class VisorDetallesVentas
             ' lower the figure only as far as their stored PrecioVenta is negative. Example: Total
             ' 1500 and Descuento -200 show 1300, formatted as currency with InicioCarga.D
             ' decimals, so a D of 2 gives the format "C2".
-            JRBtnNet6.Texto = "Total: " & Format(Total + Descuento, "C" & InicioCarga.D)
+            JRBtnNet6.Texto = "Total: " & Microsoft.VisualBasic.Format(Total + Descuento, "C" & InicioCarga.D)
 
             ' This counts distinct '+' sales only. Its result is overwritten by the listing count
             ' below before any label reads Total.
@@ -323,7 +323,7 @@ Partial Public Class VisorDetallesVentas
             Total = 0
             Total = TotalItemsDataTable.Rows.Count
 
-            JrBtnNet1.Texto = "Items: " + Format(Total, "0")
+            JrBtnNet1.Texto = "Items: " + Microsoft.VisualBasic.Format(Total, "0")
 
             ' Unit quantities add '+' lines and then, below, '-' lines as stored. Example: 10 sold
             ' and -3 returned give 7, shown with one optional decimal for fractional units.
@@ -521,7 +521,7 @@ Partial Public Class VisorDetallesVentas
 
 
 
-            JrBtnNet2.Texto = "Unidades: " & Format(ArticulosUnitarios, "0.#")
+            JrBtnNet2.Texto = "Unidades: " & Microsoft.VisualBasic.Format(ArticulosUnitarios, "0.#")
 
             If InicioCarga.NotaCredito = True Then
                 Dim i As Byte

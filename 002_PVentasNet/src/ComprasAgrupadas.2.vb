@@ -1,0 +1,169 @@
+Imports System.Data.OleDb
+
+Partial Public Class ComprasAgrupadas
+
+    ''' <summary>
+    ''' Clears every filter and sets the period to the whole of today.
+    ''' Each tab page is shown before its controls are written, as in the other filter screens.
+    ''' </summary>
+    Public Sub Limpiar()
+        TabControl1.TabPages(0).Show()
+        Hora1.Value = Today
+        Hora2.Value = Today.AddDays(1).AddSeconds(-1)
+        Fecha1.Value = Today
+        Fecha2.Value = Today
+        Compra.Text = ""
+
+        TabControl1.TabPages(1).Show()
+        Producto.Text = ""
+        Rubro.Text = ""
+        Marca.Text = ""
+        Envase.Text = ""
+        Descripcion.Text = ""
+        Operador.Text = ""
+        ValorStock.Text = ""
+        Seccion.Text = ""
+        StockMinCheck.Checked = False
+
+        TabControl1.TabPages(2).Show()
+        Proveedor.Text = ""
+        Vendedores.Text = ""
+        Cajas.Text = ""
+        TipoPago.Text = ""
+        ComboDoc.Text = ""
+        TabControl1.TabPages(0).Show()
+    End Sub
+
+    ''' <summary>
+    ''' Adds one condition per filter that has a value, each with its parameter in the same order,
+    ''' and returns the conditions. Quotes (document 5) are left out unless a document is chosen.
+    ''' </summary>
+    Function Filtros(ByVal cmd As OleDbCommand) As String
+        Dim Condicion As String = ""
+        If Compra.Text <> "" Then
+            Condicion &= " and HistoricoCompras.NroCompra = ?"
+            cmd.Parameters.Add("@NroCompra", OleDbType.Integer).Value = Val(Compra.Text)
+        End If
+        If Producto.Text <> "" Then
+            Condicion &= " and HistoricoCompras.CodBarras = ?"
+            cmd.Parameters.Add("@CodBarras", OleDbType.WChar, 13).Value = Producto.Text
+        End If
+        If CodigoSeccion <> "" Then
+            Condicion &= " and Articulos.CodSeccion = ?"
+            cmd.Parameters.Add("@CodSeccion", OleDbType.SmallInt).Value = Val(CodigoSeccion)
+        End If
+        If Rubro.Text <> "" Then
+            Condicion &= " and Rubros.Rubro = ?"
+            cmd.Parameters.Add("@Rubro", OleDbType.WChar, 60).Value = Rubro.Text
+        End If
+        If Marca.Text <> "" Then
+            Condicion &= " and Marcas.Marca = ?"
+            cmd.Parameters.Add("@Marca", OleDbType.WChar, 60).Value = Marca.Text
+        End If
+        If Envase.Text <> "" Then
+            Condicion &= " and Envases.Envase = ?"
+            cmd.Parameters.Add("@Envase", OleDbType.WChar, 30).Value = Envase.Text
+        End If
+        If Descripcion.Text <> "" Then
+            Condicion &= " and Articulos.Descripcion = ?"
+            cmd.Parameters.Add("@Descripcion", OleDbType.WChar, 255).Value = Descripcion.Text
+        End If
+        ' The operator goes into the text only when it is one of the six comparisons.
+        If ValorStock.Text <> "" And Array.IndexOf(New String() {"=", "<>", "<", "<=", ">", ">="}, Operador.Text) >= 0 Then
+            Condicion &= " and Articulos.Stock " & Operador.Text & " ?"
+            cmd.Parameters.Add("@Stock", OleDbType.Double).Value = Val(ValorStock.Text)
+        End If
+        If StockMinCheck.Checked Then Condicion &= " and Articulos.Stock <= Articulos.StockMinimo"
+        If Proveedor.Text <> "" Then
+            Condicion &= " and HistoricoCompras.CodProveedor = ?"
+            cmd.Parameters.Add("@CodProveedor", OleDbType.SmallInt).Value = Val(Proveedor.Text)
+        End If
+        If Vendedores.Text <> "" Then
+            Condicion &= " and HistoricoCompras.CodVendedor = ?"
+            cmd.Parameters.Add("@CodVendedor", OleDbType.SmallInt).Value = Val(Vendedores.Text)
+        End If
+        If Cajas.Text <> "" Then
+            Condicion &= " and HistoricoCompras.NroCaja = ?"
+            cmd.Parameters.Add("@NroCaja", OleDbType.SmallInt).Value = Val(Cajas.Text)
+        End If
+        If ComboDoc.Text <> "" Then
+            Condicion &= " and HistoricoCompras.TipoFactura = ?"
+            cmd.Parameters.Add("@TipoFactura", OleDbType.WChar, 20).Value = CStr(TipoDocImpreso)
+        Else
+            Condicion &= " and HistoricoCompras.TipoFactura <> '5'"
+        End If
+        ' A purchase is kept when one of its payments (same purchase number and till) is of the type
+        ' chosen.
+        If TipoPago.Text <> "" Then
+            Condicion &= " and HistoricoCompras.NroCompra in (Select PagosProveedores.CodCompra from PagosProveedores where PagosProveedores.NroCaja = HistoricoCompras.NroCaja and PagosProveedores.CodTipoPago in (Select Codigo from TiposDePagos where TiposDePago = ?))"
+            cmd.Parameters.Add("@TiposDePago", OleDbType.WChar, 30).Value = TipoPago.Text
+        End If
+        Return Condicion
+    End Function
+
+    ''' <summary>
+    ''' Groups the bought lines (HistoricoCompras) of the period and filters by article: units
+    ''' (Cantidad), amount (Precio) and current stock, largest quantity first. The bars below the
+    ''' grid show the total amount, the stock of the listed articles, the number of purchases and
+    ''' the number of articles.
+    ''' </summary>
+    Sub CargarGrilla()
+        Dim cmd As New OleDbCommand
+        Dim Descripcion2 As String = "(rubros.rubro & ' - ' & marcas.marca & ' - ' & Articulos.descripcion & ' - ' & Envases.Envase & ' - ' & Articulos.cantidadxunidad & ' ' & unidades.unidad)"
+        Dim Origen As String = " FROM (((((HistoricoCompras INNER JOIN Articulos ON HistoricoCompras.CodBarras = Articulos.CodBarras) INNER JOIN Rubros ON Articulos.CodRubro = Rubros.Codigo) INNER JOIN Marcas ON Articulos.CodMarca = Marcas.Codigo) " &
+                "INNER JOIN Envases ON Articulos.CodEnvase = Envases.Codigo) INNER JOIN Unidades ON Articulos.CodUnidad = Unidades.Codigo) " &
+                "WHERE (HistoricoCompras.Fecha >= ?) and (HistoricoCompras.Fecha <= ?)"
+        Dim ComprasDataTable As New DataTable
+        Dim SumaTotal As Decimal = 0
+        Dim SumaStock As Double = 0
+        Try
+            InicioCarga.CambiarCursor()
+            Dia1 = New Date(Fecha1.Value.Year, Fecha1.Value.Month, Fecha1.Value.Day, Hora1.Value.Hour, Hora1.Value.Minute, Hora1.Value.Second)
+            Dia2 = New Date(Fecha2.Value.Year, Fecha2.Value.Month, Fecha2.Value.Day, Hora2.Value.Hour, Hora2.Value.Minute, Hora2.Value.Second)
+            CargaCodSecciones()
+            ' The document filter takes the same value Cargaropciones gives TipoDocImpreso.
+            InicioCarga.TipoDocImpreso = 0
+            Select Case InicioCarga.Impresora
+                Case 2
+                    InicioCarga.TipoDocImpreso = CInt(ComboDoc.SelectedValue)
+                Case 1, 3, 4
+                    InicioCarga.TipoDocImpreso = ComboDoc.SelectedIndex
+            End Select
+
+            ' The ? markers bind by position: the two dates first, then the filters.
+            cmd.Parameters.Add("@Dia1", OleDbType.Date).Value = Dia1
+            cmd.Parameters.Add("@Dia2", OleDbType.Date).Value = Dia2
+            cmd.CommandText = "SELECT " & Descripcion2 & " AS Descripcion2, HistoricoCompras.CodBarras AS Codigo, Sum(HistoricoCompras.Unidades) AS Cantidad, Sum(HistoricoCompras.PrecioCompra) AS Precio, Articulos.Stock" &
+                Origen & Filtros(cmd) & " GROUP BY " & Descripcion2 & ", HistoricoCompras.CodBarras, Articulos.Stock"
+            cmd.Connection = InicioCarga.dbConnection
+            dbDataTable.Clear()
+            dbAdapter.SelectCommand = cmd
+            dbAdapter.Fill(dbDataTable)
+            DataGridCompras.DataSource = dbDataTable
+            ConfigGrid()
+
+            ' The same filters once more, to count each purchase (number and till) once.
+            cmd = New OleDbCommand
+            cmd.Parameters.Add("@Dia1", OleDbType.Date).Value = Dia1
+            cmd.Parameters.Add("@Dia2", OleDbType.Date).Value = Dia2
+            cmd.CommandText = "SELECT DISTINCT HistoricoCompras.NroCompra, HistoricoCompras.NroCaja" & Origen & Filtros(cmd)
+            cmd.Connection = InicioCarga.dbConnection
+            Dim ComprasAdapter As New OleDbDataAdapter(cmd)
+            ComprasAdapter.Fill(ComprasDataTable)
+
+            For Each Fila As DataRow In dbDataTable.Rows
+                SumaTotal += IIf(IsDBNull(Fila("Precio")), 0, Fila("Precio"))
+                SumaStock += IIf(IsDBNull(Fila("Stock")), 0, Fila("Stock"))
+            Next
+            JRBtnNet6.Texto = "Total " & Format(SumaTotal, "C" & InicioCarga.D)
+            JrBtnNet2.Texto = "Stock: " & Format(SumaStock, "0.###")
+            JrBtnNet4.Texto = "Compras: " & ComprasDataTable.Rows.Count
+            JrBtnNet3.Texto = "Ítems: " & dbDataTable.Rows.Count
+            InicioCarga.MOk()
+        Catch ex As Exception
+            InicioCarga.MOk()
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+End Class
