@@ -17,7 +17,8 @@ Partial Friend Class ABMArticulos
     End Sub
 
     Private Sub ABMArticulos_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
-        Buscar.Focus()
+        ' While editing, focus stays with the field a look-up dialog has just filled.
+        If Not ModoEdicion Then Buscar.Focus()
     End Sub
     Private Sub ABMArticulos_Deactivate(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Deactivate
     End Sub

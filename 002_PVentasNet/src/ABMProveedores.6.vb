@@ -113,7 +113,8 @@ Partial Friend Class ABMProveedores
     End Sub
 
     Private Sub ABMProveedores_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
-        txtFields101.Focus()
+        ' While editing, focus stays with the field a look-up dialog has just filled.
+        If Not ModoEdicion Then txtFields101.Focus()
     End Sub
     Private Sub ABMProveedores_Deactivate(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Deactivate
     End Sub

@@ -25,10 +25,10 @@ Partial Public Class BalanceDeStock
 
         ' Both bounds are compared inclusively with >= and <=. So 00:00:00 to 23:59:59 covers the
         ' whole of both days.
-        Hora1.Text = CDate("00:00:00")
-        Hora2.Text = CDate("23:59:59")
-        Fecha1.Text = Dia1
-        Fecha2.Text = Dia2
+        Hora1.Value = Today
+        Hora2.Value = Today.AddDays(1).AddSeconds(-1)
+        Fecha1.Value = Dia1
+        Fecha2.Value = Dia2
 
         TabControl1.TabPages(1).Show()
 
@@ -105,7 +105,7 @@ Partial Public Class BalanceDeStock
             Cadena3 = IIf(Proveedor.Text = "", "", " and HistoricoCompras.CodProveedor = " & Val(Proveedor.Text) & "") & _
             IIf(Cajas.Text = "", "", " and HistoricoCompras.NroCaja = " & Val(Cajas.Text) & "") & _
             IIf(ComboDoc.Text = "", "", " and HistoricoCompras.TipoFactura = '" & Val(TipoDocImpreso) & "'") & _
-             IIf(TipoPago.Text = "", "and TiposDePagos.Codigo <> 6", " and PagosProveedores.CodTipoPago = " & Val(TipoPago.SelectedIndex + 1) & "")
+             IIf(TipoPago.Text = "", " and PagosProveedores.CodTipoPago <> 6", " and PagosProveedores.CodTipoPago = " & Val(TipoPago.SelectedIndex + 1) & "")
 
             If (CompraVenta.Checked = True) Then
                 ' This branch uses an inner join, so only articles with sales or purchases in the

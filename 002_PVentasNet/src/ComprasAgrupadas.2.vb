@@ -139,8 +139,12 @@ Partial Public Class ComprasAgrupadas
             dbDataTable.Clear()
             dbAdapter.SelectCommand = cmd
             dbAdapter.Fill(dbDataTable)
-            DataGridCompras.DataSource = dbDataTable
+            ' The columns are built unbound and the table is bound after them, so each column takes
+            ' its field by DataPropertyName; the view keeps the largest quantity first.
+            DataGridCompras.DataSource = Nothing
             ConfigGrid()
+            dbDataTable.DefaultView.Sort = "Cantidad DESC"
+            DataGridCompras.DataSource = dbDataTable
 
             ' The same filters once more, to count each purchase (number and till) once.
             cmd = New OleDbCommand

@@ -3,10 +3,10 @@ Imports System.Windows.Forms
 Public Class ExportarImportarPrecios
 
     ''' <summary>
-    ''' The staging file beside the executable. ExportarDatos fills it, and both Copiar and Upload
-    ''' send this same file.
+    ''' The staging file beside the databases (dbConnection2's file). ExportarDatos fills it, and
+    ''' both Copiar and Upload send this same file.
     ''' </summary>
-    Private ReadOnly ArchivoLocal As String = My.Application.Info.DirectoryPath & "\ArticulosYDatos.mdb"
+    Private ReadOnly ArchivoLocal As String = PathArchivo & "\ArticulosYDatos.mdb"
     Private ReadOnly DirLocal As String = My.Computer.FileSystem.SpecialDirectories.Desktop
     Friend ArchivoDestinoTemporal As String
     Private WithEvents MFTP As New Ftp

@@ -100,16 +100,17 @@ Partial Public Class GraficoVentasPorProducto
                 End If
                 If Porcentaje.Checked And Totales(i) <> 0 Then
                     If Base = 0 Then Base = Totales(i)
-                    Porciento(i) = (Totales(i) / Base - 1) * 100
+                    Porciento(i) = Totales(i) / Base - 1
                     PorcientoFinal = Porciento(i)
                 ElseIf PorcentajeP.Checked And TotalUnidades <> 0 Then
-                    Porciento(i) = Unidades(i) * 100 / TotalUnidades
+                    Porciento(i) = Unidades(i) / TotalUnidades
                 End If
                 Total += Totales(i)
             Next
-            If PorcentajeP.Checked Then PorcientoFinal = IIf(TotalUnidades = 0, 0, 100)
+            If PorcentajeP.Checked Then PorcientoFinal = IIf(TotalUnidades = 0, 0, 1)
             If Evolucion.Checked Then Total = IIf(TotalUnidades = 0, 0, TotalPrecios / IIf(TotalUnidades = 0, 1, TotalUnidades))
 
+            ' Percentages are kept as fractions; the % in the format multiplies them by 100.
             If Porcentaje.Checked Or PorcentajeP.Checked Then
                 Formato = "% 0.00"
                 Total = PorcientoFinal

@@ -140,8 +140,12 @@ Public Class ImportarArticulos
             Dim dbAdapter As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter("select (rubros.rubro  & ' - ' & marcas.marca & ' - ' & Articulos.descripcion & ' - ' & Envases.Envase + ' - ' & Articulos.cantidadxunidad & ' ' + unidades.unidad) as Descripcion, Articulos.* from ((((Articulos inner join Rubros on (Articulos.CodRubro=Rubros.Codigo)) inner join  Marcas on (Articulos.CodMarca=Marcas.Codigo))  inner join Envases on (Articulos.CodEnvase=Envases.Codigo)) inner join Unidades on (Articulos.CodUnidad=Unidades.Codigo)) where [Articulos].[Codbarras] not in (select [Articulos].[Codbarras] from [" & dbConnection.DataSource & ";Pwd=" & Contraseña & "].[Articulos]) order by rubros.rubro, Marcas.Marca, Articulos.Descripcion, Envases.Envase, Articulos.cantidadxunidad, Unidades.unidad ", dbConnection2)
             dbAdapter.FillSchema(dbDataSet, SchemaType.Source, "Articulos")
             dbAdapter.Fill(dbDataTable)
-            DataGrid1.DataSource = dbDataTable
+            ' Bound after CofigGrid lays out its columns, with no others generated; bound first, Mono
+            ' keeps the generated columns beside them.
+            DataGrid1.DataSource = Nothing
             CofigGrid()
+            DataGrid1.AutoGenerateColumns = False
+            DataGrid1.DataSource = dbDataTable
 
             Totalregistros = dbDataTable.Rows.Count
             If Totalregistros = 0 Then RegistroActual = -1

@@ -53,8 +53,9 @@ Module InicioCarga
     Public Medio As String = ""
     Public OpcionListado As Integer
 
-    ' Clave del cifrado: Encriptador.Encript/Decript suman PassString(Indice)(1..10) a los
-    ' caracteres. Filas pares: cualquier carácter; filas impares: dígitos a letras.
+    ' Key rows of the cipher: Encriptador.Encript/Decript add PassString(Indice)(1..10) to the
+    ' characters in turn (index 0 is not used). Even rows shift any character, odd rows turn
+    ' digits into letters.
     Public PassString()() As Integer = {
         New Integer() {0, 3, 7, 2, 9, 4, 11, 6, 1, 8, 5},
         New Integer() {0, 21, 18, 27, 24, 19, 30, 22, 17, 26, 23},
@@ -126,6 +127,7 @@ Module InicioCarga
 #Region "Item seleccionado en los buscadores"
 
     Public NroItem As Integer
+    Public NroRow As Integer
     Public DescripcionItem As String = ""
     Public DescripcionItem2 As String = ""
     Public PrecioItem As Decimal

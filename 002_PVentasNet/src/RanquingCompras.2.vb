@@ -146,8 +146,12 @@ Partial Public Class RanquingCompras
             dbDataTable.Clear()
             dbAdapter.SelectCommand = cmd
             dbAdapter.Fill(dbDataTable)
-            DataGridCompras.DataSource = dbDataTable
+            ' The columns are built unbound and the table is bound after them, so each column takes
+            ' its field by DataPropertyName; the view keeps the largest quantity first.
+            DataGridCompras.DataSource = Nothing
             ConfigGrid()
+            dbDataTable.DefaultView.Sort = "Cantidad DESC"
+            DataGridCompras.DataSource = dbDataTable
             Totalregistros = dbDataTable.Rows.Count
             Dim Cantidades As Double = 0
             Dim Montos As Double = 0

@@ -313,7 +313,7 @@ Public Class RanquingCompras
         DataGridCompras.Columns.Add("Precio", "Compra " + InicioCarga.Divisa())
         DataGridCompras.Columns("Precio").Name = "Precio"
         DataGridCompras.Columns("Precio").DataPropertyName = "Precio"
-        DataGridCompras.Columns("Precio").DefaultCellStyle.Format = "C" + InicioCarga.D
+        DataGridCompras.Columns("Precio").DefaultCellStyle.Format = "C" & InicioCarga.D
         DataGridCompras.Columns("Precio").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         DataGridCompras.Columns("Precio").Width = 120
         DataGridCompras.Columns("Precio").Visible = True
@@ -718,7 +718,7 @@ Public Class RanquingCompras
                 e.Graphics.DrawString(Mid(DataGridCompras.Rows(LineasTotal).Cells("Descripcion").Value.ToString, 1, 30 + MC), fuenterecmediapeq, Brushes.Black, 35, startx)
                 e.Graphics.DrawString(Mid(DataGridCompras.Rows(LineasTotal).Cells("codigo").Value.ToString, 1, 20), fuenterecmediapeq, Brushes.Black, CInt(360 + separador), startx)
                 e.Graphics.DrawString(Format(DataGridCompras.Rows(LineasTotal).Cells("Stock").Value, "0.#"), fuenterecmediapeq, Brushes.Black, CInt(500 + separador), startx)
-                e.Graphics.DrawString(Format(DataGridCompras.Rows(LineasTotal).Cells("Precio").Value, "C" + InicioCarga.D), fuenterecmediapeq, Brushes.Black, CInt(560 + separador), startx)
+                e.Graphics.DrawString(Format(DataGridCompras.Rows(LineasTotal).Cells("Precio").Value, "C" & InicioCarga.D), fuenterecmediapeq, Brushes.Black, CInt(560 + separador), startx)
                 e.Graphics.DrawString(Format(DataGridCompras.Rows(LineasTotal).Cells("Cantidad").Value, "0.#"), fuenterecmediapeq, Brushes.Black, CInt(700 + separador), startx)
 
 
@@ -738,8 +738,8 @@ Public Class RanquingCompras
                 If startx >= CInt(largo_hoja - 90) Or coun >= mitad_de_hoja Then
                     coun = 0
                     nroPagina = nroPagina + 1
-                    e.Graphics.DrawString("SubTotal: " & Format(SubTotal, "C" + InicioCarga.D), fuenterec, Brushes.Black, CInt(Ancho_hojas - 200), CInt(largo_hoja - 70))
-                    e.Graphics.DrawString("Total: " & Format(Preciototal, "C" + InicioCarga.D), fuenterec, Brushes.Black, CInt(Ancho_hojas - 200), CInt(largo_hoja - 47))
+                    e.Graphics.DrawString("SubTotal: " & Format(SubTotal, "C" & InicioCarga.D), fuenterec, Brushes.Black, CInt(Ancho_hojas - 200), CInt(largo_hoja - 70))
+                    e.Graphics.DrawString("Total: " & Format(Preciototal, "C" & InicioCarga.D), fuenterec, Brushes.Black, CInt(Ancho_hojas - 200), CInt(largo_hoja - 47))
                     e.Graphics.DrawString("Cantidad: " & Format(Cantidad, "0.#"), fuenterec, Brushes.Black, CInt(Ancho_hojas - 400), CInt(largo_hoja - 47))
                     e.Graphics.DrawString("SubTotal Cantidad: " & Format(cantidadsubtotal, "0.#"), fuenterec, Brushes.Black, CInt(Ancho_hojas - 400), CInt(largo_hoja - 70))
                     ' nroPagina was incremented just above, so this text names the page that
@@ -755,8 +755,8 @@ Public Class RanquingCompras
                     ' Last row reached. The running totals and page number are cleared here so the
                     ' next print or preview starts from zero.
                     linea = 0
-                    e.Graphics.DrawString("SubTotal: " & Format(SubTotal, "C" + InicioCarga.D), fuenterec, Brushes.Black, CInt(Ancho_hojas - 200), CInt(largo_hoja - 70))
-                    e.Graphics.DrawString("Total: " & Format(Preciototal, "C" + InicioCarga.D), fuenterec, Brushes.Black, CInt(Ancho_hojas - 200), CInt(largo_hoja - 47))
+                    e.Graphics.DrawString("SubTotal: " & Format(SubTotal, "C" & InicioCarga.D), fuenterec, Brushes.Black, CInt(Ancho_hojas - 200), CInt(largo_hoja - 70))
+                    e.Graphics.DrawString("Total: " & Format(Preciototal, "C" & InicioCarga.D), fuenterec, Brushes.Black, CInt(Ancho_hojas - 200), CInt(largo_hoja - 47))
                     e.Graphics.DrawString("Cantidad: " & Format(Cantidad, "0.#"), fuenterec, Brushes.Black, CInt(Ancho_hojas - 400), CInt(largo_hoja - 47))
                     e.Graphics.DrawString("SubTotal Cantidad: " & Format(cantidadsubtotal, "0.#"), fuenterec, Brushes.Black, CInt(Ancho_hojas - 400), CInt(largo_hoja - 70))
                     Preciototal = 0

@@ -141,8 +141,12 @@ Partial Public Class RanquingVentas
             dbDataTable.Clear()
             dbAdapter.SelectCommand = cmd
             dbAdapter.Fill(dbDataTable)
-            DataGridVentas.DataSource = dbDataTable
+            ' The columns are built unbound and the table is bound after them, so each column takes
+            ' its field by DataPropertyName; the view keeps the largest quantity first.
+            DataGridVentas.DataSource = Nothing
             ConfigGrid()
+            dbDataTable.DefaultView.Sort = "Cantidad DESC"
+            DataGridVentas.DataSource = dbDataTable
             Totalregistros = dbDataTable.Rows.Count
             Dim Cantidades As Double = 0
             Dim Montos As Double = 0

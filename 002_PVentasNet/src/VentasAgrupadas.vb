@@ -1121,8 +1121,12 @@ L0:
             dbDataTable.Clear()
             dbAdapter.SelectCommand = cmd
             dbAdapter.Fill(dbDataTable)
-            DataGridVentas.DataSource = dbDataTable
+            ' The columns are built unbound and the table is bound after them, so each column takes
+            ' its field by DataPropertyName; the view keeps the largest quantity first.
+            DataGridVentas.DataSource = Nothing
             ConfigGrid()
+            dbDataTable.DefaultView.Sort = "Cantidad DESC"
+            DataGridVentas.DataSource = dbDataTable
 
             ' The same filters once more, to count each sale (number and till) once.
             cmd = New OleDbCommand
