@@ -37,6 +37,25 @@ Public Module Pantalla
         Return Carpeta
     End Function
 
+    ''' <summary>
+    ''' Closes what the last test left open, gives fresh databases registered as the data folder (till 1)
+    ''' and starts the program on them up to its main window, as its user does; returns the folder.
+    ''' </summary>
+    Public Function Arrancar() As String
+        Cerrar()
+        Mensajes.Clear()
+        Dim Carpeta = BasesNuevas()
+        EnUi(Sub() Global.PVentasNet.My.MyProject.Forms.Principal.Show())
+        Return Carpeta
+    End Function
+
+    ''' <summary>The program's main window.</summary>
+    Public ReadOnly Property Principal As Global.PVentasNet.Principal
+        Get
+            Return EnUi(Function() Global.PVentasNet.My.MyProject.Forms.Principal)
+        End Get
+    End Property
+
     ''' <summary>Runs accion on the UI thread, from its own timer as the program's events run, and waits for it.</summary>
     Public Sub EnUi(accion As Action)
         Iniciar()
