@@ -9,7 +9,7 @@ Imports System.Threading
 ''' dialogs (MsgBox, InputBox, the program's own dialogs) with the answers a test queues, and gives
 ''' each test a fresh pair of databases registered as the program's data folder.
 ''' </summary>
-Public Module Pantalla
+Friend Module Pantalla
 
     Private HiloUi As Thread
     Private Ancla As Form
