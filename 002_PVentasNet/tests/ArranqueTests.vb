@@ -11,8 +11,10 @@ Public Class ArranqueTests
 
     <Fact>
     Public Sub ArrancaConBasesNuevasEligiendoLaCarpetaYLaCaja()
+        Pantalla.Cerrar()
         Dim Carpeta = Pantalla.BasesNuevas()
-        DeleteSetting("PVentasNet", "PV")
+        DeleteSetting("PVentasNet", "PV", "DIR")
+        DeleteSetting("PVentasNet", "PV", "CAJA")
         ' No folder registered: Direcc asks for it; the till number is asked for and saved.
         Pantalla.Contestar(Of Direcc)(Sub(f)
                                           f.Text13.Text = Carpeta
