@@ -159,8 +159,8 @@ Public Class ImprimirPrecios
 
         ' CargarGrilla sets the DataSource first; ConfigGrid then clears the columns and adds its
         ' own.
-        CargarGrilla()
         ConfigGrid()
+        CargarGrilla()
     End Sub
 
 
@@ -1203,7 +1203,7 @@ L0: MsgBox(Err.Description)
                 NroCUIT = (dbRow.Item("NroDeCUIT"))
                 Saldo = (dbRow.Item("Saldo"))
                 FechaSaldo = (dbRow("FechaSaldo").ToString)
-                nombreprogramaContacto = (dbRow.Item("nombreprogramaContacto"))
+                nombreprogramaContacto = (dbRow.Item("nombreContacto"))
                 Email = (dbRow.Item("Email"))
                 Observaciones = (dbRow.Item("Observaciones"))
 
