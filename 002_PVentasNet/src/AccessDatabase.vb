@@ -107,7 +107,7 @@ Module AccessDatabase
         Finally
             ' The engine is released even when compaction throws.
             If Not objDBEngine Is Nothing Then
-                Runtime.InteropServices.Marshal.FinalReleaseComObject(objDBEngine)
+                If Runtime.InteropServices.Marshal.IsComObject(objDBEngine) Then Runtime.InteropServices.Marshal.FinalReleaseComObject(objDBEngine)
                 objDBEngine = Nothing
             End If
         End Try
@@ -149,9 +149,8 @@ Module AccessDatabase
     ''' <remarks>
     ''' </remarks>
     Private Function CreateObject(ByVal progId As String, ByRef ty As System.Type) As Object
-        ty = System.Type.GetTypeFromProgID(progId)
-        Dim ret As Object = Nothing
-        If Not ty Is Nothing Then ret = Activator.CreateInstance(ty)
+        Dim ret As Object = Microsoft.VisualBasic.Interaction.CreateObject(progId)
+        If Not ret Is Nothing Then ty = ret.GetType()
         Return ret
     End Function
 

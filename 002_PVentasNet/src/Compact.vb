@@ -9,7 +9,7 @@ Friend Class Compact
         Try
             Cursor = Cursors.WaitCursor
             Dim Destino As String
-            Dim Origen As String = InicioCarga.PathArchivo & "\ventas.mdb"
+            Dim Origen As String = InicioCarga.PathArchivo & "\Ventas.mdb"
             Destino = InicioCarga.PathArchivo & "\temporal.mdb"
             ' The same password goes on both sides, so the replaced file still opens with
             ' InicioCarga.Contraseña.

@@ -10,12 +10,21 @@ Namespace Global.System.Data.OleDb
         Private ReadOnly interno As DbDataReader
         Private ReadOnly comando As IDisposable
         Private ReadOnly conexion As OleDbConnection
+        Private ReadOnly nombres As String()
 
         Friend Sub New(lector As DbDataReader, orden As IDisposable, conexion As OleDbConnection)
             interno = lector
             comando = orden
             Me.conexion = conexion
             conexion.Lectores.Add(Me)
+            ' SQLite names a column repeated inside a nested join "Descripcion:1"; Jet gives the
+            ' plain name, unless another column of the result already has it.
+            nombres = Enumerable.Range(0, lector.FieldCount).Select(Function(i) lector.GetName(i)).ToArray()
+            For i = 0 To nombres.Length - 1
+                Dim k = nombres(i).LastIndexOf(":"c)
+                If k > 0 AndAlso Integer.TryParse(nombres(i).Substring(k + 1), Nothing) AndAlso
+                   Not nombres.Contains(nombres(i).Substring(0, k), StringComparer.OrdinalIgnoreCase) Then nombres(i) = nombres(i).Substring(0, k)
+            Next
         End Sub
 
         Public Overrides Sub Close()
@@ -32,7 +41,7 @@ Namespace Global.System.Data.OleDb
 
         Default Public Overloads Overrides ReadOnly Property Item(name As String) As Object
             Get
-                Return interno(name)
+                Return interno(GetOrdinal(name))
             End Get
         End Property
 
@@ -79,11 +88,12 @@ Namespace Global.System.Data.OleDb
         End Property
 
         Public Overrides Function GetName(ordinal As Integer) As String
-            Return interno.GetName(ordinal)
+            Return nombres(ordinal)
         End Function
 
         Public Overrides Function GetOrdinal(name As String) As Integer
-            Return interno.GetOrdinal(name)
+            Dim i = Array.FindIndex(nombres, Function(n) String.Equals(n, name, StringComparison.OrdinalIgnoreCase))
+            Return If(i >= 0, i, interno.GetOrdinal(name))
         End Function
 
         Public Overrides Function GetFieldType(ordinal As Integer) As Type

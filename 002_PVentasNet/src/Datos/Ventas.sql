@@ -290,14 +290,15 @@ INSERT INTO TiposDePagos (Codigo, TiposDePago) VALUES (4, 'Tarjeta de Débito');
 INSERT INTO TiposDePagos (Codigo, TiposDePago) VALUES (5, 'Cta. Cte. Proveedor');
 INSERT INTO TiposDePagos (Codigo, TiposDePago) VALUES (6, 'Nota de Crédito');
 
--- Documents: the code is TipoDocImpreso; the printers list them in code order.
+-- Documents: the code is TipoDocImpreso (5 a quote, 6 and 9 debit and credit notes); TipoFactura is
+-- the letter printed in the box, CodImpresion the fiscal printer's; the printers list them in code order.
 INSERT INTO Documentos VALUES (0, 'Ticket', '', 'T');
 INSERT INTO Documentos VALUES (1, 'Factura A', 'A', 'A');
 INSERT INTO Documentos VALUES (2, 'Factura B', 'B', 'B');
 INSERT INTO Documentos VALUES (3, 'Factura C', 'C', 'C');
 INSERT INTO Documentos VALUES (4, 'Comprobante X', 'X', 'X');
-INSERT INTO Documentos VALUES (5, 'Ticket Factura C', 'C', 'C');
-INSERT INTO Documentos VALUES (6, 'Documento D', 'D', 'D');
+INSERT INTO Documentos VALUES (5, 'Cotización', 'X', 'C');
+INSERT INTO Documentos VALUES (6, 'Nota de Débito', 'D', 'D');
 INSERT INTO Documentos VALUES (7, 'Factura E', 'E', 'E');
 INSERT INTO Documentos VALUES (8, 'Liquidación', 'L', 'L');
 INSERT INTO Documentos VALUES (9, 'Nota de Crédito', 'N', 'N');
