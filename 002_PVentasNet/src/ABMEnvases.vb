@@ -393,7 +393,7 @@ Friend Class ABMEnvases
                 grdDataGrid.ClearSelection()
                 If UCase(grdDataGrid.Rows(i).Cells("Codigo").Value.ToString) Like UCase(NroItem) Then
                     grdDataGrid.Refresh()
-                    grdDataGrid.Rows(i).Cells(0).Selected = True
+                    grdDataGrid.CurrentCell = grdDataGrid.Rows(i).Cells(0)
                     IndexActual = i
                     Exit For
                 End If

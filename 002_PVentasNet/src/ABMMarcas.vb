@@ -382,7 +382,7 @@ Friend Class ABMMarcas
                 ' digits match only the same code. UCase makes the test ignore case.
                 If UCase(grdDataGrid.Rows(I32).Cells("Codigo").Value.ToString) Like UCase(InicioCarga.NroItem) Then
                     grdDataGrid.Refresh()
-                    grdDataGrid.Rows(I32).Cells(0).Selected = True
+                    grdDataGrid.CurrentCell = grdDataGrid.Rows(I32).Cells(0)
                     IndexActual = I32
                     Exit For
                 End If

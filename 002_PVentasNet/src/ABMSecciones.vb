@@ -394,7 +394,7 @@ Friend Class ABMSecciones
                 If UCase(grdDataGrid.Rows(j).Cells("Codigo").Value.ToString) Like UCase(NroItem) Then
 
                     grdDataGrid.Refresh()
-                    grdDataGrid.Rows(j).Cells(0).Selected = True
+                    grdDataGrid.CurrentCell = grdDataGrid.Rows(j).Cells(0)
                     IndexActual = j
                     Exit For
                 End If

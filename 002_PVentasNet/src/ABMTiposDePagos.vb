@@ -482,7 +482,7 @@ Erro:
             Exit Sub
         End If
 
-        InicioCarga.Sel = 5
+        InicioCarga.Sel = 14
         ItemSel.ShowDialog()
         ItemSel.Dispose()
 
@@ -502,7 +502,7 @@ Erro:
                 If UCase((grdDataGrid.Rows(I).Cells("Codigo").Value.ToString())) Like UCase(InicioCarga.NroItem) Then
                     grdDataGrid.Refresh()
 
-                    grdDataGrid.Rows(I).Cells(0).Selected() = True
+                    grdDataGrid.CurrentCell = grdDataGrid.Rows(I).Cells(0)
 
                     IndexActual = I
 

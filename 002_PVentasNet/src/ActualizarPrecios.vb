@@ -179,11 +179,11 @@ Public Class ActualizarPrecios
         Me.Text = "Actualizar Precios"
         JrBtnNet1.Texto = "Actualizar Precios"
 
-        DataGrid1.DataSource = dbDataTable
 
         ' List 1 is selected before anything reads ListaPrecios.
         ListaPrecios.SelectedIndex = 0
         CofigGrid()
+        DataGrid1.DataSource = dbDataTable
 
         Totalregistros = dbDataTable.Rows.Count
         If Totalregistros = 0 Then

@@ -36,7 +36,7 @@ Public Class ConfigComercio
     Dim cmd As New OleDbCommand()
 
     Private Sub CmdModif_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdModif.Click
-
+        Modificar()
     End Sub
 
     Sub Modificar()

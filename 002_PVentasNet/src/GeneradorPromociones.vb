@@ -195,9 +195,9 @@ Public Class GeneradorPromociones
         Me.Text = "Generador de Promociones"
         JrBtnNet1.Texto = "Generador de Promociones"
 
-        DataGrid1.DataSource = dbDataTable
 
         CofigGrid()
+        DataGrid1.DataSource = dbDataTable
 
         Totalregistros = dbDataTable.Rows.Count
         If Totalregistros = 0 Then RegistroActual = -1

@@ -198,6 +198,7 @@ Public Class VisorCombos
         Try
             ' Clearing removes the columns the binding generated from dbDataTable, so only the
             ' named columns added below remain.
+            DataGrid1.DataSource = Nothing
             DataGrid1.Columns.Clear()
             DataGrid1.AutoResizeColumns()
             DataGrid1.AutoResizeRows()
@@ -349,7 +350,7 @@ Public Class VisorCombos
             DataGrid1.Columns.Item("PrecioTotal").DisplayIndex = 10
             DataGrid1.Columns.Item("PrecioReal").DisplayIndex = 11
             DataGrid1.Columns.Item(l).DisplayIndex = 12
-
+            DataGrid1.DataSource = dbDataTable
             DataGrid1.Refresh()
         Catch ex As Exception
             MsgBox("Error en Configuración de Grilla")

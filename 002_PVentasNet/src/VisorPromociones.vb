@@ -195,6 +195,7 @@ Public Class VisorPromociones
     ''' </summary>
     Public Sub ConfigGrid()
 
+        Me.DataGrid1.DataSource = Nothing
         Me.DataGrid1.Columns.Clear()
 
         Me.DataGrid1.AutoGenerateColumns = True
@@ -308,7 +309,7 @@ Public Class VisorPromociones
         Me.DataGrid1.Columns("PrecioFactura").DisplayIndex = 2
         Me.DataGrid1.Columns("CodBarras").DisplayIndex = 1
         Me.DataGrid1.Columns(0).DisplayIndex = 0
-
+        Me.DataGrid1.DataSource = dbDataTable
 
     End Sub
     Private Sub Text1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Text1.KeyDown

@@ -1,0 +1,193 @@
+Imports System.Reflection
+Imports PVentasNet
+Imports PVentasNet.My
+
+''' <summary>The ABMs of sections (the pattern the small tables share), sellers and customers, and customers by locality.</summary>
+Public Class MaestrosTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Pantalla.Cerrar()
+    End Sub
+
+    ''' <summary>Clicks a row of a grid, as the user does.</summary>
+    Private Shared Sub Clic(ByVal Grilla As DataGridView, ByVal Fila As Integer)
+        Grilla.CurrentCell = Grilla.Rows(Fila).Cells(0)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grilla, {New DataGridViewCellEventArgs(0, Fila)})
+    End Sub
+
+    <Fact>
+    Public Sub SeccionesAltaModificacionBusquedaYBaja()
+        Dim Carpeta = Pantalla.Arrancar()
+        Menu(Function(p) p.ToolStripMenuItem4)
+        Dim f = Abierta(Of ABMSecciones)()
+        ' A new section gets the next code; without a name it is refused.
+        Pantalla.EnUi(Sub()
+                          f.cmdAdd.PerformClick()
+                          Assert.Equal("1", f.txtFields0.Text)
+                          f.cmdUpdate.PerformClick()
+                          f.txtFields1.Text = "Almacen"
+                          f.cmdUpdate.PerformClick()
+                          f.cmdAdd.PerformClick()
+                          Assert.Equal("2", f.txtFields0.Text)
+                          f.txtFields1.Text = "Fiambreria"
+                          f.txtFields2.Text = "Frio"
+                          f.cmdUpdate.PerformClick()
+                      End Sub)
+        Assert.Contains("¡Debe completar los Campos Coloreados!", Pantalla.Mensajes)
+        Assert.Equal(2L, Leer(Carpeta, "SELECT count(*) FROM Secciones"))
+        ' Clicking a row loads it; it is renamed.
+        Pantalla.EnUi(Sub()
+                          Assert.Equal(2, f.grdDataGrid.RowCount)
+                          Clic(f.grdDataGrid, 0)
+                          Assert.Equal("Almacen", f.txtFields1.Text)
+                          f.cmdModif.PerformClick()
+                          f.txtFields1.Text = "Almacén"
+                          f.cmdUpdate.PerformClick()
+                      End Sub)
+        Assert.Equal("Almacén", Leer(Carpeta, "SELECT Seccion FROM Secciones WHERE Codigo=1"))
+        ' F8 finds a section through the list; it is deleted.
+        Elegir("Fiambreria")
+        Pantalla.EnUi(Sub() f.Command2.PerformClick())
+        Pantalla.EnUi(Sub()
+                          Assert.Equal("2", f.txtFields0.Text)
+                          Assert.Equal("Frio", f.txtFields2.Text)
+                      End Sub)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub() f.cmdDelete.PerformClick())
+        Assert.Equal(1L, Leer(Carpeta, "SELECT count(*) FROM Secciones"))
+        Assert.Equal(1, Pantalla.EnUi(Function() f.grdDataGrid.RowCount))
+    End Sub
+
+    <Fact>
+    Public Sub TiposDePagosSeBuscanEnSuPropiaLista()
+        Pantalla.Arrancar()
+        Menu(Function(p) p.TIposDePago)
+        Dim f = Abierta(Of ABMTiposDePagos)()
+        Elegir("Tarjeta de Crédito")
+        Pantalla.EnUi(Sub() f.Command2.PerformClick())
+        Pantalla.EnUi(Sub()
+                          Assert.Equal("3", f.txtFields0.Text)
+                          Assert.Equal("Tarjeta de Crédito", f.txtFields1.Text)
+                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VendedoresAltaBusquedaModificacionYBaja()
+        Dim Carpeta = Pantalla.Arrancar()
+        Menu(Function(p) p.Vendedores)
+        Dim f = Abierta(Of ABMVendedores)()
+        Pantalla.EnUi(Sub()
+                          f.cmdAdd.PerformClick()
+                          Assert.Equal("1", f.Codigo.Text)
+                          f.Nombre.Text = "Ana"
+                          f.Apellido.Text = "Paz"
+                          f.Direccion.Text = "Mitre 10"
+                          f.Telefono.Text = "4556677"
+                          ' Without the shift it is refused.
+                          f.cmdUpdate.PerformClick()
+                          f.Turno.Text = "Mañana"
+                          f.Contraseña.Text = "clave1"
+                          f.Ganancia.Text = "5"
+                          f.cmdUpdate.PerformClick()
+                      End Sub)
+        Assert.Contains("Debe completar los 6 primeros Campos", Pantalla.Mensajes)
+        Assert.Equal("clave1", Leer(Carpeta, "SELECT Contraseña FROM Vendedores WHERE Codigo=1"))
+        ' Found through the list of sellers; the password is changed.
+        Elegir("Ana")
+        Pantalla.EnUi(Sub()
+                          f.Buscar.Text = ""
+                          f.Busqueda.PerformClick()
+                          Assert.Equal("Paz", f.Apellido.Text)
+                          f.cmdModif.PerformClick()
+                          f.Contraseña.Text = "clave2"
+                          f.cmdUpdate.PerformClick()
+                      End Sub)
+        Assert.Equal("clave2", Leer(Carpeta, "SELECT Contraseña FROM Vendedores WHERE Codigo=1"))
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub() f.cmdDelete.PerformClick())
+        Assert.Equal(0L, Leer(Carpeta, "SELECT count(*) FROM Vendedores"))
+    End Sub
+
+    <Fact>
+    Public Sub ClientesAltaYPagoDeCuentaConComprobante()
+        Dim Carpeta = Pantalla.Arrancar()
+        Global.PVentasNet.My.MySettings.Default.Impresora = New System.Drawing.Printing.PrinterSettings().PrinterName
+        Menu(Function(p) p.Clientes)
+        Dim f = Abierta(Of ABMClientes)()
+        Dim Paginas As Integer
+        Pantalla.EnUi(Sub()
+                          AddHandler f.ImprimirFacturaBCX.PrintPage, Sub(s, e) Paginas += 1
+                          f.cmdAdd.PerformClick()
+                          Assert.Equal("1", f.TCodigo.Text)
+                          f.Nombre.Text = "Perez"
+                          f.Domicilio.Text = "San Martin 1"
+                          f.Localidad.Text = "Rosario"
+                          f.Provincia.Text = "Santa Fe"
+                          f.Telefono.Text = "4112233"
+                          f.Saldo.Text = "1500"
+                      End Sub)
+        ' The tax condition from its list.
+        Elegir("Consumidor Final")
+        Pantalla.EnUi(Sub()
+                          f.Command1.PerformClick()
+                          Assert.Equal("4", f.CondIVA.Text)
+                          f.cmdUpdate.PerformClick()
+                      End Sub)
+        Assert.Equal(1500.0, CDbl(Leer(Carpeta, "SELECT Saldo FROM Clientes WHERE Codigo=1")))
+        Assert.True(CBool(Leer(Carpeta, "SELECT CuentaCorriente FROM Clientes WHERE Codigo=1")))
+        ' A payment of 400 on account, with a receipt X: without an amount it is refused.
+        Pantalla.EnUi(Sub()
+                          f.cmdPago.PerformClick()
+                          f.cmdUpdate.PerformClick()
+                          f.Pago.Text = "400"
+                          f.Comprobante.Checked = True
+                          f.ComboDoc.Text = "Comprobante X"
+                          f.cmdUpdate.PerformClick()
+                      End Sub)
+        Assert.Contains("¡Debe ingresar el Pago!", Pantalla.Mensajes)
+        Assert.Equal(1100.0, CDbl(Leer(Carpeta, "SELECT Saldo FROM Clientes WHERE Codigo=1")))
+        Assert.Equal(1500.0, CDbl(Leer(Carpeta, "SELECT SaldoAnterior FROM PagosDeudasClientes WHERE CodCliente=1")))
+        Assert.Equal(1100.0, CDbl(Leer(Carpeta, "SELECT SaldoFinal FROM PagosDeudasClientes WHERE CodCliente=1")))
+        Assert.Equal(1, Paginas)
+        Assert.Contains("1.100", Pantalla.EnUi(Function() f.Saldo.Text))
+        ' The customer's payments: the one just made.
+        Dim Filas As Integer = -1
+        Pantalla.Contestar(Of VisorPagosClientes)(Sub(v)
+                                                      Filas = v.grdDataGrid.RowCount
+                                                      v.Close()
+                                                  End Sub)
+        Pantalla.EnUi(Sub() f.Button1.PerformClick())
+        Assert.Equal(1, Filas)
+    End Sub
+
+    <Fact>
+    Public Sub ClientesPorLocalidadFiltrarEImprimir()
+        Dim Carpeta = Pantalla.Arrancar()
+        Global.PVentasNet.My.MySettings.Default.Impresora = New System.Drawing.Printing.PrinterSettings().PrinterName
+        Ejecutar(Carpeta, "INSERT INTO Clientes (Codigo, Nombre, Localidad, Provincia, CuentaCorriente) VALUES " &
+                 "(1, 'Perez', 'Rosario', 'Santa Fe', 1), (2, 'Gomez', 'Rosario', 'Santa Fe', 0), (3, 'Diaz', 'Funes', 'Santa Fe', 1)")
+        Menu(Function(p) p.ClientesPorToolStripMenuItem)
+        Dim f = Abierta(Of ClientesPorLocalidad)()
+        Dim Paginas As Integer
+        Pantalla.EnUi(Sub()
+                          AddHandler f.ImprimirDoc.PrintPage, Sub(s, e) Paginas += 1
+                          Assert.Equal(3, f.grdDataGrid.RowCount)
+                          f.Localidad.Text = "Rosario"
+                          f.Button1.PerformClick()
+                          Assert.Equal(2, f.grdDataGrid.RowCount)
+                          f.CuentaCorrienteActiva.Checked = True
+                          f.Button1.PerformClick()
+                          Assert.Equal(1, f.grdDataGrid.RowCount)
+                          Assert.Equal("Perez", f.grdDataGrid.Rows(0).Cells("Nombre").Value)
+                          f.Button9.PerformClick()
+                          ' Nothing to print when the filter leaves no customer.
+                          f.Localidad.Text = "Roldan"
+                          f.Button1.PerformClick()
+                          f.Button9.PerformClick()
+                      End Sub)
+        Assert.True(Paginas >= 1)
+        Assert.Contains("¡No Existen Registros Activos!", Pantalla.Mensajes)
+    End Sub
+
+End Class
