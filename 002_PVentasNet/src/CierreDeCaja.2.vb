@@ -336,6 +336,8 @@ Partial Public Class CierreDeCaja
             If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 linea_actual = 0
                 ImprimirInforme.PrinterSettings = PrintDialog1.PrinterSettings
+                ' A preview leaves its own controller on the document under Mono; print to the printer.
+                ImprimirInforme.PrintController = New System.Drawing.Printing.StandardPrintController
                 ImprimirInforme.Print()
             End If
         Catch ex As Exception
