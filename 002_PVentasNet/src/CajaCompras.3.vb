@@ -201,6 +201,7 @@ Partial Friend Class CajaCompras
     ''' </summary>
     Public Sub ConfigGrid()
 
+        Me.DataGrid1.AutoGenerateColumns = False
         Me.DataGrid1.Columns.Clear()
         Me.DataGrid1.ScrollBars = ScrollBars.Both
         Me.DataGrid1.Font = New Font("Microsof Sans Serif", 12)
@@ -304,6 +305,9 @@ Partial Friend Class CajaCompras
                 Me.DataGrid1.Columns("Porcentaje").Visible = False
             End If
         End If
+        ' Bound again so that the columns just added take their values.
+        Me.DataGrid1.DataSource = Nothing
+        Me.DataGrid1.DataSource = CajadbDataTable
         Me.DataGrid1.AutoResizeRows()
 
 
@@ -391,7 +395,7 @@ Partial Friend Class CajaCompras
                     dbCommand.Parameters.Add("@TipoFactura", OleDbType.WChar, 20).Value = RegTipoFactura
                     dbCommand.Parameters.Add("@CodOperacion", OleDbType.WChar, 1).Value = RegCodOperacion
                     dbCommand.Parameters.Add("@NroOrden", OleDbType.Integer).Value = RegNroOrden
-                    dbCommand.Parameters.Add("@NroVenta", OleDbType.Integer).Value = NroVenta
+                    dbCommand.Parameters.Add("@NroVenta", OleDbType.Integer).Value = NroCompra
                     dbCommand.Parameters.Add("@NroCaja", OleDbType.Integer).Value = NroCaja
 
                     dbCommand.Parameters.Add("@Unidad", OleDbType.WChar, 10).Value = RegUnidad

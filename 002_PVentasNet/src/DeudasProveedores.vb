@@ -1275,16 +1275,17 @@ Public Class DeudasProveedores
 
                 ' Arguments bind by position, not by name. LocalidadC receives the supplier's
                 ' Domicilio, ProvinciaC its Localidad, TelC its Provincia, EmailC its NroDeCUIT
-                ' and VendedorP its NombreContacto. These overwrite the store values read above.
+                ' and VendedorP its NombreContacto, and they are printed as such. These overwrite
+                ' the store values read above.
                 If Proveedores.Text <> "" Then
                     BuscarProveedor(CInt(Val(Proveedores.Text)), NombreP, VendedorP, LocalidadC, ProvinciaC, TelC, TelefonoP, CondIVAP, EmailC, EmailP, SaldoP, FechaSaldoP, ObservacionesP, CondIVADescP, CodImpC)
 
                     yPos = 175
                     e.Graphics.DrawString("Proveedor: " & Proveedores.Text & "  Nombre: " & NombreP, fuente5, cBrush, 35, yPos)
                     yPos = CInt(yPos + lineajrF4)
-                    e.Graphics.DrawString(My.Settings.IT & ": " & CondIVAP & "  Cond. " & My.Settings.IVA & ": " & CodCondIvaP, fuente5, cBrush, 35, yPos)
+                    e.Graphics.DrawString(My.Settings.IT & ": " & EmailC & "  Cond. " & My.Settings.IVA & ": " & CondIVADescP, fuente5, cBrush, 35, yPos)
                     yPos = CInt(yPos + lineajrF4)
-                    e.Graphics.DrawString("Domicilio: " + VendedorP + "  Localidad: " + LocalidadC + " Provincia: " + ProvinciaC, fuente5, cBrush, 35, yPos)
+                    e.Graphics.DrawString("Domicilio: " + LocalidadC + "  Localidad: " + ProvinciaC + " Provincia: " + TelC, fuente5, cBrush, 35, yPos)
                     yPos = CInt(yPos + lineajrF4)
 
                     yPos = CInt(yPos + lineajrF4)
@@ -1337,7 +1338,7 @@ Public Class DeudasProveedores
                 codigo = grdDataGrid.CurrentRow.Cells("Codigo").Value.ToString
                 DescripcionF = "Pago Cuenta Corriente:"
                 vcantidad = 1
-                precio = TextBox1.Text.Replace(",", ".")
+                precio = TextBox1.Text
                 vIVA = 21
                 e.HasMorePages = False
 

@@ -218,7 +218,7 @@ Partial Public Class PagoCompras
                 ' before this line.
                 LineaVerticalMitad = LineaVerticalFinal - 260
 
-                e.Graphics.DrawString(ComboDoc.Text & " N°:" & My.Settings.NCF & "-" & NroVenta.ToString, TituloRecibo, Pincel, LineaVerticalMitad, Linea_Y)
+                e.Graphics.DrawString(ComboDoc.Text & " N°:" & My.Settings.NCF & "-" & NroCompra.ToString, TituloRecibo, Pincel, LineaVerticalMitad, Linea_Y)
                 Linea_Y += CInt(AlturaLineaTicket)
 
                 e.Graphics.DrawString("Caja Nº " & NroCaja & " Nro. Empleado: " & NroCodVendedor, FuenteCartaImporte, Pincel, LineaVerticalMitad, Linea_Y)
@@ -563,7 +563,7 @@ Partial Public Class PagoCompras
                 Else
                     e.Graphics.DrawString(CajaCompras.Articulos.Texto.ToString, TituloRecibo, Brushes.Red, LineaVerticalFinal - 270, LineasPorHoja - 65)
                     e.Graphics.DrawString(JrBtnNet11.Texto.ToString, TituloRecibo, Brushes.Red, LineaVerticalFinal - 155, LineasPorHoja - 65)
-                    NumTicket = CStr(NroVenta)
+                    NumTicket = CStr(NroCompra)
 
                 End If
 

@@ -165,8 +165,8 @@ Public Class PedidosProveedores
         Me.Text = "Pedidos a Proveedores"
         Me.JRBtnNet1.Texto = "Pedidos a Proveedores"
 
-        Me.DataGrid1.DataSource = dbDataTable
         CofigGrid()
+        Me.DataGrid1.DataSource = dbDataTable
 
         Totalregistros = dbDataTable.Rows.Count
 
@@ -178,7 +178,7 @@ Public Class PedidosProveedores
     End Sub
     Public Sub CofigGrid()
         Me.DataGrid1.Columns.Clear()
-        Me.DataGrid1.AutoGenerateColumns = True
+        Me.DataGrid1.AutoGenerateColumns = False
         Me.DataGrid1.AutoResizeColumns()
         Me.DataGrid1.AutoResizeRows()
         Me.DataGrid1.Font = New Font("Microsof Sans Serif", 12)

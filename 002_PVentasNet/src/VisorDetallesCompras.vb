@@ -107,20 +107,18 @@ Public Class VisorDetallesCompras
             Exit Sub
         End If
 
-        ' Cells are found by offset from the last column, so these positions depend on the column
-        ' order of HistoricoCompras plus the TasaIVA alias column added by the grid query. Adding
-        ' or removing a table column shifts every offset here. Hora2 is one second past the row's
-        ' time so the range still includes that exact timestamp.
-        Hora1.Value = CDate(grdDataGrid.CurrentRow.Cells(grdDataGrid.ColumnCount - 14).Value)
-        Hora2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGrid.CurrentRow.Cells(grdDataGrid.ColumnCount - 14).Value))
+        ' Cells are read by column name, whatever the column order of HistoricoCompras. Hora2 is
+        ' one second past the row's time so the range still includes that exact timestamp.
+        Hora1.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
+        Hora2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value))
         ' Both date pickers get the row's date, so the grid narrows to that single day and time.
-        Fecha1.Value = CDate(grdDataGrid.CurrentRow.Cells(grdDataGrid.ColumnCount - 14).Value)
-        Fecha2.Value = CDate(grdDataGrid.CurrentRow.Cells(grdDataGrid.ColumnCount - 14).Value)
-        Compra.Text = CType(grdDataGrid.CurrentRow.Cells(grdDataGrid.ColumnCount - 11).Value, String)
-        Proveedor.Text = CType(grdDataGrid.CurrentRow.Cells(grdDataGrid.ColumnCount - 4).Value, String)
-        Cajas.Text = CType(grdDataGrid.CurrentRow.Cells(grdDataGrid.ColumnCount - 8).Value, String)
+        Fecha1.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
+        Fecha2.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
+        Compra.Text = CType(grdDataGrid.CurrentRow.Cells("NroCompra").Value, String)
+        Proveedor.Text = CType(grdDataGrid.CurrentRow.Cells("CodProveedor").Value, String)
+        Cajas.Text = CType(grdDataGrid.CurrentRow.Cells("NroCaja").Value, String)
 
-        Vendedores.Text = CType(grdDataGrid.CurrentRow.Cells(grdDataGrid.ColumnCount - 2).Value, String)
+        Vendedores.Text = CType(grdDataGrid.CurrentRow.Cells("CodVendedor").Value, String)
 
         CargarGrilla()
     End Sub

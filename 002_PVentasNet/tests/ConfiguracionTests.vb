@@ -102,7 +102,7 @@ Public Class ConfiguracionTests
             Assert.Equal("Almacén Sol", GetSetting("PVentasNet", "PV", "Logo"))
             ' The next start reads the logo back.
             Ajustes.Logo = ""
-            Pantalla.Arrancar()
+            Pantalla.Arrancar(reinicio:=True)
             Assert.Equal("Almacén Sol", Ajustes.Logo)
             Assert.True(Ajustes.MarcadeAgua)
         Finally

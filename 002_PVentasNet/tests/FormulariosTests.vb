@@ -93,7 +93,7 @@ Public Class FormulariosTests
             ' A restart: the settings in memory are dropped and read again from the user's files.
             Pantalla.Cerrar()
             Pantalla.EnUi(Sub() MySettings.Default.Reload())
-            Pantalla.Arrancar()
+            Pantalla.Arrancar(reinicio:=True)
             Dim Leido As String = Nothing
             Dim TicketAbierto As Boolean
             Pantalla.Contestar(Of ConfiguracionImpresora)(Sub(f)

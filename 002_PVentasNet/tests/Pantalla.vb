@@ -40,10 +40,18 @@ Friend Module Pantalla
     ''' <summary>
     ''' Closes what the last test left open, gives fresh databases registered as the data folder (till 1)
     ''' and starts the program on them up to its main window, as its user does; returns the folder.
+    ''' The settings start from their defaults, unless reinicio (a restart keeps what was saved).
     ''' </summary>
-    Public Function Arrancar() As String
+    Public Function Arrancar(Optional reinicio As Boolean = False) As String
         Cerrar()
         Mensajes.Clear()
+        If Not reinicio Then
+            EnUi(Sub() Global.PVentasNet.My.MySettings.Default.Reset())
+            Try
+                DeleteSetting("PVentasNet")
+            Catch ex As ArgumentException
+            End Try
+        End If
         Dim Carpeta = BasesNuevas()
         EnUi(Sub() Global.PVentasNet.My.MyProject.Forms.Principal.Show())
         Return Carpeta
