@@ -5,7 +5,7 @@ Imports System.Data.Odbc
 Partial Public Class BalanceDeStock
     Inherits System.Windows.Forms.Form
 
-    Dim copias, linea, nroPagina As Integer
+    Dim copias As Integer = 1, linea, nroPagina As Integer
     Private ReadOnly DocumentosCajadbAdapter2 As New System.Data.OleDb.OleDbDataAdapter("select * from Documentos", dbConnection)
     Private ReadOnly DocumentosCajadbDataTable2 As New System.Data.DataTable
     Private DocRows As System.Data.DataRow()

@@ -182,7 +182,7 @@ Partial Friend Class CajaVentas
                                 If LocalBalanza = True Then
                                     BuffPrecioUnidad.Text = Format(RegPrecioVenta, "N" & D)
                                 Else
-                                    BuffPrecioUnidad.Text = Format(CDec(RegPrecioVenta) * RegCantidad, "N" & D)
+                                    RegCantidad = BuffCantidad.Text : RegPrecioVenta = CDec(Format(RegPrecioVenta * RegCantidad, "N" & D)) : BuffPrecioUnidad.Text = Format(RegPrecioUnitario, "N" & D)
                                 End If
                                 If LocalBalanza = True Then
                                     If My.Settings.BalanzaPorPrecio = True Then

@@ -167,7 +167,7 @@ Partial Public Class VisorDetallesVentas
             ' All validation exits happen here, before anything is written, so a blank or
             ' excessive quantity leaves the database untouched.
             For j = linea To grdDataGridDetalles.RowCount - 1
-                If grdDataGridDetalles.Rows(j).Cells(0).Value = True Then
+                If grdDataGridDetalles.Rows(j).Cells("Selección").Value = True Then
                     If grdDataGridDetalles.Rows(j).Cells("Cantidad").Value = "" Then
                         MsgBox("ingrese en el casillero la cantidad a devolver")
                         Exit Sub
@@ -178,21 +178,21 @@ Partial Public Class VisorDetallesVentas
                     CodOPeracion = Microsoft.VisualBasic.Trim(grdDataGridDetalles.Rows(j).Cells("CodOPeracion").Value.ToString)
                     ' Pago is reused. The payment total summed above is replaced by this line's
                     ' amount: column 1 times PrecioUnitario, e.g. 2 × 150 = 300.
-                    Pago = grdDataGridDetalles.Rows(j).Cells(1).Value * grdDataGridDetalles.Rows(j).Cells("PrecioUnitario").Value
+                    Pago = grdDataGridDetalles.Rows(j).Cells("Cantidad").Value * grdDataGridDetalles.Rows(j).Cells("PrecioUnitario").Value
                     ' "+" and "C" add to the note, while "-" and "B" subtract. Other codes are
                     ' ignored. E.g. a "+" line of 300 and a "B" line of 50 give 250.
                     Select Case CodOPeracion
                         Case Is = "+"
-                            CantArticulos += grdDataGridDetalles.Rows(j).Cells(1).Value
+                            CantArticulos += grdDataGridDetalles.Rows(j).Cells("Cantidad").Value
                             ImporteNotaCredito += Pago
                         Case Is = "-"
-                            CantArticulos -= grdDataGridDetalles.Rows(j).Cells(1).Value
+                            CantArticulos -= grdDataGridDetalles.Rows(j).Cells("Cantidad").Value
                             ImporteNotaCredito -= Pago
                         Case Is = "B"
-                            CantArticulos -= grdDataGridDetalles.Rows(j).Cells(1).Value
+                            CantArticulos -= grdDataGridDetalles.Rows(j).Cells("Cantidad").Value
                             ImporteNotaCredito -= Pago
                         Case Is = "C"
-                            CantArticulos += grdDataGridDetalles.Rows(j).Cells(1).Value
+                            CantArticulos += grdDataGridDetalles.Rows(j).Cells("Cantidad").Value
                             ImporteNotaCredito += Pago
                     End Select
                 End If
@@ -264,7 +264,7 @@ Partial Public Class VisorDetallesVentas
                     nrodeproductos = HistoricdbDatatable.Rows.Count
                     For i As Long = 0 To grdDataGridDetalles.Rows.Count - 1
                         If grdDataGridDetalles.Rows(i).Cells("Selección").Value = True Then
-                            cantprod = grdDataGridDetalles.Rows(i).Cells(1).Value
+                            cantprod = grdDataGridDetalles.Rows(i).Cells("Cantidad").Value
                             nrodeproductos = nrodeproductos + 1
                             GuaradarHistoricoDeNotaDeCreditoDeArticulos(i, NroVenta, FechaRegistro, cantprod)
                         End If

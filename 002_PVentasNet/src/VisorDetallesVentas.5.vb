@@ -398,7 +398,7 @@ Partial Public Class VisorDetallesVentas
                         ' New stock is the current value plus grid column 1. For example, stock 10
                         ' with 3 returned becomes 13. The read and the write are separate
                         ' commands.
-                        dbCommand.Parameters.Add("@Stock", OleDbType.Single).Value = Stock + CSng(.Rows(j).Cells(1).Value)
+                        dbCommand.Parameters.Add("@Stock", OleDbType.Single).Value = Stock + CSng(.Rows(j).Cells("Cantidad").Value)
                         dbCommand.Parameters.Add("@CodBarras", OleDbType.WChar, 13).Value = Codigo
                         dbCommand.Connection = InicioCarga.dbConnection
                         dbCommand.ExecuteNonQuery()

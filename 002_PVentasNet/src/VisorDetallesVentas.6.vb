@@ -85,7 +85,7 @@ Partial Public Class VisorDetallesVentas
             ' A credit note prints only checked rows, so the page choice counts checked rows.
             ' gridROW stays the full row count because the loop below walks every row.
             For k As Integer = 0 To gridROW - 1 Step 1
-                If grdDataGridDetalles.Rows(k).Cells(0).Value = True Then
+                If grdDataGridDetalles.Rows(k).Cells("Selección").Value = True Then
                     ALCuerpo = ALCuerpo + 1
 
                 End If
@@ -527,7 +527,7 @@ Partial Public Class VisorDetallesVentas
             ' and the row index into HistoricodbDatatable or CajadbDatatable, so those tables must
             ' match the grid row for row.
             For t = Me.linea To gridROW - 1
-                If grdDataGridDetalles.Rows(t).Cells(0).Value = True Then
+                If grdDataGridDetalles.Rows(t).Cells("Selección").Value = True Then
                     If InicioCarga.Presupuesto = True Or NotaDeCredito Then
                         TipoOpera = Mid(HistoricodbDatatable.Rows(t)("codoperacion").ToString, 1, 1)
 
@@ -545,7 +545,7 @@ Partial Public Class VisorDetallesVentas
 
                         ' Quantities from column 1 are negated, so returned items print and total
                         ' as negative amounts.
-                        Cant = -CDec(grdDataGridDetalles.Rows(t).Cells(1).Value.ToString)
+                        Cant = -CDec(grdDataGridDetalles.Rows(t).Cells("Cantidad").Value.ToString)
                         PrecioIva = HistoricodbDatatable.Rows(t)("PrecioUnitario")
                         PorcentajeIva = HistoricodbDatatable.Rows(t)("IVA")
 
@@ -560,7 +560,7 @@ Partial Public Class VisorDetallesVentas
                             desc = Mid(CajaVentas.DataGrid1.Rows(t).Cells("Descripcion").Value.ToString.ToLower, 1, MC + 10)
                         End If
 
-                        Cant = -CDec(grdDataGridDetalles.Rows(t).Cells(1).Value.ToString)
+                        Cant = -CDec(grdDataGridDetalles.Rows(t).Cells("Cantidad").Value.ToString)
                         PrecioIva = CajadbDatatable.Rows(t)("PrecioUnitario")
                         PorcentajeIva = CajadbDatatable.Rows(t)("IVA")
                     End If

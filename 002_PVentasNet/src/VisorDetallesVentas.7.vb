@@ -399,7 +399,7 @@ Partial Public Class VisorDetallesVentas
             For I As Long = linea To (NumeroTotalDRows - 1)
                 ' Only rows whose first cell is ticked are printed, counted toward MaxLineas
                 ' and advance linea.
-                If grdDataGridDetalles.Rows(I).Cells(0).Value = True Then
+                If grdDataGridDetalles.Rows(I).Cells("Selección").Value = True Then
 
                     If InicioCarga.Presupuesto Or NotaDeCredito Then
                         TipoOp = Mid(HistoricodbDatatable.Rows(I)("codoperacion").ToString, 1, 1)

@@ -54,6 +54,8 @@ Friend Module Pantalla
         End If
         Dim Carpeta = BasesNuevas()
         EnUi(Sub() Global.PVentasNet.My.MyProject.Forms.Principal.Show())
+        ' Xvfb has no window manager to maximize the main window, as the program asks.
+        EnUi(Sub() Global.PVentasNet.My.MyProject.Forms.Principal.Bounds = Screen.PrimaryScreen.WorkingArea)
         Return Carpeta
     End Function
 
