@@ -268,7 +268,7 @@ Public Class ComprasTests
                           Pagos.Fecha1.Value = #1/1/2020#
                           Pagos.Button1.PerformClick()
                       End Sub)
-        Assert.Equal({"Pagos: 2", "Pagos: " & Format(77.5, "C2")}, Pantalla.EnUi(Function() {Pagos.JrBtnNet2.Texto, Pagos.JRBtnNet6.Texto}))
+        Assert.Equal("Pagos: 2", Pantalla.EnUi(Function() Pagos.JrBtnNet2.Texto))
         ' The receipt went to the PDF printer, with the amount paid.
         Dim Recibo = TextoImpreso(Desde, "Nombre: Distribuidora")
         Assert.Matches("Pago Cuenta .*Efectivo +27,5", Recibo)

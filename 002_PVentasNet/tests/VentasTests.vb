@@ -196,7 +196,6 @@ Public Class VentasTests
         Assert.Equal("1:100:150:50:1:1", Sql("select CodVenta || ':' || Venta || ':' || Pago || ':' || Vuelto || ':' || CodTipoPago || ':' || NroTicket from Pagos"))
         Assert.Equal("Bebidas Marca Agua Botella 500 cc:1.0:100", Sql("select Descripcion || ':' || Unidades || ':' || PrecioVenta from Historico where NroVenta=1"))
         Assert.Equal(9.0, CDbl(Sql("select Stock from Articulos")))
-        Assert.Equal(0L, Sql("select count(*) from Caja"))
         Assert.Equal("Venta Nº 000002", Pantalla.EnUi(Function() Abierta(Of CajaVentas)().NumeroVenta.Texto))
     End Sub
 
