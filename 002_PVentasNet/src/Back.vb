@@ -88,7 +88,7 @@ Friend Class Back
 	Private Sub Command25_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command25.Click
 		Try
             Call InicioCarga.CambiarCursor()
-            Dim DesArchivo As String = InicioCarga.PathArchivo & "\ventas.mdb"
+            Dim DesArchivo As String = InicioCarga.PathArchivo & "\Ventas.mdb"
             NombreArchivo = Text13.Text
             ' A trailing backslash is added so the name is appended as a child of the folder,
             ' whether or not the user typed one.

@@ -61,13 +61,13 @@ Partial Class CajaVentas
                 Dim builder As New StringBuilder()
                 Dim bytesread As Integer = 0
 
-                Do While (nstream.DataAvailable)
+                Do
                     bytesread = nstream.Read(bytes, 0, bytes.Length)
 
                     ' Translate data bytes to a ASCII string and append to StringBuilder.
                     builder.AppendFormat("{0}", System.Text.Encoding.ASCII.GetString(bytes, 0, bytesread))
 
-                Loop
+                Loop While (nstream.DataAvailable)
 
                 BuffCantidad.Text = builder.ToString()
                 Return True

@@ -12,7 +12,7 @@ Public Class Consulta
             mailto = "mailto:soporte@empresa.example"
             asunto = "Consulta o Comentario"
             texto2 = "Nuevo Usuario " + NOMBRERegistro + " , Versión: " + My.Application.Info.Version.ToString + vbCrLf + _
-                    " NOMBREprograma: " + Nombres.Text + vbCrLf + _
+                    " Nombre: " + Nombres.Text + vbCrLf + _
                     " localidad: " + localidad.Text + vbCrLf + _
                     " Provincia/Pais: " + pais.Text + vbCrLf + _
                     "  Comentario: " + comentario.Text

@@ -3,7 +3,7 @@ Public Class DescargarBase
     Private ReadOnly DirLocal As String = My.Application.Info.DirectoryPath
     Private ReadOnly ArchivoDestino As String = DirLocal & "\Ventasbk.mdb"
     Private archivoHTTP2 As String = "http://descargas.example/ventasVacia.mdb"
-    Private ReadOnly ArchivoLocal As String = InicioCarga.PathArchivo & "\ventas.mdb"
+    Private ReadOnly ArchivoLocal As String = InicioCarga.PathArchivo & "\Ventas.mdb"
     Private Sub DescargarBase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
     Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click

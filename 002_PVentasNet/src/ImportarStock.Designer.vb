@@ -634,7 +634,7 @@ Partial Class ImportarStock
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(160, 13)
         Me.Label2.TabIndex = 190
-        Me.Label2.Text = "NOMBREprograma Archivo  Local:"
+        Me.Label2.Text = "Nombre Archivo  Local:"
         Me.Label2.Visible = False
         '
         'Button10

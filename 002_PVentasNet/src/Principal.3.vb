@@ -393,7 +393,7 @@ Partial Friend Class Principal
         On Error GoTo OnError
         ' DB holds the database path here and is reused in the loop below for each backup's yyMMdd
         ' string.
-        Dim DB As String = PathArchivo & "\ventas.mdb"
+        Dim DB As String = PathArchivo & "\Ventas.mdb"
         Dim FileDest As String
         ' The name carries only the day, so a second close on the same day replaces that day's
         ' backup.

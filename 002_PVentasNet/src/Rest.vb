@@ -146,7 +146,7 @@ Public Class Rest
             MsgBox("Seleccione el Archivo a restaurar")
             Exit Sub
         End If
-        ArchivoDestino = InicioCarga.PathArchivo + "\ventas.mdb"
+        ArchivoDestino = InicioCarga.PathArchivo + "\Ventas.mdb"
 
 
         ArchivoOrigen = Text13.Text
