@@ -410,6 +410,9 @@ Public Class ExportarImportarPrecios
             dbAdapter3.Fill(dbDataTable3)
             ProgressBar1.Value = 5
             dbConnection.Open()
+            dbDataTable2.Clear()
+            dbAdapter2.SelectCommand = New OleDbCommand("Select * from Articulos", dbConnection)
+            dbAdapter2.Fill(dbDataTable2)
             Label2.Text = "Limpiando 'Articulos'..."
             Application.DoEvents()
             ocmd.CommandType = CommandType.Text
@@ -650,11 +653,11 @@ Public Class ExportarImportarPrecios
                     DescripcionDB = dbDataTable3.Rows(y)("Descripcion")
                     stocknuevo = IIf(IsDBNull((dbDataTable3.Rows(y)("Stock Nuevo"))), 0, (dbDataTable3.Rows(y)("Stock Nuevo")))
                     FechaStockActual = IIf(IsDBNull((dbDataTable3.Rows(y)("Fecha Stock Nuevo"))), "1/1/2000", (dbDataTable3.Rows(y)("Fecha Stock Nuevo")))  'Fecha: Stock Nuevo
-                    ' The lookup runs against dbDataTable3, the same rows being looped over, so
-                    ' stock2 is the Stock held in that table for the first row with this barcode.
+                    ' The lookup runs against dbDataTable2, the local articles as they were before
+                    ' the import, so stock2 is this branch's own Stock for this barcode.
                     ' Apostrophes are doubled so a barcode containing one does not break the
                     ' filter expression.
-                    drs = dbDataTable3.Select("CodBarras ='" & codigodebarras.Replace("'", "''") & "'")
+                    drs = dbDataTable2.Select("CodBarras ='" & codigodebarras.Replace("'", "''") & "'")
                     stock1 = 0
                     stock2 = 0
                     Try

@@ -502,13 +502,13 @@ Public Class ImportarStock
     Private Sub DataGrid1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGrid1.KeyDown
     End Sub
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        sel = 9
+        InicioCarga.Sel = 9
         ItemSel.ShowDialog()
         ItemSel.Dispose()
         If InicioCarga.Salida = True Then
             Proveedor.Text = InicioCarga.NroItem
         End If
-        sel = 0
+        InicioCarga.Sel = 0
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Rubro.Text = ""
@@ -923,6 +923,9 @@ L0:
 
             'Actualización del stock
             InicioCarga.dbConnection.Open()
+            dbDataTable2.Clear()
+            dbAdapter2.SelectCommand = New OleDb.OleDbCommand("Select * from Articulos", InicioCarga.dbConnection)
+            dbAdapter2.Fill(dbDataTable2)
             Label2.Text = "Limpiando 'Articulos'..."
             Application.DoEvents()
             cmd.CommandType = CommandType.Text
@@ -1179,7 +1182,7 @@ L0:
                     ff = IIf(IsDBNull(dbDataTable3.Rows(i)("Fecha Stock Nuevo")), "1/1/2000", dbDataTable3.Rows(i)("Fecha Stock Nuevo"))
                     ' Single quotes are doubled so a code that contains one still forms a valid
                     ' Select literal.
-                    dv = dbDataTable3.Select("CodBarras ='" & cb.Replace("'", "''") & "'")
+                    dv = dbDataTable2.Select("CodBarras ='" & cb.Replace("'", "''") & "'")
                     Dim nuevoprecio As Decimal = 0
                     sto_act = 0
                     ' When Select finds no row, dv(0) throws instead of returning Nothing. This
@@ -1203,8 +1206,8 @@ L0:
                     nuevoprecio = sto_act
 
                     ' Stock is added only when the imported row has new stock and its date is
-                    ' later than fa. Both ff and fa are read from dbDataTable3, and fa comes from
-                    ' the first row there with the same CodBarras.
+                    ' later than fa, the date of the local article as it was before the import
+                    ' (dbDataTable2).
                     If sto_nuevo > 0 AndAlso ff > fa Then
                         ' With CodUnidad 0 the added amount is truncated to a whole number: 7 new
                         ' units at 50% add Int(3.5) = 3, so 10 in stock becomes 13. With any other

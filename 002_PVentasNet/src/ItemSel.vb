@@ -1253,6 +1253,7 @@ Friend Class ItemSel
         On Error Resume Next
 
         If DataGrid1.Rows.Count = 0 Then Exit Sub
+        If DataGrid1.SelectedCells.Count > 0 Then DataGrid1.CurrentCell = DataGrid1.SelectedCells(0)
         If Sel = 1 Or Sel = 16 Or Sel = 18 Then
             ' For articles, DescripcionItem receives the CodBarras column (index 1) and
             ' DescripcionItem2 the composed description (index 0). Prices come from indexes 2 to 4

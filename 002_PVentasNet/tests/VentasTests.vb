@@ -65,7 +65,8 @@ Public Class VentasTests
                           Tecla(f.Pago1, Keys.Enter)
                           f.BeginInvoke(Sub() f.Pagar.PerformClick())
                       End Sub)
-        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing)
+        ' The till saves the number and empties its buffer after the dialog closes.
+        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing AndAlso CLng(Sql("select count(*) from Caja")) = 0)
     End Sub
 
     ' Sells one Agua to the customer's current account: the payment type from its list, then the customer's code.
@@ -83,7 +84,8 @@ Public Class VentasTests
                                             f.Pagar.PerformClick()
                                         End Sub)
                       End Sub)
-        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing)
+        ' The till saves the number and empties its buffer after the dialog closes.
+        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing AndAlso CLng(Sql("select count(*) from Caja")) = 0)
     End Sub
 
     ' Answers the next list (ItemSel) by choosing, with Enter, the row whose code is Codigo.
@@ -278,7 +280,8 @@ Public Class VentasTests
                                             f.Pagar.PerformClick()
                                         End Sub)
                       End Sub)
-        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing)
+        ' The till saves the number and empties its buffer after the dialog closes.
+        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing AndAlso CLng(Sql("select count(*) from Caja")) = 0)
         Assert.Equal("1:1:100;2:1:10;2:3:30", Sql("select group_concat(CodVenta || ':' || CodTipoPago || ':' || Pago, ';') from (select * from Pagos order by CodVenta, CodTipoPago)"))
         Assert.Equal(3L, Sql("select NroVenta from ConfiguracionCaja where NroCaja=1"))
     End Sub
