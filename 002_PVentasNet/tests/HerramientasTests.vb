@@ -622,6 +622,16 @@ Public Class HerramientasTests
         Navegador("http://updates.example/PVentasNet/PVentasNet.htm")
         Pulsar(n.Button4)
         Abierto("http://updates.example/PVentasNet/PVentasNet.htm")
+        ' Consulta opens the support page (the mail it writes is a mailto: address too long for a file
+        ' name, so the logging program can't stand for the mail client).
+        Pantalla.EnUi(Sub() n.Close())
+        Elegir(Function(p) p.RealizarConsultaOComentarioToolStripMenuItem)
+        Dim c = Abierta(Of Consulta)()
+        Navegador("http://www.empresa.example")
+        Pulsar(c.Command4)
+        Abierto("http://www.empresa.example")
+        Pulsar(c.Command2)
+        Cerrada(c)
     End Sub
 
     <Fact>
