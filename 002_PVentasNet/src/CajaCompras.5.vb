@@ -122,7 +122,7 @@ Partial Friend Class CajaCompras
                             BuffUnidad.Text = CStr(.Item("Unidad"))
                             BuffContenido.Text = CStr(IIf(IsDBNull(.Item("CantidadXUnidad")), 0, .Item("CantidadXUnidad")))
                             If Local Then
-                                BuffPrecioUnidad.Text = Format(RegPrecioCompra, "N" & D)
+                                BuffPrecioUnidad.Text = Format(RegPrecioUnitario, "N" & D)
                             Else
                                 BuffPrecioUnidad.Text = Format(.Item("Costo"), "N" & D)
                             End If

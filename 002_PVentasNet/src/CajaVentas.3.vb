@@ -118,7 +118,7 @@ Reintentar:
 	End Sub
 	
     Private Sub CajaVentas_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Teclas(eventArgs.KeyValue, eventArgs.Control)
+        Teclas(eventArgs.KeyCode, eventArgs.Control)
     End Sub
 	
 	''' <summary>
@@ -445,6 +445,7 @@ Reintentar:
 		
 		' Columns are removed and re-added on every resize. DataPropertyName binds each one to the
 		' CajadbDataTable column of that name.
+		DataGrid1.AutoGenerateColumns = False
 		DataGrid1.Columns.Clear()
 		DataGrid1.ScrollBars = ScrollBars.Both
 		
@@ -531,6 +532,9 @@ Reintentar:
             End If
         End If
 
+        ' Columns added to a bound grid take their values once it is bound again.
+        DataGrid1.DataSource = Nothing
+        DataGrid1.DataSource = CajadbDataTable
         DataGrid1.AutoResizeRows()
        
     End Sub

@@ -217,6 +217,7 @@ Partial Class CajaVentas
 
 
     Private Sub JRBtnNet1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JRBtnNet1.Click
+        Imprimirpresupuestos()
     End Sub
 
 

@@ -273,7 +273,7 @@ Partial Public Class VisorPagosCompras
                 IVADefaultTexto = ""
                 CondicionIVACliente = ""
 
-                If Proveedores.Text <> "" Then
+                If InicioCarga.Proveedor > 0 Then
                     BuscarPoveedores(InicioCarga.Proveedor, Cadena, NombreContacto, domicilioCliente, Localidad, Provincia, Telefono, ContactoClienteTick, CUITCliente, CondIVATextoCliente, Email, condIVACliente, nombreClienteTick, NCFCliente, IVADefaultTexto, CondicionIVACliente, NCFTexto)
                     Tmargin = 175
                     e.Graphics.DrawString("Proveedor: " & CStr(InicioCarga.Proveedor) & " " & Cadena & " Nombre Contacto: " & NombreContacto, FontNeto, MyBrush, 35, Tmargin)
@@ -564,9 +564,8 @@ Partial Public Class VisorPagosCompras
                 Tmargin = CInt(MaxH - 10)
                 If SaldoProveedor(InicioCarga.Proveedor) <> 0 Then
                     ' Val only accepts "." as the decimal separator, so a comma-formatted balance
-                    ' such as "1234,5" is converted to "1234.5" first. Proveedores.Text must hold
-                    ' a whole number or CInt throws.
-                    e.Graphics.DrawString("Su Saldo en Cuenta Corriente es: " & Format(Val(CStr(SaldoProveedor(CInt(Proveedores.Text))).Replace(",", ".")), "C" & D), FontBoldTitulo, MyBrush, 35, Tmargin)
+                    ' such as "1234,5" is converted to "1234.5" first.
+                    e.Graphics.DrawString("Su Saldo en Cuenta Corriente es: " & Format(Val(CStr(SaldoProveedor(InicioCarga.Proveedor)).Replace(",", ".")), "C" & D), FontBoldTitulo, MyBrush, 35, Tmargin)
                 End If
                 If InicioCarga.Presupuesto = True Or ReImprime = True Then
                     ' Reprints take the item count and total from the stored payment row instead

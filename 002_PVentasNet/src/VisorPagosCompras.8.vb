@@ -15,7 +15,23 @@ Partial Public Class VisorPagosCompras
         Dim Ticket As String = ""
         Dim MaximoCaract As Integer = My.Settings.MaximoCaracteres
         Try
-
+            SerialPort1.PortName = My.Settings.Puerto
+            SerialPort1.Open()
+            SerialPort1.WriteLine(NOMBREPrograma)
+            SerialPort1.WriteLine("*Duplicado del Ticket del " & grdDataGrid.CurrentRow.Cells("Fecha").Value)
+            SerialPort1.WriteLine("Fecha: " & Format(Now, "dd/MM/yyyy") & "  Hora: " & Format(Now, "HH:mm:ss"))
+            SerialPort1.WriteLine("Caja Nro " & CStr(NroCaja) & " Ticket Nro:" & My.MySettings.Default.NCF & "-" & Compra.Text)
+            SerialPort1.WriteLine("Cant. -  Tipo Prod. -  Desc.    - $ uni. -  subt.")
+            For Each Fila As DataRow In HistoricodbDatatable.Rows
+                Ticket = Mid(Fila("Unidades").ToString, 1, 4) & " " & Mid(Fila("Descripcion").ToString.ToLower, 1, MaximoCaract)
+                SerialPort1.WriteLine(Ticket)
+                SerialPort1.WriteLine(Format(Fila("PrecioUnitario"), "C" & D) & " " & Format(Fila("PrecioCompra"), "C" & D))
+            Next
+            SerialPort1.WriteLine("Total Compra " & Format(PagoRows(0).Item("TotalCompra"), "C" & D))
+            For Each Pago As DataRow In PagoRows
+                SerialPort1.WriteLine(Pago("TiposDePago") & " " & Format(Pago("Pago"), "C" & D))
+            Next
+            SerialPort1.Close()
         Catch ex As Exception
             ' Closing the port after a failure lets a later print call open it again.
             SerialPort1.Close()

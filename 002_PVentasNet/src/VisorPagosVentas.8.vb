@@ -6,8 +6,22 @@ Partial Public Class VisorPagosVentas
         Dim MaxChar As Integer = My.Settings.MaximoCaracteres
 
         Try
-
-
+            SerialPort1.PortName = My.Settings.Puerto
+            SerialPort1.Open()
+            SerialPort1.WriteLine(NOMBREPrograma)
+            SerialPort1.WriteLine("*Duplicado del Ticket del " & grdDataGridPagos.CurrentRow.Cells("Fecha").Value)
+            SerialPort1.WriteLine("Fecha: " & Format(Now, "dd/MM/yyyy") & "  Hora: " & Format(Now, "HH:mm:ss"))
+            SerialPort1.WriteLine("Caja Nro " & CStr(NroCaja) & " Ticket Nro:" & My.MySettings.Default.NCF & "-" & Venta.Text)
+            SerialPort1.WriteLine("Cant. -  Tipo Prod. -  Desc.    - $ uni. -  subt.")
+            For Each Fila As DataRow In HistoricodbDatatable.Rows
+                Letra = Mid(Fila("Unidades").ToString, 1, 4) & " " & Mid(Fila("Descripcion").ToString.ToLower, 1, MaxChar)
+                SerialPort1.WriteLine(Letra)
+                SerialPort1.WriteLine(Format(Fila("PrecioUnitario"), "C" & D) & " " & Format(Fila("PrecioVenta"), "C" & D))
+            Next
+            For Each Pago As DataRow In PagoRows
+                SerialPort1.WriteLine(Pago("TiposDePago") & " " & Format(Pago("Pago"), "C2"))
+            Next
+            SerialPort1.Close()
         Catch ex As Exception
             ' The serial port is closed when printing fails, so a later print can open it again.
             SerialPort1.Close()

@@ -1,0 +1,314 @@
+Imports System.IO
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+Imports PVentasNet
+Imports PVentasNet.My
+
+''' <summary>
+''' The sales till (Ventas) beyond ringing up by code: the article search, the seller, promotions
+''' and combos, the customer on the ticket, the quote, and the keys that cancel, delete and zoom.
+''' </summary>
+Public Class CajaVentasTests
+    Implements IDisposable
+
+    Private Const Agua As String = "7790001000011"
+    Private Const Soda As String = "15"
+    Private Carpeta As String
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Pantalla.Cerrar()
+    End Sub
+
+    Private Function Sql(ByVal Texto As String, ParamArray Valores() As Object) As Object
+        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb")), cmd As New SqliteCommand(Texto, Conexion)
+            Conexion.Open()
+            For Each V In Valores
+                cmd.Parameters.Add(New SqliteParameter With {.Value = V})
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ' Starts the program on fresh databases with the shop's data and two articles: Agua (price 100,
+    ' stock 10, with a picture) and Soda (price 40, stock 5).
+    Private Sub Arrancar()
+        Carpeta = Pantalla.Arrancar()
+        Pantalla.Esperar(Function() MyProject.Forms.Principal.Visible)
+        Dim Foto As New MemoryStream
+        Using b As New Drawing.Bitmap(8, 8)
+            b.Save(Foto, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Sql("INSERT INTO Rubros VALUES (1, 'Bebidas', ''); INSERT INTO Marcas VALUES (1, 'Marca', ''); INSERT INTO Envases VALUES (1, 'Botella', ''); INSERT INTO Unidades VALUES (1, 'cc', '');" &
+            "INSERT INTO ConfigComercio VALUES ('Almacén', 'Calle 1', 'Rosario', 'Santa Fe', '2000', '555', 2, '20-1-1', '1', 'a@b.c', '1', '24');" &
+            "INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, CantidadXUnidad, PrecioFactura, IVA, Imagen) VALUES (?, 1, 1, 1, 'Agua', 1, 1, 10, '500', 100, 21, ?);" &
+            "INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, CantidadXUnidad, PrecioFactura, IVA) VALUES (?, 1, 1, 1, 'Soda', 1, 1, 5, '1500', 40, 21)", Agua, Foto.ToArray(), Soda)
+    End Sub
+
+    ' Opens Ventas from the menu (a seller choice it asks for runs on) and waits for the till to be
+    ' shown: Load asks its questions while the form is already visible.
+    Private Function Abrir() As CajaVentas
+        Menu(Function(p) p.Caja)
+        Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:"))
+        Return Pantalla.EnUi(Function() Abierta(Of CajaVentas)())
+    End Function
+
+    ' Rings up the codes as a scanner does.
+    Private Sub Escanear(ParamArray Codigos() As String)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of CajaVentas)()
+                          For Each Codigo In Codigos
+                              f.CodigoBarras.Text = Codigo
+                              Tecla(f.CodigoBarras, Keys.Enter)
+                          Next
+                      End Sub)
+    End Sub
+
+    ' Presses a key on the till; a dialog it opens runs on.
+    Private Sub Pulsar(ByVal Codigo As Keys)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of CajaVentas)()
+                          f.BeginInvoke(Sub() Tecla(f, Codigo))
+                      End Sub)
+    End Sub
+
+    ' The till's lines: code, quantity and price, in order.
+    Private Function Lineas() As String
+        Return CStr(Sql("select ifnull(group_concat(CodBarras || ':' || Cantidad || ':' || PrecioVenta, ';'), '') from (select * from Caja order by NroOrden)"))
+    End Function
+
+    ' Answers the next list (ItemSel) by choosing, with Enter, the row whose column Columna holds Valor.
+    Private Sub Elegir(ByVal Columna As Integer, ByVal Valor As String)
+        Pantalla.Contestar(Of ItemSel)(Sub(f)
+                                           f.DataGrid1.CurrentCell = f.DataGrid1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(Columna).FormattedValue) = Valor).Cells(0)
+                                           Evento(f.DataGrid1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                       End Sub)
+    End Sub
+
+    ' Answers the next login with the password.
+    Private Sub Ingresar(ByVal Clave As String)
+        Pantalla.Contestar(Of LoginForm)(Sub(f)
+                                             f.PasswordTextBox.Text = Clave
+                                             f.OK.PerformClick()
+                                         End Sub)
+    End Sub
+
+    Private Sub Menu(ByVal Item As Func(Of Principal, ToolStripMenuItem))
+        Pantalla.EnUi(Sub() MyProject.Forms.Principal.BeginInvoke(Sub() Item(MyProject.Forms.Principal).PerformClick()))
+    End Sub
+
+    ' Raises a key on a control as the keyboard does: KeyDown, and KeyPress for Enter.
+    Private Sub Tecla(ByVal Control As Control, ByVal Tecla As Keys)
+        Evento(Control, "OnKeyDown", New KeyEventArgs(Tecla))
+        If Tecla = Keys.Enter Then Evento(Control, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+    End Sub
+
+    Private Sub Evento(ByVal Control As Control, ByVal Metodo As String, ByVal Args As EventArgs)
+        Control.GetType().GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {Args})
+    End Sub
+
+    Private Sub Mensaje(ByVal Texto As String)
+        Pantalla.Esperar(Function() Pantalla.Mensajes.Any(Function(m) m.Contains(Texto)))
+    End Sub
+
+    Private Function Abierta(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+    End Function
+
+    <Fact>
+    Public Sub BusquedaConF8YConUnCodigoDesconocido()
+        Arrancar()
+        Abrir()
+        Elegir(1, Agua)
+        Pulsar(Keys.F8)
+        Pantalla.Esperar(Function() CLng(Sql("select count(*) from Caja")) = 1)
+        ' A code no article has opens the same list.
+        Elegir(1, Soda)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of CajaVentas)()
+                          f.CodigoBarras.Text = "999"
+                          f.BeginInvoke(Sub() Tecla(f.CodigoBarras, Keys.Enter))
+                      End Sub)
+        Pantalla.Esperar(Function() CLng(Sql("select count(*) from Caja")) = 2)
+        Assert.Equal(Agua & ":1.0:100;15:1.0:40", Lineas())
+    End Sub
+
+    <Fact>
+    Public Sub VendedorAlAbrirVentasYConF11()
+        Arrancar()
+        Sql("INSERT INTO Vendedores (Codigo, Nombre, Apellido, Contraseña) VALUES (3, 'Ana', 'Perez', '123'), (4, 'Luis', 'Gomez', '456')")
+        Pantalla.EnUi(Sub() MySettings.Default.MonoUsuario = False)
+        ' A wrong password leaves the till closed.
+        Elegir(2, "3")
+        Ingresar("999")
+        Menu(Function(p) p.Caja)
+        Mensaje("¡Contraseña Erronea intente de nuevo!")
+        Assert.Null(Pantalla.EnUi(Function() Abierta(Of CajaVentas)()))
+        Elegir(2, "3")
+        Ingresar("123")
+        Dim f = Abrir()
+        Assert.Equal("3:Ana", Sql("select NroVendedor || ':' || NomVendedor from ConfiguracionCaja where NroCaja=1"))
+        Assert.EndsWith("3 Ana", Pantalla.EnUi(Function() f.Vendedores.Texto))
+        ' F11 changes the seller of the till.
+        Elegir(2, "4")
+        Ingresar("456")
+        Pulsar(Keys.F11)
+        Pantalla.Esperar(Function() CStr(Sql("select NomVendedor from ConfiguracionCaja where NroCaja=1")) = "Luis")
+        Assert.EndsWith("4 Luis", Pantalla.EnUi(Function() f.Vendedores.Texto))
+    End Sub
+
+    <Fact>
+    Public Sub PromocionVigenteRebajaElPrecio()
+        Arrancar()
+        ' Agua: 15 % off until tomorrow; Soda's promotion ended yesterday.
+        Sql("INSERT INTO Promociones VALUES (?, 'Agua', 100, 15, ?, ?), (?, 'Soda', 40, 50, ?, ?)",
+            Agua, Today.AddDays(-1).ToString("yyyy-MM-dd HH:mm:ss"), Today.AddDays(1).ToString("yyyy-MM-dd HH:mm:ss"),
+            Soda, Today.AddDays(-9).ToString("yyyy-MM-dd HH:mm:ss"), Today.AddDays(-1).ToString("yyyy-MM-dd HH:mm:ss"))
+        Dim f = Abrir()
+        Escanear(Agua)
+        Assert.Contains("PROMO 15% de descuento", Pantalla.EnUi(Function() f.JrBtnNet16.Texto))
+        Escanear(Soda)
+        Assert.Equal(Agua & ":1.0:85;15:1.0:40", Lineas())
+        Assert.Equal(0.85, CDbl(Sql("select Porcentaje from Caja where CodBarras=?", Agua)), 3)
+    End Sub
+
+    <Fact>
+    Public Sub ComboCobraElAdicionalConElPrecioTotal()
+        Arrancar()
+        ' Two Agua and one Soda for 150.
+        Sql("INSERT INTO Combos VALUES (?, 'Agua', 2, 100, ?, 'Soda', 1, 40, 150, ?, ?)", Agua, Soda,
+            Today.AddDays(-1).ToString("yyyy-MM-dd HH:mm:ss"), Today.AddDays(1).ToString("yyyy-MM-dd HH:mm:ss"))
+        Dim f = Abrir()
+        Escanear(Agua)
+        Assert.Equal(Agua & ":2.0:0;15:1.0:150", Lineas())
+        Assert.EndsWith("150,00", Pantalla.EnUi(Function() f.Totalizador.Texto))
+    End Sub
+
+    <Fact>
+    Public Sub ClienteDelTicketPasaAlPago()
+        Arrancar()
+        Sql("INSERT INTO Clientes (Codigo, Nombre, TipoDocumento, NroDocumento, CuentaCorriente, Saldo, ListaPrecios) VALUES (5, 'Juan', 'DNI', '20', 1, 30, 0)")
+        Pantalla.EnUi(Sub() MySettings.Default.Nivel = 2)
+        Dim f = Abrir()
+        ' An unknown code shows no customer; the list (?) picks one.
+        Pantalla.EnUi(Sub()
+                          f.CodigoCliente.Text = "9"
+                          Evento(f.CodigoCliente, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                          Assert.Equal("", f.Cliente.Text)
+                      End Sub)
+        Elegir(1, "5")
+        Pantalla.EnUi(Sub() f.BeginInvoke(Sub() f.BuscarCliente.PerformClick()))
+        Pantalla.Esperar(Function() f.Cliente.Text = "Juan")
+        Escanear(Agua)
+        Pantalla.EnUi(Sub()
+                          Assert.Equal("DNI 20", f.DocumCliente.Text)
+                          Assert.EndsWith("130,00", f.DeudaTotal.Text)
+                      End Sub)
+        ' The payment starts on the customer's account.
+        Pulsar(Keys.F9)
+        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() IsNot Nothing)
+        Pantalla.EnUi(Sub()
+                          Dim p = Abierta(Of PagoVentas)()
+                          Assert.Equal("5", p.CodigoCliente.Text)
+                          Assert.Equal("Cuenta Corriente", p.TipoPago1.Texto)
+                          p.BeginInvoke(Sub() p.Close())
+                      End Sub)
+        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing)
+    End Sub
+
+    <Fact>
+    Public Sub PresupuestoSeImprimeEnLaImpresoraPdf()
+        Arrancar()
+        Dim f = Abrir()
+        Escanear(Agua, Soda)
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Pantalla.Contestar(Function(d As Form)
+                               If d.GetType().Assembly IsNot GetType(Form).Assembly OrElse d.AcceptButton Is Nothing Then Return False
+                               d.AcceptButton.PerformClick()
+                               Return True
+                           End Function)
+        Pantalla.EnUi(Sub() f.BeginInvoke(Sub() f.JRBtnNet1.PerformClick()))
+        ' Mono draws the page larger than the paper, so the title's end falls outside it.
+        Dim Texto = TextoImpreso(Desde, "PRESUPUES")
+        Assert.Contains("Nro CUIT:20-1-1", Texto)
+        Assert.Matches("1 +bebidas marca agua botella 500 cc +7790001000011 +100,00", Texto)
+        Assert.Matches("1 +bebidas marca soda botella 1500 cc +15 +40,00", Texto)
+    End Sub
+
+    ' The text of the first PDF the printer wrote since Desde that holds Esperado (cups-pdf writes into PDF
+    ' in the user's home).
+    Private Function TextoImpreso(ByVal Desde As DateTime, ByVal Esperado As String) As String
+        Dim Usuario = File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
+        Dim Limite = DateTime.Now.AddSeconds(30)
+        Do Until DateTime.Now > Limite
+            Threading.Thread.Sleep(300)
+            Dim Texto = New DirectoryInfo(Path.Combine(Usuario, "PDF")).GetFiles("*.pdf").Where(Function(a) a.LastWriteTime >= Desde).Select(Function(a) TextoDePdf(a.FullName)).FirstOrDefault(Function(t) t.Contains(Esperado))
+            If Texto IsNot Nothing Then Return Texto
+        Loop
+        Return ""
+    End Function
+
+    Private Shared Function TextoDePdf(Archivo As String) As String
+        Dim Gs As New Process With {.StartInfo = New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite -sOutputFile=- """ & Archivo & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}}
+        Gs.Start()
+        Dim Texto = Gs.StandardOutput.ReadToEnd()
+        Gs.WaitForExit()
+        Return Texto
+    End Function
+
+    <Fact>
+    Public Sub F6CancelaLaVentaYVaciaElBuffer()
+        Arrancar()
+        Dim f = Abrir()
+        Escanear(Agua, Soda)
+        ' Answered No, the sale stays; Yes empties it.
+        Pantalla.ContestarMensaje(DialogResult.No)
+        Pulsar(Keys.F6)
+        Mensaje("¿Está seguro de eliminar Todas las Ventas?")
+        Assert.Equal(2L, Sql("select count(*) from Caja"))
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pulsar(Keys.F6)
+        Pantalla.Esperar(Function() CLng(Sql("select count(*) from Caja")) = 0)
+        Pantalla.EnUi(Sub()
+                          Assert.EndsWith("0,00", f.Totalizador.Texto)
+                          Assert.Equal(0, f.DataGrid1.RowCount)
+                      End Sub)
+        ' An empty sale has nothing to cancel.
+        Pulsar(Keys.F6)
+        Mensaje("¡No Existen Registros Activos!")
+    End Sub
+
+    <Fact>
+    Public Sub F5BorraElItemElegidoYRenumera()
+        Arrancar()
+        Dim f = Abrir()
+        Escanear(Agua, Soda, Agua)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub() f.DataGrid1.CurrentCell = f.DataGrid1.Rows(0).Cells(0))
+        Pulsar(Keys.F5)
+        Pantalla.Esperar(Function() CLng(Sql("select count(*) from Caja")) = 2)
+        Assert.Equal("15:1.0:40;" & Agua & ":1.0:100", Lineas())
+        Assert.Equal("1:40;2:140", Sql("select group_concat(NroOrden || ':' || SubTotal, ';') from (select * from Caja order by NroOrden)"))
+        Assert.EndsWith("140,00", Pantalla.EnUi(Function() f.Totalizador.Texto))
+    End Sub
+
+    <Fact>
+    Public Sub CtrlZAmpliaLaImagenYEscLimpiaElBuffer()
+        Arrancar()
+        Dim f = Abrir()
+        Escanear(Agua)
+        Dim Mostrada As Drawing.Image = Nothing
+        Pantalla.Contestar(Of Zoom)(Sub(z)
+                                        Mostrada = z.Image1.Image
+                                        z.Close()
+                                    End Sub)
+        Pulsar(Keys.Control Or Keys.Z)
+        Pantalla.Esperar(Function() Mostrada IsNot Nothing)
+        Assert.Equal(8, Mostrada.Width)
+        Pantalla.EnUi(Sub()
+                          Assert.Contains("Agua", f.BuffArticulo.Text)
+                          Tecla(f, Keys.Escape)
+                          Assert.Equal("", f.BuffArticulo.Text & f.BuffCodigo.Text & f.BuffPrecio.Text)
+                          Assert.Null(f.ImagenPic.Image)
+                      End Sub)
+    End Sub
+End Class

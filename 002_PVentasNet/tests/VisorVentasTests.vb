@@ -1,0 +1,262 @@
+Imports System.IO
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+Imports PVentasNet
+Imports PVentasNet.My
+
+''' <summary>
+''' Pagos Ventas (VisorPagosVentas) beyond filter, delete and credit note: reprinting a document,
+''' moving a sale to a customer's account, a stored quote turned into a sale, the export; and the
+''' sold items in VisorDetallesVentas.
+''' </summary>
+Public Class VisorVentasTests
+    Implements IDisposable
+
+    Private Const Agua As String = "7790001000011"
+    Private Carpeta As String
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Pantalla.Cerrar()
+    End Sub
+
+    Private Function Sql(ByVal Texto As String, ParamArray Valores() As Object) As Object
+        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb")), cmd As New SqliteCommand(Texto, Conexion)
+            Conexion.Open()
+            For Each V In Valores
+                cmd.Parameters.Add(New SqliteParameter With {.Value = V})
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ' Fresh databases with the shop's data and one article (Agua: price 100, IVA 21, stock 10);
+    ' documents go to the default queue, the PDF printer.
+    Private Sub Arrancar()
+        Carpeta = Pantalla.Arrancar()
+        Pantalla.Esperar(Function() MyProject.Forms.Principal.Visible)
+        Sql("INSERT INTO Rubros VALUES (1, 'Bebidas', ''); INSERT INTO Marcas VALUES (1, 'Visor', ''); INSERT INTO Envases VALUES (1, 'Botella', ''); INSERT INTO Unidades VALUES (1, 'cc', '');" &
+            "INSERT INTO ConfigComercio VALUES ('Almacén', 'Calle 1', 'Rosario', 'Santa Fe', '2000', '555', 2, '20-1-1', '1', 'a@b.c', '1', '24');" &
+            "INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, Costo, CantidadXUnidad, PrecioFactura, IVA) VALUES (?, 1, 1, 1, 'Agua', 1, 1, 10, 60, '500', 100, 21);" &
+            "UPDATE ConfiguracionCaja SET ActualizarStock=1 WHERE NroCaja=1", Agua)
+        Dim Cola = New System.Drawing.Printing.PrinterSettings().PrinterName
+        MySettings.Default.Impresora = Cola
+        MySettings.Default.ImpresoraTickets = Cola
+    End Sub
+
+    ' Opens Ventas, rings up the codes as a scanner does and presses F9; returns with the payment on screen.
+    Private Sub Vender(ParamArray Codigos() As String)
+        If Pantalla.EnUi(Function() Abierta(Of CajaVentas)()) Is Nothing Then
+            Menu(Function(p) p.Caja)
+            Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:"))
+        End If
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of CajaVentas)()
+                          For Each Codigo In Codigos
+                              f.CodigoBarras.Text = Codigo
+                              Tecla(f.CodigoBarras, Keys.Enter)
+                          Next
+                          f.BeginInvoke(Sub() Tecla(f, Keys.F9))
+                      End Sub)
+        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() IsNot Nothing)
+    End Sub
+
+    ' Pays the sale on screen: the amount in the first payment, Enter, then Pagar; Antes acts on the form first.
+    Private Sub Pagar(ByVal Monto As String, Optional ByVal Antes As Action(Of PagoVentas) = Nothing)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of PagoVentas)()
+                          If Antes IsNot Nothing Then Antes(f)
+                          f.Pago1.Text = Monto
+                          Tecla(f.Pago1, Keys.Enter)
+                          f.BeginInvoke(Sub() f.Pagar.PerformClick())
+                      End Sub)
+        ' The till saves the number and empties its buffer after the dialog closes.
+        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing AndAlso CLng(Sql("select count(*) from Caja")) = 0)
+    End Sub
+
+    ' Opens Pagos Ventas from the menu, on today's documents.
+    Private Function AbrirVisor() As VisorPagosVentas
+        Menu(Function(p) p.PagosToolStripMenuItem)
+        Pantalla.Esperar(Function() Abierta(Of VisorPagosVentas)() IsNot Nothing)
+        Return Pantalla.EnUi(Function() Abierta(Of VisorPagosVentas)())
+    End Function
+
+    ' Clicks a button of a form; a modal dialog it opens runs on.
+    Private Sub Pulsar(ByVal f As Form, ByVal Boton As Button)
+        Pantalla.EnUi(Sub() f.BeginInvoke(Sub() Boton.PerformClick()))
+    End Sub
+
+    ' Clicks a menu item of the main window; a modal dialog it opens runs on.
+    Private Sub Menu(ByVal Item As Func(Of Principal, ToolStripMenuItem))
+        Pantalla.EnUi(Sub() MyProject.Forms.Principal.BeginInvoke(Sub() Item(MyProject.Forms.Principal).PerformClick()))
+    End Sub
+
+    ' Raises a key on a control as the keyboard does: KeyDown, and KeyPress for Enter.
+    Private Sub Tecla(ByVal Control As Control, ByVal Tecla As Keys)
+        Evento(Control, "OnKeyDown", New KeyEventArgs(Tecla))
+        If Tecla = Keys.Enter Then Evento(Control, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+    End Sub
+
+    Private Sub Evento(ByVal Control As Control, ByVal Metodo As String, ByVal Args As EventArgs)
+        Control.GetType().GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {Args})
+    End Sub
+
+    Private Function Abierta(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+    End Function
+
+    ' The text of the PDFs the printer wrote since Desde that hold Esperado (cups-pdf writes into PDF in the
+    ' user's home).
+    Private Function TextoImpreso(ByVal Desde As DateTime, ByVal Esperado As String) As String
+        Dim Usuario = File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
+        Dim Texto As String = ""
+        Dim Limite = DateTime.Now.AddSeconds(30)
+        Do Until Texto.Contains(Esperado) OrElse DateTime.Now > Limite
+            Threading.Thread.Sleep(300)
+            Texto = String.Join(vbLf, New DirectoryInfo(Path.Combine(Usuario, "PDF")).GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= Desde).Select(Function(f) TextoDePdf(f.FullName)).Where(Function(t) t.Contains(Esperado)))
+        Loop
+        Return Texto
+    End Function
+
+    Private Shared Function TextoDePdf(Archivo As String) As String
+        Dim Gs As New Process With {.StartInfo = New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite -sOutputFile=- """ & Archivo & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}}
+        Gs.Start()
+        Dim Texto = Gs.StandardOutput.ReadToEnd()
+        Gs.WaitForExit()
+        Return Texto
+    End Function
+
+    ' Makes the grid row whose column Columna holds Valor the current one.
+    Private Sub Fila(ByVal Grilla As DataGridView, ByVal Columna As String, ByVal Valor As Object)
+        Pantalla.EnUi(Sub() Grilla.CurrentCell = Grilla.Rows.Cast(Of DataGridViewRow)().First(Function(r) Val(r.Cells(Columna).Value) = Val(Valor)).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub ReimprimirUnTicketYUnaFacturaA()
+        Arrancar()
+        Sql("INSERT INTO Clientes VALUES (5, 'Juan Visor', 'Calle 2', 'Rosario', 'Santa Fe', '555', 1, '-', '20-2-2', 0, 0, '2024-01-01 00:00:00', '-', 'DNI', '2', 0, 0, '-', '-', 0)")
+        Vender(Agua, Agua)
+        Pagar("200")
+        Vender(Agua)
+        Pagar("100", Sub(f)
+                         f.ComboDoc.Text = "Factura A"
+                         f.CodigoCliente.Text = "5"
+                         Tecla(f.CodigoCliente, Keys.Enter)
+                     End Sub)
+        Dim v = AbrirVisor()
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Fila(v.grdDataGridPagos, "CodVenta", 1)
+        Pulsar(v, v.Button9)
+        Dim Texto = TextoImpreso(Desde, "visor agua")
+        Assert.Contains("COPIA", Texto)
+        Assert.Contains("Ticket N°:0000-1", Texto)
+        Assert.Equal(2, Texto.Split({"visor agua"}, StringSplitOptions.None).Length - 1)
+        Desde = DateTime.Now.AddSeconds(-1)
+        Fila(v.grdDataGridPagos, "CodVenta", 2)
+        Pulsar(v, v.Button9)
+        Texto = TextoImpreso(Desde, "Juan Visor")
+        Assert.Contains("Factura A N°:0000-2", Texto)
+        Assert.Contains("$82,64", Texto)
+    End Sub
+
+    <Fact>
+    Public Sub ReimprimirLaNotaDeCreditoDeUnaVenta()
+        Arrancar()
+        Vender(Agua, Agua)
+        Pagar("200")
+        Dim v = AbrirVisor()
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pulsar(v, v.Button10)
+        Pantalla.Esperar(Function() Abierta(Of VisorDetallesVentas)() IsNot Nothing)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of VisorDetallesVentas)()
+                          f.grdDataGridDetalles.Rows(0).Cells("Selección").Value = True
+                          f.grdDataGridDetalles.Rows(0).Cells("Cantidad").Value = "1"
+                          f.BeginInvoke(Sub() f.Button8.PerformClick())
+                      End Sub)
+        Pantalla.Esperar(Function() Abierta(Of VisorDetallesVentas)() Is Nothing)
+        ' Sale 1 now holds two documents, the ticket and the credit note: the second is chosen.
+        Pantalla.EnUi(Sub() v.Button1.PerformClick())
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Pantalla.ContestarInputBox("2")
+        Pulsar(v, v.Button9)
+        Dim Texto = TextoImpreso(Desde, "visor agua")
+        Assert.Contains("Nota de Crédito N°:0000-1", Texto)
+        Assert.Matches("visor agua botella 500 cc +-1 ", Texto)
+    End Sub
+
+    <Fact>
+    Public Sub UnaVentaPasaALaCuentaDeSuCliente()
+        Arrancar()
+        Sql("INSERT INTO Clientes (Codigo, Nombre, CuentaCorriente, Saldo) VALUES (5, 'Juan', 1, 30)")
+        Vender(Agua)
+        Pagar("150", Sub(f)
+                         f.CodigoCliente.Text = "5"
+                         Tecla(f.CodigoCliente, Keys.Enter)
+                     End Sub)
+        Dim v = AbrirVisor()
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pulsar(v, v.Button11)
+        ' The amount kept (paid less the change) goes on the customer's account.
+        Pantalla.Esperar(Function() CLng(Sql("select CodTipoPago from Pagos")) = 2)
+        Assert.Equal("2:5", Sql("select CodTipoPago || ':' || CodCliente from Pagos"))
+        Assert.Equal(130D, CDec(Sql("select Saldo from Clientes where Codigo=5")))
+    End Sub
+
+    <Fact>
+    Public Sub UnaCotizacionGuardadaSeVende()
+        Arrancar()
+        Vender(Agua)
+        Pagar("100", Sub(f) f.ComboDoc.Text = "Cotización")
+        Assert.Equal(10.0, CDbl(Sql("select Stock from Articulos")))
+        Dim v = AbrirVisor()
+        Pulsar(v, v.Button13)
+        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() IsNot Nothing)
+        Pagar("100", Sub(f) f.ComboDoc.Text = "Ticket")
+        ' The quote stays; the sale takes the next number, as a ticket, and its stock.
+        Assert.Equal("1:5:100;2:0:100", Sql("select group_concat(CodVenta || ':' || CodTipoFactura || ':' || Pago, ';') from (select * from Pagos order by CodVenta)"))
+        Assert.Equal("1:100;2:100", Sql("select group_concat(NroVenta || ':' || PrecioVenta, ';') from (select * from Historico order by NroVenta)"))
+        Assert.Equal(9.0, CDbl(Sql("select Stock from Articulos")))
+    End Sub
+
+    <Fact>
+    Public Sub ExportarLosDocumentos()
+        Arrancar()
+        Vender(Agua)
+        Pagar("150")
+        Dim v = AbrirVisor()
+        Dim Antes = DateTime.Now.AddSeconds(-1)
+        Pantalla.EnUi(Sub() v.ExportarAExcel.PerformClick())
+        ' The newest spreadsheet holding this grid's columns: the sale's row, with its payment type and document.
+        Dim Texto = New DirectoryInfo(Path.GetTempPath()).GetFiles("PVentasNet-*.xls").Where(Function(a) a.LastWriteTime >= Antes).Select(Function(a) File.ReadAllText(a.FullName)).Last(Function(t) t.Contains("<th>CodVenta</th>"))
+        Assert.Contains("<td>150</td><td>50</td>", Texto)
+        Assert.Contains("<td>Efectivo</td><td>Ticket</td></tr>", Texto)
+    End Sub
+
+    <Fact>
+    Public Sub DetallesDeUnaVentaYSusFiltros()
+        Arrancar()
+        Sql("INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, PrecioFactura, IVA) VALUES ('15', 1, 1, 1, 'Soda', 1, 1, 5, 40, 21)")
+        Vender(Agua, "15")
+        Pagar("140")
+        Vender(Agua)
+        Pagar("100")
+        Dim v = AbrirVisor()
+        Fila(v.grdDataGridPagos, "CodVenta", 1)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pulsar(v, v.Button3)
+        Pantalla.Esperar(Function() Abierta(Of VisorDetallesVentas)() IsNot Nothing)
+        Dim d = Pantalla.EnUi(Function() Abierta(Of VisorDetallesVentas)())
+        Dim Lineas = Function() Pantalla.EnUi(Function() String.Join(";", d.grdDataGridDetalles.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("NroVenta").Value & ":" & r.Cells("CodBarras").Value)))
+        Assert.Equal("1:" & Agua & ";1:15", Lineas())
+        ' The whole day, then one article.
+        Pantalla.EnUi(Sub() d.Button4.PerformClick())
+        Assert.Equal("2:" & Agua & ";1:" & Agua & ";1:15", Lineas())
+        Pantalla.EnUi(Sub()
+                          d.Producto.Text = Agua
+                          d.Button1.PerformClick()
+                      End Sub)
+        Assert.Equal("2:" & Agua & ";1:" & Agua, Lineas())
+        Assert.Equal("Items: 2|Unidades: 2|Total: $200,00", Pantalla.EnUi(Function() d.JrBtnNet1.Texto & "|" & d.JrBtnNet2.Texto & "|" & d.JRBtnNet6.Texto))
+    End Sub
+End Class
