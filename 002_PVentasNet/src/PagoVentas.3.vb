@@ -240,7 +240,7 @@ Partial Public Class PagoVentas
                                         HojaPreimpresaFacturaA.PrinterSettings.DefaultPageSettings.Margins.Top = 0
                                         HojaPreimpresaFacturaA.Print()
                                     Else
-                                        HojaPreimpresaFacturaA.DefaultPageSettings.Landscape = My.Settings.Apaisada
+                                        ImprimirFacturaA.DefaultPageSettings.Landscape = My.Settings.Apaisada
                                         ImprimirFacturaA.Print()
                                     End If
 

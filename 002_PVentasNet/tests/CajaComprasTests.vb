@@ -108,27 +108,6 @@ Public Class CajaComprasTests
         Return Documentos
     End Function
 
-    ' The text of the PDFs the printer wrote since Desde, once one holds Esperado (cups-pdf writes into
-    ' PDF in the user's home).
-    Private Function TextoImpreso(ByVal Desde As DateTime, ByVal Esperado As String) As String
-        Dim Usuario = File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
-        Dim Texto As String = ""
-        Dim Limite = DateTime.Now.AddSeconds(30)
-        Do Until Texto.Contains(Esperado) OrElse DateTime.Now > Limite
-            Threading.Thread.Sleep(300)
-            Texto = String.Join(vbLf, New DirectoryInfo(Path.Combine(Usuario, "PDF")).GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= Desde).Select(Function(f) TextoDePdf(f.FullName)))
-        Loop
-        Return Texto
-    End Function
-
-    Private Shared Function TextoDePdf(Archivo As String) As String
-        Dim Gs As New Process With {.StartInfo = New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite -sOutputFile=- """ & Archivo & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}}
-        Gs.Start()
-        Dim Texto = Gs.StandardOutput.ReadToEnd()
-        Gs.WaitForExit()
-        Return Texto
-    End Function
-
     Private Sub Pulsar(ByVal Control As Control, ByVal Tecla As Char)
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {New KeyPressEventArgs(Tecla)})
     End Sub
@@ -238,7 +217,7 @@ Public Class CajaComprasTests
         Desde = DateTime.Now.AddSeconds(-1)
         Sql("UPDATE ConfiguracionCaja SET Impresora=1")
         Pantalla.EnUi(Sub() Documentos.Button9.PerformClick())
-        Dim Copia = TextoImpreso(Desde, "COPIA ")
+        Dim Copia = TextoImpreso(Desde, "Proveedor: 7 Distribuidora")
         Assert.Contains("Proveedor: 7 Distribuidora", Copia)
         Assert.Contains("Su Saldo en Cuenta Corriente es: " & Format(124, "C2"), Copia)
         ' The ticket through the serial port of the settings. Mono's SerialPort opens no pty (Open sets DTR,

@@ -48,7 +48,7 @@ Public Class CajaVentasTests
     ' shown: Load asks its questions while the form is already visible.
     Private Function Abrir() As CajaVentas
         Menu(Function(p) p.Caja)
-        Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:"))
+        Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:") AndAlso Abierta(Of CajaVentas)().CodigoOperacion.SelectedItem IsNot Nothing)
         Return Pantalla.EnUi(Function() Abierta(Of CajaVentas)())
     End Function
 
@@ -233,27 +233,6 @@ Public Class CajaVentasTests
         Assert.Matches("1 +bebidas marca agua botella 500 cc +7790001000011 +100,00", Texto)
         Assert.Matches("1 +bebidas marca soda botella 1500 cc +15 +40,00", Texto)
     End Sub
-
-    ' The text of the first PDF the printer wrote since Desde that holds Esperado (cups-pdf writes into PDF
-    ' in the user's home).
-    Private Function TextoImpreso(ByVal Desde As DateTime, ByVal Esperado As String) As String
-        Dim Usuario = File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
-        Dim Limite = DateTime.Now.AddSeconds(30)
-        Do Until DateTime.Now > Limite
-            Threading.Thread.Sleep(300)
-            Dim Texto = New DirectoryInfo(Path.Combine(Usuario, "PDF")).GetFiles("*.pdf").Where(Function(a) a.LastWriteTime >= Desde).Select(Function(a) TextoDePdf(a.FullName)).FirstOrDefault(Function(t) t.Contains(Esperado))
-            If Texto IsNot Nothing Then Return Texto
-        Loop
-        Return ""
-    End Function
-
-    Private Shared Function TextoDePdf(Archivo As String) As String
-        Dim Gs As New Process With {.StartInfo = New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite -sOutputFile=- """ & Archivo & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}}
-        Gs.Start()
-        Dim Texto = Gs.StandardOutput.ReadToEnd()
-        Gs.WaitForExit()
-        Return Texto
-    End Function
 
     <Fact>
     Public Sub F6CancelaLaVentaYVaciaElBuffer()

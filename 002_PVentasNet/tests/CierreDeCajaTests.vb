@@ -173,15 +173,6 @@ Public Class CierreDeCajaTests
         Next
     End Sub
 
-    ''' <summary>The text of a PDF, through Ghostscript (which cups-pdf itself needs).</summary>
-    Private Shared Function TextoDePdf(Archivo As String) As String
-        Dim Gs As New Process With {.StartInfo = New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite -sOutputFile=- """ & Archivo & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}}
-        Gs.Start()
-        Dim Texto = Gs.StandardOutput.ReadToEnd()
-        Gs.WaitForExit()
-        Return Texto
-    End Function
-
     <Fact>
     Public Sub ListadoDeMovimientosYBajaDeUnaExtraccion()
         CajaAbierta()

@@ -57,27 +57,6 @@ Public Class ComprasTests
         Ejecutar("INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, StockMinimo, StockPedido, Costo, CantidadXUnidad, Utilidades, PrecioFactura, IVA, CodProveedor) VALUES ('1002', 1, 1, 1, 'Azucar', 1, 1, 30, 10, 20, 4, '1000', 25, 5, 21, 7)")
     End Sub
 
-    ' The text of the PDFs the printer wrote since Desde, once one holds Esperado (cups-pdf writes into PDF in
-    ' the user's home).
-    Private Function TextoImpreso(ByVal Desde As DateTime, ByVal Esperado As String) As String
-        Dim Usuario = File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
-        Dim Texto As String = ""
-        Dim Limite = DateTime.Now.AddSeconds(30)
-        Do Until Texto.Contains(Esperado) OrElse DateTime.Now > Limite
-            Threading.Thread.Sleep(300)
-            Texto = String.Join(vbLf, New DirectoryInfo(Path.Combine(Usuario, "PDF")).GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= Desde).Select(Function(f) TextoDePdf(f.FullName)))
-        Loop
-        Return Texto
-    End Function
-
-    Private Shared Function TextoDePdf(Archivo As String) As String
-        Dim Gs As New Process With {.StartInfo = New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite -sOutputFile=- """ & Archivo & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}}
-        Gs.Start()
-        Dim Texto = Gs.StandardOutput.ReadToEnd()
-        Gs.WaitForExit()
-        Return Texto
-    End Function
-
     ' Raises a key press on a control, as typing it does.
     Private Sub Pulsar(ByVal Control As Control, ByVal Tecla As Char)
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {New KeyPressEventArgs(Tecla)})

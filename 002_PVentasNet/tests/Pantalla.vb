@@ -52,11 +52,56 @@ Friend Module Pantalla
             Catch ex As ArgumentException
             End Try
         End If
+        ' A printout of an earlier test still in the queue would land among this one's.
+        Dim Limite = DateTime.Now.AddSeconds(60)
+        Do While Imprimiendo() AndAlso DateTime.Now < Limite
+            Thread.Sleep(300)
+        Loop
+        ' A new process starts with no credit note under way; the purchase documents read this flag too.
+        Global.PVentasNet.InicioCarga.NotaCredito = False
         Dim Carpeta = BasesNuevas()
         EnUi(Sub() Global.PVentasNet.My.MyProject.Forms.Principal.Show())
         ' Xvfb has no window manager to maximize the main window, as the program asks.
         EnUi(Sub() Global.PVentasNet.My.MyProject.Forms.Principal.Bounds = Screen.PrimaryScreen.WorkingArea)
         Return Carpeta
+    End Function
+
+    Private Function Imprimiendo() As Boolean
+        Try
+            Dim Lp As New Process With {.StartInfo = New ProcessStartInfo("lpstat", "-o") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
+            Lp.Start()
+            Dim Cola = Lp.StandardOutput.ReadToEnd()
+            Lp.WaitForExit()
+            Return Cola.Trim() <> ""
+        Catch ex As ComponentModel.Win32Exception
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>The PDFs the PDF printer wrote since Desde (cups-pdf writes into PDF in the user's home).</summary>
+    Public Function Pdfs(ByVal Desde As DateTime) As IEnumerable(Of FileInfo)
+        Dim Usuario = File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
+        Return New DirectoryInfo(Path.Combine(Usuario, "PDF")).GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= Desde)
+    End Function
+
+    ''' <summary>The text of the PDFs printed since Desde that hold Esperado, once there is one.</summary>
+    Public Function TextoImpreso(ByVal Desde As DateTime, ByVal Esperado As String) As String
+        Dim Texto As String = ""
+        Dim Limite = DateTime.Now.AddSeconds(60)
+        Do Until Texto.Contains(Esperado) OrElse DateTime.Now > Limite
+            Thread.Sleep(300)
+            Texto = String.Join(vbLf, Pdfs(Desde).Select(Function(f) TextoDePdf(f.FullName)).Where(Function(t) t.Contains(Esperado)))
+        Loop
+        Return Texto
+    End Function
+
+    ''' <summary>The text of a PDF, through Ghostscript (which cups-pdf itself needs).</summary>
+    Public Function TextoDePdf(Archivo As String) As String
+        Dim Gs As New Process With {.StartInfo = New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite -sOutputFile=- """ & Archivo & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}}
+        Gs.Start()
+        Dim Texto = Gs.StandardOutput.ReadToEnd()
+        Gs.WaitForExit()
+        Return Texto
     End Function
 
     ''' <summary>The program's main window.</summary>

@@ -43,7 +43,7 @@ Public Class VentasTests
     Private Sub Vender(ParamArray Codigos() As String)
         If Pantalla.EnUi(Function() Abierta(Of CajaVentas)()) Is Nothing Then
             Menu(Function(p) p.Caja)
-            Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:"))
+            Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:") AndAlso Abierta(Of CajaVentas)().CodigoOperacion.SelectedItem IsNot Nothing)
         End If
         Pantalla.EnUi(Sub()
                           Dim f = Abierta(Of CajaVentas)()
@@ -229,7 +229,7 @@ Public Class VentasTests
     Public Sub TotalesConCantidadPorcentajeRecargoYBonificacion()
         Arrancar()
         Menu(Function(p) p.Caja)
-        Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:"))
+        Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:") AndAlso Abierta(Of CajaVentas)().CodigoOperacion.SelectedItem IsNot Nothing)
         ' One unit, two units, then one at 50 %.
         Pantalla.EnUi(Sub()
                           Dim f = Abierta(Of CajaVentas)()

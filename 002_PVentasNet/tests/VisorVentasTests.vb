@@ -47,7 +47,7 @@ Public Class VisorVentasTests
     Private Sub Vender(ParamArray Codigos() As String)
         If Pantalla.EnUi(Function() Abierta(Of CajaVentas)()) Is Nothing Then
             Menu(Function(p) p.Caja)
-            Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:"))
+            Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:") AndAlso Abierta(Of CajaVentas)().CodigoOperacion.SelectedItem IsNot Nothing)
         End If
         Pantalla.EnUi(Sub()
                           Dim f = Abierta(Of CajaVentas)()
@@ -102,27 +102,6 @@ Public Class VisorVentasTests
 
     Private Function Abierta(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-    End Function
-
-    ' The text of the PDFs the printer wrote since Desde that hold Esperado (cups-pdf writes into PDF in the
-    ' user's home).
-    Private Function TextoImpreso(ByVal Desde As DateTime, ByVal Esperado As String) As String
-        Dim Usuario = File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
-        Dim Texto As String = ""
-        Dim Limite = DateTime.Now.AddSeconds(30)
-        Do Until Texto.Contains(Esperado) OrElse DateTime.Now > Limite
-            Threading.Thread.Sleep(300)
-            Texto = String.Join(vbLf, New DirectoryInfo(Path.Combine(Usuario, "PDF")).GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= Desde).Select(Function(f) TextoDePdf(f.FullName)).Where(Function(t) t.Contains(Esperado)))
-        Loop
-        Return Texto
-    End Function
-
-    Private Shared Function TextoDePdf(Archivo As String) As String
-        Dim Gs As New Process With {.StartInfo = New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite -sOutputFile=- """ & Archivo & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}}
-        Gs.Start()
-        Dim Texto = Gs.StandardOutput.ReadToEnd()
-        Gs.WaitForExit()
-        Return Texto
     End Function
 
     ' Makes the grid row whose column Columna holds Valor the current one.

@@ -1,0 +1,235 @@
+Imports System.IO
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+Imports PVentasNet
+Imports PVentasNet.My
+
+''' <summary>
+''' The payment of a sale with no fiscal printer (Tipo de Impresora "no fiscal"): the ticket to the
+''' ticket printer or to a serial port, the A and B/C/X invoices on plain or pre-printed paper and the
+''' quote, checked by what reaches the printer (the PDF queue, or the other end of a pty pair).
+''' </summary>
+Public Class PagoVentasTests
+    Implements IDisposable
+
+    Private Const Agua As String = "7790001000011"
+    Private Carpeta As String
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Pantalla.Cerrar()
+    End Sub
+
+    Private Function Sql(ByVal Texto As String, ParamArray Valores() As Object) As Object
+        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb")), cmd As New SqliteCommand(Texto, Conexion)
+            Conexion.Open()
+            For Each V In Valores
+                cmd.Parameters.Add(New SqliteParameter With {.Value = V})
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ' Starts the program on fresh databases with the shop's data, one article (Agua: price 100, IVA 21,
+    ' stock 10) and customer 5; the till prints its documents on a non-fiscal printer, and the
+    ' printers of Configuración Impresoras are the default queue (the PDF printer).
+    Private Sub Arrancar()
+        Carpeta = Pantalla.Arrancar()
+        Pantalla.Esperar(Function() MyProject.Forms.Principal.Visible)
+        Sql("INSERT INTO Rubros VALUES (1, 'Bebidas', ''); INSERT INTO Marcas VALUES (1, 'Marca', ''); INSERT INTO Envases VALUES (1, 'Botella', ''); INSERT INTO Unidades VALUES (1, 'cc', '');" &
+            "INSERT INTO ConfigComercio VALUES ('Almacén', 'Calle 1', 'Rosario', 'Santa Fe', '2000', '555', 2, '20-1-1', '1', 'a@b.c', '1', '24');" &
+            "INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, Costo, CantidadXUnidad, PrecioFactura, IVA) VALUES (?, 1, 1, 1, 'Agua', 1, 1, 10, 60, '500', 100, 21);" &
+            "INSERT INTO Clientes VALUES (5, 'Juan Perez', 'Calle 2', 'Rosario', 'Santa Fe', '555', 1, '-', '20-2-2', 0, 0, '2024-01-01 00:00:00', '-', 'DNI', '2', 0, 0, '-', '-', 0);" &
+            "UPDATE ConfiguracionCaja SET Impresora=4, ImprimeTicket=1, ActualizarStock=1 WHERE NroCaja=1", Agua)
+        Dim Pdf = New System.Drawing.Printing.PrinterSettings().PrinterName
+        With MySettings.Default
+            .ImpresoraTickets = Pdf
+            .TicketeraUSB = Pdf
+            .PuertoUSB = False
+            .Ticketera = False
+            .Combinado = False
+            .PuertoSerie = False
+        End With
+    End Sub
+
+    ' Opens Ventas, rings up the codes as a scanner does and presses F9; returns with the payment on screen.
+    Private Sub Vender(ParamArray Codigos() As String)
+        If Pantalla.EnUi(Function() Abierta(Of CajaVentas)()) Is Nothing Then
+            Menu(Function(p) p.Caja)
+            ' Ready once its operation (+ SUMA ÍTEM) is chosen: Mono may show the form before that.
+            Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().CodigoOperacion.SelectedItem IsNot Nothing)
+        End If
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of CajaVentas)()
+                          For Each Codigo In Codigos
+                              f.CodigoBarras.Text = Codigo
+                              Tecla(f.CodigoBarras, Keys.Enter)
+                          Next
+                          f.BeginInvoke(Sub() Tecla(f, Keys.F9))
+                      End Sub)
+        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() IsNot Nothing)
+    End Sub
+
+    ' Pays the sale on screen: Antes acts on the form first, then the amount in the first payment,
+    ' Enter, and Pagar; waits for the till to save the number and empty its buffer.
+    Private Sub Pagar(ByVal Monto As String, Optional ByVal Antes As Action(Of PagoVentas) = Nothing)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of PagoVentas)()
+                          If Antes IsNot Nothing Then Antes(f)
+                          f.Pago1.Text = Monto
+                          Tecla(f.Pago1, Keys.Enter)
+                          f.BeginInvoke(Sub() f.Pagar.PerformClick())
+                      End Sub)
+        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing AndAlso CLng(Sql("select count(*) from Caja")) = 0)
+    End Sub
+
+    ' Clicks a menu item of the main window; a modal dialog it opens runs on.
+    Private Sub Menu(ByVal Item As Func(Of Principal, ToolStripMenuItem))
+        Pantalla.EnUi(Sub() MyProject.Forms.Principal.BeginInvoke(Sub() Item(MyProject.Forms.Principal).PerformClick()))
+    End Sub
+
+    ' Raises a key on a control as the keyboard does: KeyDown, and KeyPress for Enter.
+    Private Sub Tecla(ByVal Control As Control, ByVal Tecla As Keys)
+        Evento(Control, "OnKeyDown", New KeyEventArgs(Tecla))
+        If Tecla = Keys.Enter Then Evento(Control, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+    End Sub
+
+    Private Sub Evento(ByVal Control As Control, ByVal Metodo As String, ByVal Args As EventArgs)
+        Control.GetType().GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {Args})
+    End Sub
+
+    Private Function Abierta(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+    End Function
+
+    <Fact>
+    Public Sub TicketEnLaImpresoraYEnLaTicketera()
+        Arrancar()
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        ' As Configuración Impresoras starts (USB port): the ticket on a page of the ticket printer.
+        MySettings.Default.PuertoUSB = True
+        Vender(Agua)
+        Pagar("100", Sub(f) Assert.Equal("Ticket", f.ComboDoc.Text))
+        Dim Texto = TextoImpreso(Desde, "Ticket N°:0000-1")
+        Assert.Contains("bebidas marca agua botella 500 cc", Texto)
+        ' A ticket printer (Ticketera): the narrow ticket, with the payment and the change.
+        MySettings.Default.PuertoUSB = False
+        MySettings.Default.Ticketera = True
+        Vender(Agua)
+        Pagar("150")
+        Texto = TextoImpreso(Desde, "Ticket N°:0000-2")
+        Assert.Contains("* Ticket *", Texto)
+        Assert.Contains("Efectivo $150,00", Texto)
+        Assert.Contains("Su Vuelto... $50,00", Texto)
+        Assert.Equal("1:0:1;2:0:2", Sql("select group_concat(CodVenta || ':' || CodTipoFactura || ':' || NroTicket, ';') from (select * from Pagos order by CodVenta)"))
+    End Sub
+
+    <Fact>
+    Public Sub TicketPorPuertoSerieSinImpresora()
+        Arrancar()
+        ' The serial ticket printer on the port Configuración Impresoras names; none answers there.
+        MySettings.Default.PuertoSerie = True
+        MySettings.Default.Puerto = Path.Combine(Carpeta, "ttyNinguna")
+        Vender(Agua)
+        Pagar("100")
+        Assert.Contains("Error al imprimir el Ticket, Avise al Programador y verifique su conexión a la impresora de tickets", Pantalla.Mensajes)
+        ' The sale is kept all the same.
+        Assert.Equal("1:0:100", Sql("select CodVenta || ':' || CodTipoFactura || ':' || Pago from Pagos"))
+    End Sub
+
+    <Fact>
+    Public Sub FacturaAEnHojaComunPideUnCliente()
+        Arrancar()
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Vender(Agua)
+        ' Without a customer the invoice is refused and nothing is saved; with customer 5 it prints, on
+        ' half a sheet (a whole sheet's foot falls below the PDF page: Mono draws text in points).
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of PagoVentas)()
+                          f.MediaHoja.Checked = True
+                          f.ComboDoc.Text = "Factura A"
+                          f.Pago1.Text = "100"
+                          Tecla(f.Pago1, Keys.Enter)
+                          f.BeginInvoke(Sub() f.Pagar.PerformClick())
+                      End Sub)
+        Pantalla.Esperar(Function() Pantalla.Mensajes.Contains("Debe cargar un cliente para imprimir una Factura"))
+        Assert.Equal(0L, Sql("select count(*) from Pagos"))
+        Pagar("100", Sub(f)
+                         f.CodigoCliente.Text = "5"
+                         Tecla(f.CodigoCliente, Keys.Enter)
+                     End Sub)
+        Dim Texto = TextoImpreso(Desde, "Juan Perez")
+        Assert.Contains("Factura A N°:0000-1", Texto)
+        Assert.Contains("Cliente: 5 Juan Perez", Texto)
+        Assert.Contains("Total IVA : $17,36", Texto)
+        Assert.Equal("1:1:5:1", Sql("select CodVenta || ':' || CodTipoFactura || ':' || CodCliente || ':' || NroTicket from Pagos"))
+        ' Apaisada (Configuración Impresoras) turns the invoice's page.
+        MySettings.Default.Apaisada = True
+        Desde = DateTime.Now.AddSeconds(-1)
+        Vender(Agua)
+        Pagar("100", Sub(f)
+                         f.ComboDoc.Text = "Factura A"
+                         f.CodigoCliente.Text = "5"
+                         Tecla(f.CodigoCliente, Keys.Enter)
+                     End Sub)
+        TextoImpreso(Desde, "Factura A N°:0000-2")
+        Dim Hoja = Pdfs(Desde).First(Function(f) TextoDePdf(f.FullName).Contains("Factura A N°:0000-2"))
+        Assert.Contains("/MediaBox [0 0 841 595]", File.ReadAllText(Hoja.FullName))
+    End Sub
+
+    <Fact>
+    Public Sub FacturaBEnDosCopiasConDevolucionDeEnvases()
+        Arrancar()
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Vender(Agua)
+        ' D: 10 in returned containers; two copies on half a sheet.
+        Pagar("90", Sub(f)
+                        f.ComboDoc.Text = "Factura B"
+                        f.NroCopias.Value = 2
+                        f.MediaHoja.Checked = True
+                        Tecla(f, Keys.D)
+                        f.DevolucionEnvases.Text = "10"
+                        Tecla(f.DevolucionEnvases, Keys.Enter)
+                        Assert.EndsWith("90,00", f.TotalVenta.Texto)
+                    End Sub)
+        Dim Texto = TextoImpreso(Desde, "Factura B N°:0000-1")
+        Assert.Contains("Copia Nro: 2", Texto)
+        Assert.Contains("Dev.Envases", Texto)
+        Assert.Contains("Total : $90,00", Texto)
+        Assert.Equal("2:10:90:90", Sql("select CodTipoFactura || ':' || DevEnvases || ':' || TotalVenta || ':' || Pago from Pagos"))
+    End Sub
+
+    <Fact>
+    Public Sub FacturasAYCEnHojaPreimpresa()
+        Arrancar()
+        MySettings.Default.HojaPreimpresa = True
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        For Each Documento In {"Factura A", "Factura C"}
+            Vender(Agua)
+            Pagar("100", Sub(f)
+                             f.ComboDoc.Text = Documento
+                             f.CodigoCliente.Text = "5"
+                             Tecla(f.CodigoCliente, Keys.Enter)
+                         End Sub)
+        Next
+        ' Each on its own layout, with the customer; A with its IVA apart (the A sheet's second copy falls
+        ' below the PDF page: Mono draws text in points).
+        Dim A = TextoImpreso(Desde, "FACTURA : A")
+        Assert.Contains("$17,36", A)
+        Assert.Contains("5 Juan Perez N°Documento: 2", A)
+        Assert.Contains("5 Juan Perez Documento: 2", TextoImpreso(Desde, "FACTURA : C"))
+        Assert.Equal("1:1;2:3", Sql("select group_concat(CodVenta || ':' || CodTipoFactura, ';') from (select * from Pagos order by CodVenta)"))
+    End Sub
+
+    <Fact>
+    Public Sub CotizacionSinMoverElStock()
+        Arrancar()
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Vender(Agua)
+        Pagar("100", Sub(f) f.ComboDoc.Text = "Cotización")
+        ' A quote prints at least two copies and keeps the sale as type 5 without touching the stock.
+        Dim Texto = TextoImpreso(Desde, "Cotización N°:0000-1")
+        Assert.Contains("Copia Nro: 2", Texto)
+        Assert.Equal("5:5", Sql("select (select CodTipoFactura from Pagos) || ':' || (select TipoFactura from Historico)"))
+        Assert.Equal(10.0, CDbl(Sql("select Stock from Articulos")))
+    End Sub
+End Class
