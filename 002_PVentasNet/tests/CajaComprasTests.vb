@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Reflection
-Imports Mono.Data.Sqlite
 Imports PVentasNet
 Imports PVentasNet.My
 
@@ -9,27 +8,11 @@ Imports PVentasNet.My
 ''' document it prints, and the purchase documents viewer: delete, reprint and export.
 ''' </summary>
 Public Class CajaComprasTests
-    Implements IDisposable
-
-    Private Carpeta As String
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Pantalla.Cerrar()
-    End Sub
-
-    Private Function Sql(ByVal Texto As String, ParamArray Valores() As Object) As Object
-        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb")), cmd As New SqliteCommand(Texto, Conexion)
-            Conexion.Open()
-            For Each V In Valores
-                cmd.Parameters.Add(New SqliteParameter With {.Value = V})
-            Next
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
+    Inherits PruebasDeCaja
 
     ' Fresh databases with the shop, one supplier (7, balance 100) and two of its articles; documents
     ' go to the default (PDF) printer.
-    Private Sub Arrancar()
+    Protected Overrides Sub Arrancar()
         Carpeta = Pantalla.Arrancar()
         Pantalla.EnUi(Sub()
                           MySettings.Default.PuertoUSB = True
@@ -110,10 +93,6 @@ Public Class CajaComprasTests
 
     Private Sub Pulsar(ByVal Control As Control, ByVal Tecla As Char)
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {New KeyPressEventArgs(Tecla)})
-    End Sub
-
-    Private Sub Tecla(ByVal Control As Control, ByVal Codigo As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {New KeyEventArgs(Codigo)})
     End Sub
 
     <Fact>

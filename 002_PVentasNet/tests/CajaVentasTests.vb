@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Reflection
-Imports Mono.Data.Sqlite
 Imports PVentasNet
 Imports PVentasNet.My
 
@@ -9,58 +7,20 @@ Imports PVentasNet.My
 ''' and combos, the customer on the ticket, the quote, and the keys that cancel, delete and zoom.
 ''' </summary>
 Public Class CajaVentasTests
-    Implements IDisposable
+    Inherits PruebasDeCaja
 
-    Private Const Agua As String = "7790001000011"
     Private Const Soda As String = "15"
-    Private Carpeta As String
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Pantalla.Cerrar()
-    End Sub
-
-    Private Function Sql(ByVal Texto As String, ParamArray Valores() As Object) As Object
-        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb")), cmd As New SqliteCommand(Texto, Conexion)
-            Conexion.Open()
-            For Each V In Valores
-                cmd.Parameters.Add(New SqliteParameter With {.Value = V})
-            Next
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
     ' Starts the program on fresh databases with the shop's data and two articles: Agua (price 100,
     ' stock 10, with a picture) and Soda (price 40, stock 5).
-    Private Sub Arrancar()
-        Carpeta = Pantalla.Arrancar()
-        Pantalla.Esperar(Function() MyProject.Forms.Principal.Visible)
+    Protected Overrides Sub Arrancar()
+        MyBase.Arrancar()
         Dim Foto As New MemoryStream
         Using b As New Drawing.Bitmap(8, 8)
             b.Save(Foto, Drawing.Imaging.ImageFormat.Png)
         End Using
-        Sql("INSERT INTO Rubros VALUES (1, 'Bebidas', ''); INSERT INTO Marcas VALUES (1, 'Marca', ''); INSERT INTO Envases VALUES (1, 'Botella', ''); INSERT INTO Unidades VALUES (1, 'cc', '');" &
-            "INSERT INTO ConfigComercio VALUES ('Almacén', 'Calle 1', 'Rosario', 'Santa Fe', '2000', '555', 2, '20-1-1', '1', 'a@b.c', '1', '24');" &
-            "INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, CantidadXUnidad, PrecioFactura, IVA, Imagen) VALUES (?, 1, 1, 1, 'Agua', 1, 1, 10, '500', 100, 21, ?);" &
-            "INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, CantidadXUnidad, PrecioFactura, IVA) VALUES (?, 1, 1, 1, 'Soda', 1, 1, 5, '1500', 40, 21)", Agua, Foto.ToArray(), Soda)
-    End Sub
-
-    ' Opens Ventas from the menu (a seller choice it asks for runs on) and waits for the till to be
-    ' shown: Load asks its questions while the form is already visible.
-    Private Function Abrir() As CajaVentas
-        Menu(Function(p) p.Caja)
-        Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:") AndAlso Abierta(Of CajaVentas)().CodigoOperacion.SelectedItem IsNot Nothing)
-        Return Pantalla.EnUi(Function() Abierta(Of CajaVentas)())
-    End Function
-
-    ' Rings up the codes as a scanner does.
-    Private Sub Escanear(ParamArray Codigos() As String)
-        Pantalla.EnUi(Sub()
-                          Dim f = Abierta(Of CajaVentas)()
-                          For Each Codigo In Codigos
-                              f.CodigoBarras.Text = Codigo
-                              Tecla(f.CodigoBarras, Keys.Enter)
-                          Next
-                      End Sub)
+        Sql("UPDATE Articulos SET Imagen=?;" &
+            "INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, CantidadXUnidad, PrecioFactura, IVA) VALUES (?, 1, 1, 1, 'Soda', 1, 1, 5, '1500', 40, 21)", Foto.ToArray(), Soda)
     End Sub
 
     ' Presses a key on the till; a dialog it opens runs on.
@@ -91,28 +51,6 @@ Public Class CajaVentasTests
                                              f.OK.PerformClick()
                                          End Sub)
     End Sub
-
-    Private Sub Menu(ByVal Item As Func(Of Principal, ToolStripMenuItem))
-        Pantalla.EnUi(Sub() MyProject.Forms.Principal.BeginInvoke(Sub() Item(MyProject.Forms.Principal).PerformClick()))
-    End Sub
-
-    ' Raises a key on a control as the keyboard does: KeyDown, and KeyPress for Enter.
-    Private Sub Tecla(ByVal Control As Control, ByVal Tecla As Keys)
-        Evento(Control, "OnKeyDown", New KeyEventArgs(Tecla))
-        If Tecla = Keys.Enter Then Evento(Control, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
-    End Sub
-
-    Private Sub Evento(ByVal Control As Control, ByVal Metodo As String, ByVal Args As EventArgs)
-        Control.GetType().GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {Args})
-    End Sub
-
-    Private Sub Mensaje(ByVal Texto As String)
-        Pantalla.Esperar(Function() Pantalla.Mensajes.Any(Function(m) m.Contains(Texto)))
-    End Sub
-
-    Private Function Abierta(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-    End Function
 
     <Fact>
     Public Sub BusquedaConF8YConUnCodigoDesconocido()

@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Reflection
-Imports Mono.Data.Sqlite
 Imports PVentasNet
 Imports PVentasNet.My
 
@@ -10,36 +8,15 @@ Imports PVentasNet.My
 ''' quote, checked by what reaches the printer (the PDF queue, or the other end of a pty pair).
 ''' </summary>
 Public Class PagoVentasTests
-    Implements IDisposable
-
-    Private Const Agua As String = "7790001000011"
-    Private Carpeta As String
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Pantalla.Cerrar()
-    End Sub
-
-    Private Function Sql(ByVal Texto As String, ParamArray Valores() As Object) As Object
-        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb")), cmd As New SqliteCommand(Texto, Conexion)
-            Conexion.Open()
-            For Each V In Valores
-                cmd.Parameters.Add(New SqliteParameter With {.Value = V})
-            Next
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
+    Inherits PruebasDeCaja
 
     ' Starts the program on fresh databases with the shop's data, one article (Agua: price 100, IVA 21,
     ' stock 10) and customer 5; the till prints its documents on a non-fiscal printer, and the
     ' printers of Configuración Impresoras are the default queue (the PDF printer).
-    Private Sub Arrancar()
-        Carpeta = Pantalla.Arrancar()
-        Pantalla.Esperar(Function() MyProject.Forms.Principal.Visible)
-        Sql("INSERT INTO Rubros VALUES (1, 'Bebidas', ''); INSERT INTO Marcas VALUES (1, 'Marca', ''); INSERT INTO Envases VALUES (1, 'Botella', ''); INSERT INTO Unidades VALUES (1, 'cc', '');" &
-            "INSERT INTO ConfigComercio VALUES ('Almacén', 'Calle 1', 'Rosario', 'Santa Fe', '2000', '555', 2, '20-1-1', '1', 'a@b.c', '1', '24');" &
-            "INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, Costo, CantidadXUnidad, PrecioFactura, IVA) VALUES (?, 1, 1, 1, 'Agua', 1, 1, 10, 60, '500', 100, 21);" &
-            "INSERT INTO Clientes VALUES (5, 'Juan Perez', 'Calle 2', 'Rosario', 'Santa Fe', '555', 1, '-', '20-2-2', 0, 0, '2024-01-01 00:00:00', '-', 'DNI', '2', 0, 0, '-', '-', 0);" &
-            "UPDATE ConfiguracionCaja SET Impresora=4, ImprimeTicket=1, ActualizarStock=1 WHERE NroCaja=1", Agua)
+    Protected Overrides Sub Arrancar()
+        MyBase.Arrancar()
+        Sql("INSERT INTO Clientes VALUES (5, 'Juan Perez', 'Calle 2', 'Rosario', 'Santa Fe', '555', 1, '-', '20-2-2', 0, 0, '2024-01-01 00:00:00', '-', 'DNI', '2', 0, 0, '-', '-', 0);" &
+            "UPDATE ConfiguracionCaja SET Impresora=4, ImprimeTicket=1 WHERE NroCaja=1")
         Dim Pdf = New System.Drawing.Printing.PrinterSettings().PrinterName
         With MySettings.Default
             .ImpresoraTickets = Pdf
@@ -50,56 +27,6 @@ Public Class PagoVentasTests
             .PuertoSerie = False
         End With
     End Sub
-
-    ' Opens Ventas, rings up the codes as a scanner does and presses F9; returns with the payment on screen.
-    Private Sub Vender(ParamArray Codigos() As String)
-        If Pantalla.EnUi(Function() Abierta(Of CajaVentas)()) Is Nothing Then
-            Menu(Function(p) p.Caja)
-            ' Ready once its operation (+ SUMA ÍTEM) is chosen: Mono may show the form before that.
-            Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().CodigoOperacion.SelectedItem IsNot Nothing)
-        End If
-        Pantalla.EnUi(Sub()
-                          Dim f = Abierta(Of CajaVentas)()
-                          For Each Codigo In Codigos
-                              f.CodigoBarras.Text = Codigo
-                              Tecla(f.CodigoBarras, Keys.Enter)
-                          Next
-                          f.BeginInvoke(Sub() Tecla(f, Keys.F9))
-                      End Sub)
-        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() IsNot Nothing)
-    End Sub
-
-    ' Pays the sale on screen: Antes acts on the form first, then the amount in the first payment,
-    ' Enter, and Pagar; waits for the till to save the number and empty its buffer.
-    Private Sub Pagar(ByVal Monto As String, Optional ByVal Antes As Action(Of PagoVentas) = Nothing)
-        Pantalla.EnUi(Sub()
-                          Dim f = Abierta(Of PagoVentas)()
-                          If Antes IsNot Nothing Then Antes(f)
-                          f.Pago1.Text = Monto
-                          Tecla(f.Pago1, Keys.Enter)
-                          f.BeginInvoke(Sub() f.Pagar.PerformClick())
-                      End Sub)
-        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing AndAlso CLng(Sql("select count(*) from Caja")) = 0)
-    End Sub
-
-    ' Clicks a menu item of the main window; a modal dialog it opens runs on.
-    Private Sub Menu(ByVal Item As Func(Of Principal, ToolStripMenuItem))
-        Pantalla.EnUi(Sub() MyProject.Forms.Principal.BeginInvoke(Sub() Item(MyProject.Forms.Principal).PerformClick()))
-    End Sub
-
-    ' Raises a key on a control as the keyboard does: KeyDown, and KeyPress for Enter.
-    Private Sub Tecla(ByVal Control As Control, ByVal Tecla As Keys)
-        Evento(Control, "OnKeyDown", New KeyEventArgs(Tecla))
-        If Tecla = Keys.Enter Then Evento(Control, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
-    End Sub
-
-    Private Sub Evento(ByVal Control As Control, ByVal Metodo As String, ByVal Args As EventArgs)
-        Control.GetType().GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {Args})
-    End Sub
-
-    Private Function Abierta(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-    End Function
 
     <Fact>
     Public Sub TicketEnLaImpresoraYEnLaTicketera()

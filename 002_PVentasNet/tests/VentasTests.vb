@@ -1,73 +1,12 @@
 Imports System.IO
-Imports System.Reflection
-Imports Mono.Data.Sqlite
 Imports PVentasNet
-Imports PVentasNet.My
 
 ''' <summary>
 ''' The sales floor from the main menu: till opening, withdrawals, sales with their payment and
 ''' fiscal ticket, customer accounts and their payments, sale documents (delete, credit note).
 ''' </summary>
 Public Class VentasTests
-    Implements IDisposable
-
-    Private Const Agua As String = "7790001000011"
-    Private Carpeta As String
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Pantalla.Cerrar()
-    End Sub
-
-    Private Function Sql(ByVal Texto As String, ParamArray Valores() As Object) As Object
-        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb")), cmd As New SqliteCommand(Texto, Conexion)
-            Conexion.Open()
-            For Each V In Valores
-                cmd.Parameters.Add(New SqliteParameter With {.Value = V})
-            Next
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
-    ' Starts the program on fresh databases holding the shop's data and one article (Agua: price
-    ' 100, IVA 21, stock 10); stock is updated by sales unless Stock is False.
-    Private Sub Arrancar(Optional ByVal Stock As Boolean = True)
-        Carpeta = Pantalla.Arrancar()
-        Pantalla.Esperar(Function() MyProject.Forms.Principal.Visible)
-        Sql("INSERT INTO Rubros VALUES (1, 'Bebidas', ''); INSERT INTO Marcas VALUES (1, 'Marca', ''); INSERT INTO Envases VALUES (1, 'Botella', ''); INSERT INTO Unidades VALUES (1, 'cc', '');" &
-            "INSERT INTO ConfigComercio VALUES ('Almacén', 'Calle 1', 'Rosario', 'Santa Fe', '2000', '555', 2, '20-1-1', '1', 'a@b.c', '1', '24');" &
-            "INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, Costo, CantidadXUnidad, PrecioFactura, IVA) VALUES (?, 1, 1, 1, 'Agua', 1, 1, 10, 60, '500', 100, 21);" &
-            "UPDATE ConfiguracionCaja SET ActualizarStock=? WHERE NroCaja=1", Agua, Stock)
-    End Sub
-
-    ' Opens Ventas, rings up the codes as a scanner does and presses F9; returns with the payment on screen.
-    Private Sub Vender(ParamArray Codigos() As String)
-        If Pantalla.EnUi(Function() Abierta(Of CajaVentas)()) Is Nothing Then
-            Menu(Function(p) p.Caja)
-            Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:") AndAlso Abierta(Of CajaVentas)().CodigoOperacion.SelectedItem IsNot Nothing)
-        End If
-        Pantalla.EnUi(Sub()
-                          Dim f = Abierta(Of CajaVentas)()
-                          For Each Codigo In Codigos
-                              f.CodigoBarras.Text = Codigo
-                              Tecla(f.CodigoBarras, Keys.Enter)
-                          Next
-                          f.BeginInvoke(Sub() Tecla(f, Keys.F9))
-                      End Sub)
-        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() IsNot Nothing)
-    End Sub
-
-    ' Pays the sale on screen: the amount in the first payment, Enter, then Pagar; Antes acts on the form first.
-    Private Sub Pagar(ByVal Monto As String, Optional ByVal Antes As Action(Of PagoVentas) = Nothing)
-        Pantalla.EnUi(Sub()
-                          Dim f = Abierta(Of PagoVentas)()
-                          If Antes IsNot Nothing Then Antes(f)
-                          f.Pago1.Text = Monto
-                          Tecla(f.Pago1, Keys.Enter)
-                          f.BeginInvoke(Sub() f.Pagar.PerformClick())
-                      End Sub)
-        ' The till saves the number and empties its buffer after the dialog closes.
-        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing AndAlso CLng(Sql("select count(*) from Caja")) = 0)
-    End Sub
+    Inherits PruebasDeCaja
 
     ' Sells one Agua to the customer's current account: the payment type from its list, then the customer's code.
     Private Sub VenderACuenta(ByVal Cliente As Integer)
@@ -84,8 +23,7 @@ Public Class VentasTests
                                             f.Pagar.PerformClick()
                                         End Sub)
                       End Sub)
-        ' The till saves the number and empties its buffer after the dialog closes.
-        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing AndAlso CLng(Sql("select count(*) from Caja")) = 0)
+        Pagado()
     End Sub
 
     ' Answers the next list (ItemSel) by choosing, with Enter, the row whose code is Codigo.
@@ -95,29 +33,6 @@ Public Class VentasTests
                                            Evento(f.DataGrid1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                        End Sub)
     End Sub
-
-    ' Clicks a menu item of the main window; a modal dialog it opens runs on.
-    Private Sub Menu(ByVal Item As Func(Of Principal, ToolStripMenuItem))
-        Pantalla.EnUi(Sub() MyProject.Forms.Principal.BeginInvoke(Sub() Item(MyProject.Forms.Principal).PerformClick()))
-    End Sub
-
-    ' Raises a key on a control as the keyboard does: KeyDown, and KeyPress for Enter.
-    Private Sub Tecla(ByVal Control As Control, ByVal Tecla As Keys)
-        Evento(Control, "OnKeyDown", New KeyEventArgs(Tecla))
-        If Tecla = Keys.Enter Then Evento(Control, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
-    End Sub
-
-    Private Sub Evento(ByVal Control As Control, ByVal Metodo As String, ByVal Args As EventArgs)
-        Control.GetType().GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {Args})
-    End Sub
-
-    Private Sub Mensaje(ByVal Texto As String)
-        Pantalla.Esperar(Function() Pantalla.Mensajes.Any(Function(m) m.Contains(Texto)))
-    End Sub
-
-    Private Function Abierta(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-    End Function
 
     ' The fiscal printer's log lines without their time: printer, command and arguments.
     Private Function LogFiscal() As List(Of String)
@@ -228,8 +143,7 @@ Public Class VentasTests
     <Fact>
     Public Sub TotalesConCantidadPorcentajeRecargoYBonificacion()
         Arrancar()
-        Menu(Function(p) p.Caja)
-        Pantalla.Esperar(Function() Abierta(Of CajaVentas)() IsNot Nothing AndAlso Abierta(Of CajaVentas)().Totalizador.Texto.StartsWith("Total:") AndAlso Abierta(Of CajaVentas)().CodigoOperacion.SelectedItem IsNot Nothing)
+        Abrir()
         ' One unit, two units, then one at 50 %.
         Pantalla.EnUi(Sub()
                           Dim f = Abierta(Of CajaVentas)()
@@ -280,8 +194,7 @@ Public Class VentasTests
                                             f.Pagar.PerformClick()
                                         End Sub)
                       End Sub)
-        ' The till saves the number and empties its buffer after the dialog closes.
-        Pantalla.Esperar(Function() Abierta(Of PagoVentas)() Is Nothing AndAlso CLng(Sql("select count(*) from Caja")) = 0)
+        Pagado()
         Assert.Equal("1:1:100;2:1:10;2:3:30", Sql("select group_concat(CodVenta || ':' || CodTipoPago || ':' || Pago, ';') from (select * from Pagos order by CodVenta, CodTipoPago)"))
         Assert.Equal(3L, Sql("select NroVenta from ConfiguracionCaja where NroCaja=1"))
     End Sub
