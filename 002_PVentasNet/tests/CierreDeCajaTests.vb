@@ -23,21 +23,13 @@ Public Class CierreDeCajaTests
     End Sub
 
     Private Sub Ejecutar(ParamArray SQL() As String)
-        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb"))
-            Conexion.Open()
-            For Each Texto In SQL
-                Using cmd As New SqliteCommand(Texto, Conexion)
-                    cmd.ExecuteNonQuery()
-                End Using
-            Next
-        End Using
+        For Each Texto In SQL
+            TablasDePrueba.Ejecutar(Carpeta, Texto)
+        Next
     End Sub
 
     Private Function Leer(SQL As String) As String
-        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb")), cmd As New SqliteCommand(SQL, Conexion)
-            Conexion.Open()
-            Return Convert.ToString(cmd.ExecuteScalar())
-        End Using
+        Return Convert.ToString(TablasDePrueba.Leer(Carpeta, SQL))
     End Function
 
     ''' <summary>A sale as the sales screens write it: its payment row and one line per article.</summary>

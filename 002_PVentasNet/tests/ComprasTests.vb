@@ -18,21 +18,11 @@ Public Class ComprasTests
     End Sub
 
     Private Sub Ejecutar(ByVal SQL As String)
-        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb"))
-            Conexion.Open()
-            Using cmd As New SqliteCommand(SQL, Conexion)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        TablasDePrueba.Ejecutar(Carpeta, SQL)
     End Sub
 
     Private Function Valor(ByVal SQL As String) As Object
-        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb"))
-            Conexion.Open()
-            Using cmd As New SqliteCommand(SQL, Conexion)
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
+        Return TablasDePrueba.Leer(Carpeta, SQL)
     End Function
 
     ' Starts the program on fresh databases holding two articles of one supplier.

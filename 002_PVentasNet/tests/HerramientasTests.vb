@@ -65,10 +65,7 @@ Public Class HerramientasTests
     End Sub
 
     Private Sub Ejecutar(SQL As String)
-        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb")), cmd As New SqliteCommand(SQL, Conexion)
-            Conexion.Open()
-            cmd.ExecuteNonQuery()
-        End Using
+        TablasDePrueba.Ejecutar(Carpeta, SQL)
     End Sub
 
     ' An article with its rubro, marca, envase, unidad and sección (code 1 each).

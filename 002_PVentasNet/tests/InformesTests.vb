@@ -58,10 +58,7 @@ Public Class InformesTests
         ' The main window opens maximized (its designer says so); Xvfb, without a window manager,
         ' leaves it at its designed size, and the wide screens' charts would run off the screen.
         Pantalla.EnUi(Sub() MyProject.Forms.Principal.Bounds = Screen.PrimaryScreen.WorkingArea)
-        Using Conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, "Ventas.mdb")), cmd As New SqliteCommand(Datos, Conexion)
-            Conexion.Open()
-            cmd.ExecuteNonQuery()
-        End Using
+        Ejecutar(Carpeta, Datos)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -30,9 +30,7 @@ Public Class InicioCargaTests
     End Function
 
     Private Sub Ejecutar(ByVal SQL As String)
-        Using Conexion = Abrir("Ventas.mdb"), cmd As New SqliteCommand(SQL, Conexion)
-            cmd.ExecuteNonQuery()
-        End Using
+        TablasDePrueba.Ejecutar(Carpeta, SQL)
     End Sub
 
     Private Function Columnas(ByVal Archivo As String, ByVal Tabla As String) As List(Of String)
