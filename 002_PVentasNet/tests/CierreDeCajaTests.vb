@@ -1,5 +1,4 @@
 Imports System.IO
-Imports Mono.Data.Sqlite
 Imports PVentasNet
 Imports PVentasNet.My
 

@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Reflection
-Imports Mono.Data.Sqlite
 Imports PVentasNet
 Imports PVentasNet.My
 

@@ -1,7 +1,6 @@
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.IO
-Imports Mono.Data.Sqlite
 Imports PVentasNet
 Imports PVentasNet.My
 
