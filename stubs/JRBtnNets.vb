@@ -1,6 +1,7 @@
 ' Stand-in for the outside button control JRBtnNets.JRBtnNet (JRBtnNets.dll), which cannot be had here.
 ' Only what the program's designers and code use: the properties they set, the nested enums with every
-' member name they name (names that differ only in case are one VB name) and Value. It paints Texto.
+' member name they name (names that differ only in case are one VB name) and Value, which a click toggles.
+' It paints Texto.
 Imports System.Drawing.Drawing2D
 
 Namespace JRBtnNets
@@ -62,6 +63,11 @@ Namespace JRBtnNets
         Public Property TextoOrientado As TextoOrientacion
         Public Property TextoOrwide As Short
         Public Property UpDownEfect As UpDownConstants
+
+        Protected Overrides Sub OnClick(e As EventArgs)
+            Value = Not Value
+            MyBase.OnClick(e)
+        End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             If Width <= 0 OrElse Height <= 0 Then Return

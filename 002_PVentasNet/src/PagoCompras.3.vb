@@ -157,6 +157,10 @@ Partial Public Class PagoCompras
     End Sub
 
     Sub Teclas(ByRef KeyCode As Keys)
+        If KeyCode = Keys.F4 Then
+            JrBtnNet16.Value = Not JrBtnNet16.Value
+            JrBtnNet16_Click(JrBtnNet16, New System.EventArgs)
+        End If
         ' F1 opens the type chooser of the last payment method on screen, and F2 focuses that
         ' method's amount box.
         If KeyCode = Keys.F1 Then
@@ -194,6 +198,7 @@ Partial Public Class PagoCompras
         If KeyCode = Keys.Escape Then
             JRBtnNet8_Click(JRBtnNet8, New System.EventArgs)
         End If
+        If Nota.Enabled Then Exit Sub
         ' F12 also ran the handler above, so it does both actions and then closes the form.
         If KeyCode = Keys.F12 Then
             Me.Close()

@@ -208,6 +208,29 @@ Public Class ComprasTests
     End Sub
 
     <Fact>
+    Public Sub NotaDelPagoConF4YLetrasRBD()
+        ArrancarConArticulos()
+        Dim Caja = AbrirCompras()
+        Linea(Caja, "1001", "1")
+        ' F4 opens the note; R, B and D typed in it leave the surcharge, discount and container boxes alone.
+        Dim Cajas As Boolean() = Nothing
+        Pantalla.Contestar(Of PagoCompras)(Sub(p) p.BeginInvoke(New Action(Sub()
+                                                                              Tecla(p, Keys.F4)
+                                                                              Tecla(p, Keys.R)
+                                                                              Tecla(p, Keys.B)
+                                                                              Tecla(p, Keys.D)
+                                                                              p.Nota.Text = "Remito B de Dario"
+                                                                              Cajas = {p.Nota.Enabled, p.TextBox9.ReadOnly, p.TextBox10.ReadOnly, p.TextBox11.ReadOnly}
+                                                                              Tecla(p, Keys.F4)
+                                                                              Pulsar(p.TextBox1, ChrW(13))
+                                                                              Tecla(p, Keys.F9)
+                                                                          End Sub)))
+        Pantalla.EnUi(Sub() Tecla(Caja, Keys.F9))
+        Assert.Equal({True, True, True, True}, Cajas)
+        Assert.Equal("Remito B de Dario", Valor("select Observaciones from PagosProveedores"))
+    End Sub
+
+    <Fact>
     Public Sub PagoDeUnaDeudaYSusPagos()
         ArrancarConArticulos()
         Ejecutar("INSERT INTO PagosDeudasProveedores (CodProveedor, FechaPago, Pago, SaldoAnterior, SaldoFinal, NroCaja) VALUES (7, '2020-03-01 10:00:00', 50, 150, 100, 1)")

@@ -148,6 +148,19 @@ Public Class PagoVentasTests
     End Sub
 
     <Fact>
+    Public Sub NotaAbiertaConUnClicSeGuardaConLaVenta()
+        Arrancar()
+        Vender(Agua)
+        ' A click on (F4) Nota opens the note for typing.
+        Pagar("100", Sub(f)
+                         f.AgregarNota.PerformClick()
+                         Assert.True(f.Nota.Enabled)
+                         f.Nota.Text = "Entregar el martes"
+                     End Sub)
+        Assert.Equal("Entregar el martes", Sql("select Observaciones from Pagos"))
+    End Sub
+
+    <Fact>
     Public Sub CotizacionSinMoverElStock()
         Arrancar()
         Dim Desde = DateTime.Now.AddSeconds(-1)
