@@ -134,7 +134,7 @@ Partial Friend Class CajaVentas
             If KeyCodes = 80 And Control = True Then
                 BuffPrecioUnidad.Focus()
             End If
-            If (KeyCodes = 75 And Control = True) Or KeyCodes = 42 Then BuffCantidad.Focus()
+            If (KeyCodes = 75 And Control = True) Or KeyCodes = 106 Then BuffCantidad.Focus()
             If KeyCodes = 78 And Control = True Then
                 Iniciar()
                 BuffCantidad.Focus()

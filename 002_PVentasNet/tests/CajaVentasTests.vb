@@ -173,6 +173,15 @@ Public Class CajaVentasTests
     End Sub
 
     <Fact>
+    Public Sub AsteriscoPasaALaCantidad()
+        Arrancar()
+        Dim f = Abrir()
+        ' The keypad's * key.
+        Pulsar(Keys.Multiply)
+        Pantalla.Esperar(Function() f.BuffCantidad.Focused)
+    End Sub
+
+    <Fact>
     Public Sub F6CancelaLaVentaYVaciaElBuffer()
         Arrancar()
         Dim f = Abrir()
