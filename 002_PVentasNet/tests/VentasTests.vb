@@ -137,6 +137,7 @@ Public Class VentasTests
         Assert.Contains("HASAR CerrarComprobanteFiscal 1 1", Log)
         Assert.Contains(Log, Function(l) l.StartsWith("Epson OpenInvoice T C B 1 ") AndAlso l.Contains("Juan") AndAlso l.Contains("20-2-2"))
         Assert.Contains("Epson SendInvoiceItem Bebidas Marca Agua B 1000 10000 2100 M 1 0    0 0", Log)
+        Assert.Contains("Epson SendInvoicePayment Efectivo 10000 T", Log)
         Assert.Contains("Epson CloseInvoice T B FINAL 2", Log)
     End Sub
 
