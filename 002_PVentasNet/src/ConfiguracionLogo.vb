@@ -61,8 +61,8 @@ Public Class ConfiguracionLogo
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath.ToString & "\ImagenLogo.tmp") Then
-            ImagenPic.ImageLocation = My.Application.Info.DirectoryPath.ToString & "\ImagenLogo.tmp"
+        If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath.ToString & "/ImagenLogo.tmp") Then
+            ImagenPic.ImageLocation = My.Application.Info.DirectoryPath.ToString & "/ImagenLogo.tmp"
             ImagenPic.Load()
         End If
         ' Setting these fires the CheckedChanged handlers, so loading writes the selection back to
@@ -83,17 +83,17 @@ Public Class ConfiguracionLogo
                 ' CopyFile without overwrite fails if the target exists, so the old ImagenLogo.tmp
                 ' must be gone before the new image is copied in; the picture is first moved onto
                 ' a copy so the original can be deleted.
-                If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath.ToString & "\ImagenLogo.tmp") Then
-                    If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath.ToString & "\ImagenLogotmp.tmp") Then
-                        My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath.ToString & "\ImagenLogotmp.tmp")
+                If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath.ToString & "/ImagenLogo.tmp") Then
+                    If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath.ToString & "/ImagenLogotmp.tmp") Then
+                        My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath.ToString & "/ImagenLogotmp.tmp")
                     End If
-                    My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath.ToString & "\ImagenLogo.tmp", My.Application.Info.DirectoryPath.ToString & "\ImagenLogotmp.tmp")
-                    ImagenPic.Load(My.Application.Info.DirectoryPath.ToString & "\ImagenLogotmp.tmp")
-                    My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath.ToString & "\ImagenLogo.tmp")
+                    My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath.ToString & "/ImagenLogo.tmp", My.Application.Info.DirectoryPath.ToString & "/ImagenLogotmp.tmp")
+                    ImagenPic.Load(My.Application.Info.DirectoryPath.ToString & "/ImagenLogotmp.tmp")
+                    My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath.ToString & "/ImagenLogo.tmp")
                     ImagenPic.Image = Nothing
                 End If
-                My.Computer.FileSystem.CopyFile(OpenFileDialog1.FileName, My.Application.Info.DirectoryPath.ToString & "\ImagenLogo.tmp")
-                ImagenPic.ImageLocation = My.Application.Info.DirectoryPath.ToString & "\ImagenLogo.tmp"
+                My.Computer.FileSystem.CopyFile(OpenFileDialog1.FileName, My.Application.Info.DirectoryPath.ToString & "/ImagenLogo.tmp")
+                ImagenPic.ImageLocation = My.Application.Info.DirectoryPath.ToString & "/ImagenLogo.tmp"
                 ImagenPic.Load()
             Catch ex As Exception
                 MessageBox.Show("Cannot read file from disk. Original error: " & ex.Message)
@@ -119,15 +119,15 @@ Public Class ConfiguracionLogo
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Try
-            If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath.ToString & "\ImagenLogo.tmp") Then
-                If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath.ToString & "\ImagenLogotmp.tmp") Then
-                    My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath.ToString & "\ImagenLogotmp.tmp")
+            If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath.ToString & "/ImagenLogo.tmp") Then
+                If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath.ToString & "/ImagenLogotmp.tmp") Then
+                    My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath.ToString & "/ImagenLogotmp.tmp")
                 End If
                 ' The picture box is switched to the ImagenLogotmp.tmp copy before ImagenLogo.tmp
                 ' is deleted; that copy stays on disk afterwards.
-                My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath.ToString & "\ImagenLogo.tmp", My.Application.Info.DirectoryPath.ToString & "\ImagenLogotmp.tmp")
-                ImagenPic.Load(My.Application.Info.DirectoryPath.ToString & "\ImagenLogotmp.tmp")
-                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath.ToString & "\ImagenLogo.tmp")
+                My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath.ToString & "/ImagenLogo.tmp", My.Application.Info.DirectoryPath.ToString & "/ImagenLogotmp.tmp")
+                ImagenPic.Load(My.Application.Info.DirectoryPath.ToString & "/ImagenLogotmp.tmp")
+                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath.ToString & "/ImagenLogo.tmp")
                 ' This only clears what is shown; the ImagenLogotmp.tmp copy is not removed.
                 ImagenPic.Image = Nothing
             End If

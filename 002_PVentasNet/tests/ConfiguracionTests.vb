@@ -92,11 +92,23 @@ Public Class ConfiguracionTests
     <Fact>
     Public Sub LogoSeGuardaYVuelveAlArrancar()
         Pantalla.Arrancar()
+        Dim Imagen = Path.Combine(Path.GetTempPath(), "pventasnet-logo.png")
+        Using b As New System.Drawing.Bitmap(60, 30)
+            b.Save(Imagen, System.Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim ConImagen As Boolean
         Try
+            ' An image is loaded and "Usar Imagen" chosen (Cargar Imagen runs after this answer, so its file
+            ' dialog gets answered).
+            HerramientasTests.ContestarArchivo(Imagen)
             Pantalla.Contestar(Of ConfiguracionLogo)(Sub(f)
                                                          f.Logo.Text = "Almacén Sol"
                                                          f.MarcadeAgua.Checked = True
-                                                         f.cmdClose.PerformClick()
+                                                         f.RadioButton2.Checked = True
+                                                         f.BeginInvoke(New MethodInvoker(Sub()
+                                                                                             f.Button2.PerformClick()
+                                                                                             f.cmdClose.PerformClick()
+                                                                                         End Sub))
                                                      End Sub)
             Menu(Function(p) p.ConfigLogo)
             Assert.Equal("Almacén Sol", GetSetting("PVentasNet", "PV", "Logo"))
@@ -106,13 +118,18 @@ Public Class ConfiguracionTests
             Assert.Equal("Almacén Sol", Ajustes.Logo)
             Assert.True(Ajustes.MarcadeAgua)
         Finally
+            ' Opened again it shows the image with "Usar Imagen"; then all is cleared.
             Pantalla.Contestar(Of ConfiguracionLogo)(Sub(f)
+                                                         ConImagen = f.RadioButton2.Checked AndAlso f.ImagenPic.Image IsNot Nothing
                                                          f.MarcadeAgua.Checked = False
                                                          f.Button3.PerformClick()
+                                                         f.Button4.PerformClick()
+                                                         f.RadioButton1.Checked = True
                                                          f.cmdClose.PerformClick()
                                                      End Sub)
             Menu(Function(p) p.ConfigLogo)
         End Try
+        Assert.True(ConImagen)
         Assert.Equal("", GetSetting("PVentasNet", "PV", "Logo"))
     End Sub
 

@@ -145,7 +145,7 @@ Public Class HerramientasTests
     End Sub
 
     ' Answers the next file dialog with Ruta, as the user types it and clicks Open.
-    Private Sub ContestarArchivo(Ruta As String)
+    Friend Shared Sub ContestarArchivo(Ruta As String)
         Pantalla.Contestar(Function(f)
                                Dim Campo = Function(o As Object, Nombre As String)
                                                Dim t = o.GetType()
