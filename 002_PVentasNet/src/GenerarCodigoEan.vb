@@ -45,6 +45,9 @@ Friend Class GenerarCodigoEan
         Dim posic As Integer
         On Error GoTo ManejoError
 
+        ' The bars are drawn on a picture that the PictureBox keeps, so a repaint shows them again.
+        imgEAN.Image = New Bitmap(imgEAN.Width, imgEAN.Height)
+        Grafico = Graphics.FromImage(imgEAN.Image)
         If CC39.Checked Then
             ModuleBarcode.DrawBarcode39(txtCodigoBarras.Text, Grafico, True, 10, 10, Alto.Value, True)
         Else
@@ -76,9 +79,6 @@ Friend Class GenerarCodigoEan
             ' bar count.
             codigoBarrasF = formarCodBarras(txtCodigoBarras.Text.Remove(posic))
             txtCodigoBarras.Text = codigoBarrasF
-            ' Drawing through CreateGraphics is not kept by the PictureBox. A repaint erases it,
-            ' which is why saving and copying first capture it from the screen.
-            Grafico = imgEAN.CreateGraphics()
             dibujarCodigoBarras(Grafico, 0, 0, True, Alto.Value, 15, 0)
             If CConf.Checked = True Then
                 ' Stock preview shown to the user. A PrecioItem of 0 divides by 1. For example, 80
@@ -88,6 +88,8 @@ Friend Class GenerarCodigoEan
                 Label8.Text = "Nuevo Stock : " & Format(CDbl(Copias.Value), "0.000")
             End If
         End If
+        ' Saving and copying capture the picture from the screen, so it is painted at once.
+        imgEAN.Refresh()
         Exit Sub
 
 ManejoError:
@@ -241,7 +243,6 @@ ManejoError:
             Else
                 If aux < primerosTres Then
                     Select Case logitudCodigoBarras
-                        'Si el codigo de barra son 8 valores no dibujamos el primer digito
                         Case 8
                             auxDr = 0
                             'cuando los codigos de barra son 13 , lo primeros 3 son los de la izquierda
@@ -255,15 +256,15 @@ ManejoError:
                     auxDr = 2
                 End If
             End If
-            ' Middle guard advances posXControl by 6 units in all: 2 before, 3 inside GuardBar and
+            ' Middle guard advances posXControl by 5 units in all: 1 before, 3 inside GuardBar and
             ' 1 after.
             If aux = primerosTres Then
                 'Línea separadora "0 1 0 1 0".
-                posXControl = posXControl + 2
+                posXControl = posXControl + 1
                 GuardBar(posXControl, Objeto, y + MargenSup, Alto)
                 posXControl = posXControl + 1
             End If
-            If aux <> 1 Then
+            If aux <> 1 Or logitudCodigoBarras = 8 Then
                 ' Each digit takes 7 one-unit modules. A 1 in the pattern draws a bar, and the
                 ' position advances whether or not a bar is drawn.
                 For i = 1 To 7
@@ -383,11 +384,10 @@ ManejoError:
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Call BGenerar_Click(bGenerar, New System.EventArgs())
         If CC39.Checked Then
-            Dim Fichero As String = My.Application.Info.DirectoryPath & "\" & "C39-" & txtCodigoBarras.Text & ".bmp"
+            Dim Fichero As String = My.Application.Info.DirectoryPath & "/" & "C39-" & txtCodigoBarras.Text & ".bmp"
             ' Any earlier file with the same name is deleted first.
             If Dir(Fichero) <> "" Then Kill(Fichero)
-            ' imgEAN.Image stays Nothing until the capture sets it, and GuardarImagen saves that
-            ' Image.
+            ' The capture replaces imgEAN.Image, and GuardarImagen saves that Image.
             Call CopiarPictureBox()
             Call GuardarImagen(Fichero)
             MsgBox("Código de barras C39 guardado: " & Chr(34) & Fichero & Chr(34))
@@ -395,7 +395,7 @@ ManejoError:
             ' logitudCodigoBarras starts at 0 and only becomes 8 or 13 once an EAN code has been
             ' generated.
             If logitudCodigoBarras <> 0 Then
-                Dim Fichero As String = My.Application.Info.DirectoryPath & "\" & "EAN-" & codigoBarrasF & ".bmp"
+                Dim Fichero As String = My.Application.Info.DirectoryPath & "/" & "EAN-" & codigoBarrasF & ".bmp"
                 If Dir(Fichero) <> "" Then Kill(Fichero)
                 Call CopiarPictureBox()
                 Call GuardarImagen(Fichero)

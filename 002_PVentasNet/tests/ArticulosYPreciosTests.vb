@@ -333,4 +333,24 @@ Public Class ArticulosYPreciosTests
         Assert.Equal(6.0, CDbl(Leer(Carpeta, "SELECT Stock FROM Articulos WHERE CodBarras='2400001'")))
     End Sub
 
+    <Fact>
+    Public Sub CodigosEanSeDibujanConSusModulosYSeGuardan()
+        Pantalla.Arrancar()
+        Menu(Function(p) p.ImprimirCodigosEANToolStripMenuItem)
+        Dim f = Abierta(Of GenerarCodigoEan)()
+        ' Modules from the first bar to the last, one pixel each, across the picture shown.
+        Dim Modulos = Function(Codigo As String) Pantalla.EnUi(Function()
+                                                                    f.txtCodigoBarras.Text = Codigo
+                                                                    f.bGenerar.PerformClick()
+                                                                    Dim Imagen As Drawing.Bitmap = f.imgEAN.Image
+                                                                    Dim Barras = Enumerable.Range(0, Imagen.Width).Where(Function(x) Imagen.GetPixel(x, 20).R < 128)
+                                                                    Return Barras.Last() - Barras.First() + 1
+                                                                End Function)
+        Assert.Equal(95, Modulos("779123456789"))
+        Assert.Equal(67, Modulos("59012344"))
+        ' Guardar writes the picture into the program's folder.
+        Pantalla.EnUi(Sub() f.Button1.PerformClick())
+        Assert.True(File.Exists(Path.Combine(Pantalla.EnUi(Function() MyProject.Application.Info.DirectoryPath), "EAN-59012344.bmp")))
+    End Sub
+
 End Class
