@@ -670,6 +670,16 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
+    Public Sub CalculadoraAbreLaDelSistema()
+        Arrancar()
+        ' A logging xcalc on PATH stands in for the system's calculator.
+        Navegador("xcalc")
+        Elegir(Function(p) p.CalculadoraToolStripMenuItem)
+        Abierto("xcalc")
+        Assert.True(Pantalla.EnUi(Function() MyProject.Forms.Principal.Visible))
+    End Sub
+
+    <Fact>
     Public Sub VentanasOrdenaMinimizaMaximizaYCierraLasPantallas()
         Arrancar()
         Pantalla.EnUi(Sub()
