@@ -145,7 +145,7 @@ Public Class HerramientasTests
     End Sub
 
     ' Answers the next file dialog with Ruta, as the user types it and clicks Open.
-    Private Sub ContestarArchivo(Ruta As String)
+    Friend Shared Sub ContestarArchivo(Ruta As String)
         Pantalla.Contestar(Function(f)
                                Dim Campo = Function(o As Object, Nombre As String)
                                                Dim t = o.GetType()
@@ -667,6 +667,16 @@ Public Class HerramientasTests
         Elegir(Function(p) p.PagosLicenciaFueraDeArgentinaToolStripMenuItem)
         Abierto("http://mpago.la/EJEMPLO1")
         Abierto("http://www.paypal.me/VendedorEjemplo/55")
+    End Sub
+
+    <Fact>
+    Public Sub CalculadoraAbreLaDelSistema()
+        Arrancar()
+        ' A logging xcalc on PATH stands in for the system's calculator.
+        Navegador("xcalc")
+        Elegir(Function(p) p.CalculadoraToolStripMenuItem)
+        Abierto("xcalc")
+        Assert.True(Pantalla.EnUi(Function() MyProject.Forms.Principal.Visible))
     End Sub
 
     <Fact>
