@@ -213,7 +213,7 @@ Public Class GeneradorDeCombos
                     ' The final price is saved as typed, not recomputed from the products, so
                     ' staff can set any bundle price.
                     cmd.Parameters.Add("@PrecioTotal", OleDbType.Single).Value = Me.PrecioFinal.Text
-                    cmd.Parameters.Add("@FechaDesde", OleDbType.Date).Value = Me.DiaDesde.Value
+                    cmd.Parameters.Add("@FechaDesde", OleDbType.Date).Value = Me.DiaDesde.Value.Date
                     cmd.Parameters.Add("@FechaHasta", OleDbType.Date).Value = Me.DiaHasta.Value
 
                     cmd.Parameters.Add("@CodProducto", OleDbType.WChar, 13).Value = Me.Codigo1.Text
@@ -234,7 +234,7 @@ Public Class GeneradorDeCombos
 
                     cmd.Parameters.Add("@PrecioTotal", OleDbType.Single).Value = Me.PrecioFinal.Text
 
-                    cmd.Parameters.Add("@FechaDesde", OleDbType.Date).Value = Me.DiaDesde.Value
+                    cmd.Parameters.Add("@FechaDesde", OleDbType.Date).Value = Me.DiaDesde.Value.Date
                     cmd.Parameters.Add("@FechaHasta", OleDbType.Date).Value = Me.DiaHasta.Value
                 End If
 

@@ -857,7 +857,7 @@ Mensaje: MsgBox(Err.Description)
                                 ' CSng reads the text in the current culture. Text that is not a
                                 ' number throws and ends the whole run in the Catch.
                                 cmd.Parameters.Add("@Descuento", OleDb.OleDbType.Single).Value = CSng(Descuento.Text)
-                                cmd.Parameters.Add("@FechaDesde", OleDb.OleDbType.Date).Value = DiaDesde.Value
+                                cmd.Parameters.Add("@FechaDesde", OleDb.OleDbType.Date).Value = DiaDesde.Value.Date
                                 cmd.Parameters.Add("@FechaHasta", OleDb.OleDbType.Date).Value = DiaHasta.Value
                                 cmd.Parameters.Add("@CodProducto", OleDb.OleDbType.WChar, 13).Value = DataGrid1.Rows(cont).Cells("CodBarras").Value
 
@@ -872,7 +872,7 @@ Mensaje: MsgBox(Err.Description)
                                 cmd.Parameters.Add("@Descripcion", OleDb.OleDbType.WChar, 100).Value = DataGrid1.Rows(cont).Cells("Descripcion").Value
                                 cmd.Parameters.Add("@Precio", OleDb.OleDbType.Currency).Value = DataGrid1.Rows(cont).Cells("PrecioFactura").Value
                                 cmd.Parameters.Add("@Descuento", OleDb.OleDbType.Single).Value = CSng(Descuento.Text)
-                                cmd.Parameters.Add("@FechaDesde", OleDb.OleDbType.Date).Value = DiaDesde.Value
+                                cmd.Parameters.Add("@FechaDesde", OleDb.OleDbType.Date).Value = DiaDesde.Value.Date
                                 cmd.Parameters.Add("@FechaHasta", OleDb.OleDbType.Date).Value = DiaHasta.Value
                             End If
 

@@ -122,6 +122,40 @@ Public Class CajaVentasTests
     End Sub
 
     <Fact>
+    Public Sub PromocionYComboGeneradosHoyValenEnLaVenta()
+        Arrancar()
+        Sql("INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, CantidadXUnidad, PrecioFactura, IVA) VALUES ('16', 1, 1, 1, 'Jugo', 1, 1, 5, '1000', 60, 21)")
+        ' Made in the generators with the dates they offer (from now on): Soda at 50 % off, and
+        ' two Agua with one Jugo for 150.
+        Menu(Function(p) p.MenuPromociones)
+        Pantalla.Esperar(Function() Abierta(Of GeneradorPromociones)() IsNot Nothing)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub()
+                          Dim g = Abierta(Of GeneradorPromociones)()
+                          g.DataGrid1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("CodBarras").Value) = Soda).Cells("Selección").Value = True
+                          g.Descuento.Text = "50"
+                          g.Button8.PerformClick()
+                      End Sub)
+        Menu(Function(p) p.MenuCombos)
+        Pantalla.Esperar(Function() Abierta(Of GeneradorDeCombos)() IsNot Nothing)
+        Elegir(1, Agua)
+        Elegir(1, "16")
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub()
+                          Dim g = Abierta(Of GeneradorDeCombos)()
+                          g.Button1.PerformClick()
+                          g.Cant1.Text = "2"
+                          g.Button3.PerformClick()
+                          g.Cant2.Text = "1"
+                          g.PrecioFinal.Text = "150"
+                          g.Button8.PerformClick()
+                      End Sub)
+        Abrir()
+        Escanear(Soda, Agua)
+        Assert.Equal("15:1.0:20;" & Agua & ":2.0:0;16:1.0:150", Lineas())
+    End Sub
+
+    <Fact>
     Public Sub ClienteDelTicketPasaAlPago()
         Arrancar()
         Sql("INSERT INTO Clientes (Codigo, Nombre, TipoDocumento, NroDocumento, CuentaCorriente, Saldo, ListaPrecios) VALUES (5, 'Juan', 'DNI', '20', 1, 30, 0)")
