@@ -48,7 +48,7 @@ Partial Public Class InformeDeCompras
         e.Graphics.DrawString(JrBtnNet4.Texto, fuente_consolas, Brushes.Black, 400, altura_texto * linea_actual)
         linea_actual = linea_actual + 1
         linea_actual = linea_actual + 1
-        e.Graphics.DrawString("Ventas", fuente_consolasTitulo, Brushes.Black, 10, altura_texto * linea_actual)
+        e.Graphics.DrawString("Compras", fuente_consolasTitulo, Brushes.Black, 10, altura_texto * linea_actual)
         linea_actual = linea_actual + 1
         linea_actual = linea_actual + 1
         e.Graphics.DrawString(JrBtnNet1.Texto, fuente_consolas, Brushes.Black, 10, altura_texto * linea_actual)
@@ -66,7 +66,7 @@ Partial Public Class InformeDeCompras
         e.Graphics.DrawString(JrBtnNet24.Texto, fuente_consolas, Brushes.Black, 10, altura_texto * linea_actual)
         e.Graphics.DrawString(JrBtnNet23.Texto, fuente_consolas, Brushes.Black, 200, altura_texto * linea_actual)
         e.Graphics.DrawString(JrBtnNet22.Texto, fuente_consolas, Brushes.Black, 400, altura_texto * linea_actual)
-        ' The total is drawn in red at X = 550, on the same row as the last sales line.
+        ' The total is drawn in red at X = 550, on the same row as the last purchases line.
         e.Graphics.DrawString("  Total:   " + JrBtnNet36.Texto, fuente_consolas, Brushes.Red, 550, altura_texto * linea_actual)
 
         linea_actual = linea_actual + 1
@@ -84,7 +84,7 @@ Partial Public Class InformeDeCompras
         e.Graphics.DrawString(JrBtnNet14.Texto, fuente_consolas, Brushes.Black, 400, altura_texto * linea_actual)
         linea_actual = linea_actual + 1
         linea_actual = linea_actual + 1
-        e.Graphics.DrawString("Clientes", fuente_consolasTitulo, Brushes.Black, 10, altura_texto * linea_actual)
+        e.Graphics.DrawString("Proveedores", fuente_consolasTitulo, Brushes.Black, 10, altura_texto * linea_actual)
         linea_actual = linea_actual + 1
         linea_actual = linea_actual + 1
         e.Graphics.DrawString(JrBtnNet34.Texto, fuente_consolas, Brushes.Black, 10, altura_texto * linea_actual)

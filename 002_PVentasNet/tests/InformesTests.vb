@@ -387,7 +387,11 @@ Public Class InformesTests
         Assert.Equal(Pesos(800), Textos(f.JrBtnNet36))
         Assert.Equal(Pesos(800 - 800 / 1.21D), Textos(f.JrBtnNet38))
         Assert.Equal("1|" & Numero(800), Textos(f.JrBtnNet7, f.JrBtnNet8))
+        Dim Desde = DateTime.Now
         Assert.Equal(1, Imprimir(f.Button6, f.ImprimirInforme))
+        Dim Texto = TextoImpreso(Desde, "Informe de Compras")
+        Assert.Matches("(?m)^\s*Compras\s*$", Texto)
+        Assert.Matches("(?m)^\s*Proveedores\s*$", Texto)
         Assert.Equal(1, VistaPrevia(f.Button8, f.ImprimirInforme))
     End Sub
 
