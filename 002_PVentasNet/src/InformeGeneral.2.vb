@@ -89,7 +89,7 @@ Partial Public Class InformeGeneral
                               " group by Historico.CodVendedor, Vendedores.Nombre, Vendedores.Apellido, Vendedores.Ganancia order by Historico.CodVendedor"
             cmd.Connection = dbConnection
             DataGridGanacias.DataSource = Nothing
-            TotalVendedoresDataTable.Reset()
+            TotalVendedoresDataTable = New DataTable
             TotalVendedoresAdapter.SelectCommand = cmd
             TotalVendedoresAdapter.Fill(TotalVendedoresDataTable)
             TotalVendedoresDataTable.Columns.Add("Pago", GetType(Decimal))

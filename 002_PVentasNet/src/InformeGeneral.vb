@@ -17,7 +17,7 @@ Public Class InformeGeneral
     Private ReadOnly TotalVentasAdapter As New OleDbDataAdapter
     Private ReadOnly TotalVentasDataTable As New DataTable
     Private ReadOnly TotalVendedoresAdapter As New OleDbDataAdapter
-    Private ReadOnly TotalVendedoresDataTable As New DataTable
+    Private TotalVendedoresDataTable As New DataTable
     Private Total As Decimal
 
     Private Sub InformeGeneral_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -411,6 +411,9 @@ Public Class InformesTests
         Assert.Equal(Pesos(46), Textos(f.Pagos))
         Assert.Equal(Pesos(234), Textos(f.GananciaNeta))
         Assert.Equal("1|Juan|460|180|46", Filas(f.DataGridGanacias, "Vendedor", "Nombre", "Ventas", "Costos", "Pago"))
+        ' Calculated again, the sellers' grid is filled again.
+        Pantalla.EnUi(Sub() f.Button3.PerformClick())
+        Assert.Equal("1|Juan|460|180|46", Filas(f.DataGridGanacias, "Vendedor", "Nombre", "Ventas", "Costos", "Pago"))
         Assert.Equal(1, Imprimir(f.Button6, f.ImprimirInforme))
         Assert.Equal(1, VistaPrevia(f.Button8, f.ImprimirInforme))
     End Sub
