@@ -157,20 +157,19 @@ Public Class ImprimirPrecios
         Me.Text = "Imprimir etiquetas, Listas y catálogos de Precios"
         JrBtnNet1.Texto = "Imprimir etiquetas, Listas y catálogos de Precios"
 
-        ' CargarGrilla sets the DataSource first; ConfigGrid then clears the columns and adds its
-        ' own.
+        ' ConfigGrid lays out the columns; CargarGrilla then binds the table to them.
         ConfigGrid()
         CargarGrilla()
     End Sub
 
 
     ''' <summary>
-    ''' Replaces the grid columns with four fixed ones (0 description, 1 code, 2 price, 3 tick box),
-    ''' bound by DataPropertyName to the query columns.
+    ''' Replaces the grid columns with five fixed ones (0 description, 1 code, 2 price, 3 tick box,
+    ''' 4 picture), bound by DataPropertyName to the query columns.
     ''' </summary>
     Sub ConfigGrid()
         DataGrid1.Columns.Clear()
-        DataGrid1.AutoGenerateColumns = True
+        DataGrid1.AutoGenerateColumns = False
         DataGrid1.ScrollBars = ScrollBars.Both
         DataGrid1.Font = New Font("Microsof Sans Serif", 12)
         DataGrid1.Font = New Font(DataGrid1.DefaultCellStyle.Font.Size, 12)
@@ -213,6 +212,7 @@ Public Class ImprimirPrecios
         DataGrid1.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         DataGrid1.Columns(3).Visible = True
         DataGrid1.Columns(3).DefaultCellStyle.BackColor = Color.Beige
+        DataGrid1.Columns.Add(New DataGridViewImageColumn With {.Name = "Imagen", .HeaderText = "Imagen", .DataPropertyName = "Imagen"})
 
         DataGrid1.Columns(0).DisplayIndex = 0
         DataGrid1.Columns(1).DisplayIndex = 1
@@ -352,6 +352,10 @@ Public Class ImprimirPrecios
             RegistroActual = -1
         End If
         JrBtnNet17.Texto = "Registro: " & CStr(RegistroActual + 1) & " de " & CStr(Totalregistros)
+    End Sub
+    Private Sub DataGrid1_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DataGrid1.CellFormatting
+        ' An article with no picture shows none (Mono's picture cell throws on a Null value while painting).
+        If e.ColumnIndex = 4 And IsDBNull(e.Value) Then e.Value = Nothing : e.FormattingApplied = True
     End Sub
     Private Sub DataGrid1_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGrid1.DataError
         MsgBox("Error en Grilla", MsgBoxStyle.OkOnly)
@@ -1683,8 +1687,7 @@ L0: MsgBox(Err.Description)
         End If
     End Sub
     Private Sub ExportarAExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportarAExcel.Click
-        ' Columns 0–3 are the ones ConfigGrid adds. The column at index 4 is hidden only for the
-        ' export and shown again afterwards.
+        ' The picture column at index 4 is hidden only for the export and shown again afterwards.
         DataGrid1.Columns(4).Visible = False
         GenerarExcel(DataGrid1)
         DataGrid1.Columns(4).Visible = True

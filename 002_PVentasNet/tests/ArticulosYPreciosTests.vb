@@ -195,13 +195,54 @@ Public Class ArticulosYPreciosTests
         Pantalla.EnUi(Sub()
                           AddHandler f.ImprimirPrecioArticulos.PrintPage, Sub(s, e) Paginas += 1
                           Assert.Equal(3, f.DataGrid1.RowCount)
-                          Assert.Equal({"Descripcion", "CodBarras", "PrecioFactura", "Imprimir"}, f.DataGrid1.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.Name).ToArray())
+                          Assert.Equal({"Descripcion", "CodBarras", "PrecioFactura", "Imprimir", "Imagen"}, f.DataGrid1.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.Name).ToArray())
                           f.Button2.PerformClick()
                           f.DataGrid1.Rows(1).Cells("Imprimir").Value = False
                           f.Button6.PerformClick()
                       End Sub)
         Assert.Equal(1, Paginas)
         Assert.Equal(2, CInt(InicioCarga.Sel))
+    End Sub
+
+    <Fact>
+    Public Sub CatalogoConLasImagenesDeLosMarcadosYListaAExcel()
+        Dim Carpeta = Pantalla.Arrancar()
+        Articulos(Carpeta)
+        ' Agua and Lavandina with a red picture.
+        Dim Foto As New MemoryStream
+        Using b As New Drawing.Bitmap(8, 8)
+            Drawing.Graphics.FromImage(b).Clear(Drawing.Color.Red)
+            b.Save(Foto, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Ejecutar(Carpeta, "UPDATE Articulos SET Imagen=X'" & BitConverter.ToString(Foto.ToArray()).Replace("-", "") & "' WHERE Descripcion <> 'Soda'")
+        Global.PVentasNet.My.MySettings.Default.Impresora = New System.Drawing.Printing.PrinterSettings().PrinterName
+        Menu(Function(p) p.ImprimirPreciosToolStripMenuItem)
+        Dim f = Abierta(Of ImprimirPrecios)()
+        Pantalla.Contestar(Function(d)
+                               If d.GetType().Name <> "DialogForm" Then Return False
+                               d.DialogResult = DialogResult.OK
+                               Return True
+                           End Function)
+        ' All ticked but Soda, and the catalogue printed.
+        Dim Desde = DateTime.Now
+        Pantalla.EnUi(Sub()
+                          f.Button2.PerformClick()
+                          f.DataGrid1.Rows(1).Cells("Imprimir").Value = False
+                          f.Button12.PerformClick()
+                      End Sub)
+        Assert.Contains("Agua", TextoImpreso(Desde, "Lavandina"))
+        ' The page at 100 dpi (a pixel a hundredth of an inch): the first row's three slots, two with their picture.
+        Dim Png = Path.Combine(Carpeta, "catalogo.png")
+        Dim Pdf = Pdfs(Desde).First(Function(a) TextoDePdf(a.FullName).Contains("Lavandina")).FullName
+        Process.Start(New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=png16m -r100 -sOutputFile=""" & Png & """ """ & Pdf & """") With {.UseShellExecute = False}).WaitForExit()
+        Using Pagina As New Drawing.Bitmap(Png)
+            Assert.Equal({True, True, False}, {170, 420, 670}.Select(Function(x) Pagina.GetPixel(x, 430).ToArgb() = Drawing.Color.Red.ToArgb()).ToArray())
+        End Using
+        ' The price list exports without the pictures.
+        Pantalla.EnUi(Sub() f.ExportarAExcel.PerformClick())
+        Dim Hoja = New DirectoryInfo(Path.GetTempPath()).GetFiles("PVentasNet-*.xls").OrderBy(Function(a) a.LastWriteTime).Last()
+        Assert.True(Hoja.LastWriteTime >= Desde)
+        Assert.Contains("<td>7790003</td><td>$30,00</td><td>True</td></tr>", File.ReadAllText(Hoja.FullName))
     End Sub
 
     <Fact>
