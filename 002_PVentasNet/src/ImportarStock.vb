@@ -269,8 +269,8 @@ Public Class ImportarStock
 
             dbAdapter.FillSchema(dbDataSet, SchemaType.Source, "Articulos")
             dbAdapter.Fill(dbDataTable)
-            DataGrid1.DataSource = dbDataTable
             ConfigGrid()
+            DataGrid1.DataSource = dbDataTable
 
             'Contador de registros
             Totalregistros = dbDataTable.Rows.Count
@@ -288,11 +288,11 @@ Public Class ImportarStock
     End Sub
     ''' <summary>
     ''' Rebuilds the grid columns: four are bound to the query by DataPropertyName, then three
-    ''' unbound ones follow. Preseteo runs at the end to fill the unbound ones.
+    ''' unbound ones follow. Carga binds the table after them; Preseteo fills the unbound ones.
     ''' </summary>
     Public Sub ConfigGrid()
         DataGrid1.Columns.Clear()
-        DataGrid1.AutoGenerateColumns = True
+        DataGrid1.AutoGenerateColumns = False
         DataGrid1.AutoResizeColumns()
         DataGrid1.AutoResizeRows()
         DataGrid1.ScrollBars = ScrollBars.Both

@@ -477,6 +477,36 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
+    Public Sub ImportarStockImprimeLosArticulosConStockNuevo()
+        Arrancar()
+        Global.PVentasNet.My.MySettingsProperty.Settings.FechaStock = Now.AddDays(-1)
+        Global.PVentasNet.My.MySettingsProperty.Settings.Impresora = New Drawing.Printing.PrinterSettings().PrinterName
+        Articulo("01", "Agua", 1, 8, Now)
+        Dim Archivo = Path.Combine(Carpeta, "stock.mdb")
+        File.Copy(Path.Combine(Carpeta, "Ventas.mdb"), Archivo)
+        Elegir(Function(p) p.ToolStripMenuItem6)
+        Dim f = Abierta(Of ExportarImportarPrecios)()
+        Pantalla.EnUi(Sub()
+                          f.nombrearchdown.Text = Archivo
+                          f.AbrirInterface.Checked = True
+                      End Sub)
+        Pulsar(f.Button2)
+        Dim i = Abierta(Of ImportarStock)()
+        ' The grid shows its seven columns, and prints the article with its code and new stock.
+        Assert.Equal(7, Pantalla.EnUi(Function() i.DataGrid1.ColumnCount))
+        Pantalla.Contestar(Function(d)
+                               If d.GetType().Name <> "DialogForm" Then Return False
+                               d.DialogResult = DialogResult.OK
+                               Return True
+                           End Function)
+        Dim Desde = DateTime.Now
+        Pulsar(i.Button6)
+        Assert.Matches("agua - botella - 500 ml +01 +8", TextoImpreso(Desde, "Listado de Artículos nuevos"))
+        Pulsar(i.Button5)
+        Cerrada(i)
+    End Sub
+
+    <Fact>
     Public Sub ImportarStockFiltraPorProveedorElegidoEnLaLista()
         Arrancar()
         Global.PVentasNet.My.MySettingsProperty.Settings.FechaStock = Now.AddDays(-1)
