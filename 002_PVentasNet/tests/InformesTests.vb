@@ -387,7 +387,11 @@ Public Class InformesTests
         Assert.Equal(Pesos(800), Textos(f.JrBtnNet36))
         Assert.Equal(Pesos(800 - 800 / 1.21D), Textos(f.JrBtnNet38))
         Assert.Equal("1|" & Numero(800), Textos(f.JrBtnNet7, f.JrBtnNet8))
+        Dim Desde = DateTime.Now
         Assert.Equal(1, Imprimir(f.Button6, f.ImprimirInforme))
+        Dim Texto = TextoImpreso(Desde, "Informe de Compras")
+        Assert.Matches("(?m)^\s*Compras\s*$", Texto)
+        Assert.Matches("(?m)^\s*Proveedores\s*$", Texto)
         Assert.Equal(1, VistaPrevia(f.Button8, f.ImprimirInforme))
     End Sub
 
@@ -406,6 +410,9 @@ Public Class InformesTests
         Assert.Equal(Format(280 * 100 / 180, "0.00") & " %", Textos(f.Ganacias))
         Assert.Equal(Pesos(46), Textos(f.Pagos))
         Assert.Equal(Pesos(234), Textos(f.GananciaNeta))
+        Assert.Equal("1|Juan|460|180|46", Filas(f.DataGridGanacias, "Vendedor", "Nombre", "Ventas", "Costos", "Pago"))
+        ' Calculated again, the sellers' grid is filled again.
+        Pantalla.EnUi(Sub() f.Button3.PerformClick())
         Assert.Equal("1|Juan|460|180|46", Filas(f.DataGridGanacias, "Vendedor", "Nombre", "Ventas", "Costos", "Pago"))
         Assert.Equal(1, Imprimir(f.Button6, f.ImprimirInforme))
         Assert.Equal(1, VistaPrevia(f.Button8, f.ImprimirInforme))
