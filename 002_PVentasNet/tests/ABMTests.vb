@@ -230,6 +230,27 @@ Public Class ABMTests
     End Sub
 
     <Fact>
+    Public Sub EstadoDeCuentaDelProveedorSeExporta()
+        Proveedor(1, "Distribuidora Sur")
+        Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, CodTipoPago, Pago, Vuelto, CodProveedor) VALUES (9, '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 10:00:00', 5, 800, 0, 1)",
+                 "INSERT INTO PagosDeudasProveedores (CodProveedor, FechaPago, Pago, SaldoAnterior, SaldoFinal, TipoPago) VALUES (1, '" & Now.ToString("yyyy-MM-dd") & " 00:00:01', 120.25, 800, 679.75, 'Efectivo')")
+        Dim P = AbrirProveedores()
+        Pantalla.EnUi(Sub()
+                          P.txtFields101.Text = "1"
+                          Evento(P.txtFields101, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                      End Sub)
+        ' Ver Pagos, Exportar Informe a Excel: the purchase on account, then the payment with its balance.
+        Dim Antes = DateTime.Now.AddSeconds(-1)
+        Pantalla.Contestar(Of VisorPagosProveedores)(Sub(v) v.BeginInvoke(Sub()
+                                                                               v.Button6.PerformClick()
+                                                                               v.Close()
+                                                                           End Sub))
+        Pantalla.EnUi(Sub() P.Button1.PerformClick())
+        Dim Texto = New DirectoryInfo(Path.GetTempPath()).GetFiles("PVentasNet-*.xls").Where(Function(a) a.LastWriteTime >= Antes).Select(Function(a) File.ReadAllText(a.FullName)).Last(Function(t) t.Contains("<th>NroCompra</th>"))
+        Assert.Matches("(?s)<td>9</td><td>C\.C\.</td><td>0</td><td>800</td>.*<td>Pago</td><td>Efectivo</td><td>800</td><td>0</td><td>-120[,.]25</td><td>679[,.]75</td>", Texto)
+    End Sub
+
+    <Fact>
     Public Sub ElModoDeIvaFijaElPrecioYSeRecuerda()
         Dim A = AbrirArticulos()
         Pantalla.EnUi(Sub()

@@ -162,6 +162,29 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub EstadoDeCuentaDelClienteSeExporta()
+        Dim Carpeta = Pantalla.Arrancar()
+        ' Two sales on account and a payment with cents between them.
+        Ejecutar(Carpeta, "INSERT INTO Clientes (Codigo, Nombre, Saldo, CuentaCorriente) VALUES (1, 'Perez', 1200, 1); " &
+                 "INSERT INTO Pagos (CodVenta, Fecha, CodTipoPago, Pago, Vuelto, CodCliente) VALUES (5, '" & Now.AddDays(-2).ToString("yyyy-MM-dd") & " 10:00:00', 2, 1000, 0, 1), " &
+                 "(6, '" & Now.ToString("yyyy-MM-dd") & " 00:00:01', 2, 500, 0, 1); " &
+                 "INSERT INTO PagosDeudasClientes (CodCliente, FechaPago, Pago, SaldoAnterior, SaldoFinal, TipoPago) VALUES (1, '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 10:00:00', 300.5, 1000, 699.5, 'Efectivo')")
+        Menu(Function(p) p.Clientes)
+        Dim f = Abierta(Of ABMClientes)()
+        Elegir("Perez")
+        Pantalla.EnUi(Sub() f.Command2.PerformClick())
+        ' Ver Pagos, Exportar Informe a Excel: the sales and the payment by date, the payment with its balance.
+        Dim Antes = DateTime.Now.AddSeconds(-1)
+        Pantalla.Contestar(Of VisorPagosClientes)(Sub(v) v.BeginInvoke(Sub()
+                                                                            v.Button6.PerformClick()
+                                                                            v.Close()
+                                                                        End Sub))
+        Pantalla.EnUi(Sub() f.Button1.PerformClick())
+        Dim Texto = New IO.DirectoryInfo(IO.Path.GetTempPath()).GetFiles("PVentasNet-*.xls").Where(Function(a) a.LastWriteTime >= Antes).Select(Function(a) IO.File.ReadAllText(a.FullName)).Last(Function(t) t.Contains("<th>NroCompra</th>"))
+        Assert.Matches("(?s)<td>5</td><td>C\.C\.</td><td>0</td><td>1000</td>.*<td>Pago</td><td>Efectivo</td><td>1000</td><td>0</td><td>-300[,.]5</td><td>699[,.]5</td>.*<td>6</td><td>C\.C\.</td><td>0</td><td>500</td>", Texto)
+    End Sub
+
+    <Fact>
     Public Sub ClientesPorLocalidadFiltrarEImprimir()
         Dim Carpeta = Pantalla.Arrancar()
         Global.PVentasNet.My.MySettings.Default.Impresora = New System.Drawing.Printing.PrinterSettings().PrinterName

@@ -2,8 +2,9 @@
 ' SQL the program sends into SQLite SQL, and maps Windows paths to the files on this disk.
 ' Only the Jet forms the program uses: #dates#, & and string +, DELETE * / DELETE T.* FROM,
 ' [file;Pwd=..].[Table] (through ATTACH) with its trailing IN [Table], INSERT INTO .. SELECT *
-' (Jet appends by column name), ? and @name marks (by position), Format(x, 'Standard'), and
-' culture-formatted dates and decimals quoted inside INSERT and UPDATE.
+' (Jet appends by column name), ? and @name marks (by position), Format(x, 'Standard'), the
+' ORDER BY of each part of a UNION and the types of its columns, and culture-formatted dates
+' and decimals quoted inside INSERT and UPDATE.
 Imports System.Globalization
 Imports System.IO
 Imports System.Text
@@ -54,6 +55,7 @@ Namespace Global.System.Data.OleDb
                 End While
                 If k >= 0 AndAlso f < p.Count Then p.RemoveRange(k, f - k)
             End If
+            Unir(p)
             Dim escribe = primera >= 0 AndAlso (Es(p(primera), "INSERT") OrElse Es(p(primera), "UPDATE"))
             marcas = 0
             For i = 0 To p.Count - 1
@@ -87,6 +89,67 @@ Namespace Global.System.Data.OleDb
             Dim texto = Concatenar(Arbol(p, indice, 0))
             Return Anexar(texto, conexion)
         End Function
+
+        ''' <summary>SELECT .. ORDER BY a UNION SELECT .. ORDER BY a, as Jet runs it. Jet sorts the
+        ''' whole union by the last part's ORDER BY and passes over the others: SQLite takes only
+        ''' that one. Jet gives each column of a union a type that holds every part's values, where
+        ''' SQLite takes the first part's column type and Mono.Data.Sqlite the first row's: a column
+        ''' that some part gives as text ('Pago' beside a code) is text, and one that some part works
+        ''' out (0 beside a balance) is a number with its fractions.</summary>
+        Private Shared Sub Unir(p As List(Of Pieza))
+            Dim nivel = 0, orden = -1, inicio = -1, como = -1
+            Dim partes As New List(Of List(Of Integer()))
+            For i = 0 To p.Count - 1
+                If p(i).Clase = Clase.Abre Then nivel += 1
+                If p(i).Clase = Clase.Cierra Then nivel -= 1
+                If nivel > 0 Then Continue For
+                If Es(p(i), "SELECT") Then
+                    partes.Add(New List(Of Integer()))
+                    inicio = i + 1
+                ElseIf inicio >= 0 AndAlso (Es(p(i), "DISTINCT") OrElse Es(p(i), "ALL")) AndAlso Siguiente(p, inicio - 1) = i Then
+                    inicio = i + 1
+                ElseIf inicio >= 0 AndAlso Es(p(i), "AS") Then
+                    como = i
+                ElseIf inicio >= 0 AndAlso (p(i).Clase = Clase.Coma OrElse Es(p(i), "FROM")) Then
+                    partes.Last().Add({inicio, If(como >= 0, como, i) - 1, como})
+                    inicio = If(p(i).Clase = Clase.Coma, i + 1, -1)
+                    como = -1
+                ElseIf Es(p(i), "ORDER") Then
+                    orden = i
+                ElseIf Es(p(i), "UNION") AndAlso orden >= 0 Then
+                    For m = orden To i - 1
+                        p(m).Clase = Clase.Espacio
+                        p(m).Texto = ""
+                    Next
+                    orden = -1
+                End If
+            Next
+            If partes.Count < 2 Then Return
+            Dim cambios As New List(Of KeyValuePair(Of Integer, Pieza()))
+            For c = 0 To partes(0).Count - 1
+                Dim columnas = partes.Where(Function(q) q.Count > c).Select(Function(q) q(c)).ToList()
+                For Each r In columnas
+                    While p(r(0)).Clase = Clase.Espacio : r(0) += 1 : End While
+                    While p(r(1)).Clase = Clase.Espacio : r(1) -= 1 : End While
+                Next
+                Dim piezas = Function(r As Integer()) p.GetRange(r(0), r(1) - r(0) + 1)
+                Dim simple = Function(r As Integer()) piezas(r).All(Function(x) x.Clase = Clase.Palabra OrElse x.Clase = Clase.Corchete OrElse x.Texto = ".")
+                If columnas.All(simple) Then Continue For
+                Dim tipo = If(columnas.Any(Function(r) piezas(r).Any(Function(x) x.Clase = Clase.Cadena OrElse x.Texto = "&")), "TEXT", "REAL")
+                ' CAST(expression AS type), and the first part's plain column keeps its name.
+                For Each r In columnas
+                    Dim nombre = If(r Is columnas(0) AndAlso r(2) < 0 AndAlso simple(r), " AS " & p(r(1)).Texto, "")
+                    cambios.Add(New KeyValuePair(Of Integer, Pieza())(r(1) + 1, {
+                        New Pieza With {.Clase = Clase.Espacio, .Texto = " "}, New Pieza With {.Clase = Clase.Palabra, .Texto = "AS"},
+                        New Pieza With {.Clase = Clase.Espacio, .Texto = " "}, New Pieza With {.Clase = Clase.Palabra, .Texto = tipo},
+                        New Pieza With {.Clase = Clase.Cierra, .Texto = ")"}, New Pieza With {.Clase = Clase.Espacio, .Texto = nombre}}))
+                    cambios.Add(New KeyValuePair(Of Integer, Pieza())(r(0), {New Pieza With {.Clase = Clase.Palabra, .Texto = "CAST"}, New Pieza With {.Clase = Clase.Abre, .Texto = "("}}))
+                Next
+            Next
+            For Each k In cambios.OrderByDescending(Function(x) x.Key)
+                p.InsertRange(k.Key, k.Value)
+            Next
+        End Sub
 
         ''' <summary>INSERT INTO A SELECT * FROM B: Jet matches the columns by name, so both lists
         ''' are written out; rows whose key is already there are skipped, as Jet's append does.</summary>
