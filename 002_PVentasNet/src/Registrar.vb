@@ -197,8 +197,12 @@ Friend Class Registrar
         BtnGenerar.Enabled = False
 
         ' Generating a new identifier erases the stored REG value, so the program is unregistered
-        ' until a new serial is entered.
-        DeleteSetting(InicioCarga.NOMBREPrograma, InicioCarga.Sigla, "REG")
+        ' until a new serial is entered. A copy never registered has none to erase.
+        Try
+            DeleteSetting(InicioCarga.NOMBREPrograma, InicioCarga.Sigla, "REG")
+        Catch ex As Exception
+
+        End Try
 
     End Sub
 

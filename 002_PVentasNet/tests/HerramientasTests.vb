@@ -646,6 +646,18 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
+    Public Sub GenerarMuestraElIdentificadorEnUnaCopiaSinRegistrar()
+        Arrancar()
+        Elegir(Function(p) p.RegistrarPVentaNetToolStripMenuItem)
+        Dim f = Abierta(Of Registrar)()
+        Pantalla.EnUi(Sub() f.BtnGenerar.PerformClick())
+        Assert.True(Pantalla.EnUi(Function() f.Visible AndAlso f.Identificador.Text <> "" AndAlso Not f.BtnGenerar.Enabled))
+        Assert.Equal("", GetSetting("PVentasNet", "PV", "REG"))
+        InicioCarga.Register()
+        Assert.False(InicioCarga.Registrado)
+    End Sub
+
+    <Fact>
     Public Sub PagoDeLicenciaAbreLasPaginasDePago()
         Arrancar()
         Elegir(Function(p) p.RegistrarPVentaNetToolStripMenuItem)
