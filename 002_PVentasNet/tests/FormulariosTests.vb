@@ -194,9 +194,8 @@ Public Class FormulariosTests
         Menu(Function(p) p.SubirBajarPrecios)
     End Sub
 
-    <Fact>
-    Public Sub ArticulosYPreciosSubenYBajanDeLaNube()
-        Dim Base = Path.Combine(Pantalla.Arrancar(), "Ventas.mdb")
+    ' Local FTP and HTTP servers on a new folder, set as the program's cloud servers; returns the folder.
+    Private Function ServidoresDeLaNube() As String
         Dim Carpeta = Path.Combine(Path.GetTempPath(), "pventasnet-nube-" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(Carpeta)
         Dim Ftp = Servidor("-m pyftpdlib -i 127.0.0.1 -p {0} -w -u usuario -P clave -d " & Carpeta)
@@ -213,6 +212,13 @@ Public Class FormulariosTests
                                                                        End Sub)
                                                      End Sub)
         Menu(Function(p) p.ConfiguraciónServidorToolStripMenuItem)
+        Return Carpeta
+    End Function
+
+    <Fact>
+    Public Sub ArticulosYPreciosSubenYBajanDeLaNube()
+        Dim Base = Path.Combine(Pantalla.Arrancar(), "Ventas.mdb")
+        Dim Carpeta = ServidoresDeLaNube()
         Ejecutar(Base, "INSERT INTO Rubros (Codigo, Rubro) VALUES (1,'Bebidas')", "INSERT INTO Marcas (Codigo, Marca) VALUES (1,'Acme')",
                  "INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, CantidadXUnidad, PrecioFactura) VALUES ('779',0,1,1,'Agua',0,0,10,1,123)")
         Dim Nombre = "precios-" & Guid.NewGuid().ToString("N").Substring(0, 6), Archivo = Path.Combine(Carpeta, Nombre & ".mdb")
@@ -229,6 +235,33 @@ Public Class FormulariosTests
         ' Fetched back: the articles and prices of the cloud replace the local ones.
         Nube(Nombre, False)
         Assert.Equal("Agua 123", Valor(Base, "select Descripcion || ' ' || PrecioFactura from Articulos"))
+    End Sub
+
+    <Fact>
+    Public Sub BackUpDeLaNubeRestauraLaUnicaBase()
+        Dim Datos = Pantalla.Arrancar()
+        Dim Base = Path.Combine(Datos, "Ventas.mdb")
+        ServidoresDeLaNube()
+        Dim Nombre = "backup-" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        ' Nube > Back Up de Seguridad en la Nube, Subir or Descargar y Restaurar (its questions answered OK).
+        Dim BackUp = Sub(Boton As Func(Of BackUpenlaNube2, Button))
+                         Pantalla.Contestar(Of BackUpenlaNube2)(Sub(f)
+                                                                    f.nombrearchup.Text = Nombre
+                                                                    f.nombrearchdown.Text = Nombre
+                                                                    f.BeginInvoke(Sub()
+                                                                                      Boton(f).PerformClick()
+                                                                                      f.cmdClose.PerformClick()
+                                                                                  End Sub)
+                                                                End Sub)
+                         Menu(Function(p) p.Backupnube)
+                     End Sub
+        Ejecutar(Base, "INSERT INTO Rubros (Codigo, Rubro) VALUES (1,'Subido')")
+        BackUp(Function(f) f.Button1)
+        Ejecutar(Base, "UPDATE Rubros SET Rubro = 'Cambiado'")
+        BackUp(Function(f) f.Button2)
+        ' The copy from the cloud replaced Ventas.mdb itself: no second file beside it.
+        Assert.Equal({"Ventas.mdb"}, Directory.GetFiles(Datos).Select(Function(a) Path.GetFileName(a)).Where(Function(a) a.ToLowerInvariant() = "ventas.mdb"))
+        Assert.Equal("Subido", Valor(Base, "select Rubro from Rubros"))
     End Sub
 
 End Class

@@ -1,8 +1,10 @@
 ' Stand-in for the members of My.Computer.Network and My.Computer.FileSystem (the Visual Basic
 ' runtime) that Mono's runtime gets wrong: Network.DownloadFile/UploadFile with showUI:=True (a
 ' NullReferenceException in Mono's progress dialog) and FileSystem.CopyFile with a UIOption (Mono
-' treats it as a folder copy). They do the same transfer without the progress dialog. Every
-' other member the program calls is handed to the runtime's own objects. My.MyComputer is the
+' treats it as a folder copy). They do the same transfer without the progress dialog. Windows
+' folds the case of file names and this disk does not: the copies take a file that is here
+' under another case (ventas.mdb for Ventas.mdb) as Windows does. Every other
+' member the program calls is handed to the runtime's own objects. My.MyComputer is the
 ' program's own generated class, so PVentasNet.vbproj compiles this file into the program; the
 ' #If keeps it out of the stubs library, which globs this folder too.
 #If _MyType = "WindowsForms" Then
@@ -33,15 +35,15 @@ Namespace My
             ' Windows does this copy through the shell, which with OnlyErrorDialogs answers "Yes to
             ' all": an existing file is replaced (the callers replace the database this way).
             Public Sub CopyFile(sourceFileName As String, destinationFileName As String, showUI As UIOption)
-                IO.File.Copy(sourceFileName, destinationFileName, True)
+                IO.File.Copy(Existente(sourceFileName), Existente(destinationFileName), True)
             End Sub
 
             Public Sub CopyFile(sourceFileName As String, destinationFileName As String)
-                Real.CopyFile(sourceFileName, destinationFileName)
+                Real.CopyFile(Existente(sourceFileName), Existente(destinationFileName))
             End Sub
 
             Public Sub CopyFile(sourceFileName As String, destinationFileName As String, overwrite As Boolean)
-                Real.CopyFile(sourceFileName, destinationFileName, overwrite)
+                Real.CopyFile(Existente(sourceFileName), Existente(destinationFileName), overwrite)
             End Sub
 
             Public Sub CreateDirectory(directory As String)
@@ -70,6 +72,12 @@ Namespace My
                 End Get
             End Property
         End Class
+
+        ''' <summary>The file here whose name differs only in case, where none has the name as written.</summary>
+        Private Shared Function Existente(nombre As String) As String
+            Dim real = Global.System.Data.OleDb.JetSql.RutaReal(nombre)
+            Return If(Not IO.File.Exists(nombre) AndAlso IO.File.Exists(real), real, nombre)
+        End Function
 
     End Class
 
