@@ -120,7 +120,7 @@ Partial Class ABMArticulos
         ' ShowDialog refuses a form that is already visible or is an MDI child, so both are
         ' cleared first.
         ABMSecciones.Visible = False
-        ABMSecciones.MdiParent = Nothing
+        QuitarMdiParent(ABMSecciones)
         ABMSecciones.ShowDialog()
         ' Disposing the default instance makes the next access build a fresh catalog form.
         ABMSecciones.Dispose()
@@ -130,7 +130,7 @@ Partial Class ABMArticulos
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditRubro.Click
         ABMRubros.Visible = False
-        ABMRubros.MdiParent = Nothing
+        QuitarMdiParent(ABMRubros)
         ABMRubros.ShowDialog()
         ABMRubros.Dispose()
         CodigoRubro.Focus()
@@ -138,7 +138,7 @@ Partial Class ABMArticulos
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditMarca.Click
         ABMMarcas.Visible = False
-        ABMMarcas.MdiParent = Nothing
+        QuitarMdiParent(ABMMarcas)
         ABMMarcas.ShowDialog()
         ABMMarcas.Dispose()
         CodigoMarca.Focus()
@@ -146,7 +146,7 @@ Partial Class ABMArticulos
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditUnidad.Click
         ABMUnidades.Visible = False
-        ABMUnidades.MdiParent = Nothing
+        QuitarMdiParent(ABMUnidades)
         ABMUnidades.ShowDialog()
         ABMUnidades.Dispose()
         CodigoUnidad.Focus()
@@ -154,7 +154,7 @@ Partial Class ABMArticulos
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditEnvase.Click
         ABMEnvases.Visible = False
-        ABMEnvases.MdiParent = Nothing
+        QuitarMdiParent(ABMEnvases)
         ABMEnvases.ShowDialog()
         ABMEnvases.Dispose()
         CodigoEnvase.Focus()
@@ -162,7 +162,7 @@ Partial Class ABMArticulos
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditProveedor.Click
         ABMProveedores.Visible = False
-        ABMProveedores.MdiParent = Nothing
+        QuitarMdiParent(ABMProveedores)
         ABMProveedores.ShowDialog()
         ABMProveedores.Dispose()
         CodigoProveedor.Focus()

@@ -604,7 +604,7 @@ Partial Class CajaVentas
         LoginForm.Dispose()
 
         ABMClientes.Visible = False
-        ABMClientes.MdiParent = Nothing
+        QuitarMdiParent(ABMClientes)
         ABMClientes.ShowDialog()
 
         ABMClientes.Dispose()

@@ -174,6 +174,25 @@ Module InicioCarga
 
 #End Region
 
+#Region "Formularios"
+
+    ''' <summary>
+    ''' Takes a child form out of Principal, so that ShowDialog can show it. Mono's MDI window manager
+    ''' leaves its handlers on the form, and they fail once the form has no MDI parent (the first on
+    ''' ShowDialog's LocationChanged), so they are taken off first. Windows keeps no such manager.
+    ''' </summary>
+    Public Sub QuitarMdiParent(ByVal Formulario As Form)
+        Dim Gestor = GetType(Form).GetField("window_manager", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If Formulario.IsMdiChild And Gestor IsNot Nothing Then
+            For Each Evento In {"TextChanged", "SizeChanged", "LocationChanged", "VisibleChanged", "Closed"}
+                GetType(Form).GetEvent(Evento).RemoveEventHandler(Formulario, [Delegate].CreateDelegate(GetType(EventHandler), Gestor.GetValue(Formulario), If(Evento = "Closed", "FormClosed", "Form" & Evento & "Handler")))
+            Next
+        End If
+        Formulario.MdiParent = Nothing
+    End Sub
+
+#End Region
+
 #Region "Base de datos"
 
     ''' <summary>

@@ -51,7 +51,7 @@ Partial Public Class PagoCompras
         ' ShowDialog throws if the form is already visible or is an MDI child, so both are cleared
         ' first.
         ABMProveedores.Visible = False
-        ABMProveedores.MdiParent = Nothing
+        QuitarMdiParent(ABMProveedores)
         ABMProveedores.ShowDialog()
         ' A form shown modally is not disposed when it closes. Disposing it here means the default
         ' instance is recreated on the next use.

@@ -537,7 +537,7 @@ Partial Public Class PagoVentas
         ' ShowDialog throws on a form that is already visible or is an MDI child, so both are
         ' cleared first.
         ABMClientes.Visible = False
-        ABMClientes.MdiParent = Nothing
+        QuitarMdiParent(ABMClientes)
         ABMClientes.ShowDialog()
         ' Disposing makes the next opening build a fresh customer form.
         ABMClientes.Dispose()

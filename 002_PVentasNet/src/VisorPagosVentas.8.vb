@@ -252,7 +252,7 @@ Partial Public Class VisorPagosVentas
         If grdDataGridPagos.CurrentRow.Cells("CodTipoFactura").Value = 0 And CDbl(Clientes.Text) = 0 Then
             MsgBox("Ingrese los datos del cliente y luego Cierre el formulario y elija el cliente de la lista")
 
-            ABMClientes.MdiParent = Nothing
+            QuitarMdiParent(ABMClientes)
             ABMClientes.ShowDialog()
 
             Sel = 4

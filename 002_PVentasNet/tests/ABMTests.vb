@@ -283,4 +283,32 @@ Public Class ABMTests
         Assert.Contains("¡Debe completar los Campos Coloreados!", Pantalla.Mensajes)
         Assert.Equal("0", Leer("SELECT count(*) FROM Proveedores"))
     End Sub
+
+    <Fact>
+    Public Sub LosBotonesF9AbrenSuCatalogoComoDialogoYSeEligeLoAgregado()
+        Dim A = AbrirArticulos()
+        Pantalla.EnUi(Sub() A.cmdAdd.PerformClick())
+        For Each Catalogo In {Tuple.Create(A.EditSeccion, A.AddSeccion, A.CodigoSeccion, "2"), Tuple.Create(A.EditRubro, A.AddRubro, A.CodigoRubro, "3"), Tuple.Create(A.EditMarca, A.AddMarca, A.CodigoMarca, "3"),
+                              Tuple.Create(A.EditUnidad, A.AddUnidad, A.CodigoUnidad, "3"), Tuple.Create(A.EditEnvase, A.AddEnvase, A.CodigoEnvase, "3"), Tuple.Create(A.EditProveedor, A.AddProveedor, A.CodigoProveedor, "1")}
+            ' The catalogue, shown as a dialog, adds a row; (F8) then chooses it.
+            Pantalla.Contestar(Function(f)
+                                   Dim Ventana As Object = f
+                                   If Not f.Modal Or Not f.GetType().Name.StartsWith("ABM") Then Return False
+                                   Ventana.cmdAdd.PerformClick()
+                                   For Each Campo In Pantalla.Controles(f).Where(Function(c) c.Name Like "txtFields[1-5]")
+                                       Campo.Text = "Nuevo"
+                                   Next
+                                   Ventana.cmdUpdate.PerformClick()
+                                   Ventana.cmdClose.PerformClick()
+                                   Return True
+                               End Function)
+            Pantalla.EnUi(Sub() Catalogo.Item1.PerformClick())
+            Elegir("Nuevo")
+            Pantalla.EnUi(Sub() Catalogo.Item2.PerformClick())
+            Assert.Equal(Catalogo.Item4, Pantalla.EnUi(Function() Catalogo.Item3.Text))
+        Next
+        ' The menu still opens a catalogue inside the main window, with the new row.
+        Pantalla.EnUi(Sub() MyProject.Forms.Principal.ToolStripMenuItem4.PerformClick())
+        Assert.True(Pantalla.EnUi(Function() MyProject.Forms.ABMSecciones.IsMdiChild And MyProject.Forms.ABMSecciones.grdDataGrid.RowCount = 2))
+    End Sub
 End Class

@@ -228,4 +228,33 @@ Public Class CajaVentasTests
                           Assert.Null(f.ImagenPic.Image)
                       End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ClienteNuevoConElMasDeLaCajaYDelPago()
+        Arrancar()
+        Pantalla.EnUi(Sub() MySettings.Default.Nivel = 2)
+        Dim f = Abrir()
+        ' "+" opens the customer form as a dialog; the till then loads the customer added there.
+        AltaDeCliente("Ana")
+        Pantalla.EnUi(Sub() f.BeginInvoke(Sub()
+                                              f.CmdAdd.PerformClick()
+                                              f.CodigoCliente.Text = "1"
+                                              Evento(f.CodigoCliente, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                                          End Sub))
+        Pantalla.Esperar(Function() f.Cliente.Text = "Ana")
+        ' So does the payment's "+", and the sale is the new customer's.
+        Vender(Agua)
+        AltaDeCliente("Luis")
+        Pantalla.EnUi(Sub()
+                          Dim p = Abierta(Of PagoVentas)()
+                          p.BeginInvoke(Sub()
+                                            p.AgregarCliente.PerformClick()
+                                            p.CodigoCliente.Text = "2"
+                                            Tecla(p.CodigoCliente, Keys.Enter)
+                                        End Sub)
+                      End Sub)
+        Pantalla.Esperar(Function() Abierta(Of PagoVentas)().NombreCliente.Text = "Luis")
+        Pagar("100")
+        Assert.Equal(2L, Sql("select CodCliente from Pagos"))
+    End Sub
 End Class

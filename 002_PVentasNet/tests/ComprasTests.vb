@@ -316,4 +316,39 @@ Public Class ComprasTests
         Assert.Matches("Almacen - Marca - Yerba - Caja - 500 gr +1001", TextoImpreso(Desde, "Pedidos a Proveedores"))
     End Sub
 
+    <Fact>
+    Public Sub ProveedorNuevoConElMasDelPago()
+        ArrancarConArticulos()
+        Dim Caja = AbrirCompras()
+        Linea(Caja, "1001", "2")
+        Pantalla.Contestar(Of ItemSel)(Sub(s)
+                                           s.DataGrid1.CurrentCell = s.DataGrid1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "Cuenta Corriente").Cells(0)
+                                           Tecla(s.DataGrid1, Keys.Return)
+                                       End Sub)
+        ' "+" opens the supplier form as a dialog; the purchase goes on the account of the supplier added there.
+        Pantalla.Contestar(Function(f)
+                               Dim a = TryCast(f, ABMProveedores)
+                               If a Is Nothing OrElse Not a.Modal Then Return False
+                               a.cmdAdd.PerformClick()
+                               a.txtFields1.Text = "Mayorista Norte"
+                               a.txtFields2.Text = "Ana"
+                               a.txtFields3.Text = "Calle 3"
+                               a.txtFields4.Text = "Rosario"
+                               a.txtFields5.Text = "Santa Fe"
+                               a.cmdUpdate.PerformClick()
+                               a.cmdClose.PerformClick()
+                               Return True
+                           End Function)
+        Pantalla.Contestar(Of PagoCompras)(Sub(p) p.BeginInvoke(New Action(Sub()
+                                                                              p.cmdAdd.PerformClick()
+                                                                              p.JrBtnNet2.PerformClick()
+                                                                              Pulsar(p.TextBox1, ChrW(13))
+                                                                              p.TextBox4.Text = "8"
+                                                                              Pulsar(p.TextBox4, ChrW(13))
+                                                                              Tecla(p, Keys.F9)
+                                                                          End Sub)))
+        Pantalla.EnUi(Sub() Tecla(Caja, Keys.F9))
+        Assert.Equal("2|8", Valor("select CodTipoPago||'|'||CodProveedor from PagosProveedores"))
+        Assert.Equal(20D, CDec(Valor("select Saldo from Proveedores where Codigo=8")))
+    End Sub
 End Class

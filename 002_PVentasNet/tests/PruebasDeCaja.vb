@@ -110,4 +110,23 @@ Public MustInherit Class PruebasDeCaja
     Protected Function Abierta(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
     End Function
+
+    ' Answers the next customer form shown as a dialog (the "+" buttons) by adding the customer
+    ' Nombre, and closes it.
+    Protected Sub AltaDeCliente(ByVal Nombre As String)
+        Pantalla.Contestar(Function(f)
+                               Dim c = TryCast(f, ABMClientes)
+                               If c Is Nothing OrElse Not c.Modal Then Return False
+                               c.cmdAdd.PerformClick()
+                               c.Nombre.Text = Nombre
+                               c.Domicilio.Text = "Calle 3"
+                               c.Localidad.Text = "Rosario"
+                               c.Provincia.Text = "Santa Fe"
+                               c.Telefono.Text = "555"
+                               c.CondIVA.Text = "4"
+                               c.cmdUpdate.PerformClick()
+                               c.cmdClose.PerformClick()
+                               Return True
+                           End Function)
+    End Sub
 End Class

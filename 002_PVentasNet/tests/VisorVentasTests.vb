@@ -166,4 +166,20 @@ Public Class VisorVentasTests
         Assert.Equal("2:" & Agua & ";1:" & Agua, Lineas())
         Assert.Equal("Items: 2|Unidades: 2|Total: $200,00", Pantalla.EnUi(Function() d.JrBtnNet1.Texto & "|" & d.JrBtnNet2.Texto & "|" & d.JRBtnNet6.Texto))
     End Sub
+
+    <Fact>
+    Public Sub UnaVentaSinClientePasaALaCuentaDeUnClienteNuevo()
+        Arrancar()
+        Vender(Agua)
+        Pagar("100")
+        Dim v = AbrirVisor()
+        ' The customer form opens as a dialog; the customer added there is then chosen from the list.
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        AltaDeCliente("Ana")
+        ABMTests.Elegir("Ana")
+        Pulsar(v, v.Button11)
+        Pantalla.Esperar(Function() CLng(Sql("select CodTipoPago from Pagos")) = 2)
+        Assert.Equal("2:1", Sql("select CodTipoPago || ':' || CodCliente from Pagos"))
+        Assert.Equal(100D, CDec(Sql("select Saldo from Clientes where Codigo=1")))
+    End Sub
 End Class
