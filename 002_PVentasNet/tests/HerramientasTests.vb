@@ -429,6 +429,18 @@ Public Class HerramientasTests
         Assert.Equal(9.0, Valor("Select Stock from Articulos where CodBarras='779001'"))
     End Sub
 
+    ' Herramientas > Exportar/Importar: the interface of the stock import, opened on Archivo.
+    Private Function AbrirImportarStock(Archivo As String) As ImportarStock
+        Elegir(Function(p) p.ToolStripMenuItem6)
+        Dim f = Abierta(Of ExportarImportarPrecios)()
+        Pantalla.EnUi(Sub()
+                          f.nombrearchdown.Text = Archivo
+                          f.AbrirInterface.Checked = True
+                      End Sub)
+        Pulsar(f.Button2)
+        Return Abierta(Of ImportarStock)()
+    End Function
+
     <Fact>
     Public Sub ImportarStockSumaElPorcentajeDelStockNuevoUnaSolaVez()
         Arrancar()
@@ -446,14 +458,7 @@ Public Class HerramientasTests
         Ejecutar("UPDATE Articulos SET Stock=3, [Fecha Stock Nuevo]='2020-01-01 00:00:00' WHERE CodBarras='01'; " &
                  "UPDATE Articulos SET Stock=2, [Fecha Stock Nuevo]='2020-01-01 00:00:00' WHERE CodBarras='02'; " &
                  "UPDATE Articulos SET Stock=4 WHERE CodBarras='03'; DELETE FROM Articulos WHERE CodBarras IN ('04', '05')")
-        Elegir(Function(p) p.ToolStripMenuItem6)
-        Dim f = Abierta(Of ExportarImportarPrecios)()
-        Pantalla.EnUi(Sub()
-                          f.nombrearchdown.Text = Archivo
-                          f.AbrirInterface.Checked = True
-                      End Sub)
-        Pulsar(f.Button2)
-        Dim i = Abierta(Of ImportarStock)()
+        Dim i = AbrirImportarStock(Archivo)
         ' The articles with new stock are listed, ticked, with the part to import.
         Pantalla.EnUi(Sub()
                           i.PorcentajeStock.Value = 50
@@ -484,14 +489,7 @@ Public Class HerramientasTests
         Articulo("01", "Agua", 1, 8, Now)
         Dim Archivo = Path.Combine(Carpeta, "stock.mdb")
         File.Copy(Path.Combine(Carpeta, "Ventas.mdb"), Archivo)
-        Elegir(Function(p) p.ToolStripMenuItem6)
-        Dim f = Abierta(Of ExportarImportarPrecios)()
-        Pantalla.EnUi(Sub()
-                          f.nombrearchdown.Text = Archivo
-                          f.AbrirInterface.Checked = True
-                      End Sub)
-        Pulsar(f.Button2)
-        Dim i = Abierta(Of ImportarStock)()
+        Dim i = AbrirImportarStock(Archivo)
         ' The grid shows its seven columns, and prints the article with its code and new stock.
         Assert.Equal(7, Pantalla.EnUi(Function() i.DataGrid1.ColumnCount))
         Pantalla.Contestar(Function(d)
@@ -515,14 +513,7 @@ Public Class HerramientasTests
         Articulo("02", "Soda", 1, 8, Now, Proveedor:=6)
         Dim Archivo = Path.Combine(Carpeta, "stock.mdb")
         File.Copy(Path.Combine(Carpeta, "Ventas.mdb"), Archivo)
-        Elegir(Function(p) p.ToolStripMenuItem6)
-        Dim f = Abierta(Of ExportarImportarPrecios)()
-        Pantalla.EnUi(Sub()
-                          f.nombrearchdown.Text = Archivo
-                          f.AbrirInterface.Checked = True
-                      End Sub)
-        Pulsar(f.Button2)
-        Dim i = Abierta(Of ImportarStock)()
+        Dim i = AbrirImportarStock(Archivo)
         Pulsar(i.Button7)
         ' The supplier list: typing finds the supplier, Enter twice chooses it.
         Dim l = Abierta(Of ItemSel)()
