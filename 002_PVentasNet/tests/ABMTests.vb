@@ -246,7 +246,7 @@ Public Class ABMTests
                                                                                v.Close()
                                                                            End Sub))
         Pantalla.EnUi(Sub() P.Button1.PerformClick())
-        Dim Texto = New DirectoryInfo(Path.GetTempPath()).GetFiles("PVentasNet-*.xls").Where(Function(a) a.LastWriteTime >= Antes).Select(Function(a) File.ReadAllText(a.FullName)).Last(Function(t) t.Contains("<th>NroCompra</th>"))
+        Dim Texto = TextoExportado(Antes, "<th>NroCompra</th>")
         Assert.Matches("(?s)<td>9</td><td>C\.C\.</td><td>0</td><td>800</td>.*<td>Pago</td><td>Efectivo</td><td>800</td><td>0</td><td>-120[,.]25</td><td>679[,.]75</td>", Texto)
     End Sub
 

@@ -218,11 +218,7 @@ Public Class ArticulosYPreciosTests
         Global.PVentasNet.My.MySettings.Default.Impresora = New System.Drawing.Printing.PrinterSettings().PrinterName
         Menu(Function(p) p.ImprimirPreciosToolStripMenuItem)
         Dim f = Abierta(Of ImprimirPrecios)()
-        Pantalla.Contestar(Function(d)
-                               If d.GetType().Name <> "DialogForm" Then Return False
-                               d.DialogResult = DialogResult.OK
-                               Return True
-                           End Function)
+        Pantalla.ContestarImpresion()
         ' All ticked but Soda, and the catalogue printed.
         Dim Desde = DateTime.Now
         Pantalla.EnUi(Sub()

@@ -492,11 +492,7 @@ Public Class HerramientasTests
         Dim i = AbrirImportarStock(Archivo)
         ' The grid shows its seven columns, and prints the article with its code and new stock.
         Assert.Equal(7, Pantalla.EnUi(Function() i.DataGrid1.ColumnCount))
-        Pantalla.Contestar(Function(d)
-                               If d.GetType().Name <> "DialogForm" Then Return False
-                               d.DialogResult = DialogResult.OK
-                               Return True
-                           End Function)
+        Pantalla.ContestarImpresion()
         Dim Desde = DateTime.Now
         Pulsar(i.Button6)
         Assert.Matches("agua - botella - 500 ml +01 +8", TextoImpreso(Desde, "Listado de Artículos nuevos"))

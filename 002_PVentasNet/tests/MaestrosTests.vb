@@ -180,7 +180,7 @@ Public Class MaestrosTests
                                                                             v.Close()
                                                                         End Sub))
         Pantalla.EnUi(Sub() f.Button1.PerformClick())
-        Dim Texto = New IO.DirectoryInfo(IO.Path.GetTempPath()).GetFiles("PVentasNet-*.xls").Where(Function(a) a.LastWriteTime >= Antes).Select(Function(a) IO.File.ReadAllText(a.FullName)).Last(Function(t) t.Contains("<th>NroCompra</th>"))
+        Dim Texto = TextoExportado(Antes, "<th>NroCompra</th>")
         Assert.Matches("(?s)<td>5</td><td>C\.C\.</td><td>0</td><td>1000</td>.*<td>Pago</td><td>Efectivo</td><td>1000</td><td>0</td><td>-300[,.]5</td><td>699[,.]5</td>.*<td>6</td><td>C\.C\.</td><td>0</td><td>500</td>", Texto)
     End Sub
 

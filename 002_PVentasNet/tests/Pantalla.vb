@@ -95,6 +95,11 @@ Friend Module Pantalla
         Return Texto
     End Function
 
+    ''' <summary>The newest sheet exported (Exportar a Excel) since Desde that holds Esperado.</summary>
+    Public Function TextoExportado(ByVal Desde As DateTime, ByVal Esperado As String) As String
+        Return New DirectoryInfo(Path.GetTempPath()).GetFiles("PVentasNet-*.xls").Where(Function(a) a.LastWriteTime >= Desde).Select(Function(a) File.ReadAllText(a.FullName)).Last(Function(t) t.Contains(Esperado))
+    End Function
+
     ''' <summary>The text of a PDF, through Ghostscript (which cups-pdf itself needs).</summary>
     Public Function TextoDePdf(Archivo As String) As String
         Dim Gs As New Process With {.StartInfo = New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite -sOutputFile=- """ & Archivo & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}}
@@ -170,6 +175,15 @@ Friend Module Pantalla
                       If Not EsMensaje(f) Then Return False
                       Mensajes.Add(TextoMensaje(f))
                       f.DialogResult = resultado
+                      Return True
+                  End Function)
+    End Sub
+
+    ''' <summary>Answers the next dialog of Windows Forms itself (the print dialog) with OK.</summary>
+    Public Sub ContestarImpresion()
+        Contestar(Function(f)
+                      If f.GetType().Name <> "DialogForm" Then Return False
+                      f.DialogResult = DialogResult.OK
                       Return True
                   End Function)
     End Sub

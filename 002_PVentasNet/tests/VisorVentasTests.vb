@@ -135,7 +135,7 @@ Public Class VisorVentasTests
         Dim Antes = DateTime.Now.AddSeconds(-1)
         Pantalla.EnUi(Sub() v.ExportarAExcel.PerformClick())
         ' The newest spreadsheet holding this grid's columns: the sale's row, with its payment type and document.
-        Dim Texto = New DirectoryInfo(Path.GetTempPath()).GetFiles("PVentasNet-*.xls").Where(Function(a) a.LastWriteTime >= Antes).Select(Function(a) File.ReadAllText(a.FullName)).Last(Function(t) t.Contains("<th>CodVenta</th>"))
+        Dim Texto = TextoExportado(Antes, "<th>CodVenta</th>")
         Assert.Contains("<td>150</td><td>50</td>", Texto)
         Assert.Contains("<td>Efectivo</td><td>Ticket</td></tr>", Texto)
     End Sub
