@@ -288,7 +288,7 @@ Partial Public Class PagoVentas
             If Tpago(u) > 0 Then
 
 
-                Respuesta = AxPrinterFiscal1.SendInvoicePayment(TpagoCadena(u), CStr(Pagos(u) * 100).ToString().Replace(",", ""), "T")
+                Respuesta = AxPrinterFiscal1.SendInvoicePayment(TpagoCadena(u), Format(Pagos(u), "#.00").Replace(",", ""), "T")
             End If
         Next
 

@@ -126,18 +126,18 @@ Public Class VentasTests
         ' Then an Epson printer and a Factura B to customer 5.
         Sql("UPDATE ConfiguracionCaja SET Impresora=1 WHERE NroCaja=1")
         Vender(Agua)
-        Pagar("100", Sub(f)
-                         f.ComboDoc.Text = "Factura B"
-                         f.CodigoCliente.Text = "5"
-                         Tecla(f.CodigoCliente, Keys.Enter)
-                     End Sub)
+        Pagar("100,50", Sub(f)
+                            f.ComboDoc.Text = "Factura B"
+                            f.CodigoCliente.Text = "5"
+                            Tecla(f.CodigoCliente, Keys.Enter)
+                        End Sub)
         Assert.Equal("1:84:1;2:2:2", Sql("select group_concat(CodVenta || ':' || CodTipoFactura || ':' || NroTicket, ';') from (select * from Pagos order by CodVenta)"))
         Dim Log = LogFiscal()
         Assert.Contains("HASAR ImprimirItem bebidas marca agua b 1 100 21 0", Log)
         Assert.Contains("HASAR CerrarComprobanteFiscal 1 1", Log)
         Assert.Contains(Log, Function(l) l.StartsWith("Epson OpenInvoice T C B 1 ") AndAlso l.Contains("Juan") AndAlso l.Contains("20-2-2"))
         Assert.Contains("Epson SendInvoiceItem Bebidas Marca Agua B 1000 10000 2100 M 1 0    0 0", Log)
-        Assert.Contains("Epson SendInvoicePayment Efectivo 10000 T", Log)
+        Assert.Contains("Epson SendInvoicePayment Efectivo 10050 T", Log)
         Assert.Contains("Epson CloseInvoice T B FINAL 2", Log)
     End Sub
 
