@@ -274,14 +274,14 @@ Partial Public Class PagoVentas
         Next I
 
         If Recargo > 0 Then
-            Respuesta = AxPrinterFiscal1.SendInvoicePayment("Recargo...", CStr(Recargo * 100).ToString().Replace(",", ""), "R")
+            Respuesta = AxPrinterFiscal1.SendInvoicePayment("Recargo...", Format(Recargo, "#.00").Replace(",", ""), "R")
         End If
         If Bonificacion > 0 Then
-            Respuesta = AxPrinterFiscal1.SendInvoicePayment("Bonificacion...", CStr(Bonificacion * 100).ToString().Replace(",", ""), "T")
+            Respuesta = AxPrinterFiscal1.SendInvoicePayment("Bonificacion...", Format(Bonificacion, "#.00").Replace(",", ""), "T")
         End If
 
         If DevEnv > 0 Then
-            Respuesta = AxPrinterFiscal1.SendInvoicePayment("Dev.Envases...", CStr(DevEnv * 100).ToString().Replace(",", ""), "D")
+            Respuesta = AxPrinterFiscal1.SendInvoicePayment("Dev.Envases...", Format(DevEnv, "#.00").Replace(",", ""), "D")
         End If
 
         For u As Byte = 0 To 2

@@ -127,6 +127,9 @@ Public Class VentasTests
         Sql("UPDATE ConfiguracionCaja SET Impresora=1 WHERE NroCaja=1")
         Vender(Agua)
         Pagar("100,50", Sub(f)
+                            Tecla(f, Keys.R)
+                            f.RecargoVenta.Text = "0,50"
+                            Tecla(f.RecargoVenta, Keys.Enter)
                             f.ComboDoc.Text = "Factura B"
                             f.CodigoCliente.Text = "5"
                             Tecla(f.CodigoCliente, Keys.Enter)
@@ -137,6 +140,7 @@ Public Class VentasTests
         Assert.Contains("HASAR CerrarComprobanteFiscal 1 1", Log)
         Assert.Contains(Log, Function(l) l.StartsWith("Epson OpenInvoice T C B 1 ") AndAlso l.Contains("Juan") AndAlso l.Contains("20-2-2"))
         Assert.Contains("Epson SendInvoiceItem Bebidas Marca Agua B 1000 10000 2100 M 1 0    0 0", Log)
+        Assert.Contains("Epson SendInvoicePayment Recargo... 50 R", Log)
         Assert.Contains("Epson SendInvoicePayment Efectivo 10050 T", Log)
         Assert.Contains("Epson CloseInvoice T B FINAL 2", Log)
     End Sub
