@@ -114,13 +114,16 @@ Public Class ConfiguracionTests
             Assert.Equal("Almacén Sol", GetSetting("PVentasNet", "PV", "Logo"))
             ' The next start reads the logo back.
             Ajustes.Logo = ""
+            Ajustes.SeleccionLogo = False
             Pantalla.Arrancar(reinicio:=True)
+            ' A new process builds the form anew.
+            Pantalla.EnUi(Sub() MyProject.Forms.ConfiguracionLogo = Nothing)
             Assert.Equal("Almacén Sol", Ajustes.Logo)
             Assert.True(Ajustes.MarcadeAgua)
         Finally
             ' Opened again it shows the image with "Usar Imagen"; then all is cleared.
             Pantalla.Contestar(Of ConfiguracionLogo)(Sub(f)
-                                                         ConImagen = f.RadioButton2.Checked AndAlso f.ImagenPic.Image IsNot Nothing
+                                                         ConImagen = f.RadioButton2.Checked AndAlso f.ImagenPic.Image IsNot Nothing AndAlso Ajustes.SeleccionLogo
                                                          f.MarcadeAgua.Checked = False
                                                          f.Button3.PerformClick()
                                                          f.Button4.PerformClick()
