@@ -77,7 +77,7 @@ Friend Class GenerarCodigoEan
             ' posic is how many leading digits are passed to formarCodBarras: 7 for 8-digit codes
             ' and 12 for 13-digit codes. The other methods read logitudCodigoBarras to know the
             ' bar count.
-            codigoBarrasF = formarCodBarras(txtCodigoBarras.Text.Remove(posic))
+            codigoBarrasF = formarCodBarras(txtCodigoBarras.Text.Substring(0, posic))
             txtCodigoBarras.Text = codigoBarrasF
             dibujarCodigoBarras(Grafico, 0, 0, True, Alto.Value, 15, 0)
             If CConf.Checked = True Then

@@ -385,6 +385,9 @@ Public Class ArticulosYPreciosTests
                                                                 End Function)
         Assert.Equal(95, Modulos("779123456789"))
         Assert.Equal(67, Modulos("59012344"))
+        ' A 7-digit code gets its check digit, as a 12-digit one does.
+        Assert.Equal(67, Modulos("5901234"))
+        Assert.Equal("59012344", Pantalla.EnUi(Function() f.txtCodigoBarras.Text))
         ' Guardar writes the picture into the program's folder.
         Pantalla.EnUi(Sub() f.Button1.PerformClick())
         Assert.True(File.Exists(Path.Combine(Pantalla.EnUi(Function() MyProject.Application.Info.DirectoryPath), "EAN-59012344.bmp")))
