@@ -375,7 +375,7 @@ ManejoError:
         memoryimage = Graphics.FromImage(bm)
         ' CopyFromScreen reads whatever is on screen in that rectangle, so the picture box must be
         ' visible and uncovered when this runs.
-        memoryimage.CopyFromScreen(Principal.Location.X + Location.X + imgEAN.Location.X + 15, Principal.Location.Y + Location.Y + imgEAN.Location.Y + 85 + IIf(Me.WindowState = FormWindowState.Maximized, 20, 0), 0, 0, imgEAN.Size)
+        memoryimage.CopyFromScreen(imgEAN.PointToScreen(Point.Empty), Point.Empty, imgEAN.Size)
         Me.imgEAN.Image = bm
         Clipboard.SetDataObject(imgEAN.Image)
     End Sub

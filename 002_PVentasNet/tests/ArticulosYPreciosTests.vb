@@ -388,9 +388,12 @@ Public Class ArticulosYPreciosTests
         ' A 7-digit code gets its check digit, as a 12-digit one does.
         Assert.Equal(67, Modulos("5901234"))
         Assert.Equal("59012344", Pantalla.EnUi(Function() f.txtCodigoBarras.Text))
-        ' Guardar writes the picture into the program's folder.
+        ' Guardar writes the picture into the program's folder, as drawn inside the box's border.
+        Dim Dibujo = Pantalla.EnUi(Function() New Drawing.Bitmap(f.imgEAN.Image))
         Pantalla.EnUi(Sub() f.Button1.PerformClick())
-        Assert.True(File.Exists(Path.Combine(Pantalla.EnUi(Function() MyProject.Application.Info.DirectoryPath), "EAN-59012344.bmp")))
+        Using Guardada As New Drawing.Bitmap(Path.Combine(Pantalla.EnUi(Function() MyProject.Application.Info.DirectoryPath), "EAN-59012344.bmp"))
+            Assert.True(Enumerable.Range(0, Dibujo.Width - 4).All(Function(x) Enumerable.Range(0, Dibujo.Height - 4).All(Function(y) Guardada.GetPixel(x, y) = Dibujo.GetPixel(x, y))))
+        End Using
     End Sub
 
 End Class
