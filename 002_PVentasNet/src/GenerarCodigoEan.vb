@@ -77,7 +77,7 @@ Friend Class GenerarCodigoEan
             ' posic is how many leading digits are passed to formarCodBarras: 7 for 8-digit codes
             ' and 12 for 13-digit codes. The other methods read logitudCodigoBarras to know the
             ' bar count.
-            codigoBarrasF = formarCodBarras(txtCodigoBarras.Text.Remove(posic))
+            codigoBarrasF = formarCodBarras(txtCodigoBarras.Text.Substring(0, posic))
             txtCodigoBarras.Text = codigoBarrasF
             dibujarCodigoBarras(Grafico, 0, 0, True, Alto.Value, 15, 0)
             If CConf.Checked = True Then
@@ -375,7 +375,7 @@ ManejoError:
         memoryimage = Graphics.FromImage(bm)
         ' CopyFromScreen reads whatever is on screen in that rectangle, so the picture box must be
         ' visible and uncovered when this runs.
-        memoryimage.CopyFromScreen(Principal.Location.X + Location.X + imgEAN.Location.X + 15, Principal.Location.Y + Location.Y + imgEAN.Location.Y + 85 + IIf(Me.WindowState = FormWindowState.Maximized, 20, 0), 0, 0, imgEAN.Size)
+        memoryimage.CopyFromScreen(imgEAN.PointToScreen(Point.Empty), Point.Empty, imgEAN.Size)
         Me.imgEAN.Image = bm
         Clipboard.SetDataObject(imgEAN.Image)
     End Sub
