@@ -277,7 +277,9 @@ Public Class CajaVentasTests
         Arrancar()
         Pantalla.EnUi(Sub() MySettings.Default.Nivel = 2)
         Dim f = Abrir()
-        ' "+" opens the customer form as a dialog; the till then loads the customer added there.
+        ' "+" opens the customer form as a dialog; the till then loads the customer added there. A
+        ' click at its middle falls on it, not on the price list that the code places beside it.
+        Assert.Same(f.CmdAdd, Pantalla.EnUi(Function() f.PanelCliente.GetChildAtPoint(f.CmdAdd.Location + New Drawing.Size(f.CmdAdd.Width \ 2, f.CmdAdd.Height \ 2))))
         AltaDeCliente("Ana")
         Pantalla.EnUi(Sub() f.BeginInvoke(Sub()
                                               f.CmdAdd.PerformClick()
