@@ -207,9 +207,9 @@ Public Class VisorPagosProveedores
         Try
             Dim fd1 As DateTime = New DateTime(Fecha1.Value.Year, Fecha1.Value.Month, Fecha1.Value.Day, Hora1.Value.Hour, Hora1.Value.Minute, Hora1.Value.Second)
             Dim fd2 As DateTime = New DateTime(Fecha2.Value.Year, Fecha2.Value.Month, Fecha2.Value.Day, Hora2.Value.Hour, Hora2.Value.Minute, Hora2.Value.Second)
-            ' Only purchases with CodTipoPago 5 go into the statement, labelled 'C.C.'. Their
+            ' Only purchases on account (CodTipoPago 2) go into the statement, labelled 'C.C.'. Their
             ' SaldoAnterior and SaldoFinal are 0 in the query and are worked out while printing.
-            Cadena = " and (PagosProveedores.CodTipoPago = 5)" +
+            Cadena = " and (PagosProveedores.CodTipoPago = 2)" +
                      IIf(Proveedores.Text = "", "", " and (PagosProveedores.CodProveedor = " & Val(Proveedores.Text) & ")")
             Dim Consulta As String = "Select Fecha, CodCompra as NroCompra, 'C.C.' as TipoPago, 0 as SaldoAnterior, (Pago-Vuelto) as pago, 0 as SaldoFinal, PagosProveedores.Observaciones as Nota " &
                                      "from ((PagosProveedores Left join TiposDePagos on PagosProveedores.CodTipoPago=TiposDePagos.Codigo) left join Documentos on PagosProveedores.CodTipoFactura=Documentos.Codigo)  where " &
@@ -692,7 +692,7 @@ Public Class VisorPagosProveedores
 
             Dim fd1 As DateTime = New DateTime(Fecha1.Value.Year, Fecha1.Value.Month, Fecha1.Value.Day, Hora1.Value.Hour, Hora1.Value.Minute, Hora1.Value.Second)
             Dim fd2 As DateTime = New DateTime(Fecha2.Value.Year, Fecha2.Value.Month, Fecha2.Value.Day, Hora2.Value.Hour, Hora2.Value.Minute, Hora2.Value.Second)
-            Cadena = " and (PagosProveedores.CodTipoPago = 5)" +
+            Cadena = " and (PagosProveedores.CodTipoPago = 2)" +
                      IIf(Proveedores.Text = "", "", " and (PagosProveedores.CodProveedor = " & Val(Proveedores.Text) & ")")
             ' Unlike the printed statement, purchases and payments get separate Compra and Pago
             ' columns, payments are negated, and no running balance is computed: purchase rows

@@ -234,6 +234,8 @@ Public Class ComprasTests
     Public Sub PagoDeUnaDeudaYSusPagos()
         ArrancarConArticulos()
         Ejecutar("INSERT INTO PagosDeudasProveedores (CodProveedor, FechaPago, Pago, SaldoAnterior, SaldoFinal, NroCaja) VALUES (7, '2020-03-01 10:00:00', 50, 150, 100, 1)")
+        ' Two purchases on account (type 2, as Pago Compras stores them) before that payment, and one in cash.
+        Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, CodTipoPago, Pago, Vuelto, CodProveedor) VALUES (3, '2020-02-01 10:00:00', 2, 100.75, 0, 7), (4, '2020-02-15 10:00:00', 2, 49.25, 0, 7), (5, '2020-02-20 10:00:00', 1, 30, 0, 7)")
         Dim Desde = DateTime.Now.AddSeconds(-1)
         Pantalla.EnUi(Sub() MyProject.Forms.Principal.DeudasProveedoresToolStripMenuItem.PerformClick())
         Dim Deudas As DeudasProveedores = Pantalla.EnUi(Function() MyProject.Forms.DeudasProveedores)
@@ -260,6 +262,11 @@ Public Class ComprasTests
                           Pagos.Button1.PerformClick()
                       End Sub)
         Assert.Equal("Pagos: 2", Pantalla.EnUi(Function() Pagos.JrBtnNet2.Texto))
+        ' Exportar Informe a Excel: the purchases on account and the payments by date, down to the supplier's balance.
+        Pantalla.EnUi(Sub() Pagos.Button6.PerformClick())
+        Dim Estado = TextoExportado(Desde, "<th>NroCompra</th>")
+        Assert.Matches("(?s)<td>3</td><td>C\.C\.</td><td>0</td><td>100[,.]75</td>.*<td>4</td><td>C\.C\.</td><td>0</td><td>49[,.]25</td>.*<td>Pago</td><td></td><td>150</td><td>0</td><td>-50</td><td>100</td>.*<td>Pago</td><td>Efectivo</td><td>100</td><td>0</td><td>-27[,.]5</td><td>72[,.]5</td>", Estado)
+        Assert.DoesNotContain("<td>5</td>", Estado)
         ' The receipt went to the PDF printer, with the amount paid.
         Dim Recibo = TextoImpreso(Desde, "Nombre: Distribuidora")
         Assert.Matches("Pago Cuenta .*Efectivo +27,5", Recibo)
