@@ -710,9 +710,9 @@ Public Class ExportarImportarPrecios
                 End If
 
 
-                dbConnection.Close()
                 dbConnection3.Close()
             End If
+            dbConnection.Close()
             ProgressBar1.Value = 200
             Label2.Text = "Datos Copiados..."
             Application.DoEvents()

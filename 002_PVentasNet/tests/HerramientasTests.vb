@@ -427,6 +427,19 @@ Public Class HerramientasTests
         Assert.Equal("Agua", Valor("Select Descripcion from Articulos where CodBarras='779001'"))
         Assert.Equal("Bebidas", Valor("Select Rubro from Rubros"))
         Assert.Equal(9.0, Valor("Select Stock from Articulos where CodBarras='779001'"))
+        ' Importar stock Total twice, each bringing back the file's stock, then Exportar again.
+        Pantalla.EnUi(Sub() f.importar.Checked = True)
+        For Each Vez In {1, 2}
+            Ejecutar("UPDATE Articulos SET Stock=3")
+            Pantalla.Mensajes.Clear()
+            Pantalla.ContestarMensaje(DialogResult.OK)
+            Pantalla.ContestarMensaje(DialogResult.Yes)
+            Pulsar(f.Button2)
+            Mensaje("¡Datos Incorporados a la Base de Datos con Éxito!")
+            Assert.Equal(10.0, Valor("Select Stock from Articulos where CodBarras='779001'"))
+        Next
+        Pulsar(f.Button1)
+        Mensaje("Archivo Copiado a: " & Archivo)
     End Sub
 
     ' Herramientas > Exportar/Importar: the interface of the stock import, opened on Archivo.
