@@ -232,7 +232,7 @@ Public Class ABMTests
     <Fact>
     Public Sub EstadoDeCuentaDelProveedorSeExporta()
         Proveedor(1, "Distribuidora Sur")
-        Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, CodTipoPago, Pago, Vuelto, CodProveedor) VALUES (9, '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 10:00:00', 5, 800, 0, 1)",
+        Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, CodTipoPago, Pago, Vuelto, CodProveedor) VALUES (9, '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 10:00:00', 2, 800, 0, 1)",
                  "INSERT INTO PagosDeudasProveedores (CodProveedor, FechaPago, Pago, SaldoAnterior, SaldoFinal, TipoPago) VALUES (1, '" & Now.ToString("yyyy-MM-dd") & " 00:00:01', 120.25, 800, 679.75, 'Efectivo')")
         Dim P = AbrirProveedores()
         Pantalla.EnUi(Sub()
