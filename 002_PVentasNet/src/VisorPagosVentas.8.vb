@@ -252,8 +252,10 @@ Partial Public Class VisorPagosVentas
         If grdDataGridPagos.CurrentRow.Cells("CodTipoFactura").Value = 0 And CDbl(Clientes.Text) = 0 Then
             MsgBox("Ingrese los datos del cliente y luego Cierre el formulario y elija el cliente de la lista")
 
+            ABMClientes.Visible = False
             QuitarMdiParent(ABMClientes)
             ABMClientes.ShowDialog()
+            ABMClientes.Dispose()
 
             Sel = 4
             ItemSel.ShowDialog()

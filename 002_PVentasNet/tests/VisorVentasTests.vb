@@ -172,14 +172,27 @@ Public Class VisorVentasTests
         Arrancar()
         Vender(Agua)
         Pagar("100")
+        ' The customer form is open from the menu too.
+        Menu(Function(p) p.Clientes)
+        Pantalla.Esperar(Function() Abierta(Of ABMClientes)() IsNot Nothing)
         Dim v = AbrirVisor()
-        ' The customer form opens as a dialog; the customer added there is then chosen from the list.
+        ' The customer form opens as a dialog, where Enter in a field moves on while adding (so the
+        ' Agregar of AltaDeCliente does nothing); the customer added there is then chosen from the list.
         Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pulsar(v, v.Button11)
+        Pantalla.Esperar(Function() If(Abierta(Of ABMClientes)()?.Modal, False))
+        Pantalla.EnUi(Sub()
+                          Dim c = Abierta(Of ABMClientes)()
+                          c.cmdAdd.PerformClick()
+                          Tecla(c.CondIVA, Keys.Enter)
+                      End Sub)
         AltaDeCliente("Ana")
         ABMTests.Elegir("Ana")
-        Pulsar(v, v.Button11)
         Pantalla.Esperar(Function() CLng(Sql("select CodTipoPago from Pagos")) = 2)
         Assert.Equal("2:1", Sql("select CodTipoPago || ':' || CodCliente from Pagos"))
         Assert.Equal(100D, CDec(Sql("select Saldo from Clientes where Codigo=1")))
+        ' The menu opens the customer form again.
+        Menu(Function(p) p.Clientes)
+        Pantalla.Esperar(Function() Abierta(Of ABMClientes)() IsNot Nothing)
     End Sub
 End Class
