@@ -307,6 +307,9 @@ Partial Friend Class ABMArticulos
             Res = vali.ValidaDbPesos(Costo)
             If (ModoEdicion) Then
                 If Not (Costo.Text = "") Then
+                    If (PorcentajeIVA.Text = "") Then
+                        PorcentajeIVA.Text = 0
+                    End If
                     If (PorcentajeUtilidad.Text = "") Then
                         ' Empty margins become 0 so CDec has a number to convert.
                         PorcentajeUtilidad.Text = 0
