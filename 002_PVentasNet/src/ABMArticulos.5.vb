@@ -5,14 +5,14 @@ Partial Friend Class ABMArticulos
 
     Private Sub TxtFields15_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PrecioFactura.KeyDown
         Teclas(15, CShort(e.KeyCode))
-        ' Only Enter (key code 13) recalculates, and only in edit mode with a cost entered. Teclas
-        ' above still runs for every key.
-        If e.KeyCode = 13 And ModoEdicion And Costo.Text <> "" Then
+        ' Only Enter (key code 13) recalculates, and only in edit mode with a nonzero cost, a price
+        ' and, when VAT applies, an IVA entered. Teclas above still runs for every key.
+        If e.KeyCode = 13 AndAlso ModoEdicion AndAlso Costo.Text <> "" AndAlso PrecioFactura.Text <> "" AndAlso CDec(Costo.Text) <> 0 AndAlso (SinIVA.Checked OrElse PorcentajeIVA.Text <> "") Then
             If SinIVA.Checked = True Then
 
 
                 ' Without VAT the margin is the plain markup over cost. With cost 100 and price
-                ' 130 the margin is 30.000. A cost of zero makes the decimal division throw.
+                ' 130 the margin is 30.000. A cost of zero never reaches this division.
                 PorcentajeUtilidad.Text = Format(((CDec(PrecioFactura.Text) / CDec(Costo.Text)) * 100 - 100), ("0.000"))
 
             Else
@@ -187,12 +187,16 @@ Partial Friend Class ABMArticulos
 
                 Dim Files() As String = CType(e.Data.GetData(DataFormats.FileDrop), String())
                 StreamFoto = New FileStream(Files(0), FileMode.Open)
-
-                BitMap1 = New Bitmap(StreamFoto)
-                ' Zoom is set only for dropped files, so the whole image fits the box.
-                ImagenPic.SizeMode = PictureBoxSizeMode.Zoom
-                ImagenPic.Image = BitMap1
-                StreamFoto.Dispose()
+                Try
+                    Using Original As New Bitmap(StreamFoto)
+                        BitMap1 = New Bitmap(Original)
+                    End Using
+                    ' Zoom is set only for dropped files, so the whole image fits the box.
+                    ImagenPic.SizeMode = PictureBoxSizeMode.Zoom
+                    ImagenPic.Image = BitMap1
+                Finally
+                    StreamFoto.Dispose()
+                End Try
             End If
 
         Catch Ex As Exception
@@ -249,7 +253,7 @@ Partial Friend Class ABMArticulos
     End Sub
 
     Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles AddSeccion.Click
-        If AddRubro.Enabled = False Then Return
+        If AddSeccion.Enabled = False Then Return
         Sel = 17
         ItemSel.ShowDialog()
         ItemSel.Dispose()

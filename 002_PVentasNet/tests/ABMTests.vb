@@ -275,6 +275,20 @@ Public Class ABMTests
     End Sub
 
     <Fact>
+    Public Sub EnterEnElPrecioConCostoCeroNoRompeElFormulario()
+        Dim A = AbrirArticulos()
+        Pantalla.EnUi(Sub()
+                          A.cmdAdd.PerformClick()
+                          A.SinIVA.Checked = True
+                          A.Costo.Text = "0"
+                          A.PrecioFactura.Text = "10"
+                          ' Enter in the price turns it back into a margin, which a zero cost can't give.
+                          Evento(A.PrecioFactura, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                          Assert.True(A.cmdUpdate.Visible And Not A.CodigoBarras.ReadOnly)
+                      End Sub)
+    End Sub
+
+    <Fact>
     Public Sub UnCampoObligatorioVacioNoSeGuarda()
         Articulo("7790001", "Aceite girasol")
         Dim A = AbrirArticulos()
