@@ -87,7 +87,7 @@ Partial Class ABMArticulos
     End Sub
 
     Private Sub TextBox7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FechaCaducidad.TextChanged
-        Res = vali.ValidaFe(StockPedido)
+        Res = vali.ValidaFe(FechaCaducidad)
     End Sub
 
     Private Sub FechaPedidoMask_MaskInputRejected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles FechaPedidoMask.MaskInputRejected
@@ -220,8 +220,9 @@ Partial Class ABMArticulos
 
     Private Sub PrecioFactura2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PrecioFactura2.KeyDown
         Teclas(15, e.KeyCode)
-        ' Enter turns a typed price back into a margin, but only in edit mode with a cost present.
-        If e.KeyCode = Keys.Enter And ModoEdicion = True And Costo.Text <> "" Then
+        ' Enter turns a typed price back into a margin, but only in edit mode with a nonzero cost,
+        ' a numeric price and, when VAT applies, an IVA entered.
+        If e.KeyCode = Keys.Enter And ModoEdicion = True And Costo.Text <> "" And IsNumeric(PrecioFactura2.Text) AndAlso CDec(Costo.Text) <> 0 AndAlso (SinIVA.Checked OrElse PorcentajeIVA.Text <> "") Then
             If SinIVA.Checked Then
                 ' This inverts the plain markup: price 130, cost 100 gives 30.000. The margin is
                 ' kept to three decimals.
@@ -268,7 +269,7 @@ Partial Class ABMArticulos
     Private Sub PrecioFactura3_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PrecioFactura3.KeyDown
         Teclas(15, e.KeyCode)
         ' This mirrors the second-price handler for price three.
-        If e.KeyCode = Keys.Enter And ModoEdicion = True And Costo.Text <> "" Then
+        If e.KeyCode = Keys.Enter And ModoEdicion = True And Costo.Text <> "" And IsNumeric(PrecioFactura3.Text) AndAlso CDec(Costo.Text) <> 0 AndAlso (SinIVA.Checked OrElse PorcentajeIVA.Text <> "") Then
             If SinIVA.Checked Then
                 ' Same inversion as for price two: price 130 on cost 100 gives a margin of 30.000.
                 PorcentajeUtilidad3.Text = Format(CDec(PrecioFactura3.Text) / CDec(Costo.Text) * 100 - 100, "0.000")
