@@ -120,6 +120,7 @@ Partial Friend Class ABMClientes
             ABMSel = 0
             ' Closes the shared connection in case a failed write left it open.
             dbConnection.Close()
+            TCodigo.ReadOnly = True
             cmdPago.Visible = True
             cmdAdd.Visible = True
             cmdModif.Visible = True
@@ -321,6 +322,7 @@ Partial Friend Class ABMClientes
                     Catch ex As Exception
                         dbConnection.Close()
                         MsgBox(ex.Message)
+                        Exit Sub
                     End Try
 
                     Try
@@ -355,6 +357,7 @@ Partial Friend Class ABMClientes
             ' saved.
             ABMSel = 0
             ModoEdicion = False
+            TCodigo.ReadOnly = True
             cmdPago.Visible = True
             cmdAdd.Visible = True
             cmdModif.Visible = True
@@ -452,7 +455,7 @@ Partial Friend Class ABMClientes
                                 ' The ticket prints only when PuertoUSB is set; otherwise nothing
                                 ' happens and no message is shown.
                                 If My.Settings.PuertoUSB Then
-                                    ImprimirFacturaA.DefaultPageSettings.Landscape = My.Settings.Apaisada
+                                    ImprimirTicket.DefaultPageSettings.Landscape = My.Settings.Apaisada
                                     ImprimirTicket.PrinterSettings.PrinterName = My.Settings.ImpresoraTickets
                                     ImprimirTicket.Print()
                                 End If
