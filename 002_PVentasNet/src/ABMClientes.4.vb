@@ -97,7 +97,7 @@ Partial Class ABMClientes
                     ' Setting CondIVA fires its TextChanged handler, which fills Label10 with the
                     ' tax condition description.
                     CondIVA.Text = .Item(6).ToString
-                    NroIngBrutos.Text = .Item(7)
+                    NroIngBrutos.Text = .Item(7).ToString
                     NroCuit.Text = .Item(8).ToString
                     LimiteCredito.Text = Format(.Item(9), "C" & D)
                     Saldo.Text = Format(.Item(10), "C" & D)
@@ -479,8 +479,7 @@ Partial Class ABMClientes
                                     ByRef Descripcion As String, ByRef CodImp As String)
         ' Only the first row of ConfigComercio, in RazonSocial order, is read, so the table is
         ' expected to hold one store. With no row, indexing (0) throws and the handler shows the
-        ' prompt to fill in the store data. A null column also throws, and the ByRef values set
-        ' before it keep their new contents.
+        ' prompt to fill in the store data. A null column becomes empty text.
         Dim PVentasdbAdapter As OleDbDataAdapter = New OleDbDataAdapter("Select * from ConfigComercio order by RazonSocial", dbConnection)
         Dim PVentasdbRow() As DataRow
         Dim PVentasDB As DataSet = New DataSet
@@ -492,18 +491,18 @@ Partial Class ABMClientes
             PVentasdbRow = PVentasdbDatatable.Select
             If (Not PVentasdbRow Is Nothing) Then
                 'Localizacion del Item para Modificar
-                Razonsocial = PVentasdbRow(0).Item("RazonSocial")
-                Direccion = PVentasdbRow(0).Item("Direccion")
-                Localidad = PVentasdbRow(0).Item("Localidad")
-                Provincia = PVentasdbRow(0).Item("Provincia")
-                CodPostal = PVentasdbRow(0).Item("CodPostal")
-                Telefono = PVentasdbRow(0).Item("Telefono")
-                CondIVA = PVentasdbRow(0).Item("CondIVA")
-                NroDeCUIT = PVentasdbRow(0).Item("NroDeCUIT")
-                NroIngresosBrutos = PVentasdbRow(0).Item("NroIngresosBrutos")
-                Email = PVentasdbRow(0).Item("Email")
-                Sucursal = PVentasdbRow(0).Item("Sucursal")
-                DigitosInicioCodLocal = PVentasdbRow(0).Item("DigitosInicioCodLocal")
+                Razonsocial = PVentasdbRow(0).Item("RazonSocial").ToString
+                Direccion = PVentasdbRow(0).Item("Direccion").ToString
+                Localidad = PVentasdbRow(0).Item("Localidad").ToString
+                Provincia = PVentasdbRow(0).Item("Provincia").ToString
+                CodPostal = PVentasdbRow(0).Item("CodPostal").ToString
+                Telefono = PVentasdbRow(0).Item("Telefono").ToString
+                CondIVA = PVentasdbRow(0).Item("CondIVA").ToString
+                NroDeCUIT = PVentasdbRow(0).Item("NroDeCUIT").ToString
+                NroIngresosBrutos = PVentasdbRow(0).Item("NroIngresosBrutos").ToString
+                Email = PVentasdbRow(0).Item("Email").ToString
+                Sucursal = PVentasdbRow(0).Item("Sucursal").ToString
+                DigitosInicioCodLocal = PVentasdbRow(0).Item("DigitosInicioCodLocal").ToString
                 'Localizar Codigo deseado, tablas IVAVendedor
                 Dim IVAVendedordbAdapter As OleDbDataAdapter = New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
                 Dim IVAVendedorDB As DataSet = New DataSet
@@ -585,28 +584,26 @@ Partial Class ABMClientes
             If (Not PVentasdbRow Is Nothing) Then
                 'Localizacion del Item para Modificar
                 With PVentasdbRow
-                    Nombre = .Item("Nombre")
-                    Domicilio = .Item("Domicilio")
-                    Localidad = .Item("Localidad")
-                    Provincia = .Item("Provincia")
-                    Telefono = .Item("Telefono")
-                    CondicionIVA = .Item("CondicionIVA")
-                    NroIngBrutos = .Item("NroIngBrutos")
-                    NroCUIT = .Item("NroCUIT")
-                    LimiteDeCredito = .Item("LimiteDeCredito")
-                    Saldo = .Item("Saldo")
-                    ' Only FechaSaldo goes through ToString, so a null date becomes empty text.
-                    ' The other columns are assigned directly, so a null there goes to the handler
-                    ' after the earlier fields are already filled.
+                    Nombre = .Item("Nombre").ToString
+                    Domicilio = .Item("Domicilio").ToString
+                    Localidad = .Item("Localidad").ToString
+                    Provincia = .Item("Provincia").ToString
+                    Telefono = .Item("Telefono").ToString
+                    CondicionIVA = .Item("CondicionIVA").ToString
+                    NroIngBrutos = .Item("NroIngBrutos").ToString
+                    NroCUIT = .Item("NroCUIT").ToString
+                    LimiteDeCredito = .Item("LimiteDeCredito").ToString
+                    Saldo = .Item("Saldo").ToString
+                    ' The text columns go through ToString, so a null becomes empty text.
                     FechaSaldo = .Item("FechaSaldo").ToString
-                    DatosDelTitular = .Item("DatosDelTitular")
-                    TipoDocumento = .Item("TipoDocumento")
-                    NroDocumento = .Item("NroDocumento")
+                    DatosDelTitular = .Item("DatosDelTitular").ToString
+                    TipoDocumento = .Item("TipoDocumento").ToString
+                    NroDocumento = .Item("NroDocumento").ToString
                     CuentaCorriente = .Item("CuentaCorriente")
                     Mayorista = .Item("Mayorista")
                     ListaPrecios = .Item("ListaPrecios")
-                    Email = .Item("Email")
-                    Observaciones = .Item("Observaciones")
+                    Email = .Item("Email").ToString
+                    Observaciones = .Item("Observaciones").ToString
 
                     'Localizar Codigo deseado, tablas IVAComprador
                     Dim IVACompradordbAdapter As OleDbDataAdapter = New OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
