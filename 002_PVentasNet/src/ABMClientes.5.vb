@@ -105,6 +105,7 @@ Partial Friend Class ABMClientes
                                 ' sixth of the page height plus 150 down to maxLine - 100.
                                 e.Graphics.DrawImage(ImagenLogo, New Rectangle(40, AltoLogo + 150, Mywidth - 75, maxLine - AltoLogo - 250), 0, 0, xWidth, yHeight, GraphicsUnit.Pixel, imageAttr)
                             End If
+                            ImagenLogo.Dispose()
                         End If
                     ElseIf Not My.Settings.SeleccionLogo Then
                         If My.MySettings.Default.Logo <> "" And Not IsNothing(My.MySettings.Default.FuenteLogo) Then
@@ -289,7 +290,7 @@ Partial Friend Class ABMClientes
                     Art = TCodigo.Text.ToString
                     Detalle = "Pago de Cuenta Corriente:"
                     cantidad = 1
-                    SubTotalCIVA = Pago.Text.Replace(",", ".")
+                    SubTotalCIVA = Decimal.Parse(Pago.Text.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
                     IVa = 21
                     e.HasMorePages = False
                     If InicioCarga.TipoDocImpreso = 1 Then
@@ -430,6 +431,8 @@ Partial Friend Class ABMClientes
                 If (linea >= NroLinea) And copias < 1 Then
                     copias += 1
                     linea = 0
+                    TotalNeto = 0
+                    TotalIVA = 0
                     nroPagina = 1
                     e.HasMorePages = True
                     Exit Sub
@@ -447,6 +450,13 @@ Partial Friend Class ABMClientes
             Catch exc As Exception
                 e.HasMorePages = False
                 MsgBox(exc.Message)
+            Finally
+                FuenteTitulo.Dispose()
+                brushTitulo.Dispose()
+                FuenteSubtitulo.Dispose()
+                FuenteTextoDetalle.Dispose()
+                FuenteSubTextoDet.Dispose()
+                FuenteNegritaSub.Dispose()
             End Try
         End If
     End Sub

@@ -162,6 +162,31 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub ClientesPagoConCentavosSeImprimeConSuImporte()
+        Dim Carpeta = Pantalla.Arrancar()
+        Global.PVentasNet.My.MySettings.Default.Impresora = New System.Drawing.Printing.PrinterSettings().PrinterName
+        Ejecutar(Carpeta, "INSERT INTO Clientes (Codigo, Nombre, Domicilio, Localidad, Provincia, Telefono, CondicionIVA, LimiteDeCredito, Saldo, FechaSaldo, CuentaCorriente, Mayorista, ListaPrecios) " &
+                 "VALUES (1, 'Perez', 'San Martin 1', 'Rosario', 'Santa Fe', '4112233', 4, 0, 1500, '" & Now.ToString("yyyy-MM-dd") & " 10:00:00', 1, 0, 0)")
+        Menu(Function(p) p.Clientes)
+        Dim f = Abierta(Of ABMClientes)()
+        Elegir("Perez")
+        Pantalla.EnUi(Sub() f.Command2.PerformClick())
+        ' A payment of 400,50 with a receipt X: the receipt shows the amount paid, as the account does.
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Pantalla.EnUi(Sub()
+                          f.cmdPago.PerformClick()
+                          f.Pago.Text = "400,50"
+                          f.Comprobante.Checked = True
+                          f.ComboDoc.Text = "Comprobante X"
+                          f.cmdUpdate.PerformClick()
+                      End Sub)
+        Assert.Equal(1099.5, CDbl(Leer(Carpeta, "SELECT Saldo FROM Clientes WHERE Codigo=1")))
+        Dim Texto = TextoImpreso(Desde, "Pago de Cuenta Corriente")
+        ' The sheet cuts the line at its right edge, after the units of the amount.
+        Assert.Matches("Pago de Cuenta Corriente:\s+1\s+\$\s?400\b", Texto)
+    End Sub
+
+    <Fact>
     Public Sub EstadoDeCuentaDelClienteSeExporta()
         Dim Carpeta = Pantalla.Arrancar()
         ' Two sales on account and a payment with cents between them.
