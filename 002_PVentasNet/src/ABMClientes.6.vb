@@ -16,8 +16,8 @@ Partial Friend Class ABMClientes
             ClientesdbDatatable.PrimaryKey = Claves
 
 
-            ' Find works only because PrimaryKey is set just above. A missing code, or an error
-            ' caught below, leaves the result at 0, the same as a zero balance.
+            ' Find works only because PrimaryKey is set just above. A missing code leaves the
+            ' result at 0, the same as a zero balance; an error caught below is shown and raised again.
             ClientesdbDataRow = ClientesdbDatatable.Rows.Find(CodCliente)
             If Not IsNothing(ClientesdbDataRow) Then
                 With ClientesdbDataRow
@@ -31,6 +31,7 @@ Partial Friend Class ABMClientes
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            Throw
         End Try
 
     End Function
