@@ -43,7 +43,7 @@ Friend Class ABMMarcas
             cmdClose.Visible = False
             cmdUpdate.Visible = True
             cmdRefresh.Visible = True
-            txtFields0.ReadOnly = False
+            txtFields0.ReadOnly = True
             txtFields1.ReadOnly = False
             txtFields2.ReadOnly = False
             Command2.Enabled = False
@@ -68,6 +68,7 @@ Friend Class ABMMarcas
         On Error Resume Next
         MarcasdbAdapter.FillSchema(MarcasdbDataset, SchemaType.Source, "Marcas")
         MarcasdbAdapter.Fill(MarcasdbDatatable)
+        If Err.Number <> 0 Then MsgBox(Err.Description)
         grdDataGrid.DataSource = MarcasdbDatatable
         grdDataGrid.Focus()
         grdDataGrid.Rows(0).Cells(0).Selected = True
@@ -225,7 +226,7 @@ Friend Class ABMMarcas
                 ' After reloading, the row whose code was just saved is found and selected again.
                 For I32 = 0 To grdDataGrid.RowCount - 1
                     grdDataGrid.ClearSelection()
-                    If UCase(grdDataGrid.Rows(I32).Cells("Codigo").Value.ToString) Like UCase(txtFields0.Text) Then
+                    If UCase(grdDataGrid.Rows(I32).Cells("Codigo").Value.ToString) Like CStr(Val(txtFields0.Text)) Then
                         grdDataGrid.Refresh()
                         grdDataGrid.Rows(I32).Cells(0).Selected = True
                         IndexActual = I32
@@ -339,8 +340,8 @@ Friend Class ABMMarcas
                 IndexAnterior = IndexActual
             End If
             ' This flag is read and reset by the next SelectionChanged, so only the row change
-            ' caused by this Enter is undone.
-            ApretoEnter = True
+            ' caused by this Enter is undone. It is set only when there is a row below to move to.
+            If grdDataGrid.CurrentRow IsNot Nothing AndAlso grdDataGrid.CurrentRow.Index < grdDataGrid.RowCount - 1 Then ApretoEnter = True
         End If
     End Sub
 
