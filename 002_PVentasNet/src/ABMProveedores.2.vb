@@ -111,6 +111,7 @@ Partial Friend Class ABMProveedores
             ABMSel = 0
             ' Cancelling discards the edits and closes any connection left open.
             dbConnection.Close()
+            txtFields0.ReadOnly = True
             cmdPago.Visible = True
             TextBox4.Visible = False
             cmdAdd.Visible = True
@@ -282,6 +283,7 @@ Partial Friend Class ABMProveedores
 
             ' This runs after a success and also after the inner catch, so a failed save also
             ' leaves edit mode.
+            txtFields0.ReadOnly = True
             cmdPago.Visible = True
             TextBox4.Visible = False
             cmdAdd.Visible = True
@@ -426,7 +428,8 @@ Partial Friend Class ABMProveedores
                         MOk()
 
                     Catch ex As Exception
-
+                        MOk()
+                        MsgBox(ex.Message)
                     End Try
 
                 Case 2
@@ -450,8 +453,11 @@ Partial Friend Class ABMProveedores
                             .AutodetectarModelo()
                             ' The drawer command is bracketed by Comenzar and Finalizar.
                             .Comenzar()
-                            .AbrirCajonDeDinero()
-                            .Finalizar()
+                            Try
+                                .AbrirCajonDeDinero()
+                            Finally
+                                .Finalizar()
+                            End Try
                         End With
                     Catch ex As Exception
                     End Try
