@@ -55,7 +55,7 @@ Partial Friend Class ABMProveedores
                             Case 0
                                 'Ticket X
                                 If My.Settings.PuertoUSB Then
-                                    ImprimirFacturaA.DefaultPageSettings.Landscape = My.Settings.Apaisada
+                                    ImprimirTicket.DefaultPageSettings.Landscape = My.Settings.Apaisada
                                     ImprimirTicket.PrinterSettings.PrinterName = My.Settings.ImpresoraTickets
                                     ImprimirTicket.Print()
                                 End If
