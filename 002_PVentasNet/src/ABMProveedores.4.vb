@@ -164,6 +164,7 @@ Partial Class ABMProveedores
                                           imageWidth, imageHeight, Drawing.GraphicsUnit.Pixel, ImageAttributes)
                             End If
 
+                            PIC2.Dispose()
                         End If
 
                     ElseIf My.MySettings.Default.SeleccionLogo = False Then
@@ -417,9 +418,9 @@ Partial Class ABMProveedores
                     Codigo1 = txtFields0.Text.ToString
                     Grav = "Pago de Cuenta Corriente:"
                     Cantidad = 1
-                    ' Commas are replaced by dots before CDec. Text that does not convert throws
-                    ' and ends the job through the Catch.
-                    PrecioVenta = CDec(TextBox1.Text.Replace(",", "."))
+                    ' The amount paid, read as the payment row stored it. Text that does not
+                    ' convert throws and ends the job through the Catch.
+                    PrecioVenta = CDec(TextBox4.Text)
                     ' The rate is fixed at 21 percent for the payment line.
                     IVA = 21
                     e.HasMorePages = False
@@ -588,6 +589,8 @@ Partial Class ABMProveedores
                     copias = copias + 1
                     linea = 0
                     nroPagina = 1
+                    TotalNeto = 0
+                    TotalIVA = 0
                     e.HasMorePages = True
                 ElseIf Proceso Then
 
@@ -609,6 +612,12 @@ Partial Class ABMProveedores
                 e.HasMorePages = False
                 MsgBox(ex.Message)
             End Try
+            gran.Dispose()
+            blk.Dispose()
+            pie.Dispose()
+            drg.Dispose()
+            pb.Dispose()
+            pbn.Dispose()
         End With
     End Sub
 #End Region

@@ -230,6 +230,27 @@ Public Class ABMTests
     End Sub
 
     <Fact>
+    Public Sub PagoAProveedorConCentavosSeImprimeConSuImporte()
+        MySettings.Default.Impresora = New System.Drawing.Printing.PrinterSettings().PrinterName
+        Proveedor(1, "Distribuidora Sur")
+        Ejecutar("UPDATE Proveedores SET Saldo=500, Email='ventas@sur.example' WHERE Codigo=1")
+        Dim P = AbrirProveedores()
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Pantalla.EnUi(Sub()
+                          P.txtFields101.Text = "1"
+                          Evento(P.txtFields101, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                          P.cmdPago.PerformClick()
+                          P.TextBox4.Text = "120,25"
+                          P.Comprobante.Checked = True
+                          P.ComboDoc.Text = "Comprobante X"
+                          P.cmdUpdate.PerformClick()
+                      End Sub)
+        Assert.Equal("120.25|500|379.75", Leer("SELECT Pago||'|'||SaldoAnterior||'|'||SaldoFinal FROM PagosDeudasProveedores WHERE CodProveedor=1"))
+        ' The receipt X shows the amount paid (the sheet cuts the line after its units).
+        Assert.Matches("Pago de Cuenta Corriente:\s+Efectivo\s+\$\s?120\b", TextoImpreso(Desde, "Pago de Cuenta Corriente"))
+    End Sub
+
+    <Fact>
     Public Sub EstadoDeCuentaDelProveedorSeExporta()
         Proveedor(1, "Distribuidora Sur")
         Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, CodTipoPago, Pago, Vuelto, CodProveedor) VALUES (9, '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 10:00:00', 2, 800, 0, 1)",
