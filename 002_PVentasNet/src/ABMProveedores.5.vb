@@ -31,23 +31,22 @@ Partial Friend Class ABMProveedores
                 dbProvDataRow = .Find(Codigo)
             End With
             If dbProvDataRow IsNot Nothing Then
-                ' Assigning to a String fails on a DBNull field, and the error goes to the
-                ' Catch. Fields assigned before that point keep their new values and the rest
-                ' keep the caller's values.
-                Nombre = dbProvDataRow.Item("Denominacion")
-                NombreContacto = dbProvDataRow.Item("NombreContacto")
-                Domicilio = dbProvDataRow.Item("Domicilio")
-                Localidad = dbProvDataRow.Item("Localidad")
-                Provincia = dbProvDataRow.Item("Provincia")
-                Telefono = dbProvDataRow.Item("Telefono")
-                CondicionIVA = dbProvDataRow.Item("CondIVA")
-                NroCUIT = dbProvDataRow.Item("NroDeCUIT")
-                Saldo = dbProvDataRow.Item("Saldo")
+                ' ToString turns a DBNull field into an empty string, so a missing value does
+                ' not stop the assignments.
+                Nombre = dbProvDataRow.Item("Denominacion").ToString
+                NombreContacto = dbProvDataRow.Item("NombreContacto").ToString
+                Domicilio = dbProvDataRow.Item("Domicilio").ToString
+                Localidad = dbProvDataRow.Item("Localidad").ToString
+                Provincia = dbProvDataRow.Item("Provincia").ToString
+                Telefono = dbProvDataRow.Item("Telefono").ToString
+                CondicionIVA = dbProvDataRow.Item("CondIVA").ToString
+                NroCUIT = dbProvDataRow.Item("NroDeCUIT").ToString
+                Saldo = dbProvDataRow.Item("Saldo").ToString
                 ' ToString turns a DBNull date into an empty string, so this field never fails
                 ' on a missing date.
                 FechaSaldo = dbProvDataRow.Item("FechaSaldo").ToString
-                Email = dbProvDataRow.Item("Email")
-                Observaciones = dbProvDataRow.Item("Observaciones")
+                Email = dbProvDataRow.Item("Email").ToString
+                Observaciones = dbProvDataRow.Item("Observaciones").ToString
                 'En base a la condicion del proveedor buscamos la descripcion del tipo de IVA
                 Dim dbCompIVAAdapter As New OleDbDataAdapter("Select * from IVAComprador order by codigo", InicioCarga.dbConnection)
                 Dim dbCompIVADataRow As DataRow
@@ -104,18 +103,18 @@ Partial Friend Class ABMProveedores
 
 
             If Not ConfigurdbDataRow Is Nothing Then
-                Razonsocial = ConfigurdbDataRow.Item("RazonSocial")
-                Direccion = ConfigurdbDataRow.Item("Direccion")
-                Localidad = ConfigurdbDataRow.Item("Localidad")
-                Provincia = ConfigurdbDataRow.Item("Provincia")
-                CodPostal = ConfigurdbDataRow.Item("CodPostal")
-                Telefono = ConfigurdbDataRow.Item("Telefono")
-                CondIVA = ConfigurdbDataRow.Item("CondIVA")
-                NroDeCUIT = ConfigurdbDataRow.Item("NroDeCUIT")
-                NroIngresosBrutos = ConfigurdbDataRow.Item("NroIngresosBrutos")
-                Email = ConfigurdbDataRow.Item("Email")
-                Sucursal = ConfigurdbDataRow.Item("Sucursal")
-                DigitosInicioCodLocal = ConfigurdbDataRow.Item("DigitosInicioCodLocal")
+                Razonsocial = ConfigurdbDataRow.Item("RazonSocial").ToString
+                Direccion = ConfigurdbDataRow.Item("Direccion").ToString
+                Localidad = ConfigurdbDataRow.Item("Localidad").ToString
+                Provincia = ConfigurdbDataRow.Item("Provincia").ToString
+                CodPostal = ConfigurdbDataRow.Item("CodPostal").ToString
+                Telefono = ConfigurdbDataRow.Item("Telefono").ToString
+                CondIVA = ConfigurdbDataRow.Item("CondIVA").ToString
+                NroDeCUIT = ConfigurdbDataRow.Item("NroDeCUIT").ToString
+                NroIngresosBrutos = ConfigurdbDataRow.Item("NroIngresosBrutos").ToString
+                Email = ConfigurdbDataRow.Item("Email").ToString
+                Sucursal = ConfigurdbDataRow.Item("Sucursal").ToString
+                DigitosInicioCodLocal = ConfigurdbDataRow.Item("DigitosInicioCodLocal").ToString
                 'En base a la condicion del comercio buscamos la descripcion del tipo de IVA
                 Dim dbCompIVAAdapter As New OleDbDataAdapter("Select * from IVAComprador order by Codigo", InicioCarga.dbConnection)
                 Dim dbCompIVADataRow As DataRow
@@ -149,8 +148,8 @@ Partial Friend Class ABMProveedores
     End Sub
 
     ''' <summary>
-    ''' If the supplier is not found or an error occurs, no Return runs, so the function gives
-    ''' the Decimal default of 0. This is the same result as a null balance.
+    ''' If the supplier is not found, no Return runs, so the function gives the Decimal default
+    ''' of 0. This is the same result as a null balance. An error is shown and raised again.
     ''' </summary>
     Public Function SaldoProveedor(ByVal CodProveedor As Integer) As Decimal
         Try
@@ -180,6 +179,7 @@ Partial Friend Class ABMProveedores
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            Throw
         End Try
 
     End Function
