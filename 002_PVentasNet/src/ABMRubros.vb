@@ -59,9 +59,8 @@ Friend Class ABMRubros
             cmdUpdate.Visible = True
             cmdRefresh.Visible = True
 
-            ' Codigo is editable in modify mode too, and the UPDATE uses it as the WHERE key, so
-            ' an edited code targets whichever row has the new value.
-            txtFields0.ReadOnly = False
+            ' Codigo stays read-only in modify mode, because the UPDATE uses it as the WHERE key.
+            txtFields0.ReadOnly = True
             txtFields1.ReadOnly = False
             txtFields2.ReadOnly = False
             ' Disabled so neither the button nor F8 can replace the fields while editing.
@@ -85,15 +84,19 @@ Friend Class ABMRubros
 
     Private Sub ABMRubros_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
-        On Error Resume Next
+        On Error GoTo ErrCarga
 
         RubrosdbAdapter.FillSchema(RubrosdbDataset, System.Data.SchemaType.Source, "Rubros")
         RubrosdbAdapter.Fill(RubrosdbDatatable)
         grdDataGrid.DataSource = RubrosdbDatatable
 
+        On Error Resume Next
         grdDataGrid.Focus()
         ' On an empty table Rows(0) fails, and On Error Resume Next skips it.
         grdDataGrid.Rows(0).Cells(0).Selected = True
+        Exit Sub
+ErrCarga:
+        MsgBox(Err.Description)
     End Sub
 
     Private Sub ABMRubros_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
@@ -262,7 +265,7 @@ Friend Class ABMRubros
             For i = 0 To grdDataGrid.RowCount - 1
                 grdDataGrid.ClearSelection()
                 ' Codes are digits only, so Like with no wildcard behaves as an exact match.
-                If UCase(grdDataGrid.Rows(i).Cells("Codigo").Value.ToString) Like UCase(txtFields0.Text) Then
+                If UCase(grdDataGrid.Rows(i).Cells("Codigo").Value.ToString) Like CStr(Val(txtFields0.Text)) Then
                     grdDataGrid.Refresh()
                     grdDataGrid.Rows(i).Cells(0).Selected = True
                     IndexActual = i
@@ -412,7 +415,7 @@ Friend Class ABMRubros
             End If
             ' Enter in the grid also moves the current row down one; this flag lets
             ' SelectionChanged step back to the row whose values were just loaded.
-            ApretoEnter = True
+            If grdDataGrid.CurrentRow IsNot Nothing AndAlso grdDataGrid.CurrentRow.Index < grdDataGrid.RowCount - 1 Then ApretoEnter = True
 
         End If
     End Sub
