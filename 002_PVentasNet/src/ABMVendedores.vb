@@ -144,6 +144,8 @@ Handler:
 
 Handler:
         MsgBox(Err.Description)
+        'CERRAMOS LA DB
+        dbConnection.Close()
 
     End Sub
 
@@ -152,6 +154,7 @@ Handler:
         ModoEdicion = False
         ABMSel = 0
         dbConnection.Close()
+        Codigo.ReadOnly = True
         cmdAdd.Visible = True
         cmdModif.Visible = True
         cmdDelete.Visible = True
@@ -240,6 +243,7 @@ Handler:
 
         ABMSel = 0
         ModoEdicion = False
+        Codigo.ReadOnly = True
         cmdAdd.Visible = True
         cmdModif.Visible = True
         cmdDelete.Visible = True
