@@ -33,7 +33,7 @@ Module ADONETUtil
             If ArchivoDatos = "" Then Exit Sub
 
             If CadenaSelect = "" Then
-                CadenaSelect = "SELECT * FROM " + ArchivoDatos
+                CadenaSelect = "SELECT * FROM " + NombreTabla
             End If
 
             ' Same fallback: an empty command keeps the previous CadenaSelect.
@@ -48,6 +48,7 @@ Module ADONETUtil
             'any OleDb data source by changing the Provider
             Try
 
+                If dbConnection IsNot Nothing Then dbConnection.Close()
                 dbConnection = New OleDbConnection(CadenaConexion)
 
             Catch ex As Exception
@@ -395,16 +396,19 @@ Module ADONETUtil
 
         ' Fill a dataset.
         Dim custDS As New DataSet
-        ' The command builder derives insert, update and delete commands from the select, which
-        ' must return a primary key. Update sends commands only for added, modified or deleted
-        ' rows.
-        myDataAdapter.Fill(custDS)
+        Try
+            ' The command builder derives insert, update and delete commands from the select, which
+            ' must return a primary key. Update sends commands only for added, modified or deleted
+            ' rows.
+            myDataAdapter.Fill(custDS, myTableName)
 
-        ' Send it back to database.
-        myDataAdapter.Update(custDS, myTableName)
+            ' Send it back to database.
+            myDataAdapter.Update(custDS, myTableName)
 
-        ' Close the connection.
-        myDBConnection.Close()
+        Finally
+            ' Close the connection.
+            myDBConnection.Close()
+        End Try
         CreateCmdsAndUpdate = custDS
 
     End Function
