@@ -100,6 +100,7 @@ Public Class ActualizarPrecios
     Dim CodigoSeccion As String
 
     Dim cmd As New OleDbCommand
+    Dim GuardarConfirmado As Boolean = False
 
     Dim linea_actual As Integer = 0
     Dim linea_producto As Integer = 0
@@ -311,7 +312,7 @@ Public Class ActualizarPrecios
             DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(System.Drawing.KnownColor.Highlight)
 
             DataGrid1.Focus()
-            DataGrid1.Rows(0).Cells(0).Selected = True
+            If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
 
             Text1.Focus()
         End If
@@ -364,12 +365,13 @@ Public Class ActualizarPrecios
                             End If
                         End If
                         Cadena = Cadena & s & "*"
+                        bcomillas = True
                     End If
-                    bcomillas = True
                 Next s
 
                 ' Rows are scanned in display order and the scan stops at the first match. The
                 ' sort set by CheckBox2 therefore decides which of several matches gets selected.
+                Try
                 For i = 0 To DataGrid1.RowCount - 1
                     DataGrid1.ClearSelection()
                     RegistroActual = i
@@ -404,6 +406,8 @@ Public Class ActualizarPrecios
                     End If
 
                 Next i
+                Catch ex As ArgumentException
+                End Try
                 If Totalregistros = 0 Then
                     RegistroActual = -1
                 End If
@@ -743,7 +747,7 @@ Public Class ActualizarPrecios
         GuardarCambios()
         ' Reloading with the current filters replaces the grid with what the database now holds.
         ' Any row whose UPDATE failed shows its stored values again.
-        CargarGrilla()
+        If GuardarConfirmado Then CargarGrilla()
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
@@ -755,6 +759,7 @@ Public Class ActualizarPrecios
         ' The question covers every row currently loaded, which means the filtered set.
         Respuesta = MsgBox("Se guardarán todos los cambios hechos en la Grilla en el Total de Registros Filtrados, ¿Continuar?", MsgBoxStyle.YesNo)
 
+        GuardarConfirmado = (Respuesta <> vbNo)
         If Respuesta = vbNo Then Exit Sub
 
         Try
@@ -822,7 +827,7 @@ Public Class ActualizarPrecios
         DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(System.Drawing.KnownColor.Highlight)
 
         DataGrid1.Focus()
-        DataGrid1.Rows(0).Cells(0).Selected = True
+        If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
         If CheckBox2.Checked = True Then
             ' Sorting by the column being searched means the first match in display order is the
             ' lowest value, because the search stops at its first hit.
@@ -839,7 +844,7 @@ Public Class ActualizarPrecios
         DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(System.Drawing.KnownColor.Highlight)
 
         DataGrid1.Focus()
-        DataGrid1.Rows(0).Cells(0).Selected = True
+        If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
 
         Text1.Focus()
     End Sub
@@ -884,7 +889,7 @@ Public Class ActualizarPrecios
                 NroIngresosBrutos = dbDataRow(0).Item("NroIngresosBrutos")
                 Email = dbDataRow(0).Item("Email")
                 Sucursal = dbDataRow(0).Item("Sucursal")
-                DigitosInicioCodLocal = dbDataRow(0).Item("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = dbDataRow(0).Item("DigitosInicioCodLocal").ToString
 
                 Dim dbAdapter2 As New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
                 Dim dbDataSet2 As New DataSet
@@ -1027,6 +1032,7 @@ Public Class ActualizarPrecios
                             e.Graphics.DrawImage(Imagen, New Rectangle(40, Pos + 150, TamLinea - 75, TotalPaginas - Pos - 250), _
                                                  0, 0, wid, hgt, GraphicsUnit.Pixel, imgAtt)
                         End If
+                        Imagen.Dispose()
                     End If
                 Else : If My.Settings.SeleccionLogo = False Then
                         If My.Settings.Logo <> "" And Not IsNothing(My.Settings.FuenteLogo) Then
@@ -1122,7 +1128,7 @@ Public Class ActualizarPrecios
                 If Proveedor.Text <> "" Then
                     ' This runs after the business block is printed because it overwrites
                     ' localidad, Provincia, telefono and Email with the supplier's values.
-                    BuscarProveedor(Proveedor.Text, nrCliente, DomicilioCliente, localidad, Provincia, telefono, CondIVAtext, NroDeCUITCliente, Email, DeudorCliente, FechaProximoPago, NombreContactoCliente, ObservacionesCliente, DescripcionCliente, codimp)
+                    BuscarProveedor(CInt(Val(Proveedor.Text)), nrCliente, DomicilioCliente, localidad, Provincia, telefono, CondIVAtext, NroDeCUITCliente, Email, DeudorCliente, FechaProximoPago, NombreContactoCliente, ObservacionesCliente, DescripcionCliente, codimp)
 
                     r = 175
                     e.Graphics.DrawString("Proveedor: " & Proveedor.Text & " " & nrCliente, tNegrita14, Formatocadena, 35, r)
@@ -1197,7 +1203,7 @@ Public Class ActualizarPrecios
                 ' A page ends when the next line would fall within 90 units of the usable height
                 ' or the row cap is reached. nroPagina is advanced first, so the footer names the
                 ' page that follows. The next call resumes at linea with a fresh header.
-                If r >= (TotalPaginas - 90) Or LineasPagina >= PasoLineas Then
+                If (r >= (TotalPaginas - 90) Or LineasPagina >= PasoLineas) And linea < Lineas Then
                     LineasPagina = 0
                     nroPagina = nroPagina + 1
                     e.Graphics.DrawString("SubTotal: " & Format(SubTotal, "C" & D), tnormal, Brushes.Black, TamLinea - 200, TotalPaginas - 70)
@@ -1249,6 +1255,14 @@ Public Class ActualizarPrecios
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            e.HasMorePages = False
+            linea = 0
+            nroPagina = 1
+            copias = 1
+            Total = 0
+            SubTotal = 0
+            Preciototal = 0
+            Cantidad = 0
         End Try
     End Sub
 
