@@ -3,6 +3,8 @@ Imports System.Data.OleDb
 Partial Public Class ActualizarStock
     Inherits System.Windows.Forms.Form
 
+    Private GuardarConfirmado As Boolean
+
 #Region " Inicializacion Grilla"
 
     Sub ConfigGrid()
@@ -97,7 +99,7 @@ Partial Public Class ActualizarStock
             DataGrid1.ClearSelection()
             DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
             DataGrid1.Focus()
-            DataGrid1.Rows(0).Cells(0).Selected = True
+            If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
             Text1.Focus()
         End If
 
@@ -154,11 +156,12 @@ Partial Public Class ActualizarStock
                             End If
                         End If
                         Cadena = Cadena & dato & "*"
+                        haya = True
                     End If
-                    haya = True
                 Next
 
                 ' Rows are walked in display order, and the search stops at the first match.
+                Try
                 For l = 0 To DataGrid1.RowCount - 1
 
                     DataGrid1.ClearSelection()
@@ -193,6 +196,9 @@ Partial Public Class ActualizarStock
                         Text1.Focus()
                     End If
                 Next
+                Catch ex As ArgumentException
+                    ' An unfinished "[" list is not a valid pattern yet, so the search waits for more text.
+                End Try
                 If Totalregistros = 0 Then RegistroActual = -1
 
                 JrBtnNet17.Texto = "Registro: " & RegistroActual + 1 & " de " & Totalregistros
@@ -442,7 +448,7 @@ Partial Public Class ActualizarStock
 
         ' Reloading after the save shows the stored values and recomputes the stock totals.
         GuardarCambios()
-        CargarGrilla()
+        If GuardarConfirmado Then CargarGrilla()
 
     End Sub
 
@@ -460,6 +466,7 @@ Partial Public Class ActualizarStock
         ' method.
         Dim Resp As Byte = MsgBox("Se guardarán todos los cambios hechos en la Grilla en el Total de Registros Filtrados, ¿Continuar?", MsgBoxStyle.YesNo)
 
+        GuardarConfirmado = (Resp <> MsgBoxResult.No)
         If Resp = MsgBoxResult.No Then Exit Sub
 
         Try
@@ -488,6 +495,8 @@ Partial Public Class ActualizarStock
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If dbConnection.State = ConnectionState.Open Then dbConnection.Close()
         End Try
 
     End Sub
@@ -512,7 +521,7 @@ Partial Public Class ActualizarStock
         DataGrid1.ClearSelection()
         DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
         DataGrid1.Focus()
-        DataGrid1.Rows(0).Cells(0).Selected = True
+        If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
 
         ' Sorting by the searched column makes the first match in display order the first one in
         ' sort order.

@@ -177,6 +177,51 @@ Public Class ArticulosYPreciosTests
     End Sub
 
     <Fact>
+    Public Sub ActualizarStockGuardarRespondidoNoConservaLaGrilla()
+        Dim Carpeta = Pantalla.Arrancar()
+        Articulos(Carpeta)
+        Menu(Function(p) p.ActualizarStockToolStripMenuItem)
+        Dim f = Abierta(Of ActualizarStock)()
+        Dim StockDeAgua As Func(Of Double) = Function() Pantalla.EnUi(Function() CDbl(f.DataGrid1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("CodBarras").Value) = "7790001").Cells("Stock").Value))
+        Pantalla.EnUi(Sub()
+                          f.RadioButton1.Checked = True
+                          f.stock.Checked = True
+                          f.SumaResta.Text = "-3"
+                          f.Button2.PerformClick()
+                      End Sub)
+        ' Guardar Cambios answered No: nothing is written and the grid keeps the change.
+        Pantalla.ContestarMensaje(DialogResult.No)
+        Pantalla.EnUi(Sub() f.Button3.PerformClick())
+        Assert.Equal(10.0, CDbl(Leer(Carpeta, "SELECT Stock FROM Articulos WHERE CodBarras='7790001'")))
+        Assert.Equal(7.0, StockDeAgua())
+        ' Answered Yes later, the kept change is stored.
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub() f.Button3.PerformClick())
+        Assert.Equal(7.0, CDbl(Leer(Carpeta, "SELECT Stock FROM Articulos WHERE CodBarras='7790001'")))
+    End Sub
+
+    <Fact>
+    Public Sub ActualizarStockFilaSinMinimoNoImpideElGuardadoSiguiente()
+        Dim Carpeta = Pantalla.Arrancar()
+        Articulos(Carpeta)
+        Ejecutar(Carpeta, "INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, Costo, CantidadXUnidad, Utilidades, PrecioFactura, CodProveedor) VALUES ('7790004', 1, 1, 1, 'Jugo', 1, 1, 8, 30, '1', 25, 40, 0)")
+        Menu(Function(p) p.ActualizarStockToolStripMenuItem)
+        Dim f = Abierta(Of ActualizarStock)()
+        ' The row with no minimum stops the first save with a message.
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.ContestarMensaje(DialogResult.OK)
+        Pantalla.EnUi(Sub() f.Button3.PerformClick())
+        ' Once the minimum is typed in, the next save stores it.
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.ContestarMensaje(DialogResult.OK)
+        Pantalla.EnUi(Sub()
+                          f.DataGrid1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("CodBarras").Value) = "7790004").Cells("StockMinimo").Value = 3
+                          f.Button3.PerformClick()
+                      End Sub)
+        Assert.Equal(3.0, CDbl(Leer(Carpeta, "SELECT StockMinimo FROM Articulos WHERE CodBarras='7790004'")))
+    End Sub
+
+    <Fact>
     Public Sub ImprimirEtiquetasDeLosArticulosMarcados()
         Dim Carpeta = Pantalla.Arrancar()
         Articulos(Carpeta)
