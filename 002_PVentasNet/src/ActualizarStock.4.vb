@@ -10,7 +10,7 @@ Partial Public Class ActualizarStock
         Me.DataGrid1.ClearSelection()
         DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
         Me.DataGrid1.Focus()
-        Me.DataGrid1.Rows(0).Cells(0).Selected = True
+        If Me.DataGrid1.RowCount > 0 Then Me.DataGrid1.Rows(0).Cells(0).Selected = True
         Me.Text1.Focus()
     End Sub
 
@@ -120,6 +120,7 @@ Partial Public Class ActualizarStock
                             ancho = CInt(e.PageBounds.Height / 6)
                             e.Graphics.DrawImage(img, New Rectangle(40, ancho + 150, w - 75, al - ancho - 250), 0, 0, wid, heig, GraphicsUnit.Pixel, imageAtributes)
                         End If
+                        img.Dispose()
                     End If
                 Else
                     If Not My.MySettings.Default.SeleccionLogo Then
@@ -230,9 +231,9 @@ Partial Public Class ActualizarStock
                 If Proveedor.Text <> "" Then 'Si tiene código de proveedor. buscamos sus datos
                     ' Ciudad, ProvComercio, TelefonoComercio, email and CodImp still hold the
                     ' business values here and are overwritten with the supplier's. This call must
-                    ' stay after the business lines are drawn. A non-numeric supplier code throws
-                    ' in CInt and ends the job through the Catch below.
-                    BuscarProveedor(CInt(Proveedor.Text), nombre_dato, sActiveModel, Ciudad, ProvComercio, TelefonoComercio, situacionIVA, NroCuit, email, contador_dato, enc, direccio_dato, coment_dato, descripcion_dato, CodImp)
+                    ' stay after the business lines are drawn. The code is read with Val, as the
+                    ' filter reads it.
+                    BuscarProveedor(CInt(Val(Proveedor.Text)), nombre_dato, sActiveModel, Ciudad, ProvComercio, TelefonoComercio, situacionIVA, NroCuit, email, contador_dato, enc, direccio_dato, coment_dato, descripcion_dato, CodImp)
                     linea = 175
                     e.Graphics.DrawString("Proveedor: " & Proveedor.Text & " " & nombre_dato, Normal, brush, 35, linea)
                     linea = CInt(linea + AltoEncabezado)
@@ -283,7 +284,7 @@ Partial Public Class ActualizarStock
                 ' A page ends when the next row would reach the bottom bands, which start at al -
                 ' 70, or when the per-sheet item limit is hit. The "continues on page" note goes
                 ' in the band at al - 50.
-                If linea >= CInt(al - 75) Or nroItem >= CantidadItemsHoja Then
+                If (linea >= CInt(al - 75) Or nroItem >= CantidadItemsHoja) And Me.linea < cantFilas Then
                     hayMaspaginas = True
                     nroItem = 0
                     e.Graphics.DrawString("Sigue en Pagina " & Me.nroPagina + 1 & "...", Mensaje, brush, w - 160, al - 47)
@@ -296,7 +297,7 @@ Partial Public Class ActualizarStock
                 If Proveedor.Text <> "" Then
                     ' SaldoProveedor's text is changed from comma to dot because Val only reads a
                     ' dot as the decimal separator.
-                    e.Graphics.DrawString("Su Saldo en la Cuenta Corriente del proveedor " & Proveedor.Text & " es: " & IIf(Proveedor.Text = "", "", Format(Val(SaldoProveedor(CInt(Proveedor.Text)).ToString.Replace(",", ".")), "C" & InicioCarga.D)), Mensaje, brush, w - 500, linea)
+                    e.Graphics.DrawString("Su Saldo en la Cuenta Corriente del proveedor " & Proveedor.Text & " es: " & IIf(Proveedor.Text = "", "", Format(Val(SaldoProveedor(CInt(Val(Proveedor.Text))).ToString.Replace(",", ".")), "C" & InicioCarga.D)), Mensaje, brush, w - 500, linea)
                 End If
             End If
 
@@ -306,6 +307,7 @@ Partial Public Class ActualizarStock
             If Me.linea >= cantFilas And Me.copias < 1 Then
                 Me.copias += 1
                 Me.linea = 0
+                Me.SubTotal = 0
                 Me.nroPagina = 1
                 e.HasMorePages = True
                 Exit Sub
@@ -318,12 +320,15 @@ Partial Public Class ActualizarStock
             Else
                 e.HasMorePages = False
                 Me.linea = 0
+                Me.SubTotal = 0
                 Me.copias = 1
                 Me.nroPagina = 1
             End If
         Catch ex As Exception
             ' Any error stops the print job instead of asking for more pages.
             e.HasMorePages = False
+            Me.linea = 0
+            Me.SubTotal = 0
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -350,20 +355,19 @@ Partial Public Class ActualizarStock
             ' clears them first.
             dbrow = dt.Rows.Find(Codigo)
             If Not dbrow Is Nothing Then
-                ' CStr throws on a null column. The Catch then shows the messages, and fields
-                ' already assigned keep their new values.
-                Nombre = CStr(dbrow("Denominacion"))
-                Domicilio = CStr(dbrow("Domicilio"))
-                Localidad = CStr(dbrow("Localidad"))
-                Provincia = CStr(dbrow("Provincia"))
-                Telefono = CStr(dbrow("Telefono"))
-                CondicionIVA = CStr(dbrow("CondIVA"))
-                NroCUIT = CStr(dbrow("NroDeCUIT"))
+                ' A null column is read as an empty string.
+                Nombre = dbrow("Denominacion").ToString
+                Domicilio = dbrow("Domicilio").ToString
+                Localidad = dbrow("Localidad").ToString
+                Provincia = dbrow("Provincia").ToString
+                Telefono = dbrow("Telefono").ToString
+                CondicionIVA = dbrow("CondIVA").ToString
+                NroCUIT = dbrow("NroDeCUIT").ToString
                 Saldo = CStr(dbrow("Saldo").ToString)
                 FechaSaldo = CStr(dbrow("FechaSaldo").ToString)
-                NombreContacto = CStr(dbrow("NombreContacto"))
-                Email = CStr(dbrow("Email"))
-                Observaciones = CStr(dbrow("Observaciones"))
+                NombreContacto = dbrow("NombreContacto").ToString
+                Email = dbrow("Email").ToString
+                Observaciones = dbrow("Observaciones").ToString
                 adrIva = New OleDb.OleDbDataAdapter("Select * from IVAComprador order by codigo", InicioCarga.dbConnection)
                 ds = New DataSet
                 dt2 = New DataTable
@@ -420,7 +424,7 @@ ByRef Telefono As String, ByRef CondIVA As String, ByRef NroDeCUIT As String, By
                 NroIngresosBrutos = CStr(dbrow("NroIngresosBrutos"))
                 Email = CStr(dbrow("Email"))
                 Sucursal = CStr(dbrow("Sucursal"))
-                DigitosInicioCodLocal = CStr(dbrow("DigitosInicioCodLocal"))
+                DigitosInicioCodLocal = dbrow("DigitosInicioCodLocal").ToString
                 ' Obtengo su descripción
                 adrIva = New OleDb.OleDbDataAdapter("Select * from IVAComprador order by Codigo", InicioCarga.dbConnection)
                 ds = New DataSet

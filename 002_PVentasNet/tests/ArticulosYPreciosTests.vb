@@ -222,6 +222,32 @@ Public Class ArticulosYPreciosTests
     End Sub
 
     <Fact>
+    Public Sub ActualizarStockListaQueLlenaLaHojaImprimeUnaPagina()
+        Dim Carpeta = Pantalla.Arrancar()
+        Articulos(Carpeta)
+        ' 30 articles: exactly one sheet of 30 rows.
+        Ejecutar(Carpeta, String.Join("; ", Enumerable.Range(4, 27).Select(Function(n) "INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, StockMinimo, Costo, CantidadXUnidad, Utilidades, PrecioFactura, CodProveedor) VALUES ('77900" & n.ToString("00") & "', 1, 1, 1, 'Agua " & n & "', 1, 1, 1, 1, 8, '1', 25, 10, 0)")))
+        Menu(Function(p) p.ActualizarStockToolStripMenuItem)
+        Dim f = Abierta(Of ActualizarStock)()
+        Dim Paginas As Integer
+        Pantalla.Contestar(Function(d)
+                               Dim Aceptar = Pantalla.Controles(d).OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")
+                               If d.GetType().Name <> "DialogForm" OrElse Aceptar Is Nothing Then Return False
+                               Aceptar.PerformClick()
+                               Return True
+                           End Function)
+        Global.PVentasNet.My.MySettings.Default.Impresora = New System.Drawing.Printing.PrinterSettings().PrinterName
+        ' An 8 point font, so that 30 rows fit in the sheet's height.
+        Global.PVentasNet.My.MySettings.Default.TamañoFuente = New System.Drawing.Font("Arial", 8)
+        Pantalla.EnUi(Sub()
+                          Assert.Equal(30, f.DataGrid1.RowCount)
+                          AddHandler f.ImprimirArticulos.PrintPage, Sub(s, e) Paginas += 1
+                          f.Button6.PerformClick()
+                      End Sub)
+        Assert.Equal(1, Paginas)
+    End Sub
+
+    <Fact>
     Public Sub ImprimirEtiquetasDeLosArticulosMarcados()
         Dim Carpeta = Pantalla.Arrancar()
         Articulos(Carpeta)
