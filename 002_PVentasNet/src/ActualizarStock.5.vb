@@ -265,6 +265,7 @@ Partial Public Class ActualizarStock
                         End If
                         '******Marca de agua******
 
+                        imgLogo.Dispose()
                     End If
                 ElseIf My.Settings.SeleccionLogo = False Then 'No se usar archivo imagen, utilizo el logo ingresado manualmente
                     Dim ImagenSolida As Brush
@@ -387,7 +388,7 @@ Partial Public Class ActualizarStock
                 Dim iva_condicion As String = ""
                 Dim codpostal_prov As String = ""
                 If Not Proveedor.Text = "" Then
-                    BuscarProveedor(Proveedor.Text, proveedor_nombre, dom, loc, prov, telef, b_im_l, Iva, email, cond_iva_prov, prov_localidad, prov_provincia, porc_ip, iva_condicion, iva_factura)
+                    BuscarProveedor(CInt(Val(Proveedor.Text)), proveedor_nombre, dom, loc, prov, telef, b_im_l, Iva, email, cond_iva_prov, prov_localidad, prov_provincia, porc_ip, iva_condicion, iva_factura)
                     altoRenglon = 175
                     e.Graphics.DrawString("Proveedor: " & Proveedor.Text & " " & proveedor_nombre, fuenteNormal, fuenteHoja, 35, altoRenglon)
                     altoRenglon = altoRenglon + altoHoja
@@ -439,7 +440,7 @@ Partial Public Class ActualizarStock
                 ' The check runs after the row is drawn and counted, so a page holds at most
                 ' lineasxhoja rows and stops before rows reach the footer bands that start at
                 ' separador_hoja - 70.
-                If altoRenglon >= separador_hoja - 75 Or sw >= lineasxhoja Then
+                If (altoRenglon >= separador_hoja - 75 Or sw >= lineasxhoja) And linea < CantLineas Then
                     SeguirImprim = True
                     sw = 0
                     e.Graphics.DrawString("Sigue en Pagina " & nroPagina + 1 & "...", fuenteHojaTitulo, fuenteHoja, ancho_maximo - 160, separador_hoja - 47)
@@ -457,7 +458,7 @@ Partial Public Class ActualizarStock
                     ' Decimal.ToString uses the current culture's decimal sign, and Val reads only
                     ' '.', so a comma becomes '.'. For example "1234,56" becomes 1234.56.
                     e.Graphics.DrawString("Su Saldo en la Cuenta Corriente del proveedor " & Proveedor.Text & " es: " & _
-                                          IIf(Proveedor.Text = "", "", Format(Val(SaldoProveedor(Proveedor.Text).ToString.Replace(",", ".")), "C" & D)), fuenteHojaTitulo, fuenteHoja, ancho_maximo - 500, altoRenglon)
+                                          IIf(Proveedor.Text = "", "", Format(Val(SaldoProveedor(CInt(Val(Proveedor.Text))).ToString.Replace(",", ".")), "C" & D)), fuenteHojaTitulo, fuenteHoja, ancho_maximo - 500, altoRenglon)
                 End If
 
             End If
@@ -485,7 +486,16 @@ Partial Public Class ActualizarStock
         Catch ex As Exception
             ' Ending the job on any error stops the print loop from asking for further pages.
             e.HasMorePages = False
+            linea = 0
             MsgBox(ex.Message)
+        Finally
+            fuenteHojaTitulo.Dispose()
+            fuenteHoja.Dispose()
+            fuenteHojaDesc.Dispose()
+            fuente7.Dispose()
+            fuenteMedia.Dispose()
+            fuenteNormal.Dispose()
+            fuente11.Dispose()
         End Try
     End Sub
 
