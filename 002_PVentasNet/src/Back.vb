@@ -127,7 +127,11 @@ Friend Class Back
             If _Option1_0.Checked = True Then
                 ' The archiver is expected in the application folder. Paths are quoted so spaces
                 ' survive. The call blocks until it exits.
-                Me.ShellAndLoop(My.Application.Info.DirectoryPath & "\winrar95 a -o+ -vd -rr4 -m2 -mdd -tk -v """ & ArchivoDestino & """ """ & DesArchivo & """", AppWinStyle.NormalFocus)
+                Dim CodigoSalida As Integer = Me.ShellAndLoop("""" & My.Application.Info.DirectoryPath & "\winrar95"" a -o+ -vd -rr4 -m2 -mdd -tk -v """ & ArchivoDestino & """ """ & DesArchivo & """", AppWinStyle.NormalFocus)
+                If CodigoSalida <> 0 Then
+                    Me.Cursor = Cursors.Default
+                    Throw New Exception("No se pudo comprimir el archivo. Código: " & CodigoSalida)
+                End If
                 Me.Cursor = Cursors.Default
                 MsgBox("Archivo Copiado", MsgBoxStyle.Information)
             Else
