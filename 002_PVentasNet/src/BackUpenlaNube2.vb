@@ -11,6 +11,7 @@ Public Class BackUpenlaNube2
     ReadOnly ArchivoDestino As String = InicioCarga.PathArchivo & "\BackUpventas.mdb" 'Ubicación del archivo BackUP
 
     Private WithEvents MFTP As New Ftp
+    Private restaurado As Boolean = False
 
     Private Sub BackUpenlaNube_Load(sender As Object, e As EventArgs) _
         Handles MyBase.Load
@@ -89,6 +90,7 @@ Public Class BackUpenlaNube2
     End Sub
 
     Private Sub Download(ByRef archivoHTTP As String)
+        restaurado = False
         Try
             descargando.Visible = True
             Dim ArchDate As DateTime
@@ -124,6 +126,7 @@ Public Class BackUpenlaNube2
                             Exit Sub
                         End If
                         My.Computer.FileSystem.CopyFile(ArchivoDestino, ArchivoLocal, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs)
+                        restaurado = True
                         MsgBox("¡Archivo Restaurado con Éxito!", MsgBoxStyle.Information)
                     End If
                     descargando.Visible = False
@@ -155,6 +158,7 @@ Public Class BackUpenlaNube2
     Private Sub Button2_Click(sender As Object, e As EventArgs) _
         Handles Button2.Click
         Download("http://" & InicioCarga.servidorhttpText & "/" & nombrearchdown.Text & ".mdb")
+        If Not restaurado Then Exit Sub
         InicioCarga.ActualizarTodasLasBD()
         InicioCarga.Register()
         MsgBox("Reinicie el Sistema para actualizar los datos")

@@ -264,4 +264,25 @@ Public Class FormulariosTests
         Assert.Equal("Subido", Valor(Base, "select Rubro from Rubros"))
     End Sub
 
+    <Fact>
+    Public Sub BackUpDeLaNubeSinCopiaEnElServidorNoRestaura()
+        Dim Base = Path.Combine(Pantalla.Arrancar(), "Ventas.mdb")
+        ServidoresDeLaNube()
+        Ejecutar(Base, "INSERT INTO Rubros (Codigo, Rubro) VALUES (1,'Local')")
+        ' Descargar y Restaurar a name never sent: nothing is restored, nor said to be.
+        Pantalla.Contestar(Of BackUpenlaNube2)(Sub(f)
+                                                   f.nombrearchdown.Text = "ninguna-" & Guid.NewGuid().ToString("N").Substring(0, 6)
+                                                   f.BeginInvoke(Sub()
+                                                                     f.Button2.PerformClick()
+                                                                     f.cmdClose.PerformClick()
+                                                                 End Sub)
+                                               End Sub)
+        Menu(Function(p) p.Backupnube)
+        Assert.Contains("¡No se encontró el archivo!", Pantalla.Mensajes)
+        Assert.DoesNotContain("Reinicie el Sistema para actualizar los datos", Pantalla.Mensajes)
+        Assert.Equal("Local", Valor(Base, "select Rubro from Rubros"))
+        ' The closed dialog keeps this test's data folder: it goes with the test.
+        Pantalla.EnUi(Sub() MyProject.Forms.BackUpenlaNube2 = Nothing)
+    End Sub
+
 End Class
