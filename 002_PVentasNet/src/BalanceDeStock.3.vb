@@ -100,6 +100,7 @@ Partial Public Class BalanceDeStock
                             Dim iAltoUsable As Integer = e.PageBounds.Height / 6
                             e.Graphics.DrawImage(ImagenLogo, New Rectangle(40, iAltoUsable + 150, iAns - 75, iAlt - iAltoUsable - 250), 0, 0, binAncho, binAlto, GraphicsUnit.Pixel, atributosdeImagen)
                         End If
+                        ImagenLogo.Dispose()
                     End If
                 ElseIf Not My.Settings.SeleccionLogo Then
                     If Not My.Settings.Logo = "" And Not IsNothing(My.Settings.FuenteLogo) Then
@@ -207,9 +208,9 @@ Partial Public Class BalanceDeStock
                 If Not Proveedor.Text = "" Then
                     ' This overwrites Localidad, Provincia, Telefono, Email and CodImp with the
                     ' supplier's values. The shop's values are already drawn above, so that block
-                    ' must stay before this call. Proveedor.Text has to convert to Integer.
-                    ' Otherwise the exception reaches the outer Catch and the job stops.
-                    BuscarProveedor(Proveedor.Text, RazonSoc, Dom, Localidad, Provincia, Telefono, coI, nrI, Email, SaldoProv, FechaSal, Contacto, obs, DesC, CodImp)
+                    ' must stay before this call. The code is read with Val, as the filter reads
+                    ' it.
+                    BuscarProveedor(CInt(Val(Proveedor.Text)), RazonSoc, Dom, Localidad, Provincia, Telefono, coI, nrI, Email, SaldoProv, FechaSal, Contacto, obs, DesC, CodImp)
                     Alt = 175
                     e.Graphics.DrawString("Proveedor: " & Proveedor.Text & " " & RazonSoc, FuenteGdeMenor, BrochaNegra, 35, Alt)
                     Alt = Alt + AnchoDescripciones
@@ -262,7 +263,7 @@ Partial Public Class BalanceDeStock
                 ' A page is closed either when the next row would reach the footer bands, which
                 ' start at iAlt - 70, or when it holds iUltimaLinea rows. Whichever comes first
                 ' wins.
-                If Alt >= iAlt - 75 Or CantDeLineasEnLaHoja >= iUltimaLinea Then
+                If (Alt >= iAlt - 75 Or CantDeLineasEnLaHoja >= iUltimaLinea) And linea < longi Then
                     FinDePagina = True
                     CantDeLineasEnLaHoja = 0
                     e.Graphics.DrawString("Sigue en Pagina " & nroPagina + 1 & "...", Fuente12B, BrochaNegra, iAns - 160, iAlt - 47)
@@ -275,7 +276,7 @@ Partial Public Class BalanceDeStock
                 If Not Proveedor.Text = "" Then
                     ' Val only accepts a dot as the decimal separator, so commas in the balance
                     ' are turned into dots first.
-                    e.Graphics.DrawString("Su Saldo en la Cuenta Corriente del proveedor " & Proveedor.Text & " es: " & IIf(Proveedor.Text = "", "", Format(Val(SaldoProveedor(Proveedor.Text).ToString.Replace(",", ".")), "C" & D)), Fuente12B, BrochaNegra, iAns - 500, Alt)
+                    e.Graphics.DrawString("Su Saldo en la Cuenta Corriente del proveedor " & Proveedor.Text & " es: " & IIf(Proveedor.Text = "", "", Format(Val(SaldoProveedor(CInt(Val(Proveedor.Text))).ToString.Replace(",", ".")), "C" & D)), Fuente12B, BrochaNegra, iAns - 500, Alt)
                 End If
             End If
             '****************************** Parametros de Retorno **********************
@@ -301,7 +302,15 @@ Partial Public Class BalanceDeStock
         Catch exc As Exception
             ' Any error ends the whole print job rather than skipping just this page.
             e.HasMorePages = False
+            linea = 0
+            copias = 1
+            nroPagina = 1
+            SubTotal = 0
             MsgBox(exc.Message)
+        Finally
+            Fuente12B.Dispose() : Fuente7.Dispose() : FuenteGde.Dispose()
+            FuenteDescripciones.Dispose() : FuenteGdeMenor.Dispose() : Fuente20B.Dispose()
+            BrochaNegra.Dispose() : FormatoCentrado.Dispose()
         End Try
     End Sub
     '--------------------------------------------------------------------------------------
@@ -337,9 +346,9 @@ Partial Public Class BalanceDeStock
                 NroCUIT = dbrow("NroDeCUIT")
                 Saldo = dbrow("Saldo").ToString
                 FechaSaldo = dbrow("FechaSaldo").ToString
-                NombreContacto = dbrow("NombreContacto")
-                Email = dbrow("Email")
-                Observaciones = dbrow("Observaciones")
+                NombreContacto = dbrow("NombreContacto").ToString
+                Email = dbrow("Email").ToString
+                Observaciones = dbrow("Observaciones").ToString
                 Dim dbDataAdapter2 As New System.Data.OleDb.OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
                 Dim dbDataSet2 As New DataSet()
                 Dim dbDataTable2 As New DataTable()
@@ -399,7 +408,7 @@ Partial Public Class BalanceDeStock
                 NroIngresosBrutos = dbrow("NroIngresosBrutos")
                 Email = dbrow("Email")
                 Sucursal = dbrow("Sucursal")
-                DigitosInicioCodLocal = dbrow("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = dbrow("DigitosInicioCodLocal").ToString
                 '***
                 Dim dbDataAdapter2 As New System.Data.OleDb.OleDbDataAdapter("Select * from IVAComprador order by Codigo", dbConnection)
                 Dim dbDataSet2 As New DataSet()
