@@ -81,10 +81,10 @@ Partial Public Class BalanceDeStock
     End Sub
 
     Private Sub SumaResta_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SumaResta.TextChanged, TextBox7.TextChanged
-        Res = vali.ValidaDb(SumaResta)
+        Res = vali.ValidaDb(DirectCast(sender, TextBox))
     End Sub
     Private Sub Valor_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Valor.TextChanged, TextBox6.TextChanged
-        Res = vali.ValidaDb(Valor)
+        Res = vali.ValidaDb(DirectCast(sender, TextBox))
     End Sub
 
     Sub CargaCodSecciones()
