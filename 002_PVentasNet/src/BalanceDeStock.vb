@@ -347,7 +347,9 @@ Partial Public Class BalanceDeStock
             DataGrid1.ClearSelection()
             DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
             DataGrid1.Focus()
-            DataGrid1.Rows(0).Cells(0).Selected = True
+            If DataGrid1.RowCount > 0 Then
+                DataGrid1.Rows(0).Cells(0).Selected = True
+            End If
             Text1.Focus()
         End If
 
@@ -393,8 +395,6 @@ Partial Public Class BalanceDeStock
                 [Like] = False
                 For Each Reg In words
                     ' Separators next to each other yield empty words, and these are skipped.
-                    ' [Like] still becomes True on them, though, so text that starts with a
-                    ' separator gets a leading space and no leading "*".
                     If Reg <> "" Then
                         If [Like] = True Then
                             Cadena = Cadena & " "
@@ -404,11 +404,11 @@ Partial Public Class BalanceDeStock
                             End If
                         End If
                         Cadena = Cadena & Reg & "*"
-
+                        [Like] = True
                     End If
-                    [Like] = True
                 Next
 
+                Try
                 For RegX = 0 To DataGrid1.RowCount - 1
                     DataGrid1.ClearSelection()
                     RegistroActual = RegX
@@ -448,6 +448,8 @@ Partial Public Class BalanceDeStock
 
                     End If
                 Next
+                Catch ex As ArgumentException
+                End Try
                 ' With no records, the counter reads "Registro: 0 de 0".
                 If Totalregistros = 0 Then
                     RegistroActual = -1
