@@ -56,6 +56,7 @@ Partial Friend Class CajaCompras
                 JRBtnNet6.Texto = "Total: " & (Format(InicioCarga.RegPrecioTotalCompras, "C" & InicioCarga.D))
                 Items.Texto = "Items: " & (Format(RegNroOrden, "0"))
                 Articulos.Texto = "Artículos: " & (Format(InicioCarga.RegNroArticulosCompras, "0.#"))
+                InicioCarga.RegCantidadTotalCompras = (InicioCarga.RegNroArticulosCompras)
 
                 ' With no rows there is nothing to update, and the connection is never opened.
                 If Me.CajadbDataTable.Rows.Count = 0 Then Exit While

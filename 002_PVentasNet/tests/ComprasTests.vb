@@ -167,6 +167,22 @@ Public Class ComprasTests
     End Sub
 
     <Fact>
+    Public Sub BajaDeLaUnicaLineaYOtraCompraCuentaSusArticulos()
+        ArrancarConArticulos()
+        Dim Caja = AbrirCompras()
+        Linea(Caja, "1001", "2")
+        ' F5 takes out the only line: the count of articles goes back to zero with it.
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub()
+                          Caja.DataGrid1.CurrentCell = Caja.DataGrid1.Rows(0).Cells(0)
+                          Tecla(Caja, Keys.F5)
+                      End Sub)
+        Assert.Equal(0L, Valor("select count(*) from Compras"))
+        Linea(Caja, "1002", "3")
+        Assert.Equal("Artículos: 3", Pantalla.EnUi(Function() Caja.Articulos.Texto))
+    End Sub
+
+    <Fact>
     Public Sub PagoEnEfectivoYCuentaConRecargoSinTocarStockNiCostos()
         ArrancarConArticulos()
         Ejecutar("UPDATE Articulos SET [Fecha Caducidad]='2031-01-01 00:00:00' WHERE CodBarras='1002'")
