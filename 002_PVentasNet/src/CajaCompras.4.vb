@@ -258,6 +258,7 @@ Partial Friend Class CajaCompras
 	
 	'Esta rutina cambia el modo de impresion de ticket
     Public Sub Impresion()
+		Dim guardado As Boolean = False
 		
         Try
 			' The flag is flipped first, so the value stored below is the new mode.
@@ -312,12 +313,15 @@ Partial Friend Class CajaCompras
 				InicioCarga.dbConnection.Close()
 				
 			End If
+			guardado = True
 			
 			ConfiguracionCajadbDataTable.Clear()
 			
 			ConfiguracionCajadbAdapter.Fill(ConfiguracionCajadbDataTable)
 
         Catch ex As Exception
+			InicioCarga.dbConnection.Close()
+			If Not guardado Then InicioCarga.ModoImpresion = Not InicioCarga.ModoImpresion
            	MsgBox(ex.Message)
         End Try
     End Sub
@@ -392,6 +396,7 @@ Partial Friend Class CajaCompras
 				CodigoBarras.Focus()
 			End If
 		Catch ex As Exception
+			InicioCarga.dbConnection.Close()
 			MsgBox(ex.Message)
 		End Try
 	End Sub
@@ -417,7 +422,7 @@ Partial Friend Class CajaCompras
 				
 				RegCantidad = BuffCantidad.Text
 				
-				If BuffPrecioUnidad.Text <> "" And BuffPrecioUnidad.Text <> "-" Then
+				If BuffPrecioUnidad.Text <> "" And BuffPrecioUnidad.Text <> "-" And Porcentaje.Text <> "" Then
 					
 					' Line price is quantity × unit price × percentage / 100, rounded by
 					' formatting as currency with InicioCarga.D decimals. With quantity 3, unit
