@@ -31,6 +31,7 @@ Partial Friend Class CajaCompras
                     ' Only 13-character codes outside SelModo go through the label path, with Modo
                     ' False. Any other code sets Modo True, so the price typed later can override
                     ' the calculated one.
+                    Local = False
                     If CodigoBarras.Text.Length = 13 And Not SelModo Then
                         If My.Settings.UsarBalanzaImpresora And CodigoBarras.Text.StartsWith(Trim(Digitos)) Then Local = True
                         If Local Then

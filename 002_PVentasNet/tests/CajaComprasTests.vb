@@ -130,6 +130,27 @@ Public Class CajaComprasTests
     End Sub
 
     <Fact>
+    Public Sub EtiquetaDeBalanzaSinArticuloYLuegoUnCodigoComun()
+        Arrancar()
+        Sql("INSERT INTO Articulos (CodBarras, CodSeccion, CodRubro, CodMarca, Descripcion, CodUnidad, CodEnvase, Stock, Costo, CantidadXUnidad, Utilidades, PrecioFactura, IVA, CodProveedor) VALUES ('7790000000001', 1, 1, 1, 'Arroz', 1, 1, 4, 3, '1000', 25, 4, 21, 7)")
+        Pantalla.EnUi(Sub() MySettings.Default.UsarBalanzaImpresora = True)
+        Dim Caja = AbrirCompras()
+        ' A label of the prefix 24 whose article is not on file: the article list opens and is closed.
+        Pantalla.Contestar(Of ItemSel)(Sub(s) s.Close())
+        Pantalla.Contestar(Of ItemSel)(Sub(s) s.Close())
+        Pantalla.EnUi(Sub()
+                          Caja.CodigoBarras.Text = "2499999012506"
+                          Pulsar(Caja.CodigoBarras, ChrW(13))
+                      End Sub)
+        ' An ordinary code of 13 digits then finds its own article.
+        Pantalla.EnUi(Sub()
+                          Caja.CodigoBarras.Text = "7790000000001"
+                          Pulsar(Caja.CodigoBarras, ChrW(13))
+                      End Sub)
+        Assert.Equal("7790000000001", Pantalla.EnUi(Function() Caja.BuffCodigo.Text))
+    End Sub
+
+    <Fact>
     Public Sub ResponsableF4ZoomYCancelarSinLineas()
         Arrancar()
         Dim Caja = AbrirCompras()
