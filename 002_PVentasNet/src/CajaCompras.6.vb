@@ -351,11 +351,14 @@ Partial Class CajaCompras
                             Dim y_ As Integer = e.MarginBounds.Top
                             ' The image is drawn 165 by 53 at the top margin.
                             e.Graphics.DrawImage(ic, x_, y_, 165, 53)
+                            ic.Dispose()
                         End If
                     ElseIf Not IsNothing(Global.PVentasNet.My.MySettings.Default.Logo) And Not Global.PVentasNet.My.MySettings.Default.Logo = "" And Not IsNothing(Global.PVentasNet.My.MySettings.Default.FuenteLogo) Then
                         Dim FLogoImp As New Font(Global.PVentasNet.My.MySettings.Default.FuenteLogo.Name, 12, FontStyle.Regular)
                         Dim Bruc As Brush = New SolidBrush(Global.PVentasNet.My.MySettings.Default.ColorLogoFore)
                         e.Graphics.DrawString(Global.PVentasNet.My.MySettings.Default.Logo, FLogoImp, Bruc, 10, e.MarginBounds.Top)
+                        FLogoImp.Dispose()
+                        Bruc.Dispose()
                     End If
                     ' Moves down 53 to clear the logo plus one text line. With a 16 px line height
                     ' the item header starts 69 below the top margin.
@@ -404,7 +407,7 @@ Partial Class CajaCompras
 
             ' When the rows run out and copies remain, the copy is counted and printing restarts
             ' at row 0 on a new page, with the header again.
-            If linea >= DataGrid1.RowCount - 1 And copias < Me.ImprimirPedido.PrinterSettings.Copies Then
+            If linea >= DataGrid1.RowCount And copias < Me.ImprimirPedido.PrinterSettings.Copies Then
                 copias = copias + 1
                 linea = 0
                 doPrint = True
@@ -425,6 +428,10 @@ Partial Class CajaCompras
             ' A drawing error ends the job instead of requesting more pages.
             e.HasMorePages = False
             MsgBox(ex.Message)
+        Finally
+            Font.Dispose()
+            myBrush.Dispose()
+            Font2.Dispose()
         End Try
 
     End Sub
