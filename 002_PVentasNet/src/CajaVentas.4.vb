@@ -56,8 +56,14 @@ Partial Class CajaVentas
         Dim Exito As Boolean
         Dim Error_Renamed As Exception
         Dim N As MsgBoxResult
+        Dim PrecioAnt, CantidadAnt, OrdenAnt As Object
+        Dim Insertado As Boolean
         Do
             Try
+                Insertado = False
+                PrecioAnt = RegPrecioTotalVentas
+                CantidadAnt = RegCantidadTotalVentas
+                OrdenAnt = RegNroOrden
                 If BuffArticulo.Text = "" Then
                     MsgBox("¡Debe Cargar un Artículo!", MsgBoxStyle.Information)
                     CodigoBarras.Focus()
@@ -111,6 +117,7 @@ Partial Class CajaVentas
                     cmd.Connection = dbConnection
                     dbConnection.Open()
                     cmd.ExecuteNonQuery()
+                    Insertado = True
                     dbConnection.Close()
 
                     CajadbAdapter.Fill(CajadbDataTable)
@@ -142,6 +149,12 @@ Partial Class CajaVentas
             Catch ex As Exception
                 Exito = False
                 MOk()
+
+                If Not Insertado Then
+                    RegPrecioTotalVentas = PrecioAnt
+                    RegCantidadTotalVentas = CantidadAnt
+                    RegNroOrden = OrdenAnt
+                End If
 
                 dbConnection.Close()
                 Error_Renamed = ex
@@ -330,7 +343,7 @@ Partial Class CajaVentas
 
                 End If
 
-                RegNroOrden = 0
+                If CajadbDataTable.Rows.Count = 0 Then RegNroOrden = 0
 
                 CodigoBarras.Focus()
 
@@ -464,6 +477,7 @@ Partial Class CajaVentas
             End If
 
         Catch ex As Exception
+            dbConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -538,6 +552,7 @@ Partial Class CajaVentas
             End If
 
         Catch ex As Exception
+            dbConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub

@@ -238,6 +238,19 @@ Public Class CajaVentasTests
     End Sub
 
     <Fact>
+    Public Sub F6RespondidoNoSigueLaNumeracion()
+        Arrancar()
+        Abrir()
+        Escanear(Agua, Soda)
+        ' Answered No, the sale stays and the next item takes the next number.
+        Pantalla.ContestarMensaje(DialogResult.No)
+        Pulsar(Keys.F6)
+        Mensaje("¿Está seguro de eliminar Todas las Ventas?")
+        Escanear(Agua)
+        Assert.Equal("1;2;3", Sql("select group_concat(NroOrden, ';') from (select * from Caja order by NroOrden)"))
+    End Sub
+
+    <Fact>
     Public Sub F5BorraElItemElegidoYRenumera()
         Arrancar()
         Dim f = Abrir()
