@@ -375,7 +375,7 @@ Partial Friend Class CajaVentas
 
 #Region "PROCEDIMIENTOS"
     Private Sub Porcentaje_MouseClick(sender As Object, e As MouseEventArgs) Handles Porcentaje.MouseClick
-        USADolar.SelectAll()
+        Porcentaje.SelectAll()
     End Sub
 #End Region
 
