@@ -7,9 +7,14 @@ Public Class CambiarNroCaja
     Private Sub Command25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command25.Click
         ' Asks again until NroCaja is at least 1; each retry shows the rejected number as the
         ' default.
+        Dim Anterior As Integer = NroCaja
         Do
             CambiarCursor()
-            NroCaja = InputBox("Ingrese el Número de Caja:", "Registrar Número de Caja", NroCaja.ToString)
+            Dim Respuesta As String = InputBox("Ingrese el Número de Caja:", "Registrar Número de Caja", NroCaja.ToString)
+            If Respuesta = "" Then NroCaja = Anterior : MOk() : Exit Sub
+            Dim Numero As Integer
+            If Not Integer.TryParse(Respuesta, Numero) Then Numero = 0
+            NroCaja = Numero
             If NroCaja <= 0 Then
                 MsgBox("El numero de Caja no puede ser menor que 1")
             End If

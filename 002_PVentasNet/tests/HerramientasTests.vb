@@ -326,6 +326,22 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
+    Public Sub CambiarNumeroDeCajaRechazaLetrasYSeCancela()
+        Arrancar()
+        Elegir(Function(p) p.BorrarNúmeroDeCajaToolStripMenuItem)
+        Dim f = Abierta(Of CambiarNroCaja)()
+        ' Letters are asked again; Cancel then leaves the till as it was.
+        Pantalla.ContestarInputBox("dos")
+        Pantalla.ContestarInputBox("")
+        Pulsar(f.Command25)
+        Mensaje("El numero de Caja no puede ser menor que 1")
+        Pantalla.Esperar(Function() InicioCarga.NroCaja = 1)
+        Assert.DoesNotContain("Reinicie la aplicación", Pantalla.Mensajes)
+        Assert.Equal("1", GetSetting("PVentasNet", "PV", "CAJA"))
+        Assert.True(Pantalla.EnUi(Function() f.Visible))
+    End Sub
+
+    <Fact>
     Public Sub BackUpCopiaLaBaseConLaFechaDelDia()
         Arrancar()
         Dim Destino = Directory.CreateDirectory(Path.Combine(Carpeta, "copias")).FullName
