@@ -267,7 +267,7 @@ Public Class ClientesPorLocalidad
                 NroIngresosBrutos = dt.Rows(0).Item("NroIngresosBrutos")
                 Email = dt.Rows(0).Item("Email")
                 Sucursal = dt.Rows(0).Item("Sucursal")
-                DigitosInicioCodLocal = dt.Rows(0).Item("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = dt.Rows(0).Item("DigitosInicioCodLocal").ToString
 
                 'Buscar la condicion de IVA----------------------------------------
                 Dim IVAVendedor_ds As New DataSet
@@ -472,6 +472,8 @@ Public Class ClientesPorLocalidad
                                          width, height, GraphicsUnit.Pixel, ia)
                         End If
 
+                        imagen.Dispose()
+
                     End If
 
                 Else
@@ -649,7 +651,7 @@ Public Class ClientesPorLocalidad
                 e.Graphics.DrawString(grdDataGrid.Rows(i).Cells("Domicilio").Value.ToString.ToLower, FontColumn, Brushes.Black, CInt(430 + PosCol), canvasHeight)
                 ' Saldo is printed only when it is above zero. Zero and negative balances leave
                 ' the cell blank.
-                If grdDataGrid.Rows(i).Cells("Saldo").Value > 0 Then
+                If Not IsDBNull(grdDataGrid.Rows(i).Cells("Saldo").Value) AndAlso grdDataGrid.Rows(i).Cells("Saldo").Value > 0 Then
                     e.Graphics.DrawString(Format(grdDataGrid.Rows(i).Cells("Saldo").Value, "N" & D), FontColumn, Brushes.Black, CInt(660 + PosCol), canvasHeight)
                 End If
 
@@ -660,7 +662,7 @@ Public Class ClientesPorLocalidad
 
                 ' A page ends when the next row would reach the footer bands, which start at
                 ' AltoPagina - 70, or when NumColumns rows have been drawn on this page.
-                If canvasHeight >= AltoPagina - 75 Or PageNo >= NumColumns Then
+                If (canvasHeight >= AltoPagina - 75 Or PageNo >= NumColumns) And linea < lineCount Then
 
                     HasMorePages = True
                     PageNo = 0
@@ -712,8 +714,19 @@ Public Class ClientesPorLocalidad
         Catch ex As Exception
 
             e.HasMorePages = False
+            linea = 0
+            copias = 1
+            nroPagina = 1
             MsgBox(ex.Message)
 
+        Finally
+            _Titulo.Dispose()
+            _Brush.Dispose()
+            FontLouise.Dispose()
+            FontColumn.Dispose()
+            TitleV.Dispose()
+            Large.Dispose()
+            Huge.Dispose()
         End Try
 
     End Sub

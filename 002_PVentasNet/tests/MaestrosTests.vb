@@ -238,4 +238,23 @@ Public Class MaestrosTests
         Assert.Contains("¡No Existen Registros Activos!", Pantalla.Mensajes)
     End Sub
 
+    <Fact>
+    Public Sub ClientesPorLocalidadImprimeClientesSinSaldo()
+        Dim Carpeta = Pantalla.Arrancar()
+        Global.PVentasNet.My.MySettings.Default.Impresora = New System.Drawing.Printing.PrinterSettings().PrinterName
+        ' A customer saved without a balance, and one who owes.
+        Ejecutar(Carpeta, "INSERT INTO Clientes (Codigo, Nombre, Localidad, Provincia, CuentaCorriente) VALUES (1, 'Perez', 'Rosario', 'Santa Fe', 1);" &
+                 "INSERT INTO Clientes (Codigo, Nombre, Localidad, Provincia, CuentaCorriente, Saldo) VALUES (2, 'Gomez', 'Rosario', 'Santa Fe', 1, 150)")
+        Menu(Function(p) p.ClientesPorToolStripMenuItem)
+        Dim f = Abierta(Of ClientesPorLocalidad)()
+        Dim Desde = DateTime.Now
+        Dim Avisos = Pantalla.Mensajes.Count
+        Pantalla.EnUi(Sub() f.Button9.PerformClick())
+        ' Both customers are printed, with no error on the way.
+        Dim Texto = Pantalla.TextoImpreso(Desde, "Listado de Clientes")
+        Assert.Contains("perez", Texto)
+        Assert.Contains("gomez", Texto)
+        Assert.Equal("", String.Join(" | ", Pantalla.Mensajes.Skip(Avisos)))
+    End Sub
+
 End Class
