@@ -103,8 +103,8 @@ Public Class ComprasAgrupadas
     ''' linea, copias and nroPagina carry the print position between PrintPage calls.
     ''' </summary>
     Private linea As Integer
-    Private copias As Integer
-    Private nroPagina As Integer
+    Private copias As Integer = 1
+    Private nroPagina As Integer = 1
     Private RegPrecioTotal2 As Decimal
     Private Compras, Recargo, Bonificacion, DevEnv As Decimal
     Private TotalVenta As Decimal
@@ -502,7 +502,7 @@ Public Class ComprasAgrupadas
                 NroIngresosBrutos = ConfiguracionRows(0)("NroIngresosBrutos")
                 Email = ConfiguracionRows(0)("Email")
                 Sucursal = ConfiguracionRows(0)("Sucursal")
-                DigitosInicioCodLocal = ConfiguracionRows(0)("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = ConfiguracionRows(0)("DigitosInicioCodLocal").ToString
                 CondivaVendedordbAdapter = New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
                 Dim CondivaVendedordbDataset As New DataSet
                 Dim CondivaVendedordbDatatable As New DataTable
@@ -675,6 +675,7 @@ Public Class ComprasAgrupadas
                             ' Draw image to screen.
                             e.Graphics.DrawImage(LogoImagen, New Rectangle(40, k + 150, (LimiteBoder - 75), (AnchoLinea - k - 250)), 0, 0, w, h, GraphicsUnit.Pixel, ia)
                         End If
+                        LogoImagen.Dispose()
                     End If
                 Else
                     If My.Settings.SeleccionLogo = False Then
@@ -837,7 +838,7 @@ Public Class ComprasAgrupadas
                 Continuar = False
                 'CARGAR DATOS DE PIE DE COMPROBANTE
 
-                If TopMargin >= (AnchoLinea - 90) Or Ppag >= Niveles Then
+                If (TopMargin >= (AnchoLinea - 90) Or Ppag >= Niveles) And linea < Grilla Then
 
                     Ppag = 0
                     nroPagina = nroPagina + 1
@@ -903,6 +904,10 @@ Public Class ComprasAgrupadas
                 End If
             End If
         Catch ex As Exception
+            linea = 0
+            nroPagina = 1
+            copias = 1
+            SubTotal = 0
             MsgBox(ex.Message)
         End Try
 
@@ -995,6 +1000,7 @@ Public Class ComprasAgrupadas
         PrintDialog1.Document = ImprimirArticulos
         ImprimirArticulos.DefaultPageSettings.Landscape = True
         PrintDialog1.PrinterSettings = ImprimirArticulos.PrinterSettings
+        ImprimirArticulos.PrinterSettings.PrinterName = My.Settings.Impresora
         linea_actual = 0
         pagina = 1
         ' The running totals live in fields, so they must be zeroed before a new job or the
@@ -1005,7 +1011,6 @@ Public Class ComprasAgrupadas
         If result = DialogResult.OK Then
             linea_producto = 0
             pagina = 1
-            ImprimirArticulos.PrinterSettings.PrinterName = My.Settings.Impresora
             ' This replaces the whole PrinterSettings object, so the printer chosen in the dialog
             ' is the one used.
             ImprimirArticulos.PrinterSettings = PrintDialog1.PrinterSettings
