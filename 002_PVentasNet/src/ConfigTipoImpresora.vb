@@ -198,7 +198,8 @@ Public Class ConfigTipoImpresora
         On Error Resume Next
         Exit Sub
 
-Err: MsgBox(Err.Description)
+Err: If dbConnection.State = ConnectionState.Open Then dbConnection.Close()
+        MsgBox(Err.Description)
     End Sub
 
 
