@@ -77,7 +77,7 @@ Public Class ConfiguraciónBalanzas
                 DigitosInicioCodLocalTextBox.Text = "24"
                 ' Column 11 is taken by position from Select *, so it depends on the table's
                 ' column order.
-                If .Item(11) = "" Then
+                If IsDBNull(.Item(11)) OrElse .Item(11) = "" Then
                     DigitosInicioCodLocalTextBox.Text = "24"
                 Else
                     DigitosInicioCodLocalTextBox.Text = .Item(11)

@@ -163,6 +163,16 @@ Public Class ConfiguracionTests
     End Sub
 
     <Fact>
+    Public Sub BalanzasAbreConUnComercioSinDigitosDeCodigosLocales()
+        Dim Carpeta = Pantalla.Arrancar()
+        ' A shop saved without the digits of local codes (a Null there) shows the default ones.
+        Ejecutar(Carpeta, "INSERT INTO ConfigComercio (RazonSocial) VALUES ('Almacen Sol')")
+        Menu(Function(p) p.MenuBalanzas)
+        Dim f = Abierta(Of ConfiguraciónBalanzas)()
+        Assert.Equal("24", Pantalla.EnUi(Function() f.DigitosInicioCodLocalTextBox.Text))
+    End Sub
+
+    <Fact>
     Public Sub ComandosFiscalesDeLaImpresoraConfigurada()
         Dim Carpeta = Pantalla.Arrancar()
         ' An Epson on COM2 at 9600 for this till.
