@@ -26,6 +26,7 @@ Public Class DescargarBase
                 Download(archivoHTTP)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub Download(ByRef archivoHTTP As String)
