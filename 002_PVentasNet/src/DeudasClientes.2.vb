@@ -92,7 +92,8 @@ Partial Public Class DeudasClientes
 
                         MOk()
                     Catch ex As Exception
-
+                        MOk()
+                        MsgBox(ex.Message)
                     End Try
                 Case 2
                     ' The Hasar combo is bound to enum values, which is why its SelectedValue is
@@ -111,8 +112,11 @@ Partial Public Class DeudasClientes
                         With ImpresoraHasar
                             .AutodetectarModelo()
                             .Comenzar()
-                            .AbrirCajonDeDinero()
-                            .Finalizar()
+                            Try
+                                .AbrirCajonDeDinero()
+                            Finally
+                                .Finalizar()
+                            End Try
                         End With
 
                     Catch ex As Exception
@@ -273,10 +277,6 @@ Partial Public Class DeudasClientes
             cmd1.Parameters.Add("@Observaciones", OleDb.OleDbType.WChar, 255).Value = Nota.Text
 
             cmd1.Connection = dbConnection
-            dbConnection.Open()
-            cmd1.ExecuteNonQuery()
-
-            dbConnection.Close()
 
 
             ' The same positional rule applies here: Saldo, FechaSaldo, then Codigo.
@@ -292,8 +292,11 @@ Partial Public Class DeudasClientes
             cmd.Parameters.Add("@Codigo", OleDb.OleDbType.SmallInt).Value = Val(TCodigo.Text)
             cmd.Connection = dbConnection
 
+            ' The balance is written before the payment row, so a failure leaves no payment
+            ' behind and the suggested retry writes the same balance again.
             dbConnection.Open()
             cmd.ExecuteNonQuery()
+            cmd1.ExecuteNonQuery()
             dbConnection.Close()
             cmdPago.Visible = True
             cmdUpdate.Visible = False
@@ -382,7 +385,7 @@ Partial Public Class DeudasClientes
                         Select Case TipoDocImpreso
                             Case 0
                                 If My.Settings.PuertoUSB Then
-                                    With ImprimirFacturaA
+                                    With ImprimirTicket
                                         .DefaultPageSettings.Landscape = My.Settings.Apaisada
                                         With ImprimirTicket.PrinterSettings
                                             .PrinterName = My.Settings.ImpresoraTickets
@@ -513,6 +516,13 @@ Partial Public Class DeudasClientes
 
 
         Catch ex As Exception
+            MsgBox(ex.Message)
+            If ImpresoraHasar IsNot Nothing Then
+                Try
+                    ImpresoraHasar.Finalizar()
+                Catch
+                End Try
+            End If
         End Try
 
     End Sub
