@@ -6,10 +6,10 @@ Partial Public Class DeudasClientes
     Inherits System.Windows.Forms.Form
 
     Public Sub HasarFactura()
+        Dim HasarFiscal As FiscalPrinterLib.HASAR = Nothing
         Try
 
 
-            Dim HasarFiscal As FiscalPrinterLib.HASAR
             Dim X As Object
             Dim Letra As Char
             Dim Olafiscal, Confiscal, TipoIva, Socio, DocCli, Direcc, Celu, NRC, NIT, Otro As String
@@ -72,10 +72,10 @@ Partial Public Class DeudasClientes
             Dim CantidadHasar, PrecioHasar, Codigo, Desc As String
 
             For i = 0 To CajaVentas.DataGrid1.RowCount - 1
-                Desc = Mid(grdDataGrid.Rows(i).Cells("Descripcion").Value.ToString.ToLower(), 1, 20)
-                CantidadHasar = Mid(grdDataGrid.Rows(i).Cells("Cantidad").Value.ToString(), 1, 10)
-                PrecioHasar = Mid(grdDataGrid.Rows(i).Cells("codprecio").Value.ToString, 3 + Len(Trim(Divisa)), 20)
-                Codigo = Mid(grdDataGrid.Rows(i).Cells("codprecio").Value.ToString, 1, 1)
+                Desc = Mid(CajaVentas.DataGrid1.Rows(i).Cells("Descripcion").Value.ToString.ToLower(), 1, 20)
+                CantidadHasar = Mid(CajaVentas.DataGrid1.Rows(i).Cells("Cantidad").Value.ToString(), 1, 10)
+                PrecioHasar = Mid(CajaVentas.DataGrid1.Rows(i).Cells("codprecio").Value.ToString, 3 + Len(Trim(Divisa)), 20)
+                Codigo = Mid(CajaVentas.DataGrid1.Rows(i).Cells("codprecio").Value.ToString, 1, 1)
                 PorUni = 21
                 If TipoDocImpreso = 1 Then
                     ' The price without IVA is the unit price divided by 1 plus the rate. 121 at
@@ -90,7 +90,13 @@ Partial Public Class DeudasClientes
             HasarFiscal.CerrarComprobanteFiscal(1, X)
             HasarFiscal.Finalizar()
         Catch e As Exception
-
+            MsgBox(e.Message)
+            If HasarFiscal IsNot Nothing Then
+                Try
+                    HasarFiscal.Finalizar()
+                Catch
+                End Try
+            End If
         End Try
     End Sub
     Public Sub ImprimirticketSerie()
@@ -124,7 +130,7 @@ Partial Public Class DeudasClientes
             ' replaced first so a decimal comma is not cut off.
             SerialPort1.WriteLine("0000000000000 Por Pago de Cuenta Corriente son: " & Format(Val(TextBox1.Text.Replace(",", ".")), "C" & D))
             Cliente = grdDataGrid.CurrentRow.Cells("Codigo").Value.ToString
-            SaldoFinal = Format(grdDataGrid.CurrentRow.Cells("Saldo").Value, "C" & D)
+            SaldoFinal = grdDataGrid.CurrentRow.Cells("Saldo").Value.ToString
             If SaldoFinal > 0 And Cliente > 0 Then
                 SerialPort1.WriteLine("Su Saldo en Cuenta Corriente N° " & Cliente & " es: " & Format(Val(SaldoFinal.Replace(",", ".")), "C" & D))
             End If
@@ -225,6 +231,7 @@ Partial Public Class DeudasClientes
             CambiarCursor()
             Dim Resp As MsgBoxResult = MsgBox("Este listado puede tardar mucho tiempo dependiendo del las fechas seleccionadas, ¿Continuar?", MsgBoxStyle.YesNo)
             If Resp = MsgBoxResult.No Then
+                MOk()
                 Return
             End If
             VisorPagosVentas.MdiParent = Principal
@@ -382,7 +389,7 @@ Partial Public Class DeudasClientes
             NumTicket = AxPrinterFiscal1.AnswerField_3
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
 
