@@ -92,9 +92,9 @@ Partial Public Class DeudasClientes
             NroInterno = ""
 
             CondIVA = ""
-            ' CodImp is not reset here. If the customer's condition is not found in IVAComprador,
-            ' the shop's CodImp from BuscarConfiguracionComercio goes into the header, next to an
-            ' empty description.
+            ' CodImp is reset here with the description. If the customer's condition is not found
+            ' in IVAComprador, both go into the header empty.
+            CodImp = ""
             DescCondIVA = ""
             TipodeDocumento = ""
             NroDoc = ""
@@ -221,8 +221,11 @@ Partial Public Class DeudasClientes
                     cmd.Parameters.Add("@NomDocImpreso", OleDbType.WChar, 50).Value = DescripcionItem
                     cmd.Connection = dbConnection
                     dbConnection.Open()
-                    cmd.ExecuteNonQuery()
-                    dbConnection.Close()
+                    Try
+                        cmd.ExecuteNonQuery()
+                    Finally
+                        dbConnection.Close()
+                    End Try
                     ConfiguracionCajadbDataTable.Clear()
                     ' The refill makes the row just written visible to the next Find, so the next
                     ' save for this register becomes an update.
@@ -242,8 +245,11 @@ Partial Public Class DeudasClientes
 
                     cmd.Connection = dbConnection
                     dbConnection.Open()
-                    cmd.ExecuteNonQuery()
-                    dbConnection.Close()
+                    Try
+                        cmd.ExecuteNonQuery()
+                    Finally
+                        dbConnection.Close()
+                    End Try
                     ConfiguracionCajadbDataTable.Clear()
                     ConfiguracionCajadbAdapter.Fill(ConfiguracionCajadbDataTable)
 
@@ -305,7 +311,7 @@ Partial Public Class DeudasClientes
                     NroIngresosBrutos = CType(.Item("NroIngresosBrutos"), String)
                     Email = CType(.Item("Email"), String)
                     Sucursal = CType(.Item("Sucursal"), String)
-                    DigitosInicioCodLocal = CType(.Item("DigitosInicioCodLocal"), String)
+                    DigitosInicioCodLocal = .Item("DigitosInicioCodLocal").ToString
 
                 End With
 
