@@ -420,10 +420,10 @@ Partial Public Class DeudasClientes
                     NumCli = grdDataGrid.CurrentRow.Cells("Codigo").Value.ToString()
                     sFila = "Pago de Cuenta Corriente:"
                     Cant = 1
-                    ' Commas become dots before the implicit conversion to Decimal; empty or
+                    ' Commas become dots before the invariant-culture conversion to Decimal; empty or
                     ' non-numeric text throws, and the handler below turns that into a message and
                     ' the end of the job.
-                    Precio = TextBox1.Text.Replace(",", ".")
+                    Precio = Decimal.Parse(TextBox1.Text.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
                     ' The tax rate is fixed at 21 percent for this payment line.
                     Iva3 = 21
 
@@ -590,6 +590,8 @@ Partial Public Class DeudasClientes
                     copias = copias + 1
                     linea = 0
                     nroPagina = 1
+                    TotalNeto = 0
+                    TotalIVA = 0
                     e.HasMorePages = True
                 Else
 
@@ -617,6 +619,13 @@ Partial Public Class DeudasClientes
                 e.HasMorePages = False
                 MsgBox(Excep.Message)
             End Try
+            If Not IsNothing(LOGO) Then LOGO.Dispose()
+            fuenteNEgritas.Dispose()
+            MiBrocha.Dispose()
+            fuente.Dispose()
+            MiFuente9.Dispose()
+            MiFuente11.Dispose()
+            MiFuente12n.Dispose()
         End If
     End Sub
 
