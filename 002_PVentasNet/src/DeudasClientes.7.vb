@@ -50,8 +50,8 @@ Partial Public Class DeudasClientes
             Dim DaPagosPosteriores As OleDbDataAdapter
             Dim DtPagosPosteriores As DataTable
 
-            ' With no FechaSaldo the current time is used. Fechabase only appears in messages and
-            ' in the Observaciones text, never in a query.
+            ' With no FechaSaldo the current time is used. Fechabase only appears in a message,
+            ' never in a query or a stored note.
             If Not IsDBNull(grdDataGrid.CurrentRow.Cells("FechaSaldo").Value) Then
                 Fechabase = CType(grdDataGrid.CurrentRow.Cells("FechaSaldo").Value, Date)
             Else
@@ -291,7 +291,7 @@ Partial Public Class DeudasClientes
             cmd.CommandText = "UPDATE Clientes SET Saldo=?, Observaciones=?  WHERE Codigo =?"
             cmd.Parameters.Clear()
             cmd.Parameters.Add("@Saldo", OleDbType.Currency).Value = SaldoRecalculado
-            cmd.Parameters.Add("@Observaciones", OleDbType.WChar, 50).Value = "Recalculado el: " + Format(Fechabase, "dd/MM/yy HH:mm:ss") + " por Emp. N°:" & NroCodVendedor
+            cmd.Parameters.Add("@Observaciones", OleDbType.WChar, 50).Value = "Recalculado el: " + Format(FechaPago, "dd/MM/yy HH:mm:ss") + " por Emp. N°:" & NroCodVendedor
             cmd.Parameters.Add("@Codigo", OleDbType.SmallInt).Value = Val(TCodigo.Text)
             cmd.Connection = dbConnection
             dbConnection.Open()
@@ -302,24 +302,25 @@ Partial Public Class DeudasClientes
             ' Each joined sale line gets the current PrecioFactura as its unit price and Unidades
             ' * PrecioFactura as its line total.
             For i As Integer = 0 To DtArticulos.Rows.Count - 1
-                cmd.CommandText = "UPDATE Historico SET  PrecioUnitario = ? , PrecioVenta= ?, Observaciones=?  WHERE Historico.CodBarras = ?"
+                cmd.CommandText = "UPDATE Historico SET  PrecioUnitario = ? , PrecioVenta= Historico.Unidades * ?, Observaciones=?  WHERE Historico.NroVenta = ? AND Historico.CodBarras = ?"
                 cmd.Parameters.Clear()
                 cmd.Parameters.Add("@PrecioUnitario", OleDbType.Currency).Value = CType(DtArticulos.Rows(i).Item("PrecioFactura"), Decimal)
-                cmd.Parameters.Add("@PrecioVenta", OleDbType.Currency).Value = CType(DtArticulos.Rows(i).Item("PrecioNuevo"), Decimal)
-                cmd.Parameters.Add("@Observaciones", OleDbType.WChar, 50).Value = "Recalculado el: " + Format(Fechabase, "dd/MM/yy HH:mm:ss") + " por Emp. N°:" & NroCodVendedor
+                cmd.Parameters.Add("@PrecioVenta", OleDbType.Currency).Value = CType(DtArticulos.Rows(i).Item("PrecioFactura"), Decimal)
+                cmd.Parameters.Add("@Observaciones", OleDbType.WChar, 50).Value = "Recalculado el: " + Format(FechaPago, "dd/MM/yy HH:mm:ss") + " por Emp. N°:" & NroCodVendedor
+                cmd.Parameters.Add("@NroVenta", OleDbType.Integer).Value = Val(DtArticulos.Rows(i).Item("CodVenta"))
                 cmd.Parameters.Add("@CodBarras", OleDbType.WChar, 13).Value = DtArticulos.Rows(i).Item("CodBarras")
                 cmd.Connection = dbConnection
                 dbConnection.Open()
                 cmd.ExecuteNonQuery()
                 dbConnection.Close()
             Next
-            ' One UPDATE per sale. TotalVenta becomes that sale's repriced sum from the grouped
-            ' query.
+            ' One UPDATE per sale. TotalVenta and Pago change by the difference between that sale's
+            ' repriced and original sums from the grouped query.
             For i As Integer = 0 To DtVentas2.Rows.Count - 1
-                cmd.CommandText = "UPDATE Pagos SET  TotalVenta =? , Pago= ?  WHERE Pagos.CodVenta =?"
+                cmd.CommandText = "UPDATE Pagos SET  Pago = TotalVenta + ? , TotalVenta = TotalVenta + ?  WHERE Pagos.CodVenta =?"
                 cmd.Parameters.Clear()
-                cmd.Parameters.Add("@TotalVenta", OleDbType.Currency).Value = CType(DtVentas2.Rows(i).Item("PrecioNuevo"), Decimal)
-                cmd.Parameters.Add("@Pago", OleDbType.Currency).Value = CType(DtArticulos.Rows(i).Item("PrecioNuevo"), Decimal)
+                cmd.Parameters.Add("@Pago", OleDbType.Currency).Value = CType(DtVentas2.Rows(i).Item("PrecioNuevo"), Decimal) - CType(DtVentas2.Rows(i).Item("PrecioVenta"), Decimal)
+                cmd.Parameters.Add("@TotalVenta", OleDbType.Currency).Value = CType(DtVentas2.Rows(i).Item("PrecioNuevo"), Decimal) - CType(DtVentas2.Rows(i).Item("PrecioVenta"), Decimal)
                 cmd.Parameters.Add("@CodVenta", OleDbType.Integer).Value = Val(DtVentas2.Rows(i).Item("CodVenta"))
                 cmd.Connection = dbConnection
                 dbConnection.Open()
@@ -358,6 +359,7 @@ Partial Public Class DeudasClientes
             Dim FontTitulo = New Font(FontFamily.GenericSansSerif, 12, FontStyle.Regular)
             Dim ContenidoTitulo = New Rectangle(PosX, PosY, e.PageBounds.Width, AltoCelda)
             e.Graphics.DrawString(Titulo, FontTitulo, Brushes.DarkBlue, ContenidoTitulo, Format)
+            FontTitulo.Dispose()
 
             ' The title sits at y 10, the header at y 30 and data from y 50. Cells are 190 wide
             ' and 20 high from x 10, so four columns end at x 770.
@@ -371,6 +373,7 @@ Partial Public Class DeudasClientes
                 ' When MatrizPuntosInforme is True, cell borders are not drawn.
                 If My.Settings.MatrizPuntosInforme = False Then e.Graphics.DrawRectangle(Pens.Black, Contenidotitle)
                 e.Graphics.DrawString(dbDataTable.Columns(h).ColumnName.ToString, Fonttitle, Brushes.DarkBlue, Contenidotitle, Format)
+                Fonttitle.Dispose()
                 PosX += 190
             Next
 
@@ -387,6 +390,7 @@ Partial Public Class DeudasClientes
                     Format.LineAlignment = StringAlignment.Center
                     If My.Settings.MatrizPuntosInforme = False Then e.Graphics.DrawRectangle(Pens.Black, Contenido)
                     e.Graphics.DrawString(dbDataTable.Rows(i).Item(j).ToString(), Font, Brushes.Black, Contenido, Format)
+                    Font.Dispose()
                     PosX += 190
                 Next j
                 PosX = 10
@@ -395,7 +399,7 @@ Partial Public Class DeudasClientes
                 ' The check runs after a row is drawn, so the last row on a page may extend past
                 ' the bottom margin. The next call resumes at linea_producto and draws the title
                 ' and header again.
-                If PosY >= e.MarginBounds.Bottom Then
+                If PosY >= e.MarginBounds.Bottom AndAlso linea_producto <= dbDataTable.Rows.Count - 1 Then
                     PosY = 10
                     e.HasMorePages = True
                     Exit For

@@ -233,6 +233,33 @@ Public Class VentasTests
     End Sub
 
     <Fact>
+    Public Sub RecalcularUnaDeudaNoTocaLasVentasDeOtroCliente()
+        Arrancar()
+        Sql("INSERT INTO Clientes (Codigo, Nombre, CuentaCorriente, Saldo) VALUES (5, 'Juan', 1, 0);" &
+            "INSERT INTO Clientes (Codigo, Nombre, CuentaCorriente, Saldo) VALUES (6, 'Ana', 1, 0)")
+        VenderACuenta(5)
+        VenderACuenta(6)
+        ' Agua goes up to 110; Juan's debt is recalculated and only his sale is repriced.
+        Sql("UPDATE Articulos SET PrecioFactura=110")
+        Menu(Function(p) p.DeudasClientesToolStripMenuItem)
+        Pantalla.Esperar(Function() Abierta(Of DeudasClientes)() IsNot Nothing)
+        Pantalla.ContestarMensaje(DialogResult.OK)
+        Pantalla.ContestarMensaje(DialogResult.OK)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.ContestarMensaje(DialogResult.OK)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of DeudasClientes)()
+                          Dim Fila = f.grdDataGrid.Rows.Cast(Of DataGridViewRow)().First(Function(r) Val(r.Cells("Codigo").Value) = 5)
+                          f.grdDataGrid.CurrentCell = Fila.Cells(0)
+                          Evento(f.grdDataGrid, "OnCellClick", New DataGridViewCellEventArgs(0, Fila.Index))
+                          f.Button9.PerformClick()
+                      End Sub)
+        Mensaje("Proceso Completo")
+        Assert.Equal("5:110;6:100", Sql("select group_concat(CodCliente || ':' || cast(PrecioVenta as integer), ';') from (select Pagos.CodCliente, Historico.PrecioVenta from Historico inner join Pagos on Historico.NroVenta = Pagos.CodVenta order by Pagos.CodCliente)"))
+        Assert.Equal("5:110;6:100", Sql("select group_concat(CodCliente || ':' || cast(TotalVenta as integer), ';') from (select * from Pagos order by CodCliente)"))
+    End Sub
+
+    <Fact>
     Public Sub BorrarUnaVentaDevuelveStockYSaldo()
         Arrancar()
         Sql("INSERT INTO Clientes (Codigo, Nombre, CuentaCorriente, Saldo) VALUES (5, 'Juan', 1, 30)")
