@@ -71,6 +71,7 @@ Public Class EditorTablas
     ''' </summary>
     Private Sub AsignarCampo(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAsignar.Click
         Dim nroColumna As Integer
+        If lwItemActual Is Nothing Then Exit Sub
         nroColumna = cboCampos.SelectedIndex
         If nroColumna = 0 Then
             lwItemActual.Text = txtCampo1.Text
@@ -181,7 +182,7 @@ Public Class EditorTablas
         ' Requires a selected item, otherwise SelectedItems(0) throws.
         dRow = ListView1.SelectedItems(0).Tag
 
-        ADONETUtil.dbDataSet.Tables(ADONETUtil.NombreTabla).Rows.Remove(dRow)
+        dRow.Delete()
         ListView1.Items.Remove(ListView1.SelectedItems(0))
 
     End Sub
