@@ -535,7 +535,7 @@ Module Encriptador
     Public Function EscribeFuenteLogo(ByRef Clave As System.Drawing.Font, ByRef KEY As String) As Boolean
 
         SaveSetting(NOMBREPrograma, KEY, "FuenteLogo", Clave.Name)
-        SaveSetting(NOMBREPrograma, KEY, "TamañoLogo", Clave.Size.ToString)
+        SaveSetting(NOMBREPrograma, KEY, "TamañoLogo", Clave.Size.ToString(System.Globalization.CultureInfo.InvariantCulture))
         SaveSetting(NOMBREPrograma, KEY, "EstiloLogo", Clave.Style)
         My.Settings.FuenteLogo = Clave
         My.Settings.Save()
@@ -564,7 +564,7 @@ Module Encriptador
     Public Function EscribeTamañoFuenteImpresion(ByRef Clave As System.Drawing.Font, ByRef KEY As String) As Boolean
 
         SaveSetting(NOMBREPrograma, KEY, "FuenteImpresion", Clave.Name)
-        SaveSetting(NOMBREPrograma, KEY, "TamañoFuenteImpresion", Clave.Size.ToString)
+        SaveSetting(NOMBREPrograma, KEY, "TamañoFuenteImpresion", Clave.Size.ToString(System.Globalization.CultureInfo.InvariantCulture))
         SaveSetting(NOMBREPrograma, KEY, "EstiloImpresion", Clave.Style)
         My.Settings.TamañoFuente = Clave
         My.Settings.Save()
@@ -696,6 +696,8 @@ Module Encriptador
             Res = EscribeClave1(My.Settings.Valor1, Sigla)
             Res = EscribeClave2(My.Settings.Valor2, Sigla)
             Res = EscribeClave3(My.Settings.Valor3, Sigla)
+
+            GuardarConfiguraciones = True
 
         Catch ex As Exception
             MsgBox("Error en guardar Configuraciones")
