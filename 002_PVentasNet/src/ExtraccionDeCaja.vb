@@ -75,6 +75,7 @@ Public Class ExtraccionDeCaja
                 ItemSel.Dispose()
                 If InicioCarga.Salida = False Then
                     InicioCarga.Fin = True
+                    cmdUpdate.Enabled = False
                     Exit Sub
                 ElseIf InicioCarga.Salida = True Then
                     VendedoresdbDatatable.Clear()
@@ -96,10 +97,11 @@ Public Class ExtraccionDeCaja
 
                     LoginForm.ShowDialog()
 
-                    ' Column 8 of the seller row is the password checked here. A mismatch exits
-                    ' before Aceptar and Cancelar are enabled, so nothing can be saved.
+                    ' Column 8 of the seller row is the password checked here. A mismatch disables
+                    ' Aceptar and exits, so nothing can be saved.
                     If LoginForm.PasswordTextBox.Text <> VendedoresdbDatatable.Rows(0).Item(8) Then
                         MsgBox("¡Contraseña Erronea intente de nuevo!")
+                        cmdUpdate.Enabled = False
                         Exit Sub
                     Else
                         LoginForm.Dispose()
@@ -134,6 +136,8 @@ Public Class ExtraccionDeCaja
                                 If InicioCarga.Respuesta <> 0 Then InicioCarga.Respuesta = AxPrinterFiscal1.OpenCashDrawer("2")
                                 InicioCarga.MOk()
                             Catch ex As Exception
+                                InicioCarga.MOk()
+                                MsgBox(ex.Message)
                             End Try
                         Case 2
                             Try
@@ -149,8 +153,11 @@ Public Class ExtraccionDeCaja
                                         With ImpHasar
                                             .AutodetectarModelo()
                                             .Comenzar()
-                                            .AbrirCajonDeDinero()
-                                            .Finalizar()
+                                            Try
+                                                .AbrirCajonDeDinero()
+                                            Finally
+                                                .Finalizar()
+                                            End Try
                                         End With
                                 End Select
 

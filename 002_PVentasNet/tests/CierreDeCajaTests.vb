@@ -123,6 +123,25 @@ Public Class CierreDeCajaTests
         Assert.Equal("1", Leer("SELECT count(*) FROM CajaDiaria WHERE CodMovimiento=1"))
     End Sub
 
+    <Fact>
+    Public Sub OtroVendedorConContraseñaErroneaNoGuardaLaExtraccion()
+        MySettings.Default.MonoUsuario = False
+        Ejecutar("INSERT INTO Vendedores (Codigo, Nombre, Apellido, Contraseña) VALUES (1, 'Ana', 'Paz', 'pw'), (2, 'Luis', 'Sosa', 'x')")
+        CajaAbierta(1)
+        Dim Extraccion = Dialogo(Of ExtraccionDeCaja)(Function(p) p.MenuExtraccionesCaja)
+        ' Ana logs in, then Luis is chosen and Ana's password given for him.
+        For Each Apellido In {"Paz", "Sosa"}
+            ABMTests.Elegir(Apellido)
+            Pantalla.Contestar(Of LoginForm)(Sub(l)
+                                                 l.PasswordTextBox.Text = "pw"
+                                                 l.OK.PerformClick()
+                                             End Sub)
+            Pantalla.EnUi(Sub() Extraccion.JRBtnNet4.PerformClick())
+        Next
+        Assert.Contains("¡Contraseña Erronea intente de nuevo!", Pantalla.Mensajes)
+        Assert.False(Pantalla.EnUi(Function() Extraccion.cmdUpdate.Enabled))
+    End Sub
+
     ''' <summary>An open till as Inicio Caja and Extracciones de Caja write it: 100 to start, 20 taken out.</summary>
     Private Sub CajaAbierta(Optional Vendedor As Integer = 0)
         Ejecutar("INSERT INTO CajaDiaria VALUES ('" & Now.AddSeconds(-2).ToString("yyyy-MM-dd HH:mm:ss") & "', 1, 'Inicio Caja', " & Vendedor & ", 100, 0)",
