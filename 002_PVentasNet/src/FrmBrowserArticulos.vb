@@ -29,9 +29,9 @@ Public Class FrmBrowserArticulos
     ''' </summary>
     Sub Buscar()
         If Option1.Checked = True Then
-            CboAddress.Text = "http://www.bing.com/images/search?q= " & CadenaProducto
+            CboAddress.Text = "http://www.bing.com/images/search?q= " & System.Uri.EscapeDataString("" & CadenaProducto)
         Else
-            CboAddress.Text = "http://www.google.com/search?hl=es-419&site=imghp&tbm=isch&q= " & CadenaProducto
+            CboAddress.Text = "http://www.google.com/search?hl=es-419&site=imghp&tbm=isch&q= " & System.Uri.EscapeDataString("" & CadenaProducto)
         End If
         BrwWebBrowser.Navigate(New Uri(CboAddress.Text))
         Text10.Focus()
@@ -67,13 +67,19 @@ Public Class FrmBrowserArticulos
 
                 ' Only the first dropped file is loaded.
                 Dim Stream As New System.IO.FileStream(archivos(0), IO.FileMode.Open)
-                Dim Bitmap As New System.Drawing.Bitmap(Stream)
+                Dim Bitmap As System.Drawing.Bitmap
+                Try
+                    Using Original As New System.Drawing.Bitmap(Stream)
+                        Bitmap = New System.Drawing.Bitmap(Original)
+                    End Using
+                Finally
+                    'cerramos el stream abierto anteriormente.
+                    Stream.Dispose()
+                End Try
 
                 ImagenPic.SizeMode = PictureBoxSizeMode.Zoom
                 'Cargamos la imagen en el picturebox
                 ImagenPic.Image = Bitmap
-                'cerramos el stream abierto anteriormente.
-                Stream.Dispose()
             End If
         Catch
         End Try
@@ -324,8 +330,11 @@ Public Class FrmBrowserArticulos
         updateCommand.Connection = dbConnection
         ' Open fails if the shared connection is already open.
         dbConnection.Open()
-        updateCommand.ExecuteNonQuery()
-        Call dbConnection.Close()
+        Try
+            updateCommand.ExecuteNonQuery()
+        Finally
+            Call dbConnection.Close()
+        End Try
         ArticulosdbDatatable.Clear()
         ArticulosdbAdapter.Fill(ArticulosdbDatatable)
         Text10.Text = codigo
