@@ -52,8 +52,8 @@ Friend Class FrmComandosFiscales
             Printer1 = A1
 
             ' Every Hasar command follows the same order: autodetect, Comenzar, the command, then
-            ' Finalizar. Finalizar is inside the Try, so it is skipped when anything before it
-            ' throws.
+            ' Finalizar. Finalizar is inside the Try; when anything before it throws, the Catch
+            ' closes the session through CerrarSesion.
             Printer1.AutodetectarModelo()
             Printer1.Comenzar()
             'Ahora el comando
@@ -62,6 +62,7 @@ Friend Class FrmComandosFiscales
             Printer1.Finalizar()
 
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -83,6 +84,7 @@ Friend Class FrmComandosFiscales
             Printer1.Finalizar()
 
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -188,6 +190,7 @@ Friend Class FrmComandosFiscales
             Printer1.Finalizar()
 
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -209,6 +212,7 @@ Friend Class FrmComandosFiscales
             Printer1.Finalizar()
 
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -385,6 +389,7 @@ Friend Class FrmComandosFiscales
 
             Printer1.Finalizar()
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -417,6 +422,7 @@ Friend Class FrmComandosFiscales
 
             Printer1.Finalizar()
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -446,6 +452,7 @@ Friend Class FrmComandosFiscales
 
             Printer1.Finalizar()
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
 
@@ -475,6 +482,7 @@ Friend Class FrmComandosFiscales
 
             Printer1.Finalizar()
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
 
@@ -506,6 +514,7 @@ Friend Class FrmComandosFiscales
 
             Printer1.Finalizar()
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
 
@@ -541,6 +550,7 @@ Friend Class FrmComandosFiscales
 
             Printer1.Finalizar()
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -563,6 +573,7 @@ Friend Class FrmComandosFiscales
             Printer1.Finalizar()
 
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -587,6 +598,7 @@ Friend Class FrmComandosFiscales
             Printer1.Finalizar()
 
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -609,6 +621,7 @@ Friend Class FrmComandosFiscales
             Printer1.Finalizar()
 
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -634,7 +647,19 @@ Friend Class FrmComandosFiscales
             Printer1.AbrirCajonDeDinero()
             Printer1.Finalizar()
         Catch ex As Exception
+            CerrarSesion(Printer1)
             MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Closes the session of a HASAR object after a failed command. Errors while closing are ignored.
+    ''' </summary>
+    Private Sub CerrarSesion(ByVal Printer1 As HASAR)
+        If Printer1 Is Nothing Then Exit Sub
+        Try
+            Printer1.Finalizar()
+        Catch
         End Try
     End Sub
 
