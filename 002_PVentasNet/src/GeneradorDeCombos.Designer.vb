@@ -262,7 +262,7 @@ Partial Class GeneradorDeCombos
         '
         'DiaHasta
         '
-        Me.DiaHasta.CustomFormat = " dddd dd MMMM y"
+        Me.DiaHasta.CustomFormat = " dddd dd MMMM yy"
         Me.DiaHasta.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DiaHasta.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DiaHasta.Location = New System.Drawing.Point(330, 213)
