@@ -71,29 +71,29 @@ Public Class GeneradorDeCombos
                     Me.Precio2 = PrecioItem
             End Select
         End If
-        Me.PrecioFinal.Text = Precio1 * Cantidad1
+        Me.PrecioFinal.Text = (Precio1 * Cantidad1) + (Precio2 * Cantidad2)
         Me.Cant2.Focus()
         Cursor.Current = Cursors.Default
     End Sub
 
     Private Sub Cant1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Cant1.KeyDown
-        If e.KeyCode = Keys.Enter And Me.Cant1.Text <> "" Then
+        If e.KeyCode = Keys.Enter And Me.Cant1.Text <> "" AndAlso IsNumeric(Me.Cant1.Text) Then
             Me.Codigo2.Focus()
             ' The quantity text is converted to Decimal implicitly and must be numeric.
             Me.Cantidad1 = Cant1.Text
-            Me.PrecioFinal.Text = Precio1 * Cantidad1
+            Me.PrecioFinal.Text = (Precio1 * Cantidad1) + (Precio2 * Cantidad2)
         End If
     End Sub
 
     Private Sub Cant1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cant1.TextChanged
-        If Me.Cant1.Text <> "" Then
+        If Me.Cant1.Text <> "" AndAlso IsNumeric(Me.Cant1.Text) Then
             Me.Cantidad1 = Cant1.Text
-            Me.PrecioFinal.Text = Precio1 * Cantidad1
+            Me.PrecioFinal.Text = (Precio1 * Cantidad1) + (Precio2 * Cantidad2)
         End If
     End Sub
 
     Private Sub Cant2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Cant2.KeyDown
-        If e.KeyCode = Keys.Enter And Me.Cant2.Text <> "" Then
+        If e.KeyCode = Keys.Enter And Me.Cant2.Text <> "" AndAlso IsNumeric(Me.Cant2.Text) Then
             Me.Cantidad2 = Cant2.Text
             ' Each product's price times its quantity, e.g. 10 x 2 + 5 x 3 = 35.
             Me.PrecioFinal.Text = (Precio1 * Cantidad1) + (Precio2 * Cantidad2)
@@ -103,7 +103,7 @@ Public Class GeneradorDeCombos
     End Sub
 
     Private Sub Cant2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cant2.TextChanged
-        If Me.Cant2.Text <> "" Then
+        If Me.Cant2.Text <> "" AndAlso IsNumeric(Me.Cant2.Text) Then
             Me.Cantidad2 = Cant2.Text
             Me.PrecioFinal.Text = (Precio1 * Cantidad1) + (Precio2 * Cantidad2)
         End If

@@ -403,6 +403,30 @@ Public Class ArticulosYPreciosTests
     End Sub
 
     <Fact>
+    Public Sub ComboCambiarLaPrimeraCantidadDespuesDeLaSegunda()
+        Dim Carpeta = Pantalla.Arrancar()
+        Articulos(Carpeta)
+        Menu(Function(p) p.MenuCombos)
+        Dim f = Abierta(Of GeneradorDeCombos)()
+        Elegir("7790001")
+        Pantalla.EnUi(Sub() f.Button1.PerformClick())
+        Elegir("7790002")
+        ' Two of Agua and one Soda, then three of Agua: 3 x 100 + 50, also after Enter.
+        Pantalla.EnUi(Sub()
+                          f.Cant1.Text = "2"
+                          f.Button3.PerformClick()
+                          Assert.Equal("200", f.PrecioFinal.Text)
+                          f.Cant2.Text = "1"
+                          f.Cant1.Text = "3"
+                          Assert.Equal("350", f.PrecioFinal.Text)
+                      End Sub)
+        Pantalla.EnUi(Sub()
+                          GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Cant1, {New KeyEventArgs(Keys.Enter)})
+                          Assert.Equal("350", f.PrecioFinal.Text)
+                      End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CodigosDeBarrasConPrecioImprimenYSumanStock()
         Dim Carpeta = Pantalla.Arrancar()
         Articulos(Carpeta)
