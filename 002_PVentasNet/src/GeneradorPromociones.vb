@@ -281,6 +281,10 @@ Public Class GeneradorPromociones
         Dim KeyCode As Short = e.KeyCode
         Dim shift As Short = e.KeyData \ 65536
 
+        ' Rows(0) raises on an empty grid; On Error Resume Next lets the remaining steps still
+        ' run.
+        On Error Resume Next
+
         If KeyCode = 123 Then
             Me.Close()
         End If
@@ -339,7 +343,7 @@ Public Class GeneradorPromociones
                         Cadena = "*" & Cadena
                     End If
                 End If
-                Cadena = Cadena & Valor & "*"
+                Cadena = Cadena & Valor.Replace("[", "[[]") & "*"
             End If
             Separador = True
         Next
