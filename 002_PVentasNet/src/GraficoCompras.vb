@@ -101,6 +101,7 @@ Public Class GraficoCompras
             pagina = 1
             'Tomamos la impresora seleccionada
             ImprimirInforme.PrinterSettings = PrintDialog1.PrinterSettings
+            copias = ImprimirInforme.PrinterSettings.Copies
             ' The chart is captured before printing because page 2 draws img.
             CopiarGrafico()
             'Imprimimos el informe
@@ -136,11 +137,13 @@ Public Class GraficoCompras
                         ' The last two arguments are width and height, so the logo is drawn at
                         ' (10,10) with size 175x63.
                         e.Graphics.DrawImage(NuevaImagen, x, y, x + 165, y + 53)
+                        NuevaImagen.Dispose()
                     End If
                 Else
                     If (Not IsNothing(My.Settings.Logo) And My.Settings.Logo <> "" And Not IsNothing(My.Settings.FuenteLogo)) Then
                         Dim ImageBrush = New SolidBrush(My.Settings.ColorLogoFore)
                         e.Graphics.DrawString(My.Settings.Logo, My.Settings.FuenteLogo, ImageBrush, 10, 10)
+                        ImageBrush.Dispose()
                     End If
                 End If
                 ' The logo area uses five text lines before the title.
@@ -220,6 +223,8 @@ Public Class GraficoCompras
             pagina = 0
         End If
         pagina += 1
+        fuente.Dispose()
+        fuente_titulo.Dispose()
     End Sub
 
     Sub CopiarGrafico()
@@ -231,6 +236,9 @@ Public Class GraficoCompras
         ' uncovered when this runs. The source point depends on where Principal and this form sit
         ' on screen.
         grTemp.CopyFromScreen(Principal.Location.X + Location.X + Chart1.Location.X + 15, CInt(Principal.Location.Y + Location.Y + Chart1.Location.Y + 85 + IIf(Me.WindowState = FormWindowState.Maximized, 20, 0)), 0, 0, tamimage)
+        grTemp.Dispose()
+        gr.Dispose()
+        If img IsNot Nothing Then img.Dispose()
         img = bmp
     End Sub
 
