@@ -28,10 +28,10 @@ Public Class GraficoComprasPorProducto
     Dim ConfiguracionCajadbDataRow As DataRow
 
     ''' <summary>
-    ''' The query text is built once, when the form is created, with that moment's date. Access date
+    ''' The query text is built once, when the form is created, from the first day of that moment's month. Access date
     ''' literals between # signs are read month first, hence MM/dd/yyyy.
     ''' </summary>
-    Dim SumaTotalMesAdapter As New OleDbDataAdapter("Select sum(PagosProveedores.pago-PagosProveedores.Vuelto) as Total from PagosProveedores where PagosProveedores.Fecha >= #" & Now.ToString("MM/dd/yyyy") & "#", dbConnection)
+    Dim SumaTotalMesAdapter As New OleDbDataAdapter("Select sum(PagosProveedores.pago-PagosProveedores.Vuelto) as Total from PagosProveedores where PagosProveedores.Fecha >= #" & New Date(Now.Year, Now.Month, 1).ToString("MM/dd/yyyy") & "#", dbConnection)
     Dim SumaTotalMesDataTable As New DataTable()
 
     ''' <summary>
@@ -155,6 +155,7 @@ Public Class GraficoComprasPorProducto
             linea_actual = 0
             pagina = 1
             ImprimirInforme.PrinterSettings = PrintDialog1.PrinterSettings
+            copias = ImprimirInforme.PrinterSettings.Copies
             copiarGrafico() 'Captura grafico para imprimir
             ImprimirInforme.Print()
         End If
@@ -256,12 +257,15 @@ L0:
         Dim g As Graphics = Me.CreateGraphics()
         tamaño = Me.Chart1.Size
         bm = New Bitmap(tamaño.Width, tamaño.Height, g)
+        g.Dispose()
         Dim gr As Graphics = Graphics.FromImage(bm)
         ' CopyFromScreen reads whatever is on screen at the computed position. The chart must be
         ' visible and uncovered when this runs, or the printed image shows the covering window
         ' instead. The position adds the Principal, form and chart locations, plus an extra 20
         ' when the form is maximized.
         gr.CopyFromScreen(Principal.Location.X + Me.Location.X + Me.Chart1.Location.X + 15, Principal.Location.Y + Me.Location.Y + Me.Chart1.Location.Y + 85 + IIf(Me.WindowState = System.Windows.Forms.FormWindowState.Maximized, 20, 0), 0, 0, tamaño)
+        gr.Dispose()
+        If img IsNot Nothing Then img.Dispose()
         Me.img = bm
     End Sub
 
@@ -293,11 +297,13 @@ L0:
                         ' DrawImage takes a width and a height here. x + 165 and y + 53 give a 175
                         ' × 63 box at (10, 10), so five text lines are skipped below it.
                         e.Graphics.DrawImage(imagenNota, x, y, x + 165, y + 53)
+                        imagenNota.Dispose()
                     End If
                 Else
                     If IsNothing(My.Settings.Logo) = False And My.Settings.Logo <> "" And IsNothing(My.Settings.FuenteLogo) = False Then
                         Dim drawBrushF As New SolidBrush(My.Settings.ColorLogoFore)
                         e.Graphics.DrawString(My.Settings.Logo, My.Settings.FuenteLogo, drawBrushF, 10, 10)
+                        drawBrushF.Dispose()
                     End If
                 End If
                 linea_actual += 5
@@ -355,7 +361,7 @@ L0:
                 End If
                 e.Graphics.DrawString(" Total", fuenteTitulo, Brushes.Red, 10, lineasporhoja * linea_actual)
                 If cantidad.Checked = True Then
-                    e.Graphics.DrawString(IIf(Total = 0, "#", Format(Total, "#")), fuenteInformees, Brushes.Red, 100, lineasporhoja * linea_actual)
+                    e.Graphics.DrawString(IIf(Total = 0, "0", Format(Total, "#")), fuenteInformees, Brushes.Red, 100, lineasporhoja * linea_actual)
                 ElseIf montos.Checked = True Then
                     e.Graphics.DrawString(IIf(Total = 0, "0.00", Format(Total, "C" & D)), fuenteInformees, Brushes.Red, 100, lineasporhoja * linea_actual)
                 ElseIf Evolucion.Checked = True Then
@@ -386,6 +392,8 @@ L0:
             e.HasMorePages = False : linea_actual = 0 : copias = 1 : pagina = 0
         End If
         pagina = pagina + 1
+        fuenteInformees.Dispose()
+        fuenteTitulo.Dispose()
     End Sub
 
     Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
