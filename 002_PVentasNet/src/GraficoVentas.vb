@@ -120,8 +120,10 @@ Public Class GraficoVentas
         If DialogResult = System.Windows.Forms.DialogResult.OK Then
             linea_actual = 0
             pagina = 1
-            ' The settings chosen in the dialog carry the copies count that PrintPage loops on.
+            ' The settings chosen in the dialog carry the copies count, which the printer makes
+            ' itself, so PrintPage prints the report once.
             ImprimirInforme.PrinterSettings = PrintDialog1.PrinterSettings
+            copias = ImprimirInforme.PrinterSettings.Copies
             copiarGrafico()
             ImprimirInforme.Print()
         End If
@@ -152,6 +154,7 @@ Public Class GraficoVentas
                         ' The last two arguments are width and height, so the logo is drawn 175 by
                         ' 63 from (10, 10).
                         e.Graphics.DrawImage(ImagenLogo, X, Y, X + 165, Y + 53)
+                        ImagenLogo.Dispose()
                     End If
                 Else
                     If Not IsNothing(My.MySettings.Default.Logo) And (My.MySettings.Default.Logo <> "") And Not IsNothing(My.MySettings.Default.FuenteLogo) Then
@@ -201,7 +204,7 @@ Public Class GraficoVentas
             Next
             e.Graphics.DrawString(" Total", FuenteTitulo, Brushes.Red, 10, LineHeight * linea_actual)
             If cantidad.Checked Then
-                e.Graphics.DrawString(IIf(total = 0, "#", Format(total, "#")), Fuente, Brushes.Red, 100, LineHeight * linea_actual)
+                e.Graphics.DrawString(IIf(total = 0, "0", Format(total, "#")), Fuente, Brushes.Red, 100, LineHeight * linea_actual)
             Else
                 e.Graphics.DrawString(IIf(total = 0, "", Format(total, "C" & D)), Fuente, Brushes.Red, 100, LineHeight * linea_actual)
             End If
@@ -247,6 +250,9 @@ Public Class GraficoVentas
         Dim imagen As New Bitmap(TamanoImagen.Width, TamanoImagen.Height, g)
         Dim bitmapGrafics As Graphics = Graphics.FromImage(imagen)
         bitmapGrafics.CopyFromScreen(Principal.Location.X + Location.X + Chart1.Location.X + 15, Principal.Location.Y + Location.Y + Chart1.Location.Y + 85 + IIf(Me.WindowState = FormWindowState.Maximized, 20, 0), 0, 0, TamanoImagen)
+        bitmapGrafics.Dispose()
+        g.Dispose()
+        If img IsNot Nothing Then img.Dispose()
         img = imagen
     End Sub
 

@@ -207,6 +207,20 @@ Public Class InformesTests
     End Sub
 
     <Fact>
+    Public Sub GraficoDeVentasDejaLasCopiasALaImpresora()
+        Dim f = Abrir(Function(p) p.VentasPorMesToolStripMenuItem, Function() MyProject.Forms.GraficoVentas)
+        Pantalla.EnUi(Sub()
+                          f.anual.Checked = True
+                          f.Año.Value = Marzo
+                          f.montos.Checked = True
+                          f.Button2.PerformClick()
+                          f.ImprimirInforme.PrinterSettings.Copies = 2
+                      End Sub)
+        ' Two copies: the printer makes them, so the job holds the two pages once.
+        Assert.Equal(2, Imprimir(f.Button6, f.ImprimirInforme))
+    End Sub
+
+    <Fact>
     Public Sub GraficoDeComprasAbreYDibujaSusColumnas()
         Dim f = Abrir(Function(p) p.ComprasPorMesToolStripMenuItem, Function() MyProject.Forms.GraficoCompras)
         Pantalla.EnUi(Sub()
