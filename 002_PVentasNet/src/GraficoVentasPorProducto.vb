@@ -154,6 +154,7 @@ Public Class GraficoVentasPorProducto
             linea_actual = 0
             pagina = 1
             ImprimirInforme.PrinterSettings = PrintDialog1.PrinterSettings
+            copias = ImprimirInforme.PrinterSettings.Copies
             ' The chart is captured before Print because page 2 draws that capture.
             copiarGrafico()
             ImprimirInforme.Print()
@@ -310,12 +311,14 @@ L0:     MsgBox(Err.Description)
                         ' The width and height arguments give a logo drawn at 10,10 and sized 175
                         ' by 63.
                         e.Graphics.DrawImage(Img, anch, alt, anch + 165, alt + 53)
+                        Img.Dispose()
                     End If
                 Else
                     If Not IsNothing(My.Settings.Logo) And Not My.Settings.Logo = "" And Not IsNothing(My.Settings.FuenteLogo) Then
                         Dim b As Brush = New SolidBrush(My.Settings.ColorLogoFore)
                         ''Carga de logo como texto
                         e.Graphics.DrawString(My.Settings.Logo, My.Settings.FuenteLogo, b, 10, 10)
+                        b.Dispose()
                     End If
                 End If
                 linea_actual = linea_actual + 5
@@ -429,6 +432,8 @@ L0:     MsgBox(Err.Description)
         End If
 
         pagina = pagina + 1
+        f.Dispose()
+        f2.Dispose()
 
     End Sub
 
@@ -441,12 +446,15 @@ L0:     MsgBox(Err.Description)
         g = Me.CreateGraphics
         ' The bitmap matches the chart's size, so the copied area is exactly one chart.
         bm = New Bitmap(Chart1.Size.Width, Chart1.Size.Height, g)
+        g.Dispose()
         Dim g2 As Graphics = Graphics.FromImage(bm)
 
 
         ' CopyFromScreen reads screen pixels, so the result depends on where Principal and this
         ' form sit. The chart has to be visible, because anything covering it is copied too.
         g2.CopyFromScreen(Principal.Location.X + Location.X + Chart1.Location.X + 15, Principal.Location.Y + Location.Y + Chart1.Location.Y + 85 + IIf(WindowState = FormWindowState.Maximized, 20, 0), 0, 0, New Size(Chart1.Size.Width, Chart1.Size.Height))
+        g2.Dispose()
+        If img IsNot Nothing Then img.Dispose()
         img = bm
 
     End Sub
