@@ -87,6 +87,7 @@ Partial Public Class ImportarExcel
                         Me.Text = "importar Articulos desde Excel. Articulos Importados: " & x & " de " & DataGridView1.RowCount - 2 & Mensaje2 & Mensaje
                         DoEvents()
                         dbConnection.Close()
+                        Continue For
                     End Try
 
                     DbDataAdapter = New OleDbDataAdapter("Select * from Articulos  where CodBarras=? and  Descripcion=? order by CodBarras", dbConnection)
@@ -103,6 +104,7 @@ Partial Public Class ImportarExcel
                         DbDataAdapter = New OleDbDataAdapter("Select * from Articulos  where CodBarras=?  order by CodBarras", dbConnection)
                         DbDataAdapter.SelectCommand.Parameters.AddWithValue("@CodBarras", CodigoBarra)
                         DbDataTable = New DataTable
+                        DbDataAdapter.Fill(DbDataTable)
                         If DbDataTable.Rows.Count > 0 Then
                             Mensaje = " el Código ya existe!"
                             Me.Text = "importar Articulos desde Excel. Articulos Importados: " & x & " de " & DataGridView1.RowCount - 2 & Mensaje2 & Mensaje
@@ -166,10 +168,11 @@ Partial Public Class ImportarExcel
                                     CodRubro = DbDataTable.Rows(0)(0)
                                 End If
                             Catch ex As Exception
-                                Mensaje = " Error registro duplicado en rubros!"
+                                Mensaje = " Error en rubros: " & ex.Message
                                 Me.Text = "importar Articulos desde Excel. Articulos Importados: " & x & " de " & DataGridView1.RowCount - 2 & Mensaje2 & Mensaje
                                 DoEvents()
                                 dbConnection.Close()
+                                Continue For
                             End Try
 
                             Try
@@ -202,6 +205,7 @@ Partial Public Class ImportarExcel
                                 Me.Text = "importar Articulos desde Excel. Articulos Importados: " & x & " de " & DataGridView1.RowCount - 2 & Mensaje2 & Mensaje
                                 DoEvents()
                                 dbConnection.Close()
+                                Continue For
                             End Try
 
                             Try
