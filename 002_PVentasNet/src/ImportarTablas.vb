@@ -17,8 +17,8 @@ Public Class ImportarArticulos
 
     ''' <summary>
     ''' KeyPreview is on, so this handler sees keys before the focused control. F12 closes, Escape
-    ''' clears the search, and F1 and F2 toggle global and code search. The reset steps need Rows(0)
-    ''' to exist.
+    ''' clears the search, and F1 and F2 toggle global and code search. The reset steps select Rows(0)
+    ''' only when it exists.
     ''' </summary>
     Private Sub ActualizarPrecios_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
@@ -33,7 +33,7 @@ Public Class ImportarArticulos
             ' Enter.
             DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
             DataGrid1.Focus()
-            DataGrid1.Rows(0).Cells(0).Selected = True
+            If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
 
             Text1.Focus()
         End If
@@ -48,7 +48,7 @@ Public Class ImportarArticulos
             DataGrid1.ClearSelection()
             DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
             DataGrid1.Focus()
-            DataGrid1.Rows(0).Cells(0).Selected = True
+            If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
 
             Text1.Focus()
         End If
@@ -63,7 +63,7 @@ Public Class ImportarArticulos
             DataGrid1.ClearSelection()
             DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
             DataGrid1.Focus()
-            DataGrid1.Rows(0).Cells(0).Selected = True
+            If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
 
             Text1.Focus()
         End If
@@ -243,7 +243,7 @@ Public Class ImportarArticulos
             DataGrid1.ClearSelection()
             DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
             DataGrid1.Focus()
-            DataGrid1.Rows(0).Cells(0).Selected = True
+            If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
 
             Text1.Focus()
         End If
@@ -313,13 +313,14 @@ Public Class ImportarArticulos
                             End If
                         End If
                         Cadena = Cadena & myString & "*"
+                        uno = True
                     End If
-                    uno = True
 
                 Next
 
                 Dim CantReg As Long
 
+                Try
                 For CantReg = 0 To (DataGrid1.RowCount - 1)
                     DataGrid1.ClearSelection()
                     RegistroActual = CantReg
@@ -366,6 +367,9 @@ Public Class ImportarArticulos
                         Text1.Focus()
                     End If
                 Next
+                Catch ex As ArgumentException
+                    ' An incomplete pattern, such as an open bracket, matches nothing until it is completed.
+                End Try
 
                 If Totalregistros = 0 Then RegistroActual = -1
 
@@ -492,9 +496,10 @@ Public Class ImportarArticulos
         DataGrid1.ClearSelection()
         DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
         DataGrid1.Focus()
-        DataGrid1.Rows(0).Cells(0).Selected = True
+        If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
 
-        If CheckBox2.Checked = True Then
+        If DataGrid1.Columns.Count < 2 Then
+        ElseIf CheckBox2.Checked = True Then
             DataGrid1.Sort(DataGrid1.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
         Else
             DataGrid1.Sort(DataGrid1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
@@ -509,7 +514,7 @@ Public Class ImportarArticulos
         DataGrid1.ClearSelection()
         DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
         DataGrid1.Focus()
-        DataGrid1.Rows(0).Cells(0).Selected = True
+        If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
 
         Text1.Focus()
     End Sub
@@ -545,6 +550,7 @@ Public Class ImportarArticulos
                     ' The last two arguments are width and height, so the logo fills 175 by 63
                     ' units from (10, 10).
                     e.Graphics.DrawImage(image, (ImagenHorizontal), CInt(ImagenVertical), ImagenHorizontal + 165, ImagenVertical + 53)
+                    image.Dispose()
                 End If
             Else
                 If Not IsNothing(My.Settings.Logo) And Not My.Settings.Logo = "" And Not IsNothing(My.Settings.FuenteLogo) Then
@@ -595,14 +601,15 @@ Public Class ImportarArticulos
             End If
         Next
 
-        ' Copies are produced by restarting from row 0 in the same job until copias reaches the
-        ' Copies chosen in the dialog. The last branch resets everything for the next job.
-        If linea_producto >= DataGrid1.RowCount - 1 And copias < ImprimirPrecioArticulos.PrinterSettings.Copies Then
+        ' In preview, copies are produced by restarting from row 0 in the same job until copias
+        ' reaches the Copies chosen in the dialog; a printer makes the copies itself. The last branch
+        ' resets everything for the next job.
+        If linea_producto >= DataGrid1.RowCount And copias < ImprimirPrecioArticulos.PrinterSettings.Copies And ImprimirPrecioArticulos.PrintController.IsPreview Then
             copias = copias + 1
             linea_actual = 0
             linea_producto = 0
             e.HasMorePages = True
-        ElseIf linea_producto >= DataGrid1.RowCount - 1 Then
+        ElseIf linea_producto >= DataGrid1.RowCount Then
             e.HasMorePages = False
             linea_actual = 0
             linea_producto = 0
@@ -832,7 +839,8 @@ L0:
     ''' again from the source by barcode. Its section, category, brand, container, unit and,
     ''' optionally, provider codes are then translated by name. A Buscar call finds the source name
     ''' and looks it up in the shop table. When that returns 0 or less, the matching Crear call
-    ''' inserts the name under a new code. No transaction wraps the loop, so articles inserted
+    ''' inserts the name under a new code; a section is created only when a source name was found.
+    ''' No transaction wraps the loop, so articles inserted
     ''' before a failure stay in the shop database.
     ''' </summary>
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
@@ -890,7 +898,7 @@ L0:
                     Application.DoEvents()
 
                     CodSeccion = BuscarSeccion(dbDataTable2.Rows(0).Item("CodSeccion"))
-                    If CodSeccion <= 0 Then
+                    If CodSeccion <= 0 And NuevaSeccion <> "" Then
                         ' Crear takes the name that the preceding Buscar left in its Nueva field,
                         ' so each Crear call must stay right after its own Buscar call.
                         CodSeccion = CrearSeccion(NuevaSeccion)
@@ -947,7 +955,7 @@ L0:
                         ' SinProveedor may have been set by CrearProveedor during this row. A
                         ' provider that cannot be copied therefore leaves the article with a Null
                         ' provider.
-                        .Parameters.Add("@CodProveedor", OleDbType.SmallInt).Value = IIf(SinProveedor, DBNull.Value, CodProveedor)
+                        .Parameters.Add("@CodProveedor", OleDbType.SmallInt).Value = IIf(SinProveedor Or Not ImpProveedores.Checked, DBNull.Value, CodProveedor)
                         .Parameters.Add("@ArticuloActivo", OleDbType.Boolean).Value = dbDataTable2.Rows(0).Item("ArticuloActivo")
                         .Parameters.Add("@Imagen", OleDbType.Binary).Value = dbDataTable2.Rows(0).Item("Imagen")
                         .Parameters.Add("@Observaciones", OleDbType.WChar).Value = dbDataTable2.Rows(0).Item("Observaciones")
@@ -1143,6 +1151,7 @@ L0:
         Try
 
             CambiarCursor()
+            NuevaSeccion = ""
 
             If CodSeccion > 0 Then
                 SeccionesdbDatatable2.Clear()
@@ -1767,7 +1776,7 @@ L0:
             dbAdapter3.Fill(dbDataTable3)
 
             If dbDataTable3.Rows.Count > 0 Then
-                If Not IsDBNull(dbDataTable3.Rows(0).Item("Denominacion")) Or Not dbDataTable3.Rows(0).Item("Denominacion") = "" Then
+                If Not IsDBNull(dbDataTable3.Rows(0).Item("Denominacion")) AndAlso Not dbDataTable3.Rows(0).Item("Denominacion") = "" Then
 
                     ProveedoresdbDatatable1.Clear()
                     ProveedoresdbAdapter1.SelectCommand = New OleDb.OleDbCommand("SELECT * FROM Proveedores order by Codigo", dbConnection)
