@@ -238,7 +238,7 @@ Public Class ImprimirPrecios
             DataGrid1.ClearSelection()
             DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
             DataGrid1.Focus()
-            DataGrid1.Rows(0).Cells(0).Selected = True
+            If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
             Text1.Focus()
         End If
     End Sub
@@ -291,7 +291,7 @@ Public Class ImprimirPrecios
                         ' Builds a Like pattern. "coca cola" gives "coca* cola*", and with global
                         ' search on "*coca* cola*". So unless global search is on, the text must
                         ' start with the first word.
-                        Cadena = Cadena & Pal & "*" ' acumular los datos con wildcard al final
+                        Cadena = Cadena & Pal.Replace("[", "[[]") & "*" ' acumular los datos con wildcard al final
                     End If
 
                     ' This is set even for an empty piece. Text that begins with a separator
@@ -305,7 +305,7 @@ Public Class ImprimirPrecios
                     RegistroActual = fila
                     If CheckBox2.Checked Then
                         ' Both sides are upper-cased so matching ignores case. Characters typed as
-                        ' ?, # or [ act as Like wildcards, not as literals.
+                        ' ? or # act as Like wildcards, not as literals.
                         If UCase(DataGrid1.Rows(fila).Cells("CodBarras").Value.ToString) Like UCase(Cadena) Then
                             DataGrid1.Refresh()
                             DataGrid1.Rows(fila).Cells(0).Selected = True
@@ -479,7 +479,7 @@ Public Class ImprimirPrecios
         DataGrid1.ClearSelection()
         DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
         DataGrid1.Focus()
-        DataGrid1.Rows(0).Cells(0).Selected = True
+        If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
         If CheckBox2.Checked Then
             ' The search and every printer walk the grid rows in display order. This sort
             ' therefore also changes which row is found first and the order of labels and list
@@ -497,7 +497,7 @@ Public Class ImprimirPrecios
         DataGrid1.ClearSelection()
         DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
         DataGrid1.Focus()
-        DataGrid1.Rows(0).Cells(0).Selected = True
+        If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
 
         Text1.Focus()
     End Sub
@@ -764,7 +764,7 @@ L0: MsgBox(Err.Description)
                 NroIngresosBrutos = FILAS(0).Item("NroIngresosBrutos")
                 Email = FILAS(0).Item("Email")
                 Sucursal = FILAS(0).Item("Sucursal")
-                DigitosInicioCodLocal = FILAS(0).Item("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = FILAS(0).Item("DigitosInicioCodLocal").ToString
 
                 ' Busca la Descripcion
                 Dim dbAdapter2 As New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
@@ -968,6 +968,7 @@ L0: MsgBox(Err.Description)
 
                 End If
 
+                If Not IsNothing(Imagen) Then Imagen.Dispose()
                 Dim FBanda As String
 
                 FBanda = "Listado de Precios"
@@ -1116,7 +1117,7 @@ L0: MsgBox(Err.Description)
                 Pag_completa = False
 
                 'Si la pág está completa
-                If largo >= (e.PageBounds.Height - largo / CantLin) - 90 Or CantPag >= cant_max_prod_pag Then
+                If (largo >= (e.PageBounds.Height - largo / CantLin) - 90 Or CantPag >= cant_max_prod_pag) AndAlso QuedanMarcados(linea) Then
                     CantPag = 0
                     nroPagina = nroPagina + 1
                     e.Graphics.DrawString("SubTotal: " & Format(SubTotal, "C" & D), fuente, Brushes.Black, ancho - 200, (e.PageBounds.Height - largo / CantLin) - 70)
@@ -1131,7 +1132,7 @@ L0: MsgBox(Err.Description)
                     Exit For
                 Else
                     'si llega al final del recordset
-                    If linea >= CantProd Then
+                    If linea >= CantProd OrElse Not QuedanMarcados(linea) Then
                         e.HasMorePages = False
                         ' Back to row 0 with totals cleared, so the next print starts fresh.
                         linea = 0
@@ -1172,6 +1173,12 @@ L0: MsgBox(Err.Description)
             MsgBox(ex.Message)
         End Try
     End Sub
+    Private Function QuedanMarcados(ByVal desde As Integer) As Boolean
+        For k As Integer = desde To DataGrid1.RowCount - 1
+            If CBool(DataGrid1.Rows(k).Cells("Imprimir").Value) Then Return True
+        Next
+        Return False
+    End Function
     '====================================================================================================
     Public Sub BuscarProveedor(ByVal Codigo As Integer, ByRef NOMBREprograma As String, ByRef Domicilio As String, ByRef Localidad As String, _
         ByRef Provincia As String, ByRef Telefono As String, ByRef CondicionIVA As String, ByRef NroCUIT As String, _
@@ -1456,6 +1463,7 @@ L0: MsgBox(Err.Description)
 
                 End If
 
+                If Not IsNothing(Imagen) Then Imagen.Dispose()
                 Dim FBanda As String
 
                 FBanda = "Catálogo de Artículos"
@@ -1544,8 +1552,8 @@ L0: MsgBox(Err.Description)
             End If
         Catch ex As Exception
         End Try
-        ' An exception in this block or the one above ends the page without a message;
-        ' HasMorePages keeps whatever was set so far.
+        ' An exception in the block above skips the rest of the header without a message. One in
+        ' the block below is reported and puts the catalogue position back to the start.
         Try
             For Conteo = linea To CantProd - 1 ' total De la grilla
 
@@ -1559,6 +1567,7 @@ L0: MsgBox(Err.Description)
                     ' last row still ends the document.
                     If linea > CantProd - 1 Then
                         Seleccion = 0
+                        nroPagina = 1
                         fila = 0
                         j = 0
                         linea = 0
@@ -1577,7 +1586,9 @@ L0: MsgBox(Err.Description)
 
                             ' Drawn 220 wide and 110 high, since DrawImage takes width before
                             ' height. Rows with a Null image get text only.
-                            e.Graphics.DrawImage(BytesAImagen(DataGrid1.Rows(linea).Cells("Imagen").Value), IncioImg, AuxLinea, LargoImg, AnchoImg)
+                            Using ImgArticulo As Image = BytesAImagen(DataGrid1.Rows(linea).Cells("Imagen").Value)
+                                e.Graphics.DrawImage(ImgArticulo, IncioImg, AuxLinea, LargoImg, AnchoImg)
+                            End Using
                         End If
 
 
@@ -1613,6 +1624,7 @@ L0: MsgBox(Err.Description)
                 If j >= 2 Then j = 0 'Si llegó al final del array de elementos, reiniciarlo
                 If linea > CantProd - 1 Then
                     Seleccion = 0
+                    nroPagina = 1
                     fila = 0
                     j = 0
                     linea = 0
@@ -1636,6 +1648,13 @@ L0: MsgBox(Err.Description)
 
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Seleccion = 0
+            fila = 0
+            j = 0
+            linea = 0
+            nroPagina = 1
+            e.HasMorePages = False
         End Try
 
 

@@ -313,6 +313,32 @@ Public Class ArticulosYPreciosTests
     End Sub
 
     <Fact>
+    Public Sub BuscarEnImprimirPreciosSinArticulosYConCorchete()
+        Dim Carpeta = Pantalla.Arrancar()
+        Menu(Function(p) p.ImprimirPreciosToolStripMenuItem)
+        Dim f = Abierta(Of ImprimirPrecios)()
+        ' No articles yet: Escape in the search box and the two search options leave the empty list.
+        Pantalla.EnUi(Sub()
+                          Assert.Equal(0, f.DataGrid1.RowCount)
+                          GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Text1, {New KeyEventArgs(Keys.Escape)})
+                          f.CheckBox2.Checked = True
+                          f.CheckBox1.Checked = True
+                          f.Close()
+                      End Sub)
+        ' With articles, a bracket typed in the search is a plain character.
+        Articulos(Carpeta)
+        Menu(Function(p) p.ImprimirPreciosToolStripMenuItem)
+        f = Abierta(Of ImprimirPrecios)()
+        Pantalla.ContestarMensaje(DialogResult.OK)
+        Pantalla.EnUi(Sub()
+                          Assert.Equal(3, f.DataGrid1.RowCount)
+                          f.Text1.Text = "["
+                      End Sub)
+        Pantalla.Esperar(Function() f.Text1.Text = "")
+        Assert.Contains("No se encontraron Registros", Pantalla.Mensajes)
+    End Sub
+
+    <Fact>
     Public Sub PromocionesGenerarEditarYBorrar()
         Dim Carpeta = Pantalla.Arrancar()
         Articulos(Carpeta)
