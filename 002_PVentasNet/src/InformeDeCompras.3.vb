@@ -21,11 +21,13 @@ Partial Public Class InformeDeCompras
                     ' DrawImage takes x, y, width and height here, so the logo fills a 175 by 63
                     ' box at (10, 10), in the page's default hundredths of an inch.
                     e.Graphics.DrawImage(image1, RightMargin, topMargin, RightMargin + 165, topMargin + 53)
+                    image1.Dispose()
                 End If
             Else
                 If IsNothing(My.Settings.Logo) = False And My.Settings.Logo <> "" And IsNothing(My.Settings.FuenteLogo) = False Then
                     Dim aBrush As Brush = New SolidBrush(My.Settings.ColorLogoFore)
                     e.Graphics.DrawString(My.Settings.Logo, My.Settings.FuenteLogo, aBrush, 10, 10)
+                    aBrush.Dispose()
                 End If
             End If
             ' Moves five rows down so the content clears the logo. This happens even if nothing
@@ -100,9 +102,9 @@ Partial Public Class InformeDeCompras
             linea_actual = 0
             e.HasMorePages = True
         End If
-        ' Each copy is one more PrintPage call. Starting from copias = 1 with Copies = 3, the
-        ' calls see 1, 2 and 3, and the third one stops.
-        If (copias < ImprimirInforme.PrinterSettings.Copies) Then
+        ' In preview, each copy is one more PrintPage call. Starting from copias = 1 with Copies = 3,
+        ' the calls see 1, 2 and 3, and the third one stops. The printer makes printed copies itself.
+        If (copias < ImprimirInforme.PrinterSettings.Copies) And ImprimirInforme.PrintController.IsPreview Then
             copias += 1
             ' Each copy is drawn from the top, so the row counter returns to zero.
             linea_actual = 0
@@ -114,6 +116,8 @@ Partial Public Class InformeDeCompras
             ' again.
             copias = 1
         End If
+        fuente_consolas.Dispose()
+        fuente_consolasTitulo.Dispose()
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
