@@ -24,6 +24,7 @@ Partial Public Class InformeDeVentas
                     ' and scaled to 175 by 63 units. x and y are both 10, so their order here
                     ' makes no difference.
                     e.Graphics.DrawImage(img, y, x, y + 165, x + 53)
+                    img.Dispose()
                 End If
             Else
                 'o es logo en texto
@@ -103,9 +104,9 @@ Partial Public Class InformeDeVentas
         End If
 
         ' Each call to this handler draws the whole report once, so copies are counted here.
-        ' Another page is requested while copias is below the printer's Copies setting; when it is
-        ' not, printing stops and copias goes back to 1.
-        If copias < ImprimirInforme.PrinterSettings.Copies Then
+        ' In preview, another page is requested while copias is below the printer's Copies setting;
+        ' when it is not, or when printing to the printer, printing stops and copias goes back to 1.
+        If copias < ImprimirInforme.PrinterSettings.Copies And ImprimirInforme.PrintController.IsPreview Then
             copias = copias + 1
             linea_actual = 0
             e.HasMorePages = True
