@@ -156,6 +156,7 @@ Public Class InicioCaja
             Sel = 2
             NroItem = 0
             DescripcionItem = ""
+            Me.cmdUpdate.Enabled = False
             ' In single-user mode no seller is chosen, and the opening is recorded with employee
             ' code 0.
             If Not My.MySettings.Default.MonoUsuario Then
@@ -234,8 +235,11 @@ Public Class InicioCaja
                                 ' reports.
                                 fiscalPrinter1.AutodetectarModelo()
                                 fiscalPrinter1.Comenzar()
-                                fiscalPrinter1.AbrirCajonDeDinero()
-                                fiscalPrinter1.Finalizar()
+                                Try
+                                    fiscalPrinter1.AbrirCajonDeDinero()
+                                Finally
+                                    fiscalPrinter1.Finalizar()
+                                End Try
                             Catch ex As Exception
                             End Try
                         ' These printer types open no drawer.
