@@ -1178,7 +1178,7 @@ Friend Class ItemSel
                 ' For lists that are not filtered in SQL, this reports no match and deletes the
                 ' last typed character. Changing Text1.Text raises TextChanged again, which reruns
                 ' the search with the shorter text.
-                If Not (Sel = 1 Or Sel = 16 Or Sel = 18) Then
+                If Not (Sel = 1 Or Sel = 16 Or Sel = 18) And Cadena <> "" Then
 
                     MsgBox("No se encontraron Registros")
                     DataGrid1.ClearSelection()
@@ -1473,7 +1473,7 @@ Friend Class ItemSel
                 ConfigComerciodbDataRow = ConfigComerciodbDatatable.Rows(0)
 
                 If Not ConfigComerciodbDataRow Is Nothing Then
-                    Digitos = ConfigComerciodbDataRow("digitosiniciocodlocal")
+                    Digitos = ConfigComerciodbDataRow("digitosiniciocodlocal").ToString()
                     If Digitos = "" Then
                         Digitos = "24"
                     End If

@@ -453,6 +453,19 @@ Public Class ArticulosYPreciosTests
     End Sub
 
     <Fact>
+    Public Sub ElegirArticuloConElPrefijoDeCodigoLocalVacio()
+        Dim Carpeta = Pantalla.Arrancar()
+        Articulos(Carpeta)
+        ' A shop whose local code prefix was never set.
+        Ejecutar(Carpeta, "INSERT INTO ConfigComercio VALUES ('Almacen Sur', 'Mitre 1', 'Rosario', 'Santa Fe', '2000', '4400', 1, '30-1', '11', 'a@b.ar', '1', NULL)")
+        Menu(Function(p) p.MenuCombos)
+        Dim f = Abierta(Of GeneradorDeCombos)()
+        Elegir("7790001")
+        Pantalla.EnUi(Sub() f.BeginInvoke(Sub() f.Button1.PerformClick()))
+        Pantalla.Esperar(Function() f.Codigo1.Text = "7790001")
+    End Sub
+
+    <Fact>
     Public Sub CodigosDeBarrasConPrecioImprimenYSumanStock()
         Dim Carpeta = Pantalla.Arrancar()
         Articulos(Carpeta)
