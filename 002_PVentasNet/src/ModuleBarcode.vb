@@ -69,7 +69,7 @@ Module ModuleBarcode
         symbol_string(46) = Chr(50) & Chr(32) & Chr(49) & Chr(49) & Chr(50) & Chr(49) ' "."
         'Falta Retornos.
         symbol_string(64) = Chr(32) '@
-        symbol_string(65) = Chr(49) & Chr(32) & Chr(49) & Chr(50) & Chr(50) & Chr(49)
+        symbol_string(65) = Chr(50) & Chr(49) & Chr(49) & Chr(32) & Chr(49) & Chr(50)
         ' Text is uppercased before it is measured and looked up, so a-z reach the entries for
         ' 65-90 and the printed text matches the bars.
         bc_string = UCase(bc_string)
@@ -146,6 +146,11 @@ Module ModuleBarcode
             Clipboard.Clear()
             Clipboard.SetData(DataFormats.Dib, obj.Image)
         End If
+        pen_black.Dispose()
+        pen_white.Dispose()
+        pen_black_wide.Dispose()
+        pen_white_wide.Dispose()
+        f.Dispose()
     End Sub
 
     Public Sub Paso(ByRef KeyAscii As Object)
@@ -163,6 +168,8 @@ Module ModuleBarcode
         'Y puedes usarla para escribir en el objeto
 
         Mapa.CopyFromScreen(Principal.Location.X + obj.Location.X + obj.Location.X + 19, Principal.Location.Y + obj.Location.Y + obj.Location.Y + 89 + IIf(obj.WindowState = FormWindowState.Maximized, 0, 0), 0, 0, sz)
+        Mapa.Dispose()
+        g.Dispose()
         obj.Image = bmp
 
     End Sub
@@ -223,7 +230,7 @@ Module ModuleBarcode
                     AnchoBarrita = t
                     b = 2 + x + MargenIzq - 11
                     c = Alto + y + MargenSup
-                    Objeto.DrawString(IIf(Codigo = 8, "<", AnchoBarrita), fnt, Brushes.Black, b, c)
+                    Objeto.DrawString(IIf(Codigo.Length = 8, "<", AnchoBarrita), fnt, Brushes.Black, b, c)
                 End If
 
                 If (i <> 1) Or (Codigo.Length = 8) Then
@@ -239,15 +246,15 @@ Module ModuleBarcode
                         AnchoBarra = 2
                     End If
                 End If
-                ' Centre guard: 2 px of gap, two bars 2 px apart (GuardBar advances 3), then 1
+                ' Centre guard: 1 px of gap, two bars 2 px apart (GuardBar advances 3), then 1
                 ' more px.
                 If i = d Then
-                    PosCar = PosCar + 2
+                    PosCar = PosCar + 1
                     GuardBar(PosCar, Objeto, y + MargenSup, Alto)
                     PosCar = PosCar + 1
                 End If
                 If i <> 1 Then ' NO ES LA PRIMERA PUEDE FALTAR
-                    ' Each digit takes 7 one-pixel modules. 13 digits span 3 + 42 + 6 + 42 + 3 px.
+                    ' Each digit takes 7 one-pixel modules. 13 digits span 3 + 42 + 5 + 42 + 3 px.
                     For k = 1 To 7
                         If medIn(Mdl(AnchoBarra)(t), k) = 1 Then
                             DibujarLinea(PosCar, 0, Objeto, y + MargenSup, Alto)
@@ -287,6 +294,7 @@ Module ModuleBarcode
         Dim Lapiz As New Pen(Brushes.Black, 1)
         ' Bars run from y + 5 down to y + Alto + bExten.
         Objeto.DrawLine(Lapiz, posX, 5 + y, posX, Alto + bExten + y)
+        Lapiz.Dispose()
     End Sub
 
 End Module
