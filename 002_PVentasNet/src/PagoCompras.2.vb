@@ -20,6 +20,10 @@ Partial Public Class PagoCompras
         ItemSel.ShowDialog()
         ItemSel.Dispose()
         Sel = 0
+        If (Tpago(1) = 2 Or Tpago(2) = 2) And NroItem = 2 Then
+            MsgBox("No puede haber 2 cargos a 'Cuenta Corriente'", MsgBoxStyle.Information)
+            Exit Sub
+        End If
         TpagoCadena(0) = DescripcionItem
         JrBtnNet2.Texto = DescripcionItem
         ' CByte throws an OverflowException when NroItem is outside 0 to 255, and rounds a
@@ -42,8 +46,8 @@ Partial Public Class PagoCompras
 
         ' The check runs before anything is stored, so a refused pick leaves slot 1, its button
         ' text and focus as they were.
-        If Tpago(0) = 2 And NroItem = 2 Then
-            MsgBox("No puede haber 2 cargos a 'Cuenta Corriente'", MsgBoxStyle.Information, MsgBoxStyle.Information)
+        If (Tpago(0) = 2 Or Tpago(2) = 2) And NroItem = 2 Then
+            MsgBox("No puede haber 2 cargos a 'Cuenta Corriente'", MsgBoxStyle.Information)
             Exit Sub
         End If
 
