@@ -67,6 +67,8 @@ Partial Public Class PagoCompras
                         ComboDoc.Text = "Ticket"
                         TipoDocImpreso = ComboDoc.SelectedValue
                     Catch ex As Exception
+                        ' SelectedValue is a row here and always fails to convert; only a failed load is shown.
+                        If ComboDoc.DataSource Is Nothing Then MsgBox(ex.Message)
                     End Try
                 Case 1
                     Try
@@ -91,6 +93,8 @@ Partial Public Class PagoCompras
                         End If
                         MOk()
                     Catch ex As Exception
+                        MOk()
+                        MsgBox(ex.Message)
                     End Try
                 Case 2, 3
                     ' The combo lists the enum members, and setting Text to "TICKET_C" selects the
@@ -115,12 +119,14 @@ Partial Public Class PagoCompras
                         ImpresoraHasar.Baudios = Velocidades(Velocidad)
                         With ImpresoraHasar
                             .AutodetectarModelo()
-                            ' Comenzar and Finalizar bracket the drawer command. An exception
-                            ' inside skips Finalizar.
+                            ' Comenzar and Finalizar bracket the drawer command.
                             .Comenzar()
                             'Abre el cajón de dinero
-                            .AbrirCajonDeDinero()
-                            .Finalizar()
+                            Try
+                                .AbrirCajonDeDinero()
+                            Finally
+                                .Finalizar()
+                            End Try
                         End With
                     Catch ex As Exception
                     End Try
@@ -401,7 +407,7 @@ Partial Public Class PagoCompras
                     ConfigComerciodbDatatable.Clear()
                     ConfigComerciodbAdapter.Fill(ConfigComerciodbDatatable)
                     If ConfigComerciodbDatatable.Rows.Count <> 0 Then
-                        Cod_Local = ConfigComerciodbDatatable.Rows(0).Item("DigitosInicioCodLocal")
+                        Cod_Local = ConfigComerciodbDatatable.Rows(0).Item("DigitosInicioCodLocal").ToString
                         If Cod_Local = "" Then
                             Cod_Local = "24"
                         End If
