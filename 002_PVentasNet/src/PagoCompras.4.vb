@@ -58,7 +58,6 @@ Partial Public Class PagoCompras
                 ' saves 0 and the second saves 20.
                 If (Tpago(K) = 1 Or Tpago(K) = 3) And Vuelto > 0 Then
                     VueltoEfectivo = Vuelto
-                    Vuelto = 0.0
                 Else
                     VueltoEfectivo = 0.0
                 End If
@@ -91,6 +90,7 @@ Partial Public Class PagoCompras
                 objCommand.ExecuteNonQuery()
                 dbConnection.Close()
                 objCommand.Dispose()
+                If VueltoEfectivo > 0 Then Vuelto = 0.0
                 Guardado = True
             Catch ex As Exception
                 MsgBox(ex.Message)
@@ -186,6 +186,7 @@ Partial Public Class PagoCompras
         Dim ConsultaSqlArticulos As String = "Select * from Articulos where codbarras=? order by codbarras"
         Dim PV, Costo, Fac, Utilidad As Decimal
         Do
+            Dim dbReader As OleDbDataReader = Nothing
             Try
                 Dim objCommand As New OleDbCommand(ConsultaSqlArticulos, dbConnection)
                 ' Costs and prices are changed only while ActualizarCostosyPrecios is checked.
@@ -206,7 +207,7 @@ Partial Public Class PagoCompras
                         CodBarras = ComprasdbDatatable.Rows(j).Item("CodBarras")
                     End If
                     objCommand.Parameters.Add("@CodBarras", OleDbType.WChar, 13).Value = CodBarras
-                    Dim dbReader As OleDbDataReader = objCommand.ExecuteReader
+                    dbReader = objCommand.ExecuteReader
                     ' The result of Read is not checked. When no article matches, the column
                     ' access below throws and leads to the retry prompt.
                     dbReader.Read()
@@ -234,6 +235,7 @@ Partial Public Class PagoCompras
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Seguir = False
+                If dbReader IsNot Nothing AndAlso Not dbReader.IsClosed Then dbReader.Close()
                 Dim x As MsgBoxResult = MsgBox("Error al guardar Precio de Articulos, ¿Reintentar?", MsgBoxStyle.YesNo)
                 If x = MsgBoxResult.No Then
                     Exit Do
@@ -247,6 +249,7 @@ Partial Public Class PagoCompras
         Dim ConsultaSqlArticulos As String = "Select * from Articulos where codbarras=? order by codbarras"
         Dim Stock As Single
         Do
+            Dim dbReader As OleDbDataReader = Nothing
             Try
                 ' With neither stock box checked, nothing is written.
                 If CajaCompras.StockIndirecto.Checked = True Or CajaCompras.ActualizarStock.Checked = True Then
@@ -260,7 +263,7 @@ Partial Public Class PagoCompras
                         CodBarras = ComprasdbDatatable.Rows(j).Item("CodBarras")
                     End If
                     objCommand.Parameters.Add("@CodBarras", OleDbType.WChar, 13).Value = CodBarras
-                    Dim dbReader As OleDbDataReader = objCommand.ExecuteReader
+                    dbReader = objCommand.ExecuteReader
                     dbReader.Read()
                     ' A null Stock counts as 0, so an article with no stock simply receives
                     ' Cantidad.
@@ -300,6 +303,7 @@ Partial Public Class PagoCompras
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Seguir = False
+                If dbReader IsNot Nothing AndAlso Not dbReader.IsClosed Then dbReader.Close()
                 Dim x As MsgBoxResult = MsgBox("Error al guardar Stock de Articulos, ¿Reintentar?", MsgBoxStyle.YesNo)
                 If x = MsgBoxResult.No Then
                     Exit Do
@@ -312,6 +316,7 @@ Partial Public Class PagoCompras
         Dim Seguir As Boolean, CodBarras As String
         Dim ConsultaSqlArticulos As String = "Select * from Articulos where codbarras=? order by codbarras"
         Do
+            Dim dbReader As OleDbDataReader = Nothing
             Try
                 Dim objCommand As New OleDbCommand(ConsultaSqlArticulos, dbConnection)
                 Dim newCommand As New OleDbCommand
@@ -323,13 +328,15 @@ Partial Public Class PagoCompras
                     CodBarras = ComprasdbDatatable.Rows(j).Item("CodBarras")
                 End If
                 objCommand.Parameters.Add("@CodBarras", OleDbType.WChar, 13).Value = CodBarras
-                Dim dbReader As OleDbDataReader = objCommand.ExecuteReader
+                dbReader = objCommand.ExecuteReader
                 dbReader.Read()
+                Dim FechaGuardada As Object = dbReader("Fecha Caducidad")
+                dbReader.Close()
                 If IsDBNull(fecha) = False Then
-                    If IsDBNull(dbReader("Fecha Caducidad")) = False Then
+                    If IsDBNull(FechaGuardada) = False Then
                         ' The expiry date is only moved later, or set when none is stored, so an
                         ' earlier date never replaces a later one.
-                        If dbReader("Fecha Caducidad") < fecha Then
+                        If FechaGuardada < fecha Then
                             newCommand.CommandText = "UPDATE Articulos SET [Fecha Caducidad]=? WHERE CodBarras = ?"
                             newCommand.Parameters.Clear()
                             Dim TipoParametro1 As New OleDbParameter("@FechaCaducidad", OleDbType.Date)
@@ -361,6 +368,7 @@ Partial Public Class PagoCompras
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Seguir = False
+                If dbReader IsNot Nothing AndAlso Not dbReader.IsClosed Then dbReader.Close()
                 Dim x As MsgBoxResult = MsgBox("Error al guardar Caducidad de Articulos, ¿Reintentar?", MsgBoxStyle.YesNo)
                 If x = MsgBoxResult.No Then
                     Exit Do
