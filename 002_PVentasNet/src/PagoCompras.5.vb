@@ -405,6 +405,7 @@ Partial Public Class PagoCompras
                 Dim RecL As Integer = 10   'left'
                 Dim RecS As Integer = e.MarginBounds.Top    'top'
                 e.Graphics.DrawImage(Logo, RecL, RecS, 165, 53)
+                Logo.Dispose()
 
                 ' The image is drawn at a fixed 165 x 53, so the text below starts 53 units plus
                 ' one text line lower.
@@ -476,7 +477,7 @@ Partial Public Class PagoCompras
 
         ' Once every row has been printed and more copies are still due, the row index returns to
         ' 0 and another page is requested, so each copy starts on a new page with its own header.
-        If linea >= CajaCompras.DataGrid1.RowCount - 1 And copias < ImprimirTicket.PrinterSettings.Copies Then
+        If linea >= CajaCompras.DataGrid1.RowCount And copias < ImprimirTicket.PrinterSettings.Copies Then
             copias = copias + 1
             linea = 0
             Fin = True
@@ -530,6 +531,10 @@ Partial Public Class PagoCompras
             YTmp = YTmp + AltoFuente
 
         End If
+
+        fontDecripcion.Dispose()
+        fontCodItem.Dispose()
+        ObjBrush.Dispose()
 
     End Sub
 
