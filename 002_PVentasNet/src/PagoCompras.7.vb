@@ -39,7 +39,7 @@ Partial Public Class PagoCompras
         Dim DirecClie, MailClie, NombreContcto, Responsab, TipoDoc, TipoPago As String
         Dim CPProv, FaxProv, CondIvaProv, TipoDocProv, CuitProv, IngBrutosProv, ResponsabProv As String
         Dim Rubro As String
-        Dim Ruta_Archivo As System.Drawing.Image
+        Dim Ruta_Archivo As System.Drawing.Image = Nothing
         Dim Direccion As String
         Dim Provincia As String
         Dim Localidad As String
@@ -161,6 +161,7 @@ Partial Public Class PagoCompras
                         ' Centres the text by shifting it left by half its length times the
                         ' point size. "Mi Tienda" at 12 pt starts 54 units left of centre.
                         e.Graphics.DrawString(My.Settings.Logo, My.Settings.FuenteLogo, Brocha, CSng(LineaVerticalMitad - My.Settings.Logo.Length / 2 * My.Settings.FuenteLogo.SizeInPoints), 80)
+                        Brocha.Dispose()
                     Else
                         e.Graphics.DrawString(NOMBREPrograma, TituloRecibo, Pincel, CSng(LineaVerticalMitad - NOMBREPrograma.Length / 2 * TituloRecibo.SizeInPoints), 100)
                         Linea_Y = CInt(Linea_Y + AlturaLineaNrmal)
@@ -487,7 +488,7 @@ Partial Public Class PagoCompras
                 ' the per-page item limit is reached. With LineasPorHoja 1050 the break comes
                 ' once Linea_Y reaches 975. linea has already moved past the printed item, so
                 ' the next call resumes at the following one.
-                If Linea_Y >= LineasPorHoja - 75 Or X >= MaxItemsHoja Then
+                If (Linea_Y >= LineasPorHoja - 75 Or X >= MaxItemsHoja) And linea < MaxLinArticulo Then
                     X = 0 : ThereMorePages = True
                     e.Graphics.DrawString("Sigue en Pagina " & nroPagina + 1 & "...", TituloRecibo, Pincel, LineaVerticalFinal - 160, LineasPorHoja - 47)
                     Exit For
@@ -592,6 +593,10 @@ Partial Public Class PagoCompras
             e.HasMorePages = False
             MsgBox(ex.Message)
             Exit Sub
+        Finally
+            TituloRecibo.Dispose() : FntPiePagina.Dispose() : FuenteTicket.Dispose()
+            FuenteMediaCarta.Dispose() : FuenteCartaImporte.Dispose() : Pincel.Dispose()
+            If Ruta_Archivo IsNot Nothing Then Ruta_Archivo.Dispose()
         End Try
     End Sub
 End Class
