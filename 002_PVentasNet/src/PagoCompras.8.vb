@@ -33,7 +33,7 @@ Partial Public Class PagoCompras
                 Email = (ConfigComerciodbDataRow(0).Item("Email"))
                 Sucursal = (ConfigComerciodbDataRow(0).Item("Sucursal"))
                 'Buscar Descripcion Condicion de IVA
-                DigitosInicioCodLocal = (ConfigComerciodbDataRow(0).Item("DigitosInicioCodLocal"))
+                DigitosInicioCodLocal = (ConfigComerciodbDataRow(0).Item("DigitosInicioCodLocal").ToString)
                 Dim IVAVendedordbAdapter As New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
                 Dim IVAVendedordbDataSet As New DataSet()
                 Dim IVAVendedordbDatatable As New DataTable()
@@ -93,14 +93,14 @@ Partial Public Class PagoCompras
                 Telefono = ProveedoresdbDataRow.Item("Telefono")
                 CondicionIVA = ProveedoresdbDataRow.Item("CondIVA")
                 NroCUIT = ProveedoresdbDataRow.Item("NroDeCUIT")
-                ' ToString turns DBNull into an empty string for these three columns, while the
-                ' other columns throw on a null value. Saldo comes back as text in the current
-                ' culture's format.
+                ' ToString turns DBNull into an empty string for these three columns and for Email
+                ' and Observaciones, while the other columns throw on a null value. Saldo comes
+                ' back as text in the current culture's format.
                 CodRubroProvisto = ProveedoresdbDataRow.Item("CodRubroProvisto").ToString
                 Saldo = ProveedoresdbDataRow.Item("Saldo").ToString
                 FechaSaldo = ProveedoresdbDataRow.Item("FechaSaldo").ToString
-                Email = ProveedoresdbDataRow.Item("Email")
-                Observaciones = ProveedoresdbDataRow.Item("Observaciones")
+                Email = ProveedoresdbDataRow.Item("Email").ToString
+                Observaciones = ProveedoresdbDataRow.Item("Observaciones").ToString
                 'Buscar Descripcion Condicion de IVA
                 Dim IVACompradordbAdapter As New OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
                 Dim IVACompradordbDataSet As New DataSet()

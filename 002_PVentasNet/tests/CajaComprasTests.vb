@@ -191,6 +191,18 @@ Public Class CajaComprasTests
     End Sub
 
     <Fact>
+    Public Sub FacturaADeUnProveedorSinCorreoNiNotas()
+        Arrancar()
+        Sql("UPDATE Proveedores SET Email=NULL, Observaciones=NULL")
+        ' Answers for the error boxes a failed supplier lookup would show.
+        Pantalla.ContestarMensaje(DialogResult.OK)
+        Pantalla.ContestarMensaje(DialogResult.OK)
+        Dim Desde = Comprar(1)
+        Assert.Contains("Distribuidora", TextoImpreso(Desde, "Factura A N°"))
+        Assert.DoesNotContain("Error en datos Proveedores", Pantalla.Mensajes)
+    End Sub
+
+    <Fact>
     Public Sub BorrarUnaCompraDevuelveStockYSaldo()
         Arrancar()
         Comprar()
