@@ -18,8 +18,11 @@ Partial Public Class PagoVentas
         ' CreateTextFile opens the port named in the setting as a file, so written text goes
         ' straight to the printer.
         objTf = fs.CreateTextFile(Impresora)
-        objTf.WriteLine("Hola")
-        objTf.Close()
+        Try
+            objTf.WriteLine("Hola")
+        Finally
+            objTf.Close()
+        End Try
 
     End Sub
     Public Sub Imprimir()
@@ -46,6 +49,7 @@ Partial Public Class PagoVentas
             objTf.Writeline("que tienen navaja de corte y")
             ' Form feed ejects the page.
             objTf.Write(Chr(12))
+            objTf.Close()
             fs = Nothing
             objTf = Nothing
 
