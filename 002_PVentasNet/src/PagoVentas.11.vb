@@ -106,12 +106,12 @@ Partial Public Class PagoVentas
             Try
 
                 ' The Char conversion keeps only the first character of TipoFactura. If the
-                ' conversion throws, the empty Catch leaves DocumentoF with whatever value the
-                ' field held from the previous call.
+                ' conversion throws, the Catch sets DocumentoF to a null character, as when no
+                ' document row matches.
                 DocumentoF = DocRows(0).Item("TipoFactura")
 
             Catch
-
+                DocumentoF = vbNullChar
             End Try
         Else
             ' With no matching document row, the heading prints a null character after "FACTURA :
@@ -218,6 +218,14 @@ Partial Public Class PagoVentas
                 ' Only the first character of codprecio counts. '+' and 'C' add to the totals,
                 ' while '-' and 'B' subtract. Any other character prints the row but leaves both
                 ' totals unchanged.
+                If InicioCarga.Presupuesto Then
+                    TipoOperacion = Mid(HistoricodbDatatable.Rows(I).Item("codoperacion").ToString, 1, 1)
+                    Codigo = HistoricodbDatatable.Rows(I).Item("CodBarras").ToString
+                    Descripcion = Mid(HistoricodbDatatable.Rows(I).Item("Descripcion").ToString.ToLower, 1, MC)
+                    Cantidad = CDec(HistoricodbDatatable.Rows(I).Item("Unidades").ToString)
+                    PNSIVA = HistoricodbDatatable.Rows(I).Item("PrecioUnitario")
+                    IVA1 = HistoricodbDatatable.Rows(I).Item("IVA")
+                Else
                 TipoOperacion = Mid(CajaVentas.DataGrid1.Rows(I).Cells("codprecio").Value.ToString(), 1, 1)
 
 
@@ -233,6 +241,7 @@ Partial Public Class PagoVentas
                 PNSIVA = CajadbDatatable.Rows(I).Item("PrecioUnitario")
                 'Ivas
                 IVA1 = CajadbDatatable.Rows(I).Item("IVA")
+                End If
 
                 ' The first copy draws rows only for type 1 or for types above 1. posicion still
                 ' advances for every row, so other types leave blank lines.
@@ -286,6 +295,9 @@ Partial Public Class PagoVentas
                     PrecioNeto = PNSIVA
 
                     e.Graphics.DrawString(Format(PrecioNeto, "0.00"), fuenteRenglon, pincelsolido, 600, posicion)
+                    If InicioCarga.TipoDocImpreso = 9 Then
+                        Cantidad = -Cantidad
+                    End If
 
                     PrecioNetoIva = Cantidad * PrecioNeto
 
@@ -348,6 +360,8 @@ Partial Public Class PagoVentas
             e.Graphics.DrawString("proveedor.example", fuente, pincelsolido, Width - 150, posicion)
             '*********Fin Primera Parte***********
         Catch ex As Exception
+            TotalNeto = 0
+            TotalIVA = 0
             e.HasMorePages = False
             MsgBox(ex.Message)
         End Try
@@ -625,9 +639,18 @@ Partial Public Class PagoVentas
         Catch ex As Exception
             ' Same handling as the first copy: the message is shown and no further pages are
             ' requested.
+            TotalNeto = 0
+            TotalIVA = 0
             e.HasMorePages = False
             MsgBox(ex.Message)
         End Try
+        fuenteEncabezado.Dispose()
+        pincelsolido.Dispose()
+        fuenteRenglon.Dispose()
+        fuente.Dispose()
+        fuenteTitulos.Dispose()
+        fuentetotal.Dispose()
+        strFormat.Dispose()
         'Fin Segunda Parte 
 
 
