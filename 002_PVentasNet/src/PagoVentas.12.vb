@@ -13,10 +13,11 @@ Partial Public Class PagoVentas
         ' rows stored at that moment.
         CajadbDatatable.Clear()
         CajadbAdapter.Fill(CajadbDatatable)
-        ' NroItems is counted from HistoricodbDatatable for a quote (presupuesto) and from
-        ' CajadbDatatable otherwise, but the item values below always come from CajadbDatatable.
+        ' NroItems is counted from HistoricodbDatatable for a quote (presupuesto), capped at the rows
+        ' of the grid and CajadbDatatable, and from CajadbDatatable otherwise, but the item values
+        ' below always come from CajadbDatatable.
         If InicioCarga.Presupuesto = True Then
-            NroItems = HistoricodbDatatable.Rows.Count
+            NroItems = Math.Min(HistoricodbDatatable.Rows.Count, Math.Min(CajadbDatatable.Rows.Count, CajaVentas.DataGrid1.Rows.Count))
         Else
             NroItems = CajadbDatatable.Rows.Count
         End If
@@ -41,11 +42,12 @@ Partial Public Class PagoVentas
         DocRows = DocumentosCajadbDataTable2.Select("Codigo =" & TipoDoc)
         If DocRows.Length > 0 Then
             Try
-                ' If TipoFactura cannot become a Char, the error is swallowed and DocumentoF keeps
-                ' its value from the previous print.
+                ' If TipoFactura cannot become a Char, the error is swallowed and DocumentoF is
+                ' cleared as when no document type matches.
                 DocumentoF = DocRows(0)("TipoFactura")
 
             Catch
+                DocumentoF = Nothing
             End Try
         Else
             ' With no matching document type, DocumentoF becomes the null character, and the
@@ -162,6 +164,15 @@ Partial Public Class PagoVentas
             e.Graphics.DrawString("Dranorex.com.ar", lpuIvas, Brocha, AnchoPage - 150, posicion)
         Catch Ex As Exception
             MsgBox(Ex.Message)
+        Finally
+            TotalNeto = 0
+            TotalIVA = 0
+            Brocha.Dispose()
+            lpuTitulo.Dispose()
+            lpuCuerpo.Dispose()
+            lpuIvas.Dispose()
+            lpuCuerpoBold.Dispose()
+            lpuEmpresa.Dispose()
         End Try
     End Sub
 
