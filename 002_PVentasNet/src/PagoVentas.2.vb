@@ -188,6 +188,8 @@ Partial Public Class PagoVentas
                         End If
                         MOk()
                     Catch ex As Exception
+                        MOk()
+                        MsgBox(ex.Message)
                     End Try
                 Case 2, 3
                     ComboDoc.DataSource = [Enum].GetValues(GetType(FiscalPrinterLib.DocumentosFiscales))
@@ -203,8 +205,11 @@ Partial Public Class PagoVentas
                             .Baudios = Velocidades(Velocidad)
                             .AutodetectarModelo()
                             .Comenzar()
-                            .AbrirCajonDeDinero()
-                            .Finalizar()
+                            Try
+                                .AbrirCajonDeDinero()
+                            Finally
+                                .Finalizar()
+                            End Try
                         End With
                     Catch ex As Exception
 
@@ -333,8 +338,13 @@ Partial Public Class PagoVentas
                 ' The balance is taken from the rounded total, not the raw one. Example: total
                 ' 100.00 and payment 120.00 give Saldos(0) = -20.00, so the change is 20.00. A
                 ' payment of 80.00 gives Saldos(0) = 20.00, which is carried into Pago2.
-                Saldos(0) = RegPrecioTotal2 - CDec(Pago1.Text)
-                Pagos(0) = CDec(Pago1.Text)
+                Try
+                    Saldos(0) = RegPrecioTotal2 - CDec(Pago1.Text)
+                    Pagos(0) = CDec(Pago1.Text)
+                Catch ex As Exception
+                    msgAviso("Ingrese el Pago y de Enter")
+                    Exit Sub
+                End Try
                 ' A zero or negative balance means the sale is fully paid. The balance is then
                 ' shown as 0, and the excess is shown as change.
                 If Saldos(0) <= 0 Then
@@ -345,7 +355,7 @@ Partial Public Class PagoVentas
                     VueltoPago.Texto = "Su Vuelto: " & Format((Saldos(0) * -1), "C" & D)
                     CargarCliente()
                     System.Media.SystemSounds.Beep.Play()
-                    If (Tpago(0) = 2) Xor (Tpago(1) = 2) Xor (Tpago(2) = 2) Xor (Tpago(0) = 6) Then
+                    If (Tpago(0) = 2) Or (Tpago(1) = 2) Or (Tpago(2) = 2) Or (Tpago(0) = 6) Then
                         CodigoCliente.Focus()
                         CodigoCliente.ReadOnly = False
                     Else

@@ -51,6 +51,22 @@ Public Class PagoVentasTests
     End Sub
 
     <Fact>
+    Public Sub PagoSinNumeroPideElPago()
+        Arrancar()
+        Vender(Agua)
+        ' The payment box keeps a lone "-"; Enter on it asks for the payment again, and the sale is
+        ' then paid as usual.
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of PagoVentas)()
+                          f.Pago1.Text = "-"
+                          Tecla(f.Pago1, Keys.Enter)
+                      End Sub)
+        Mensaje("Ingrese el Pago y de Enter")
+        Pagar("100")
+        Assert.Equal("1:100", Sql("select CodVenta || ':' || Pago from Pagos"))
+    End Sub
+
+    <Fact>
     Public Sub TicketPorPuertoSerieSinImpresora()
         Arrancar()
         ' The serial ticket printer on the port Configuración Impresoras names; none answers there.
