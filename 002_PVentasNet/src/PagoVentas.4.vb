@@ -15,6 +15,7 @@ Partial Public Class PagoVentas
     ''' On any exception it returns without a message, and NumTicket keeps its previous value.
     ''' </summary>
     Public Sub HasarFactura()
+        Dim HASAR As HASAR = Nothing
         Try
             Dim RNC, T2, T3, T4 As String
             Dim RegistroDocImpreso As New Object
@@ -26,7 +27,7 @@ Partial Public Class PagoVentas
             Dim cotizacionIva As Double = 21
 
             '' CLASE DE FISCALPRINTERLIB (PARA HASAR)
-            Dim HASAR As HASAR = New HASAR
+            HASAR = New HASAR
 
             Dim AnchoCaracteres As Integer = My.MySettings.Default.MaximoCaracteres
 
@@ -155,6 +156,12 @@ Partial Public Class PagoVentas
             HASAR.Finalizar()
             NumTicket = RegistroDocImpreso.ToString
         Catch ex As Exception
+            If HASAR IsNot Nothing Then
+                Try
+                    HASAR.Finalizar()
+                Catch
+                End Try
+            End If
         End Try
 
     End Sub
@@ -297,10 +304,9 @@ Partial Public Class PagoVentas
                 Insertado = New OleDbCommand
                 System.Windows.Forms.Application.DoEvents()
                 ' Only the first type 1 or 3 payment takes the change, because Vuelto is cleared
-                ' right after it is copied.
+                ' once that payment is saved.
                 If (Tpago(K) = 1 Or Tpago(K) = 3) And Vuelto > 0 Then
                     VueltoEfectivo = Vuelto
-                    Vuelto = 0
                 Else
                     VueltoEfectivo = 0
                 End If
@@ -338,6 +344,7 @@ Partial Public Class PagoVentas
                 Insertado.ExecuteNonQuery()
                 InicioCarga.dbConnection.Close()
                 Insertado.Dispose()
+                If VueltoEfectivo > 0 Then Vuelto = 0
                 Saved = True
             Catch ex
                 InicioCarga.dbConnection.Close()
@@ -368,10 +375,9 @@ Partial Public Class PagoVentas
                 Insertado = New OleDbCommand
                 System.Windows.Forms.Application.DoEvents()
                 ' Only the first type 1 or 3 payment takes the change, because Vuelto is cleared
-                ' right after it is copied.
+                ' once that payment is saved.
                 If (Tpago(K) = 1 Or Tpago(K) = 3) And Vuelto > 0 Then
                     VueltoEfectivo = Vuelto
-                    Vuelto = 0
                 Else
                     VueltoEfectivo = 0
                 End If
@@ -404,6 +410,7 @@ Partial Public Class PagoVentas
                 Insertado.ExecuteNonQuery()
                 InicioCarga.dbConnection.Close()
                 Insertado.Dispose()
+                If VueltoEfectivo > 0 Then Vuelto = 0
                 Saved = True
             Catch ex
                 ' Closing here lets the next attempt call Open on a closed connection.
