@@ -278,6 +278,7 @@ Partial Public Class PagoVentas
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Registrado = False
+                If oleDBRead IsNot Nothing AndAlso Not oleDBRead.IsClosed Then oleDBRead.Close()
                 RespuestaMsg = MsgBox("Error al guardar Stock de Articulos, ¿Reintentar?", MsgBoxStyle.YesNo)
                 If RespuestaMsg = MsgBoxResult.No Then Exit Do
             End Try
@@ -331,6 +332,7 @@ Partial Public Class PagoVentas
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Registrado = False
+                If oleDBRead IsNot Nothing AndAlso Not oleDBRead.IsClosed Then oleDBRead.Close()
                 RespuestaMsg = MsgBox("Error al guardar Stock de Articulos Cotizacion, ¿Reintentar?", MsgBoxStyle.YesNo)
                 If RespuestaMsg = MsgBoxResult.No Then Exit Do
             End Try
