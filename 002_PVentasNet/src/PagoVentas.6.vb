@@ -127,8 +127,13 @@ Partial Public Class PagoVentas
             If Trim(Pago2.Text) = "" Then Exit Sub
 
             'subi esto aqui para que asigne bien los pagos y que no los reste dos veces
-            Saldos(1) = Saldos(0) - CDec(Pago2.Text)
-            Pagos(1) = Pago2.Text
+            Try
+                Saldos(1) = Saldos(0) - CDec(Pago2.Text)
+                Pagos(1) = Pago2.Text
+            Catch ex As Exception
+                msgAviso("Ingrese el Pago y de Enter")
+                Exit Sub
+            End Try
 
             ' A zero or negative balance means the sale is paid in full, and the change is the
             ' same amount with its sign flipped.
@@ -142,10 +147,8 @@ Partial Public Class PagoVentas
                 'Reproducir sonido
                 SystemSounds.Beep.Play()
 
-                ' Xor across three tests is true when one or all three slots have type 2, so with
-                ' exactly two account payments the focus goes to Pagar instead of the customer
-                ' code.
-                If (Tpago(0) = 2 Xor Tpago(1) = 2 Xor Tpago(2) = 2) Then
+                ' When any slot has type 2, the focus goes to the customer code instead of Pagar.
+                If (Tpago(0) = 2 Or Tpago(1) = 2 Or Tpago(2) = 2) Then
                     CodigoCliente.Focus()
                     CodigoCliente.ReadOnly = False
                 Else
@@ -167,7 +170,7 @@ Partial Public Class PagoVentas
                 Saldo2.Visible = True
                 Saldo2.Text = Format(Saldos(1), "C" & D)
                 Vuelto = 0
-                VueltoPago.Texto = "Su Vuelto: $ " & Format(0, "C" & D)
+                VueltoPago.Texto = "Su Vuelto: " & Format(0, "C" & D)
                 TipoPago3.Visible = True
                 Pago3.Visible = True
                 ' This suggests the remaining balance as the third payment, so one Enter on Pago3
@@ -210,8 +213,13 @@ Partial Public Class PagoVentas
 
 
             'subi esto aqui para que asigne bien los pagos y que no los reste dos veces
-            Saldos(2) = Saldos(1) - CDec(Pago3.Text)
-            Pagos(2) = Pago3.Text
+            Try
+                Saldos(2) = Saldos(1) - CDec(Pago3.Text)
+                Pagos(2) = Pago3.Text
+            Catch ex As Exception
+                msgAviso("Ingrese el Pago y de Enter")
+                Exit Sub
+            End Try
 
             ' The third slot is the last one, so a positive balance here keeps the focus on Pago3
             ' until it reaches zero or less.
@@ -225,7 +233,7 @@ Partial Public Class PagoVentas
                 'Reproducir sonido
                 SystemSounds.Beep.Play()
 
-                If (Tpago(0) = 2 Xor Tpago(1) = 2 Xor Tpago(2) = 2) Then
+                If (Tpago(0) = 2 Or Tpago(1) = 2 Or Tpago(2) = 2) Then
                     CodigoCliente.Focus()
                     CodigoCliente.ReadOnly = False
                 Else
@@ -245,7 +253,7 @@ Partial Public Class PagoVentas
                 Saldo3.Visible = True
                 Saldo3.Text = Format(Saldos(2), "C" & D)
                 Vuelto = 0
-                VueltoPago.Texto = "Su Vuelto: $ " & Format(0, "C" & D)
+                VueltoPago.Texto = "Su Vuelto: " & Format(0, "C" & D)
                 msgAviso("El Saldo debe ser Cero")
                 Pago3.Focus()
             End If
@@ -404,6 +412,7 @@ Partial Public Class PagoVentas
                         Dim ImagenY As Integer = 10
                         'los Anchos de los margenes
                         e.Graphics.DrawImage(Imagen, ImagenX, ImagenY, 155, 53)
+                        Imagen.Dispose()
                         ' This leaves room below the image, which is drawn 53 units high at y 10,
                         ' before the ticket title.
                         linearesto = CInt(linearesto + (CabeceraTFT + 23))
@@ -474,7 +483,7 @@ Partial Public Class PagoVentas
 
         ' linea is past the last row once the loop ends, so while copias is below Copies the next
         ' page starts again at row 0 with a new header.
-        If linea >= CajaVentas.DataGrid1.RowCount - 1 And copias < ImprimirTicket.PrinterSettings.Copies Then
+        If linea >= CajaVentas.DataGrid1.RowCount And copias < ImprimirTicket.PrinterSettings.Copies Then
             copias = copias + 1
             linea = 0
             haceSaltodePagina = True
@@ -525,6 +534,11 @@ Partial Public Class PagoVentas
             ' This keeps the number of the sale that was just printed.
             NumTicket = NroVenta
         End If
+
+        FuenteNormal.Dispose()
+        FuenteCabecera.Dispose()
+        PincelCabecera.Dispose()
+        FormatoStringCabecera.Dispose()
 
     End Sub
 
