@@ -202,6 +202,7 @@ Partial Public Class PagoVentas
 
             End If
         Catch ex As Exception
+            dbConnection.Close()
             MsgBox(ex.Message)
         End Try
         Call Foco()
@@ -240,7 +241,7 @@ Partial Public Class PagoVentas
                 NroIngresosBrutos = Dr(0).Item("NroIngresosBrutos")
                 Email = Dr(0).Item("Email")
                 Sucursal = Dr(0).Item("Sucursal")
-                DigitosInicioCodLocal = Dr(0).Item("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = Dr(0).Item("DigitosInicioCodLocal").ToString
                 Dim TablaIVAVendedor As New OleDb.OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
                 Dim DS1 As DataSet = New DataSet
                 Dim DT1 As New DataTable
