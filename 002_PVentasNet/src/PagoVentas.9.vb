@@ -152,6 +152,7 @@ Partial Public Class PagoVentas
                             e.Graphics.DrawImage(Imagen, New Rectangle(40, xcd + 150, pagewidth - 75, PageHeight - xcd - 250), 0, 0, width, height, GraphicsUnit.Pixel, imageAttributes)
 
                         End If
+                        Imagen.Dispose()
                     End If
                 Else
                     If My.MySettings.Default.SeleccionLogo = False Then
@@ -461,7 +462,7 @@ Partial Public Class PagoVentas
                 End If
                 ' Breaks the page when the next row would reach the footer area or the per-page
                 ' row limit is hit. eof1 then asks for another page below.
-                If hPos >= (PageHeight - 75) Or Linescount >= (PagWidthMaxP) Then
+                If (hPos >= (PageHeight - 75) Or Linescount >= (PagWidthMaxP)) And linea < Total Then
                     Linescount = 0
                     eof1 = True
                     e.Graphics.DrawString("Sigue en Pagina : " & (nroPagina + 1) & "... ", printfontbol, Brushes.Black, pagewidth - 160, PageHeight - 47)
@@ -567,8 +568,17 @@ Partial Public Class PagoVentas
 
         Catch ex As Exception
             ' Any error ends the print job so no further pages are requested.
+            TotalNeto = 0
+            TotalIVA = 0
             e.HasMorePages = False
             MsgBox(ex.Message)
+        Finally
+            printfontbol.Dispose()
+            printbrush.Dispose()
+            printfontreg.Dispose()
+            printfontrenglon.Dispose()
+            printfRazonSocial.Dispose()
+            printfontTit.Dispose()
         End Try
 
     End Sub

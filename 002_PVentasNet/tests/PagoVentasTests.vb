@@ -142,6 +142,22 @@ Public Class PagoVentasTests
     End Sub
 
     <Fact>
+    Public Sub FacturaBQueLlenaLaPaginaEnUnaHoja()
+        Arrancar()
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        ' Half a sheet holds 5 item rows here (Mono draws text in points): 5 items fill the page
+        ' and the invoice ends there, on one page.
+        Vender(Enumerable.Repeat(Agua, 5).ToArray())
+        Pagar("500", Sub(f)
+                         f.ComboDoc.Text = "Factura B"
+                         f.MediaHoja.Checked = True
+                     End Sub)
+        TextoImpreso(Desde, "Factura B N°:0000-1")
+        Dim Hoja = Pdfs(Desde).First(Function(a) TextoDePdf(a.FullName).Contains("Factura B N°:0000-1"))
+        Assert.Equal(1, Text.RegularExpressions.Regex.Matches(File.ReadAllText(Hoja.FullName), "/Type\s*/Page\b(?!s)").Count)
+    End Sub
+
+    <Fact>
     Public Sub FacturasAYCEnHojaPreimpresa()
         Arrancar()
         MySettings.Default.HojaPreimpresa = True
