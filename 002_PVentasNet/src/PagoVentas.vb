@@ -132,7 +132,7 @@ Partial Public Class PagoVentas
     Dim CodTipoFactura As Integer
     ' Tabla Pagos
     ' establece un adaptador y dataset de Pagos
-    Private ReadOnly PagosdbAdapter As New OleDbDataAdapter("Select Pagos.*, TiposDePagos.TiposDePago from (Pagos Left join TiposDePagos on Pagos.CodTipoPago=TiposDePagos.Codigo) where Pagos.Fecha >= #" + Now.ToString("MM/dd/yyyy") + "# order by Fecha, CodVenta", dbConnection)
+    Private ReadOnly PagosdbAdapter As New OleDbDataAdapter("Select Pagos.*, TiposDePagos.TiposDePago from (Pagos Left join TiposDePagos on Pagos.CodTipoPago=TiposDePagos.Codigo) where Pagos.Fecha >= #" + Now.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + "# order by Fecha, CodVenta", dbConnection)
     ''' <summary>
     ''' The date filter in the adapter above is fixed once, when the form is created, so a form left
     ''' open past midnight still lists payments from its creation day. The month-first pattern
