@@ -283,7 +283,7 @@ Public Class PedidosProveedores
             Me.DataGrid1.ClearSelection()
             Me.DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
             Me.DataGrid1.Focus()
-            Me.DataGrid1.Rows(0).Cells(0).Selected = True
+            If Me.DataGrid1.RowCount > 0 Then Me.DataGrid1.Rows(0).Cells(0).Selected = True
             Me.Text1.Focus()
         End If
     End Sub
@@ -334,10 +334,11 @@ Public Class PedidosProveedores
                                 End If
                             End If
                             Cadena = Cadena & palabra & "*"
+                            Primero = True
                     End Select
-                    Primero = True
                 Next palabra
 
+                Try
                 For j = 0 To Me.DataGrid1.RowCount - 1
                     Me.DataGrid1.ClearSelection()
                     RegistroActual = j
@@ -371,6 +372,8 @@ Public Class PedidosProveedores
                         Me.Text1.Focus()
                     End If
                 Next
+                Catch ex As ArgumentException
+                End Try
 
                 If Totalregistros = 0 Then
                     RegistroActual = -1
@@ -428,9 +431,9 @@ Public Class PedidosProveedores
         CargarGrilla()
     End Sub
     Public Sub CargarGrilla()
-        ' With On Error Resume Next, a failed query or fill leaves the grid with whatever rows
-        ' were loaded, and no message is shown.
-        On Error Resume Next
+        ' A failed query or fill shows the error and leaves the grid with whatever rows were
+        ' loaded.
+        On Error GoTo FalloGrilla
         CargaCodSecciones()
 
         Dim OperadorValido As Boolean = Me.Operador.Items.Contains(Me.Operador.Text)
@@ -464,6 +467,10 @@ Public Class PedidosProveedores
         End If
 
         JrBtnNet17.Texto = "Registro: " & RegistroActual + 1 & " de " & Totalregistros
+        Exit Sub
+FalloGrilla:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Resume Next
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim j As Long
@@ -522,6 +529,7 @@ Public Class PedidosProveedores
 
         ' Open throws if the connection is already open, so dbConnection must be closed on entry.
         dbConnection.Open()
+        Try
 
         Dim m As Long
         ' Rows are walked by table index but read from the grid, so both must have the same count
@@ -581,9 +589,13 @@ Public Class PedidosProveedores
             JrBtnNet17.Texto = "Registro: " & RegistroActual + 1 & " de " & Totalregistros
         Next
 
-        dbConnection.Close()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            dbConnection.Close()
+        End Try
 
-        Me.DataGrid1.Rows(0).Cells(1).Selected = True
+        If Me.DataGrid1.RowCount > 0 Then Me.DataGrid1.Rows(0).Cells(1).Selected = True
         RegistroActual = 0
         If Totalregistros = 0 Then
             RegistroActual = -1
@@ -602,7 +614,7 @@ Public Class PedidosProveedores
         Me.DataGrid1.ClearSelection()
         Me.DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
         Me.DataGrid1.Focus()
-        Me.DataGrid1.Rows(0).Cells(0).Selected = True
+        If Me.DataGrid1.RowCount > 0 Then Me.DataGrid1.Rows(0).Cells(0).Selected = True
         If Me.CheckBox2.Checked Then
             ' The grid is sorted by the column being searched, so the first match is also the
             ' first in that order.
@@ -617,7 +629,7 @@ Public Class PedidosProveedores
         Me.DataGrid1.ClearSelection()
         Me.DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight)
         Me.DataGrid1.Focus()
-        Me.DataGrid1.Rows(0).Cells(0).Selected = True
+        If Me.DataGrid1.RowCount > 0 Then Me.DataGrid1.Rows(0).Cells(0).Selected = True
         Me.Text1.Focus()
     End Sub
     Private Sub ImprimirArticulos_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirArticulos.PrintPage
@@ -733,6 +745,7 @@ Public Class PedidosProveedores
                             e.Graphics.DrawImage(img, New Rectangle(40, TopeCanvas + 150, WidthCanvas - 75, HeightCanvas - TopeCanvas - 250), 0, 0, Ancho, Alto, GraphicsUnit.Pixel, calidad)
                         End If
                     End If
+                    If Not IsNothing(img) Then img.Dispose()
                 ElseIf My.MySettings.Default.SeleccionLogo = False Then
                     If My.MySettings.Default.Logo <> "" And Not (IsNothing(My.MySettings.Default.FuenteLogo)) Then
                         Dim fuente As New SolidBrush(My.MySettings.Default.ColorLogoFore)
@@ -881,7 +894,7 @@ Public Class PedidosProveedores
                 ' Page break: when the next row would fall within 90 units of the usable bottom,
                 ' the page is closed. linea_producto still points at the next row, so the
                 ' following call picks up there.
-                If Tope >= (HeightCanvas - 90) Then
+                If Tope >= (HeightCanvas - 90) And linea_producto < Me.DataGrid1.RowCount Then
                     nroPagina = nroPagina + 1
                     ' nroPagina is raised before drawing, so the note names the page that follows.
                     ' For example, on page 1 it reads "Sigue en Pagina 2...".
@@ -908,14 +921,14 @@ Public Class PedidosProveedores
             ' copies, the counters are reset and another page is requested, so the whole order is
             ' printed again with "Copia Nro" raised by one. The Copies value is honoured by this
             ' loop itself.
-            If linea_producto >= Me.DataGrid1.RowCount - 1 And copias < ImprimirArticulos.PrinterSettings.Copies Then 'Evalua Copias
+            If linea_producto >= Me.DataGrid1.RowCount And copias < ImprimirArticulos.PrinterSettings.Copies Then 'Evalua Copias
                 copias = copias + 1
                 nroPagina = 1
                 linea_actual = 0
                 linea_producto = 0
                 Total = 0 : SubTotal = 0
                 e.HasMorePages = True
-            ElseIf linea_producto >= Me.DataGrid1.RowCount - 1 Then 'Evalua Fin documento
+            ElseIf linea_producto >= Me.DataGrid1.RowCount Then 'Evalua Fin documento
                 e.HasMorePages = False
                 nroPagina = 1
                 linea_actual = 0
@@ -926,6 +939,7 @@ Public Class PedidosProveedores
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            Total = 0 : SubTotal = 0
         End Try
     End Sub
     ''' <summary>
@@ -1016,7 +1030,7 @@ Public Class PedidosProveedores
                 NroIngresosBrutos = dt.Rows(0).Item("NroIngresosBrutos")
                 Email = dt.Rows(0).Item("Email")
                 Sucursal = dt.Rows(0).Item("Sucursal")
-                DigitosInicioCodLocal = dt.Rows(0).Item("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = dt.Rows(0).Item("DigitosInicioCodLocal").ToString
 
                 Dim dbAdapterIVA As New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
                 Dim dsIVA As New DataSet
