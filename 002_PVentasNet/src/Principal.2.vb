@@ -160,7 +160,7 @@ ABM:
             dbConnection.Close()
             MOk()
             MsgBox(ex.Message)
-            If MsgBox("Error al Cargar Vendedor, ¿Reintentar?", vbYesNo) = vbNo Then Exit Sub
+            If MsgBox("Error al Cargar Vendedor, ¿Reintentar?", vbYesNo) = vbNo Then Fin = True : Exit Sub
         End Try
 
         If Retry = False Then GoTo ABM
