@@ -120,7 +120,7 @@ Partial Friend Class Principal
                     uc2.CommandType = CommandType.Text
                     uc2.CommandText = "UPDATE Historico SET NroVenta=? where (Fecha>=?) and (Fecha<=?) and ( NroCaja=? )"
                     uc2.Parameters.Clear()
-                    uc2.Parameters.Add("@NroVenta2", OleDb.OleDbType.Integer).Value = VentasPago
+                    uc2.Parameters.Add("@NroVenta2", OleDb.OleDbType.Integer).Value = VentaHis
                     uc2.Parameters.Add("@Fecha1", OleDb.OleDbType.Date).Value = Fecha
                     uc2.Parameters.Add("@Fecha2", OleDb.OleDbType.Date).Value = Ult
                     uc2.Parameters.Add("@NroCaja", OleDb.OleDbType.Integer).Value = x
@@ -219,6 +219,7 @@ Partial Friend Class Principal
                     GuardarNroVenta(ult1)
                 End If
             Catch ex As Exception
+                dbConnection.Close()
                 MOk()
                 CambiarCursor()
                 Exit Try
@@ -250,7 +251,7 @@ Partial Friend Class Principal
                     uc2.CommandType = CommandType.Text
                     uc2.CommandText = "UPDATE HistoricoCompras SET NroCompra=? where (Fecha>=?) and (Fecha<=?) and ( NroCaja=? )"
                     uc2.Parameters.Clear()
-                    uc2.Parameters.Add("@NroCompra2", OleDb.OleDbType.Integer).Value = ComprasPago
+                    uc2.Parameters.Add("@NroCompra2", OleDb.OleDbType.Integer).Value = CompraHis
                     uc2.Parameters.Add("@Fecha1", OleDb.OleDbType.Date).Value = Fecha
                     uc2.Parameters.Add("@Fecha2", OleDb.OleDbType.Date).Value = Ult
                     uc2.Parameters.Add("@NroCaja", OleDb.OleDbType.Integer).Value = x
@@ -331,6 +332,7 @@ Partial Friend Class Principal
                     GuardarNroCompra(ult1)
                 End If
             Catch ex As Exception
+                dbConnection.Close()
                 MOk()
                 CambiarCursor()
                 Exit Try
