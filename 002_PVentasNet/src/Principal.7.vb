@@ -300,6 +300,7 @@ Partial Friend Class Principal
         numerar += 1
         Contador.Texto = numerar & " de " & numAsistente
         Mensajes.Text = "Si utiliza Balanzas con impresión de tickets o Balanzas con conexión directa Serie o TCP/IP configure las opciones según su necesidad, sino cliquee 'Salir'"
+        If ConfiguraciónBalanzas.Visible Then ConfiguraciónBalanzas.Close()
         ConfiguraciónBalanzas.StartPosition = FormStartPosition.Manual
         ConfiguraciónBalanzas.Location = New Point(Location.X + Width \ 2 - ConfiguraciónBalanzas.Width \ 2, 20)
         ConfiguraciónBalanzas.ShowDialog()
