@@ -37,7 +37,7 @@ Public Class RanquingCompras
     Dim linea_actual As Integer
     Dim linea_producto As Integer
     Dim pagina As Integer
-    Dim copias As Integer
+    Dim copias As Integer = 1
     Dim ConfiguracionCajadbAdapter As New OleDbDataAdapter("select * from ConfiguracionCaja", InicioCarga.dbConnection)
     Dim ConfiguracionCajadbDataset As New DataSet
     Dim ConfiguracionCajadbDataTable As New DataTable
@@ -64,7 +64,7 @@ Public Class RanquingCompras
     ''' calls.
     ''' </summary>
     Dim linea As Integer
-    Dim nroPagina As Integer
+    Dim nroPagina As Integer = 1
     Dim RegPrecioTotal2 As Decimal
     Dim Compras As Decimal
     Dim Recargo As Decimal
@@ -418,7 +418,7 @@ Public Class RanquingCompras
                 NroIngresosBrutos = row4(0)("NroIngresosBrutos")
                 Email = row4(0)("Email")
                 Sucursal = row4(0)("Sucursal")
-                DigitosInicioCodLocal = row4(0)("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = row4(0)("DigitosInicioCodLocal").ToString
                 Dim dbAdapter4A As New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", InicioCarga.dbConnection)
                 Dim rowIVA As DataRow
                 Dim DBdataset4A As New DataSet
@@ -559,6 +559,7 @@ Public Class RanquingCompras
                             e.Graphics.DrawImage(img, New Rectangle(40, margenSup + 150, Ancho_hojas - 75, largo_hoja - margenSup - 250), 0, 0, ImageWidth, ImageHeight,
                                                  GraphicsUnit.Pixel, newIMageAttr)
                         End If
+                        img.Dispose()
                     End If
                 ElseIf My.MySettings.Default.SeleccionLogo = False Then
                     'imprime el nombre del programa
@@ -735,7 +736,7 @@ Public Class RanquingCompras
                 ' A page ends when the next row's y reaches largo_hoja - 90 or when mitad_de_hoja
                 ' rows are on it. The footer text sits at largo_hoja - 70, - 47 and - 27, below
                 ' that limit.
-                If startx >= CInt(largo_hoja - 90) Or coun >= mitad_de_hoja Then
+                If (startx >= CInt(largo_hoja - 90) Or coun >= mitad_de_hoja) And linea < lineas_a_imprimir Then
                     coun = 0
                     nroPagina = nroPagina + 1
                     e.Graphics.DrawString("SubTotal: " & Format(SubTotal, "C" & InicioCarga.D), fuenterec, Brushes.Black, CInt(Ancho_hojas - 200), CInt(largo_hoja - 70))
@@ -791,8 +792,21 @@ Public Class RanquingCompras
 
 
         Catch ex As Exception
+            linea = 0
+            nroPagina = 1
+            copias = 1
+            Preciototal = 0
+            Cantidad = 0
+            SubTotal = 0
             MsgBox(ex.Message)
         End Try
+        fuenterec.Dispose()
+        fontSmall.Dispose()
+        fuenterecPeq.Dispose()
+        fuenterecBoldpeq.Dispose()
+        fuenterecmediapeq.Dispose()
+        fuentetituloinformepeq.Dispose()
+        brocha.Dispose()
     End Sub
     ''' <summary>
     ''' Looks up a supplier by Codigo; an unknown code leaves every ByRef argument unchanged.
@@ -864,6 +878,7 @@ Public Class RanquingCompras
         PrintDialog1.Document = ImprimirArticulos
         PrintDialog1.PrinterSettings = ImprimirArticulos.PrinterSettings
         ImprimirArticulos.DefaultPageSettings.Landscape = True
+        ImprimirArticulos.PrinterSettings.PrinterName = My.MySettings.Default.Impresora
 
         result = PrintDialog1.ShowDialog()
 
@@ -872,7 +887,6 @@ Public Class RanquingCompras
             linea_producto = 0
             pagina = 1
 
-            ImprimirArticulos.PrinterSettings.PrinterName = My.MySettings.Default.Impresora
             ImprimirArticulos.PrinterSettings = PrintDialog1.PrinterSettings
             ' The chart snapshot is taken after the print dialog has closed, just before printing
             ' starts.
@@ -953,13 +967,17 @@ Public Class RanquingCompras
 L0:     MsgBox(Err.Description)
     End Sub
     Public Sub copiarGrafico()
-        Dim img As New Bitmap(Chart1.Size.Width, Chart1.Size.Height, Me.CreateGraphics())
+        Dim formGraphics As Graphics = Me.CreateGraphics()
+        Dim img As New Bitmap(Chart1.Size.Width, Chart1.Size.Height, formGraphics)
+        formGraphics.Dispose()
         Dim g As Graphics = Graphics.FromImage(img)
         ' CopyFromScreen copies screen pixels, so the chart must be visible and uncovered. The
         ' source point sums the positions of Principal, the form and the chart, plus 15 and 85,
         ' plus 20 more when maximized. For example, Principal at (0,0), the form at (10,10) and
         ' the chart at (539,323) read from (564,418).
         g.CopyFromScreen(Principal.Location.X + Me.Location.X + Chart1.Location.X + 15, Principal.Location.Y + Me.Location.Y + Chart1.Location.Y + 85 + IIf(Me.WindowState = FormWindowState.Maximized, 20, 0), 0, 0, Chart1.Size)
+        g.Dispose()
+        If Me.img IsNot Nothing Then Me.img.Dispose()
         Me.img = img
     End Sub
 
