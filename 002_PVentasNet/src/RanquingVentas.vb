@@ -66,7 +66,7 @@ Public Class RanquingVentas
     Private linea_actual As Integer
     Private linea_producto As Integer
     Private pagina As Integer
-    Private copias As Integer
+    Private copias As Integer = 1
     Private Preciototal As Decimal
     Private Cantidad As Long
     Private img As Bitmap
@@ -89,7 +89,7 @@ Public Class RanquingVentas
     Private Dia1 As Date
     Private Dia2 As Date
     Private linea As Integer
-    Private nroPagina As Integer
+    Private nroPagina As Integer = 1
     Private ReadOnly RegPrecioTotal2 As Decimal
     Private ReadOnly Ventas As Decimal
     Private ReadOnly Recargo As Decimal
@@ -473,7 +473,7 @@ Public Class RanquingVentas
                 NroIngresosBrutos = dbrow(0).Item("NroIngresosBrutos")
                 Email = dbrow(0).Item("Email")
                 Sucursal = dbrow(0).Item("Sucursal")
-                DigitosInicioCodLocal = dbrow(0).Item("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = dbrow(0).Item("DigitosInicioCodLocal").ToString
 
                 dbAdapter2 = New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
 
@@ -644,6 +644,7 @@ Public Class RanquingVentas
                             e.Graphics.DrawImage(MyBanner, New Rectangle(40, X + 150, (altura_pagina - 75), (altura_items - X - 250)), 0, 0, w, h, GraphicsUnit.Pixel, imageAttributes)
 
                         End If
+                        MyBanner.Dispose()
                     End If
                 Else
                     If Not My.Settings.SeleccionLogo Then
@@ -835,7 +836,7 @@ Public Class RanquingVentas
                 ' A page ends when a row reaches altura_items - 90 or when punto rows are printed.
                 ' With rows 16 units high, 18 rows end at 315 + 288 = 603, below the 710 limit of
                 ' a landscape Letter page, so the row cap decides.
-                If ypos >= (altura_items - 90) Or filas_pagina >= punto Then
+                If (ypos >= (altura_items - 90) Or filas_pagina >= punto) And linea < cantidad_items Then
 
 
                     filas_pagina = 0
@@ -1004,6 +1005,7 @@ Public Class RanquingVentas
         ' dialog's choice, so the printed page stays landscape.
         ImprimirArticulos.DefaultPageSettings.Landscape = True
         PrintDialog1.PrinterSettings = ImprimirArticulos.PrinterSettings
+        ImprimirArticulos.PrinterSettings.PrinterName = My.Settings.Impresora
 
         Dim result As DialogResult = PrintDialog1.ShowDialog()
 
@@ -1012,7 +1014,12 @@ Public Class RanquingVentas
 
             linea_producto = 0
             pagina = 1
-            ImprimirArticulos.PrinterSettings.PrinterName = My.Settings.Impresora
+            linea = 0
+            nroPagina = 1
+            copias = 1
+            Preciototal = 0
+            Cantidad = 0
+            SubTotal = 0
             ImprimirArticulos.PrinterSettings = PrintDialog1.PrinterSettings
             copiarGrafico()
             ImprimirArticulos.DefaultPageSettings.Landscape = True
@@ -1106,6 +1113,9 @@ L0:     MsgBox(Err.Description)
         ' With Principal at (0, 0), this form at (10, 20) and the chart at (533, 323), capture
         ' starts at (558, 428), or (558, 448) when maximized.
         gr.CopyFromScreen(Principal.Location.X + Location.X + Chart1.Location.X + 15, Principal.Location.Y + Location.Y + Chart1.Location.Y + 85 + IIf(WindowState = FormWindowState.Maximized, 20, 0), 0, 0, tam)
+        gr.Dispose()
+        part.Dispose()
+        If img IsNot Nothing Then img.Dispose()
         img = bmp
 
     End Sub
