@@ -151,9 +151,9 @@ Public Class Rest
 
         ArchivoOrigen = Text13.Text
 
-        ' Only a name ending in lowercase .rar is extracted. Any other name, including .RAR, is
+        ' Only a name ending in .rar, in any letter case, is extracted. Any other name is
         ' copied byte for byte over ventas.mdb.
-        If Text13.Text.EndsWith(".rar") Then
+        If Text13.Text.EndsWith(".rar", StringComparison.OrdinalIgnoreCase) Then
             Compa = True
         Else
             Compa = False
@@ -167,7 +167,7 @@ Public Class Rest
             ' The date is turned into text with the current culture's format for the confirmation
             ' message.
             Fechabk = My.Computer.FileSystem.GetFileInfo(ArchivoOrigen).LastWriteTime
-            Retorno = MsgBox("La Base de Datos Existente será reemplazada por la copia de seguridad con Fecha: " + Fechabk + Chr(13) + "¿Está seguro que desea Reemplazarla?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Restaurar Backup")
+            Retorno = MsgBox("La Base de Datos Existente será reemplazada por la copia de seguridad con Fecha: " + Fechabk + Chr(13) + "¿Está seguro que desea Reemplazarla?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Restaurar Backup")
             If Retorno = MsgBoxResult.No Then
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -192,7 +192,11 @@ Public Class Rest
             ' WinRAR's e command extracts every entry without folder paths into
             ' InicioCarga.PathArchivo, and -y answers yes to every prompt, so existing files there
             ' are overwritten without asking.
-            ShellAndLoop("""" + My.Application.Info.DirectoryPath + "\winrar"" e -y """ + ArchivoOrigen + """ """ + InicioCarga.PathArchivo + "\""", AppWinStyle.NormalFocus)
+            If ShellAndLoop("""" + My.Application.Info.DirectoryPath + "\winrar"" e -y """ + ArchivoOrigen + """ """ + InicioCarga.PathArchivo + "\""", AppWinStyle.NormalFocus) <> 0 Then
+                Me.Cursor = Cursors.Default
+                MsgBox("No se pudo restaurar el Archivo", MsgBoxStyle.Critical, "¡Error!")
+                Exit Sub
+            End If
             Me.Cursor = Cursors.Default
             MsgBox("Archivo Restaurado")
         Else
