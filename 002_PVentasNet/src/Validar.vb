@@ -124,8 +124,8 @@ Friend Class Validar
             MsgBox("Error en Fechas")
         Else
             If Dia1 < Dia2 Then
-                FDIa1 = Format(Dia1, "##########.#########")
-                Fdia2 = Format(Dia2, "##########.#########")
+                FDIa1 = Dia1.ToOADate()
+                Fdia2 = Dia2.ToOADate()
                 ' Splits the gap into whole days, leftover hours and leftover minutes. For a gap
                 ' of 1.51 days this gives 1 day, 12 hours (0.51 × 24 = 12.24) and 14 minutes (0.24
                 ' × 60 = 14.4).
