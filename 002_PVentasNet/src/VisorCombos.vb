@@ -369,7 +369,7 @@ Public Class VisorCombos
             DataGrid1.ClearSelection()
             DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(System.Drawing.KnownColor.Highlight)
             DataGrid1.Focus()
-            DataGrid1.Rows(0).Cells(0).Selected = True 'Posiciona en la primer fila
+            If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True 'Posiciona en la primer fila
             Text1.Focus()
         End If
     End Sub
@@ -432,7 +432,7 @@ Public Class VisorCombos
                                     Cadena = "*" & Cadena
                                 End If
                             End If
-                            Cadena = Cadena & word & "*"
+                            Cadena = Cadena & word.Replace("[", "[[]") & "*"
                     End Select
                     blnFound = True
                 Next word
@@ -442,8 +442,8 @@ Public Class VisorCombos
                     RegistroActual = Fila
 
                     If CheckBox2.Checked = True Then
-                        ' Both sides go through UCase so the match ignores case. Characters ?, #
-                        ' and [ typed by the user act as Like wildcards. The code column is
+                        ' Both sides go through UCase so the match ignores case. Characters ? and
+                        ' # typed by the user act as Like wildcards. The code column is
                         ' searched with F2 on, the description otherwise.
                         If UCase(DataGrid1.Rows(CInt(Fila)).Cells("ProductoA").Value.ToString) Like UCase(Cadena) Then
                             DataGrid1.Refresh()
@@ -937,7 +937,7 @@ Err_Handler:
 
             If NuevoProd = True Then
                 msgAviso("Se ha Modificado un Combo")
-            Else
+            ElseIf Not PrecioFinal.Text = "" Then
                 msgAviso("Se ha generado un Combo")
             End If
 
@@ -1047,8 +1047,9 @@ Err_Handler:
 
             If Contador = 0 Then
                 msgAviso("¡No se seleccionaron Combos!")
+            Else
+                msgAviso("Se han Eliminado " & Contador & " Combos")
             End If
-            msgAviso("Se han Eliminado " & Contador & " Combos")
             RegistroActual = 0
             ' Carga runs while the connection is still open; Fill leaves it open and the Close
             ' below ends it.
