@@ -72,6 +72,7 @@ Partial Public Class VisorDetallesVentas
         ' list has been bound.
         Cargaropciones()
         Limpiar()
+        If Detalle = True Then Seccion.Text = GraficoVentasPorProducto.Seccion.Text
         CargarGrilla()
         CambiarCursor()
     End Sub
@@ -227,9 +228,9 @@ Partial Public Class VisorDetallesVentas
         Fecha1.Value = grdDataGridDetalles.CurrentRow.Cells("Fecha").Value()
         Fecha2.Value = grdDataGridDetalles.CurrentRow.Cells("Fecha").Value()
         Venta.Text = grdDataGridDetalles.CurrentRow.Cells("NroVenta").Value()
-        Clientes.Text = grdDataGridDetalles.CurrentRow.Cells("CodCliente").Value()
-        Cajas.Text = grdDataGridDetalles.CurrentRow.Cells("NroCaja").Value()
-        Vendedores.Text = grdDataGridDetalles.CurrentRow.Cells("CodVendedor").Value()
+        Clientes.Text = Convert.ToString(grdDataGridDetalles.CurrentRow.Cells("CodCliente").Value())
+        Cajas.Text = Convert.ToString(grdDataGridDetalles.CurrentRow.Cells("NroCaja").Value())
+        Vendedores.Text = Convert.ToString(grdDataGridDetalles.CurrentRow.Cells("CodVendedor").Value())
         CargarGrilla()
     End Sub
 
