@@ -170,9 +170,11 @@ Partial Public Class VisorDetallesVentas
                 If grdDataGridDetalles.Rows(j).Cells("Selección").Value = True Then
                     If grdDataGridDetalles.Rows(j).Cells("Cantidad").Value = "" Then
                         MsgBox("ingrese en el casillero la cantidad a devolver")
+                        NotaDeCredito = False
                         Exit Sub
                     ElseIf grdDataGridDetalles.Rows(j).Cells("Cantidad").Value > grdDataGridDetalles.Rows(j).Cells("Unidades").Value Then
                         MsgBox("La cantidad devuelta es mayor que la cantidad vendida")
+                        NotaDeCredito = False
                         Exit Sub
                     End If
                     CodOPeracion = Microsoft.VisualBasic.Trim(grdDataGridDetalles.Rows(j).Cells("CodOPeracion").Value.ToString)
@@ -208,6 +210,7 @@ Partial Public Class VisorDetallesVentas
         Catch ex As Exception
             MsgBox("Error en Recupracion de datos")
             MsgBox(ex.Message)
+            NotaDeCredito = False
             Exit Sub
         End Try
 
@@ -293,7 +296,7 @@ Partial Public Class VisorDetallesVentas
                         ConfigComerciodbDatatable.Clear()
                         ConfigComerciodbAdapter.Fill(ConfigComerciodbDatatable)
                         If ConfigComerciodbDatatable.Rows.Count <> 0 Then
-                            DEScartuchos = ConfigComerciodbDatatable.Rows(0).Item("DigitosInicioCodLocal")
+                            DEScartuchos = ConfigComerciodbDatatable.Rows(0).Item("DigitosInicioCodLocal").ToString
                             If DEScartuchos = "" Then
                                 DEScartuchos = "24"
                             End If
@@ -426,6 +429,7 @@ Partial Public Class VisorDetallesVentas
                 bien = True
             Catch ex As Exception
                 bien = False
+                dbConnection.Close()
                 MsgBox(ex.Message)
                 Dim Resp1 As MsgBoxResult = MsgBox("Error al guardar Saldo Cliente, ¿Reintentar?", MsgBoxStyle.YesNo)
                 If Resp1 = MsgBoxResult.No Then
