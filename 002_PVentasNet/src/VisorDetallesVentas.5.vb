@@ -11,11 +11,10 @@ Partial Public Class VisorDetallesVentas
         Do Until Terminado
             Try
                 Dim cmd As New OleDbCommand
-                ' Only payment types 1 and 3 can carry change. Zeroing Vuelto here keeps the
-                ' change from being written twice when this runs once per payment.
+                ' Only payment types 1 and 3 can carry change. Zeroing Vuelto once the row is saved
+                ' keeps the change from being written twice when this runs once per payment.
                 If (Tpago(j) = 1 Or Tpago(j) = 3) And Vuelto > 0 Then
                     VueltoEfectivo = Vuelto
-                    Vuelto = 0
                 Else
                     VueltoEfectivo = 0
                 End If
@@ -51,6 +50,7 @@ Partial Public Class VisorDetallesVentas
                 cmd.Connection = InicioCarga.dbConnection
                 InicioCarga.dbConnection.Open()
                 cmd.ExecuteNonQuery()
+                If VueltoEfectivo > 0 Then Vuelto = 0
                 InicioCarga.dbConnection.Close()
                 cmd.Dispose()
                 Terminado = True
@@ -174,7 +174,7 @@ Partial Public Class VisorDetallesVentas
                 NroIngresosBrutos = comercioDataTable.Rows(0).Item("NroIngresosBrutos")
                 Email = comercioDataTable.Rows(0).Item("Email")
                 Sucursal = comercioDataTable.Rows(0).Item("Sucursal")
-                DigitosInicioCodLocal = comercioDataTable.Rows(0).Item("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = comercioDataTable.Rows(0).Item("DigitosInicioCodLocal").ToString
 
                 Dim ivadbAdapter As New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", InicioCarga.dbConnection)
                 Dim ivadbDataRow As DataRow
@@ -257,7 +257,7 @@ Partial Public Class VisorDetallesVentas
                 cmd.Parameters.Add("@Venta", OleDbType.Currency).Value = Ventas2(J) - Monto
                 cmd.Parameters.Add("@TotVenta", OleDbType.Currency).Value = TotalVentas(J) - Monto
                 cmd.Parameters.Add("@Pago", OleDbType.Currency).Value = Pagos(J) - Monto
-                cmd.Parameters.Add("@CantArticulos", OleDbType.Integer).Value = TotalArticulos
+                cmd.Parameters.Add("@CantArticulos", OleDbType.Single).Value = TotalArticulos
 
                 cmd.Parameters.Add("@CodVenta", OleDbType.Integer).Value = CodigoVenta
                 cmd.Parameters.Add("@Fecha", OleDbType.Date).Value = FechaRegistro
@@ -291,6 +291,7 @@ Partial Public Class VisorDetallesVentas
         Dim cmd As OleDbCommand
         Dim CodOp As Char
         Dim Terminado As Boolean
+        CantidadDevuelta = -CantidadDevuelta
         Do Until Terminado
             Try
                 Dim Dcmd As New OleDbCommand()
@@ -309,7 +310,6 @@ Partial Public Class VisorDetallesVentas
                     ' Units are negative in the reversed line, and PrecioVenta is too. For
                     ' example, a unit price of 25 with 2 returned gives Unidades -2 and
                     ' PrecioVenta -50.
-                    CantidadDevuelta = -CantidadDevuelta
                     ' The operation code is inverted so the history line undoes the original: '+'
                     ' and 'C' become '-', and '-' and 'B' become '+'. Any other code leaves CodOp
                     ' at its previous value.
@@ -406,6 +406,7 @@ Partial Public Class VisorDetallesVentas
                 End If
                 Terminado = True
             Catch ex As Exception
+                If rStock IsNot Nothing AndAlso Not rStock.IsClosed Then rStock.Close()
                 MsgBox(ex.Message)
                 Terminado = False
                 Dim reintentar As MsgBoxResult
