@@ -231,6 +231,8 @@ Partial Public Class VisorDetallesVentas
                                                  0, 0, WidthImagen, HeightImagen, GraphicsUnit.Pixel, ImgAtri)
                         End If
 
+                        ImgList.Dispose()
+
                     End If
 
                 ElseIf My.Settings.Logo <> "" And Not IsNothing(My.Settings.FuenteLogo) Then
@@ -238,6 +240,7 @@ Partial Public Class VisorDetallesVentas
                     Dim brush3 As New SolidBrush(My.Settings.ColorLogoFore)
 
                     e.Graphics.DrawString(My.Settings.Logo, My.Settings.FuenteLogo, brush3, centerlater - (My.Settings.Logo.Length / 2 * My.Settings.FuenteLogo.SizeInPoints) + 20, 80)
+                    brush3.Dispose()
 
                 Else
 
@@ -590,7 +593,7 @@ Partial Public Class VisorDetallesVentas
                         ' PunitSiva strips VAT from the stored unit price: 121 at 21 % gives 100.
                         e.Graphics.DrawString(Format(PunitSiva, "C" & InicioCarga.D), JRPrintFont, MyBrush, 190 + lDivValue, linea)
 
-                        PrecioTotalNeto = Cant * PrecioIva
+                        PrecioTotalNeto = Cant * PunitSiva
 
                         ' '+' and 'C' add the line to the totals, '-' and 'B' subtract it. Any
                         ' other code prints the line but leaves TotalNeto and TotalIVA unchanged.
@@ -678,7 +681,7 @@ Partial Public Class VisorDetallesVentas
                 ' Breaks the page before the item area reaches the total band at height - 70, or
                 ' once LimiteMask rows have been printed. fin tells the end block that more pages
                 ' follow.
-                If linea >= height - 75 Or n >= LimiteMask Then
+                If (linea >= height - 75 Or n >= LimiteMask) And Me.linea < gridROW Then
                     'cambiar palotura por pagina siguiente
                     n = 0
                     fin = True
@@ -793,8 +796,8 @@ Partial Public Class VisorDetallesVentas
 
             ' End of page. After the last row, while copias is below 1, it restarts at row 0 for a
             ' copy. If the loop broke early, it asks for the next page. Otherwise it stops and
-            ' resets the fields for the next print job; TotalNeto and TotalIVA are reset only in
-            ' this last case.
+            ' resets the fields for the next print job; TotalNeto and TotalIVA are also reset when
+            ' a copy starts.
             NumTicket = InicioCarga.NroVenta
 
             'Verificamos fin de impresion
@@ -805,6 +808,8 @@ Partial Public Class VisorDetallesVentas
 
                 Me.linea = 0
                 nroPagina = 1
+                TotalNeto = 0
+                TotalIVA = 0
                 e.HasMorePages = True
             Else
                 If fin Then
@@ -829,6 +834,15 @@ Partial Public Class VisorDetallesVentas
             ' Any error ends the print job after showing the message.
             e.HasMorePages = False
             MsgBox(ex.Message)
+        Finally
+            printFont.Dispose()
+            PrintFontNormal.Dispose()
+            PrintFontfooter.Dispose()
+            PrintFontnegrita.Dispose()
+            JRPrintFont.Dispose()
+            MyBrush.Dispose()
+            formato.Dispose()
+            If ImgAtri IsNot Nothing Then ImgAtri.Dispose()
         End Try
     End Sub
 

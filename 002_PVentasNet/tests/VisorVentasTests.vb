@@ -93,6 +93,36 @@ Public Class VisorVentasTests
     End Sub
 
     <Fact>
+    Public Sub LaNotaDeCreditoDeUnaFacturaAMuestraElNetoSinIva()
+        Arrancar()
+        Sql("INSERT INTO Clientes VALUES (5, 'Juan Nota', 'Calle 2', 'Rosario', 'Santa Fe', '555', 1, '-', '20-2-2', 0, 0, '2024-01-01 00:00:00', '-', 'DNI', '2', 0, 0, '-', '-', 0)")
+        Vender(Agua)
+        Pagar("100", Sub(f)
+                         f.ComboDoc.Text = "Factura A"
+                         f.CodigoCliente.Text = "5"
+                         Tecla(f.CodigoCliente, Keys.Enter)
+                     End Sub)
+        Dim v = AbrirVisor()
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pulsar(v, v.Button10)
+        Pantalla.Esperar(Function() Abierta(Of VisorDetallesVentas)() IsNot Nothing)
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.ContestarInputBox("1")
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of VisorDetallesVentas)()
+                          f.Comprobante.Checked = True
+                          f.grdDataGridDetalles.Rows(0).Cells("Selección").Value = True
+                          f.grdDataGridDetalles.Rows(0).Cells("Cantidad").Value = "1"
+                          f.BeginInvoke(Sub() f.Button8.PerformClick())
+                      End Sub)
+        Pantalla.Esperar(Function() Abierta(Of VisorDetallesVentas)() Is Nothing)
+        ' The note of one Agua at 100 with IVA 21: unit price and subtotal without IVA, 82,64.
+        Dim Texto = TextoImpreso(Desde, "Juan Nota")
+        Assert.Matches("\$82,64 +-\$82,64 +21,00", Texto)
+    End Sub
+
+    <Fact>
     Public Sub UnaVentaPasaALaCuentaDeSuCliente()
         Arrancar()
         Sql("INSERT INTO Clientes (Codigo, Nombre, CuentaCorriente, Saldo) VALUES (5, 'Juan', 1, 30)")
