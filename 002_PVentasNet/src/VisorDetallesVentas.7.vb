@@ -397,8 +397,8 @@ Partial Public Class VisorDetallesVentas
             YPosition = 315
 
             For I As Long = linea To (NumeroTotalDRows - 1)
-                ' Only rows whose first cell is ticked are printed, counted toward MaxLineas
-                ' and advance linea.
+                ' Only rows whose first cell is ticked are printed and counted toward
+                ' MaxLineas. Every row advances linea.
                 If grdDataGridDetalles.Rows(I).Cells("Selección").Value = True Then
 
                     If InicioCarga.Presupuesto Or NotaDeCredito Then
@@ -533,12 +533,12 @@ Partial Public Class VisorDetallesVentas
 
                         YPosition += AltoLinea
                     End If
-                    linea += 1
                 End If
+                linea += 1
                 ' A page ends when the next row would reach the footer bands (75 units above
                 ' the usable bottom) or MaxLineas rows have been drawn, whichever comes first.
                 ' HayFoco then asks for another page below.
-                If YPosition >= (AltoPagina - 75) Or ContadorLotes >= MaxLineas Then
+                If (YPosition >= (AltoPagina - 75) Or ContadorLotes >= MaxLineas) And linea < NumeroTotalDRows Then
                     ContadorLotes = 0
                     HayFoco = True
                     ' The notice sits in the footer band, next to where the totals would go on
@@ -613,7 +613,6 @@ Partial Public Class VisorDetallesVentas
                     e.Graphics.DrawString("Total : " & Format(-PagoRows(0)("TotalVenta"), "C" & D), FuenteDatosClientes, Brushes.Red, (anchoPagina - 155), AltoPagina - 65)
                 Else
 
-                    MsgBox("Error")
                     e.Graphics.DrawString(CajaVentas.ContadorArticulos.Texto.ToString, FuenteDatosClientes, Brushes.Red, (anchoPagina - 270), AltoPagina - 65)
                     e.Graphics.DrawString(CajaVentas.Totalizador.Texto.ToString, FuenteDatosClientes, Brushes.Red, (anchoPagina - 155), AltoPagina - 65)
                     NumTicket = NroVenta
@@ -626,6 +625,8 @@ Partial Public Class VisorDetallesVentas
                 copias = copias + 1
                 linea = 0
                 nroPagina = 1
+                TotalNeto = Nothing
+                TotalIVA = Nothing
                 e.HasMorePages = True
                 Return
             End If
@@ -648,7 +649,21 @@ Partial Public Class VisorDetallesVentas
 
         Catch ex As Exception
             e.HasMorePages = False
+            linea = 0
+            copias = 1
+            nroPagina = 1
+            TotalNeto = Nothing
+            TotalIVA = Nothing
             MsgBox(ex.Message)
+        Finally
+            If imagenlogo IsNot Nothing Then imagenlogo.Dispose()
+            FuenteTitulo.Dispose()
+            FuentePie.Dispose()
+            FuenteDatosVenta.Dispose()
+            FuenteDatosClientes.Dispose()
+            FuentedatosCabecera.Dispose()
+            Pincel.Dispose()
+            Formato.Dispose()
         End Try
     End Sub
 
