@@ -3,10 +3,9 @@ Partial Public Class VisorPagosCompras
 
     Private Sub VisorPagos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            ' The string is converted back to a Date using the current culture. If that conversion
-            ' throws, the message is shown and the rest of the load still runs.
-            Me.Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-            Me.Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
+            ' If setting the times throws, the message is shown and the rest of the load still runs.
+            Me.Hora1.Value = Now.Date
+            Me.Hora2.Value = Now.Date.AddHours(23).AddMinutes(59).AddSeconds(59)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -48,10 +47,10 @@ Partial Public Class VisorPagosCompras
     Public Sub Limpiar2()
         Me.Compra.Text = ""
         Me.TabControl1.TabPages(0).Show()
-        Me.Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-        Me.Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
-        Me.Fecha1.Value = Now.ToString("dd/MM/yyyy")
-        Me.Fecha2.Value = Now.ToString("dd/MM/yyyy")
+        Me.Hora1.Value = Now.Date
+        Me.Hora2.Value = Now.Date.AddHours(23).AddMinutes(59).AddSeconds(59)
+        Me.Fecha1.Value = Now.Date
+        Me.Fecha2.Value = Now.Date
         Me.TabControl1.TabPages(1).Show()
         Me.Proveedores.Text = ""
         Me.Vendedores.Text = ""
@@ -141,8 +140,7 @@ Partial Public Class VisorPagosCompras
                     End Try
             End Select
             Try
-                ' Resetting to 0 first means printers 5, 6 and unlisted types end with 0, even
-                ' though 5 and 6 have a filled list.
+                ' Resetting to 0 first means unlisted printer types end with 0.
                 InicioCarga.TipoDocImpreso = 0
                 Select Case InicioCarga.Impresora
                     Case 0
@@ -150,7 +148,7 @@ Partial Public Class VisorPagosCompras
                     Case 2
                         ' CInt of a missing selection (Nothing) gives 0.
                         InicioCarga.TipoDocImpreso = CInt(Me.TipoFacturaODocumento.SelectedValue)
-                    Case 1, 3, 4
+                    Case 1, 3, 4, 5, 6
                         InicioCarga.TipoDocImpreso = CInt(Me.TipoFacturaODocumento.SelectedValue)
                 End Select
 
