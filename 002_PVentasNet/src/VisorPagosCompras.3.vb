@@ -3,21 +3,25 @@ Partial Public Class VisorPagosCompras
     Inherits System.Windows.Forms.Form
 
     Private Sub Button2_Click(sender As Object, e As System.EventArgs) Handles Button2.Click
-        On Error Resume Next
-        ' On Error Resume Next skips every failing assignment and moves on, so CargarGrilla still
-        ' runs even if some filters could not be copied from the row.
-        If IsNothing(grdDataGrid.CurrentRow.Cells(0).Value) Then Exit Sub
-        Compra.Text = grdDataGrid.CurrentRow.Cells("CodCompra").Value
+        On Error GoTo ErrorCargar
+        ' An error while copying the row or loading the grid restores the cursor and shows the
+        ' message; empty cells clear their filter.
+        If grdDataGrid.CurrentRow Is Nothing OrElse IsNothing(grdDataGrid.CurrentRow.Cells(0).Value) Then Exit Sub
+        Compra.Text = grdDataGrid.CurrentRow.Cells("CodCompra").Value & ""
         Hora1.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
         ' Both ends of the range are inclusive and both dates are the row's day, so the filter
         ' narrows to one second, e.g. 10:15:30 to 10:15:31.
         Hora2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value))
         Fecha1.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
         Fecha2.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
-        Proveedores.Text = grdDataGrid.CurrentRow.Cells("CodProveedor").Value
-        Cajas.Text = grdDataGrid.CurrentRow.Cells("NroCaja").Value
-        Vendedores.Text = grdDataGrid.CurrentRow.Cells("CodVendedor").Value
+        Proveedores.Text = grdDataGrid.CurrentRow.Cells("CodProveedor").Value & ""
+        Cajas.Text = grdDataGrid.CurrentRow.Cells("NroCaja").Value & ""
+        Vendedores.Text = grdDataGrid.CurrentRow.Cells("CodVendedor").Value & ""
         CargarGrilla()
+        Exit Sub
+ErrorCargar:
+        MOk()
+        MsgBox(Err.Description)
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As System.EventArgs) Handles Button4.Click
@@ -34,10 +38,10 @@ Partial Public Class VisorPagosCompras
         VisorDetallesCompras.Fecha1.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
         VisorDetallesCompras.Fecha2.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
 
-        VisorDetallesCompras.Compra.Text = grdDataGrid.CurrentRow.Cells("CodCompra").Value
-        VisorDetallesCompras.Proveedor.Text = grdDataGrid.CurrentRow.Cells("CodProveedor").Value
-        VisorDetallesCompras.Cajas.Text = grdDataGrid.CurrentRow.Cells("NroCaja").Value
-        VisorDetallesCompras.Vendedores.Text = grdDataGrid.CurrentRow.Cells("CodVendedor").Value
+        VisorDetallesCompras.Compra.Text = grdDataGrid.CurrentRow.Cells("CodCompra").Value & ""
+        VisorDetallesCompras.Proveedor.Text = grdDataGrid.CurrentRow.Cells("CodProveedor").Value & ""
+        VisorDetallesCompras.Cajas.Text = grdDataGrid.CurrentRow.Cells("NroCaja").Value & ""
+        VisorDetallesCompras.Vendedores.Text = grdDataGrid.CurrentRow.Cells("CodVendedor").Value & ""
 
         Dim PreguntaImprimir = MsgBox("Este listado puede tardar mucho tiempo dependiendo del las fechas seleccionadas, ¿Continuar?", MsgBoxStyle.YesNo)
         If PreguntaImprimir = MsgBoxResult.No Then Exit Sub
@@ -69,14 +73,16 @@ Partial Public Class VisorPagosCompras
         'Cargamos la grilla
         Try
             ' If SelectedValue cannot be converted, the empty Catch leaves TipoDocImpreso at 0.
-            ' Impresora values outside 0 to 4 also leave it at 0.
+            ' Every Impresora value takes the selected document type.
             TipoDocImpreso = 0
             Select Case Impresora
                 Case 0 'Sin Impresión
-                    TipoDocImpreso = 0
+                    TipoDocImpreso = TipoFacturaODocumento.SelectedValue
                 Case 2 'presupuesto
                     TipoDocImpreso = TipoFacturaODocumento.SelectedValue
                 Case 1, 3, 4 'presupuesto en impresora fiscal 
+                    TipoDocImpreso = TipoFacturaODocumento.SelectedValue
+                Case Else
                     TipoDocImpreso = TipoFacturaODocumento.SelectedValue
             End Select
         Catch ex As Exception
@@ -115,8 +121,7 @@ Partial Public Class VisorPagosCompras
         If Cajas.Text <> "" Then TempoAdapter.Parameters.Add("@Cajas", OleDbType.Integer).Value = Val(Cajas.Text)
         If Proveedores.Text <> "" Then TempoAdapter.Parameters.Add("@Proveedor", OleDbType.Integer).Value = Val(Proveedores.Text)
         If Compra.Text <> "" Then TempoAdapter.Parameters.Add("@Compra", OleDbType.Integer).Value = Val(Compra.Text)
-        ' The value sent is TipoDocImpreso, not the combo text, so it follows the selection only
-        ' when Impresora is 1 to 4.
+        ' The value sent is TipoDocImpreso, not the combo text; it holds the selected value.
         If TipoFacturaODocumento.Text <> "" Then TempoAdapter.Parameters.Add("@CodTipoFactura", OleDbType.Integer).Value = TipoDocImpreso
 
         ' The old rows are cleared before filling, so rows from the previous filter do not stay in
