@@ -15,12 +15,13 @@ Partial Public Class VisorPagosCompras
     ''' Deletes the selected supplier payment and reverses its effects in this order: supplier
     ''' balance, then stock, then the purchase history rows, then the payment rows. Any exception
     ''' reaches the outer Catch, and a retry runs every step again from the start, including the
-    ''' confirmation prompt.
+    ''' confirmation prompt, except the supplier balance change once it has been applied.
     ''' </summary>
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         Dim dato As Boolean
         Dim Fech, Fech2 As DateTime
         Dim NCaja, codcompra As Integer
+        Dim saldoAplicado As Boolean
         Do
             Try
                 If grdDataGrid.Rows.Count = 0 Then
@@ -63,7 +64,7 @@ Partial Public Class VisorPagosCompras
 
                             ' Only rows with CodTipoPago 2, a supplier code of 0 or more and a
                             ' positive net amount change the supplier balance.
-                            If codtpago = 2 And NumeroProv >= 0 And vpago > 0 Then
+                            If codtpago = 2 And NumeroProv >= 0 And vpago > 0 And Not saldoAplicado Then
                                 ' This runs while dbConnection is still closed.
                                 ' GuardaSaldoProveedores opens the connection itself, and opening
                                 ' an already open connection throws.
@@ -71,9 +72,10 @@ Partial Public Class VisorPagosCompras
                             End If
 
                         Next
+                        saldoAplicado = True
 
-                        ' Exit Do here leaves only this stock loop, so the history and payment
-                        ' deletes still run after the user declines a retry.
+                        ' Exit Do here leaves only this stock loop; the check after the loop then
+                        ' skips the history and payment deletes when the user declines a retry.
                         Do
                             Try
                                 If ActualizaStock Then
@@ -84,7 +86,7 @@ Partial Public Class VisorPagosCompras
                                     ConfigComerciodbAdapter.Fill(ConfigComerciodbDatatable)
 
                                     If ConfigComerciodbDatatable.Rows.Count <> 0 Then
-                                        StartingCode = CStr(ConfigComerciodbDatatable.Rows(0)("DigitosInicioCodLocal"))
+                                        StartingCode = ConfigComerciodbDatatable.Rows(0)("DigitosInicioCodLocal").ToString
                                         If StartingCode = "" Then StartingCode = "24"
                                     End If
 
@@ -121,6 +123,7 @@ Partial Public Class VisorPagosCompras
                                 If MsgBox("Error al guardar Stock, ¿Reintentar?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Do
                             End Try
                         Loop While dato = False
+                        If Not dato Then Exit Do
 
                         ' The history rows are deleted only after the stock reversal, because that
                         ' reversal reads these same rows.
@@ -206,6 +209,7 @@ Partial Public Class VisorPagosCompras
                 dato = True
             Catch ex As Exception
                 dato = False
+                dbConnection.Close()
                 MsgBox(ex.Message)
                 If MsgBox("Error al guardar Saldo Proveedor, ¿Reintentar?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Do
             End Try
@@ -283,9 +287,11 @@ Partial Public Class VisorPagosCompras
                     Reader.Read()
 
                     ' If no article matches, reading Stock throws and the user is offered a retry.
-                    CantArticulos = Reader.Item("Stock")
-
-                    Reader.Close()
+                    Try
+                        CantArticulos = Reader.Item("Stock")
+                    Finally
+                        Reader.Close()
+                    End Try
 
                     Comando1.CommandText = "UPDATE Articulos SET Stock = ? WHERE CodBarras = ? "
                     Comando1.Parameters.Clear()
