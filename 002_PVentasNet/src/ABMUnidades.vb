@@ -48,7 +48,7 @@ Friend Class ABMUnidades
             cmdClose.Visible = False
             cmdUpdate.Visible = True
             cmdRefresh.Visible = True
-            txtFields0.ReadOnly = False
+            txtFields0.ReadOnly = True
             txtFields1.ReadOnly = False
             txtFields2.ReadOnly = False
             Command2.Enabled = False
@@ -77,6 +77,7 @@ Friend Class ABMUnidades
 
         UnidadesdbAdapter.FillSchema(UnidadesdbDataset, SchemaType.Source, "Unidades")
         UnidadesdbAdapter.Fill(UnidadesdbDatatable)
+        If Err.Number <> 0 Then MsgBox(Err.Description)
         grdDataGrid.DataSource = UnidadesdbDatatable
         grdDataGrid.Focus()
         ' On Error Resume Next lets an empty table skip selecting row 0 without stopping Load.
@@ -220,8 +221,8 @@ Friend Class ABMUnidades
                     cmd.Parameters.Clear()
                     cmd.Parameters.Add("@Unidad", OleDbType.WChar, 10).Value = txtFields1.Text
                     cmd.Parameters.Add("@Obs", OleDbType.WChar, 20).Value = txtFields2.Text
-                    ' In modify mode txtFields0 is editable too, so the code it holds when Aceptar
-                    ' is pressed picks the row that is changed.
+                    ' In modify mode txtFields0 is read-only, so the code it holds picks the row
+                    ' that is changed.
                     cmd.Parameters.Add("@Codigo", OleDbType.SmallInt).Value = Val(txtFields0.Text)
             End Select
             cmd.Connection = dbConnection
@@ -254,7 +255,7 @@ Friend Class ABMUnidades
             Dim i As Integer
             For i = 0 To grdDataGrid.RowCount - 1
                 grdDataGrid.ClearSelection()
-                If UCase(grdDataGrid.Rows(i).Cells("Codigo").Value.ToString) Like UCase(txtFields0.Text) Then
+                If UCase(grdDataGrid.Rows(i).Cells("Codigo").Value.ToString) Like CStr(Val(txtFields0.Text)) Then
                     grdDataGrid.Refresh()
                     grdDataGrid.Rows(i).Cells(0).Selected = True
                     IndexActual = i
@@ -380,7 +381,7 @@ Friend Class ABMUnidades
             End If
 
             ' Tells SelectionChanged to undo the row move the grid makes on Enter.
-            ApretoEnter = True
+            If grdDataGrid.CurrentRow IsNot Nothing AndAlso grdDataGrid.CurrentRow.Index < grdDataGrid.RowCount - 1 Then ApretoEnter = True
         End If
 
     End Sub
