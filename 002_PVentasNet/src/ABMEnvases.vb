@@ -42,7 +42,7 @@ Friend Class ABMEnvases
         cmdClose.Visible = False
         cmdUpdate.Visible = True
         cmdRefresh.Visible = True
-        txtFields0.ReadOnly = False
+        txtFields0.ReadOnly = True
         txtFields1.ReadOnly = False
         txtFields2.ReadOnly = False
         ' The search stays off while a record is being edited.
@@ -68,6 +68,7 @@ Friend Class ABMEnvases
         On Error Resume Next
         EnvasesdbAdapter.FillSchema(EnvasesdbDataset, SchemaType.Source, "Envases")
         EnvasesdbAdapter.Fill(EnvasesdbDatatable)
+        If Err.Number <> 0 Then MsgBox(Err.Description)
         grdDataGrid.DataSource = EnvasesdbDatatable
         grdDataGrid.Focus()
         grdDataGrid.Rows.Item(0).Cells.Item(0).Selected = True
@@ -231,7 +232,7 @@ Friend Class ABMEnvases
             For i As Integer = 0 To grdDataGrid.RowCount - 1
                 grdDataGrid.ClearSelection()
                 ' Like treats *, ?, # and [ in the code as wildcards. The first matching row wins.
-                If UCase(grdDataGrid.Rows(i).Cells("Codigo").Value.ToString) Like UCase(txtFields0.Text) Then
+                If UCase(grdDataGrid.Rows(i).Cells("Codigo").Value.ToString) Like CStr(Val(txtFields0.Text)) Then
                     grdDataGrid.Refresh()
                     grdDataGrid.Rows(i).Cells(0).Selected = True
                     IndexActual = i
@@ -357,7 +358,7 @@ Friend Class ABMEnvases
                 IndexActual = grdDataGrid.CurrentRow.Index
                 grdDataGrid.Rows.Item(IndexActual).DefaultCellStyle.BackColor = Color.LightBlue
                 IndexAnterior = IndexActual
-                ApretoEnter = True
+                If grdDataGrid.CurrentRow IsNot Nothing AndAlso grdDataGrid.CurrentRow.Index < grdDataGrid.RowCount - 1 Then ApretoEnter = True
             End If
         End If
     End Sub
