@@ -47,7 +47,7 @@ Friend Class ABMSecciones
 			cmdClose.Visible = False
 			cmdUpdate.Visible = True
 			cmdRefresh.Visible = True
-			txtFields0.ReadOnly = False
+			txtFields0.ReadOnly = True
             txtFields1.ReadOnly = False
             txtFields2.ReadOnly = False
             ' The search stays disabled during editing so a pick cannot overwrite the fields being
@@ -76,6 +76,7 @@ Friend Class ABMSecciones
 
         SeccionesdbAdapter.FillSchema(SeccionesdbDataset, SchemaType.Source, "Secciones")
         SeccionesdbAdapter.Fill(SeccionesdbDatatable)
+        If Err.Number <> 0 Then MsgBox(Err.Description)
 
 
         grdDataGrid.DataSource = SeccionesdbDatatable
@@ -235,7 +236,7 @@ Friend Class ABMSecciones
             ' digits, Like behaves as an exact match.
             For j = 0 To (grdDataGrid.RowCount - 1)
                 grdDataGrid.ClearSelection()
-                If UCase(grdDataGrid.Rows(j).Cells("Codigo").Value.ToString) Like UCase(txtFields0.Text) Then
+                If UCase(grdDataGrid.Rows(j).Cells("Codigo").Value.ToString) Like CStr(Val(txtFields0.Text)) Then
                     grdDataGrid.Refresh()
                     grdDataGrid.Rows(j).Cells(0).Selected = True
                     IndexActual = j
@@ -357,7 +358,7 @@ Friend Class ABMSecciones
             ' After this handler the grid moves the current cell down a row on Enter.
             ' SelectionChanged sees this flag and steps back one row, so the row just loaded stays
             ' current.
-            ApretoEnter = True
+            If grdDataGrid.CurrentRow IsNot Nothing AndAlso grdDataGrid.CurrentRow.Index < grdDataGrid.RowCount - 1 Then ApretoEnter = True
         End If
 
     End Sub
