@@ -44,9 +44,8 @@ Partial Friend Class ABMTiposDePagos
         cmdUpdate.Visible = True
         cmdRefresh.Visible = True
 
-        ' The UPDATE matches on the code in this field, so the row written is the one whose code
-        ' the field holds when Aceptar is pressed.
-        txtFields0.ReadOnly = False
+        ' The UPDATE matches on the code in this field, so the field stays read-only here.
+        txtFields0.ReadOnly = True
         txtFields1.ReadOnly = False
         txtFields2.ReadOnly = False
 
@@ -76,6 +75,7 @@ Partial Friend Class ABMTiposDePagos
 
         TPagosdbAdapter.FillSchema(TPagosdbDataset, SchemaType.Source, "TiposDePagos")
         TPagosdbAdapter.Fill(TPagosdbDatatable)
+        If Err.Number <> 0 Then MsgBox(Err.Description)
 
         grdDataGrid.DataSource = TPagosdbDatatable
         grdDataGrid.Focus()
@@ -177,6 +177,7 @@ Erro:
 
 Erro:
         MsgBox(Err.Description)
+        InicioCarga.dbConnection.Close()
 
     End Sub
 
@@ -294,7 +295,7 @@ Erro:
         For I As Integer = 0 To grdDataGrid.RowCount - 1
             grdDataGrid.ClearSelection()
 
-            If UCase((grdDataGrid.Rows(I).Cells("Codigo").Value.ToString())) Like UCase(txtFields0.Text) Then
+            If UCase((grdDataGrid.Rows(I).Cells("Codigo").Value.ToString())) Like CStr(Val(txtFields0.Text)) Then
                 grdDataGrid.Refresh()
                 grdDataGrid.Rows(I).Cells(0).Selected() = True
                 IndexActual = I
@@ -452,7 +453,7 @@ Erro:
 
             ' The flag is consumed and reset by the next SelectionChanged, which undoes the row
             ' move Enter causes.
-            ApretoEnter = True
+            If grdDataGrid.CurrentRow IsNot Nothing AndAlso grdDataGrid.CurrentRow.Index < grdDataGrid.RowCount - 1 Then ApretoEnter = True
         End If
 
     End Sub
