@@ -51,7 +51,7 @@ Partial Friend Class ABMClientes
         cmdClose.Visible = False
         cmdUpdate.Visible = True
         cmdRefresh.Visible = True
-        TCodigo.ReadOnly = False
+        TCodigo.ReadOnly = True
         Nombre.ReadOnly = False
         Domicilio.ReadOnly = False
         Localidad.ReadOnly = False
@@ -218,6 +218,8 @@ Partial Friend Class ABMClientes
                         If InicioCarga.Respuesta Then InicioCarga.Respuesta = AxPrinterFiscal1.OpenCashDrawer("2")
                         InicioCarga.MOk()
                     Catch exc As Exception
+                        InicioCarga.MOk()
+                        MsgBox(exc.Message)
                     Finally
                     End Try
                 Case 2 '"Hasar 320 (Fiscal)"
@@ -242,8 +244,11 @@ Partial Friend Class ABMClientes
 
                             .AutodetectarModelo() 'Busca todos los parámetros disponibles por el usuario
                             .Comenzar()
-                            .AbrirCajonDeDinero()
-                            .Finalizar()
+                            Try
+                                .AbrirCajonDeDinero()
+                            Finally
+                                .Finalizar()
+                            End Try
 
                         End With
                     Catch exc As Exception
