@@ -163,7 +163,7 @@ Partial Public Class PagoVentas
                     ' shown, so the range does not depend on the machine's date settings.
                     Cadena = " and  Nroventa = " & NroVenta.ToString & " and  TipoFactura = '" & CodTipoFactura & "'"
                     ' TasaIVA is exposed under the column name taken from My.Settings.IVA.
-                    ComandoHistorico = New OleDb.OleDbCommand("Select NroVenta, Descripcion, unidades, PrecioUnitario, PrecioVenta, CodBarras, CodOperacion, TasaIVA as " & My.Settings.IVA & " from Historico where (Historico.Fecha >=#" & VisorPagosVentas.Fecha1.Value.ToString("MM/dd/yyyy") & " " & VisorPagosVentas.Hora1.Value.ToString("HH:mm:ss") & "# ) and (Historico.Fecha <=#" & VisorPagosVentas.Fecha2.Value.ToString("MM/dd/yyyy") & " " & VisorPagosVentas.Hora2.Value.ToString("HH:mm:ss") & "# )" & Cadena & " order by Fecha Desc, NroVenta Desc , NroOrden", dbConnection)
+                    ComandoHistorico = New OleDb.OleDbCommand("Select NroVenta, Descripcion, unidades, PrecioUnitario, PrecioVenta, CodBarras, CodOperacion, TasaIVA as " & My.Settings.IVA & " from Historico where (Historico.Fecha >=#" & VisorPagosVentas.Fecha1.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " " & VisorPagosVentas.Hora1.Value.ToString("HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# ) and (Historico.Fecha <=#" & VisorPagosVentas.Fecha2.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " " & VisorPagosVentas.Hora2.Value.ToString("HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# )" & Cadena & " order by Fecha Desc, NroVenta Desc , NroOrden", dbConnection)
                 ElseIf Presupuesto = True Then
                     Cadena = " Nroventa = " & NroPresupuesto.ToString & " and  TipoFactura = '" & CodTipoFactura & "'"
                     ComandoHistorico = New OleDb.OleDbCommand("Select Historico.*, TasaIVA as " & My.Settings.IVA & " from Historico where" & Cadena & " order by Fecha Desc, NroVenta Desc , NroOrden", dbConnection)
@@ -172,7 +172,7 @@ Partial Public Class PagoVentas
                     ' A normal sale filters TipoFactura by the printed document type number, while
                     ' a credit note uses CodTipoFactura.
                     Cadena = " and  Nroventa = " & NroVenta.ToString & " and  TipoFactura = '" & TipoDocImpreso & "'"
-                    ComandoHistorico = New OleDb.OleDbCommand("Select Historico.*, TasaIVA as " & My.Settings.IVA & " from Historico where (Historico.Fecha >=#" & VisorPagosVentas.Fecha1.Value.ToString("MM/dd/yyyy") & " " & VisorPagosVentas.Hora1.Value.ToString("HH:mm:ss") & "# ) and (Historico.Fecha <=#" & VisorPagosVentas.Fecha2.Value.ToString("MM/dd/yyyy") & " " & VisorPagosVentas.Hora2.Value.ToString("HH:mm:ss") & "# )" & Cadena & " order by Fecha Desc, NroVenta Desc , NroOrden", dbConnection)
+                    ComandoHistorico = New OleDb.OleDbCommand("Select Historico.*, TasaIVA as " & My.Settings.IVA & " from Historico where (Historico.Fecha >=#" & VisorPagosVentas.Fecha1.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " " & VisorPagosVentas.Hora1.Value.ToString("HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# ) and (Historico.Fecha <=#" & VisorPagosVentas.Fecha2.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " " & VisorPagosVentas.Hora2.Value.ToString("HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# )" & Cadena & " order by Fecha Desc, NroVenta Desc , NroOrden", dbConnection)
                 End If
                 HistoricodbDatatable.Clear()
                 HistoricodbAdapter.SelectCommand = ComandoHistorico
@@ -362,7 +362,7 @@ Partial Public Class PagoVentas
                         ConfigComerciodbDatatable.Clear()
                         ConfigComerciodbAdapter.Fill(ConfigComerciodbDatatable)
                         If ConfigComerciodbDatatable.Rows.Count <> 0 Then
-                            CodLocal = ConfigComerciodbDatatable.Rows(0)("DigitosInicioCodLocal")
+                            CodLocal = ConfigComerciodbDatatable.Rows(0)("DigitosInicioCodLocal").ToString
                             If CodLocal = "" Then
                                 CodLocal = "24"
                             End If
@@ -514,7 +514,12 @@ Partial Public Class PagoVentas
 
 
         Catch ex As Exception
-
+            If HASAR1 IsNot Nothing Then
+                Try
+                    HASAR1.Finalizar()
+                Catch
+                End Try
+            End If
         End Try
 
     End Sub
