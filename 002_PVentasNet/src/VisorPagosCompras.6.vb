@@ -470,7 +470,7 @@ Partial Public Class VisorPagosCompras
                 ' The page breaks 75 units above the bottom, because the footer boxes start at
                 ' letra - 70, or after kansmerde rows. linea has already been advanced, so the
                 ' next page resumes at the following row.
-                If topmargin >= (letra - 75) Or contador >= kansmerde Then '2 cuatro filas libres se necesitan 
+                If (topmargin >= (letra - 75) Or contador >= kansmerde) And linea < nrodocumentoencontrado Then '2 cuatro filas libres se necesitan 
                     contador = 0
                     flag = True
                     e.Graphics.DrawString("Sigue en Pagina " & nroPagina + 1 & "...", printFontheading, drawBrush, TamanoRect - 160, letra - 47)
