@@ -481,7 +481,7 @@ Partial Public Class VisorPagosCompras
                 ' Page break happens when the next row would enter the footer band (MaxH - 75) or
                 ' when n rows have been drawn on this page, with CalcMargenIzq as the row limit.
                 ' linea is already advanced, so the next page resumes at the following row.
-                If Tmargin >= MaxH - 75 Or n >= CalcMargenIzq Then
+                If (Tmargin >= MaxH - 75 Or n >= CalcMargenIzq) And linea < NroItemsPorHoja Then
                     n = 0
                     nuevaPagina = True
                     e.Graphics.DrawString("Sigue en Pagina " & CStr(nroPagina + 1) & "...", FontBoldTitulo, MyBrush, MaxW - 160, MaxH - 47)
