@@ -72,7 +72,7 @@ Partial Public Class VisorPagosCompras
                 NroIngresosBrutos = drdrConfigComercio(0).Item("NroIngresosBrutos")
                 Email = drdrConfigComercio(0).Item("Email")
                 Sucursal = drdrConfigComercio(0).Item("Sucursal")
-                DigitosInicioCodLocal = drdrConfigComercio(0).Item("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = drdrConfigComercio(0).Item("DigitosInicioCodLocal").ToString
 
                 Dim IVAVendedorAdapter As New OleDb.OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
                 Dim dsIVA As New DataSet
@@ -150,8 +150,8 @@ Partial Public Class VisorPagosCompras
                     CodRubroProvisto = .Item("CodRubroProvisto").ToString
                     Saldo = .Item("Saldo").ToString
                     FechaSaldo = .Item("FechaSaldo").ToString
-                    Email = .Item("Email")
-                    Observaciones = .Item("Observaciones")
+                    Email = .Item("Email").ToString
+                    Observaciones = .Item("Observaciones").ToString
                 End With
 
                 Dim IVACompradorAdapter As New OleDb.OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
