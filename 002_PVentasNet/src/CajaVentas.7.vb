@@ -497,6 +497,7 @@ Partial Friend Class CajaVentas
             End If
             CodigoBarras.Focus()
         Catch ex As Exception
+            dbConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
