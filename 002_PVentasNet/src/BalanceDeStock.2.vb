@@ -8,6 +8,7 @@ Partial Public Class BalanceDeStock
     Private ReadOnly dbAdapter As New OleDb.OleDbDataAdapter
     Private ReadOnly dbDataTable As New DataTable
     Private Totalregistros As Long
+    Private GuardarConfirmado As Boolean
     ''' <summary>
     ''' This holds the zero-based row being processed, or -1 when there are no rows.
     ''' </summary>
@@ -209,7 +210,7 @@ Partial Public Class BalanceDeStock
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Reloading after the save shows the stored values and recomputes the differences.
         GuardarCambios()
-        CargarGrilla()
+        If GuardarConfirmado Then CargarGrilla()
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
@@ -221,11 +222,13 @@ Partial Public Class BalanceDeStock
         ffmin = MsgBox("Se guardarán todos los cambios hechos en la Grilla en el Total de Registros Filtrados, ¿Continuar?", MsgBoxStyle.YesNo)
         ' MsgBox returns 7 (MsgBoxResult.No) when the user declines, so nothing is written. Any
         ' other answer goes on to save every loaded row.
+        GuardarConfirmado = (ffmin <> 7)
         If ffmin = 7 Then Exit Sub
 
         cmd.CommandType = CommandType.Text
         cmd.Connection = dbConnection
         dbConnection.Open()
+        Try
 
         ' Every row in the grid is written back, whether or not it was edited. Each grid row
         ' carries its own CodBarras, so the grid's current sort order does not matter.
@@ -243,7 +246,11 @@ Partial Public Class BalanceDeStock
             If Totalregistros = 0 Then RegistroActual = -1
             JrBtnNet17.Texto = "Registro: " & RegistroActual + 1 & " de " & Totalregistros
         Next
-        dbConnection.Close()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            dbConnection.Close()
+        End Try
     End Sub
 
     Private Sub JrBtnNet15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JrBtnNet15.Click
@@ -259,7 +266,7 @@ Partial Public Class BalanceDeStock
         DataGrid1.ClearSelection()
         DataGrid1.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Highlight)
         DataGrid1.Focus()
-        DataGrid1.Rows(0).Cells(0).Selected = True
+        If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
         If CheckBox2.Checked = True Then
             ' Column 1 is CodBarras and column 0 is Descripcion, following the SELECT column
             ' order.
@@ -275,7 +282,7 @@ Partial Public Class BalanceDeStock
         DataGrid1.ClearSelection()
         DataGrid1.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Highlight)
         DataGrid1.Focus()
-        DataGrid1.Rows(0).Cells(0).Selected = True
+        If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
         Text1.Focus()
     End Sub
 
