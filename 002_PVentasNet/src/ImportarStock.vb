@@ -401,7 +401,7 @@ Public Class ImportarStock
             DataGrid1.ClearSelection()
             DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(KnownColor.Highlight) ' color gris
             DataGrid1.Focus()
-            DataGrid1.Rows(0).Cells(0).Selected = True
+            If DataGrid1.RowCount > 0 Then DataGrid1.Rows(0).Cells(0).Selected = True
             Text1.Focus()
         End If
     End Sub
@@ -444,15 +444,14 @@ Public Class ImportarStock
                     End If
                 End If
                 InicioCarga.Cadena = InicioCarga.Cadena & key & "*"
+                entroalprimero = True
             End If
-            ' This is set even for an empty word, so input that starts with a separator yields a
-            ' leading space and no leading *.
-            entroalprimero = True
         Next key
 
         Dim i As Long
         ' Rows are searched in display order, so which match comes first depends on the current
         ' sort.
+        Try
         For i = 0 To DataGrid1.RowCount - 1
             DataGrid1.ClearSelection()
             RegistroActual = i
@@ -486,6 +485,8 @@ Public Class ImportarStock
                 Text1.Focus()
             End If
         Next i
+        Catch ex As ArgumentException
+        End Try
 
         If Totalregistros = 0 Then RegistroActual = -1
         JrBtnNet17.Texto = "Registro: " & RegistroActual + 1 & " de " & Totalregistros
@@ -705,12 +706,12 @@ Public Class ImportarStock
         ' Printer copies are made by starting the list over until copias reaches Copies, after
         ' which every counter returns to its start value. An empty grid ends after one page of
         ' headers.
-        If linea_producto >= DataGrid1.RowCount - 1 And copias < Me.ImprimirPrecioArticulos.PrinterSettings.Copies Then
+        If linea_producto >= DataGrid1.RowCount And copias < Me.ImprimirPrecioArticulos.PrinterSettings.Copies Then
             copias = copias + 1
             linea_actual = 0
             linea_producto = 0
             e.HasMorePages = True
-        ElseIf linea_producto >= DataGrid1.RowCount - 1 Then
+        ElseIf linea_producto >= DataGrid1.RowCount Then
             e.HasMorePages = False
             linea_actual = 0
             linea_producto = 0
