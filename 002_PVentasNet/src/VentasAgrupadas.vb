@@ -378,7 +378,7 @@ Public Class VentasAgrupadas
                 NroIngresosBrutos = ConfiguracionRows(0)("NroIngresosBrutos")
                 Email = ConfiguracionRows(0)("Email")
                 Sucursal = ConfiguracionRows(0)("Sucursal")
-                DigitosInicioCodLocal = ConfiguracionRows(0)("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = ConfiguracionRows(0)("DigitosInicioCodLocal").ToString
                 CondivaVendedordbAdapter = New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
                 Dim CondivaVendedordbDataset As New DataSet
                 Dim CondivaVendedordbDatatable As New DataTable
@@ -713,7 +713,7 @@ Public Class VentasAgrupadas
                 Continuar = False
                 'CARGAR DATOS DE PIE DE COMPROBANTE
 
-                If TopMargin >= (AnchoLinea - 90) Or Ppag >= Niveles Then
+                If (TopMargin >= (AnchoLinea - 90) Or Ppag >= Niveles) And linea < Grilla Then
 
                     Ppag = 0
                     nroPagina = nroPagina + 1
@@ -779,6 +779,10 @@ Public Class VentasAgrupadas
                 End If
             End If
         Catch ex As Exception
+            linea = 0
+            nroPagina = 1
+            copias = 1
+            SubTotal = 0
             MsgBox(ex.Message)
         End Try
 
@@ -821,6 +825,7 @@ Public Class VentasAgrupadas
         PrintDialog1.Document = ImprimirArticulos
         ImprimirArticulos.DefaultPageSettings.Landscape = True
         PrintDialog1.PrinterSettings = ImprimirArticulos.PrinterSettings
+        ImprimirArticulos.PrinterSettings.PrinterName = My.Settings.Impresora
         linea_actual = 0
         pagina = 1
         ' The running totals live in fields, so they must be zeroed before a new job or the
@@ -831,7 +836,6 @@ Public Class VentasAgrupadas
         If result = DialogResult.OK Then
             linea_producto = 0
             pagina = 1
-            ImprimirArticulos.PrinterSettings.PrinterName = My.Settings.Impresora
             ' This replaces the whole PrinterSettings object, so the printer chosen in the dialog
             ' is the one used.
             ImprimirArticulos.PrinterSettings = PrintDialog1.PrinterSettings
