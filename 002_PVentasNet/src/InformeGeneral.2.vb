@@ -192,7 +192,7 @@ Partial Public Class InformeGeneral
         Next
 
         ' The whole report fits one page; another page is asked for while copies are missing.
-        If copias < ImprimirInforme.PrinterSettings.Copies Then
+        If copias < ImprimirInforme.PrinterSettings.Copies And ImprimirInforme.PrintController.IsPreview Then
             copias += 1
             linea_actual = 0
             e.HasMorePages = True
