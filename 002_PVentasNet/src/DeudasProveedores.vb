@@ -188,6 +188,8 @@ Public Class DeudasProveedores
 
                         MOk()
                     Catch ex As Exception
+                        MOk()
+                        MsgBox(ex.Message)
                     End Try
 
 
@@ -203,8 +205,11 @@ Public Class DeudasProveedores
                         With TipoPrinter
                             .AutodetectarModelo()
                             .Comenzar()
-                            .AbrirCajonDeDinero()
-                            .Finalizar()
+                            Try
+                                .AbrirCajonDeDinero()
+                            Finally
+                                .Finalizar()
+                            End Try
                         End With
                     Catch ex As Exception
                     End Try
@@ -346,16 +351,16 @@ Public Class DeudasProveedores
             cmd1.Parameters.AddWithValue("@Observaciones", Nota.Text)
 
             cmd1.Connection = dbConnection
-            dbConnection.Open()
-            cmd1.ExecuteNonQuery()
-            dbConnection.Close()
 
             ' A payment above the balance stores a negative Saldo. The default "Saldo > 0" filter
             ' then hides that supplier until CheckBox1 is ticked.
             cmd.CommandText = "UPDATE Proveedores SET Saldo= '" & CStr(Saldo - CDec(TextBox1.Text)) & "', FechaSaldo=#" & Format(FechaSaldo, "MM/dd/yyyy HH:mm:ss") & "#  WHERE Codigo = " & Val(TCodigo.Text) & ""
             cmd.Connection = dbConnection
+            ' The balance is written before the payment row, so a failure leaves no payment
+            ' behind and the suggested retry writes the same balance again.
             dbConnection.Open()
             cmd.ExecuteNonQuery()
+            cmd1.ExecuteNonQuery()
             dbConnection.Close()
 
             cmdPago.Visible = True
@@ -1603,7 +1608,7 @@ Public Class DeudasProveedores
                 NroIngresosBrutos = Row("NroIngresosBrutos")
                 Email = Row("Email")
                 Sucursal = Row("Sucursal")
-                DigitosInicioCodLocal = Row("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = Row("DigitosInicioCodLocal").ToString
 
                 Dim cmdiva As New OleDbDataAdapter("Select * from IVAComprador order by Codigo", dbConnection)
                 Dim Dsiva As New DataSet
