@@ -373,7 +373,7 @@ Partial Class CajaVentas
             Next
 
 
-            If linea >= DataGrid1.RowCount - 1 And copias < Me.ImprimirPresupuesto.PrinterSettings.Copies Then
+            If linea >= DataGrid1.RowCount And copias < Me.ImprimirPresupuesto.PrinterSettings.Copies Then
 
                 copias += 1
                 linea = 0
