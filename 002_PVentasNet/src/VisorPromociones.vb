@@ -372,7 +372,7 @@ Public Class VisorPromociones
                         ElseIf Me.CheckBox1.Checked Then
                             Cadena = "*" & Cadena
                         End If
-                        Cadena = Cadena & sep & "*"
+                        Cadena = Cadena & sep.Replace("[", "[[]") & "*"
                     End If
                     ' si_blanco turns True even after an empty piece. Text that starts with a
                     ' separator therefore yields a pattern that begins with a space and has no
@@ -1071,8 +1071,9 @@ Err_CargaSecciones_Click:
             Next
             If Editados = 0 Then
                 Call msgAviso("¡No se han seleccionado Promociones!")
+            Else
+                Call msgAviso("Se han Eliminado " & Editados & " Promociones")
             End If
-            Call msgAviso("Se han Eliminado " & Editados & " Promociones")
             RegistroActual = 0
             dbDataTable.Clear()
             Carga()
