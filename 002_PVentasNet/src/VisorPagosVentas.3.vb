@@ -108,9 +108,9 @@ Partial Public Class VisorPagosVentas
         Me.Hora2.Value = DateAdd(DateInterval.Second, 1, grdDataGridPagos.CurrentRow.Cells("Fecha").Value)
         Me.Fecha1.Value = grdDataGridPagos.CurrentRow.Cells("Fecha").Value
         Me.Fecha2.Value = grdDataGridPagos.CurrentRow.Cells("Fecha").Value
-        Me.Clientes.Text = grdDataGridPagos.CurrentRow.Cells("CodCliente").Value
-        Me.Cajas.Text = grdDataGridPagos.CurrentRow.Cells("NroCaja").Value
-        Me.Vendedores.Text = grdDataGridPagos.CurrentRow.Cells("CodVendedor").Value
+        Me.Clientes.Text = Convert.ToString(grdDataGridPagos.CurrentRow.Cells("CodCliente").Value)
+        Me.Cajas.Text = Convert.ToString(grdDataGridPagos.CurrentRow.Cells("NroCaja").Value)
+        Me.Vendedores.Text = Convert.ToString(grdDataGridPagos.CurrentRow.Cells("CodVendedor").Value)
         CargarGrilla()
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -149,9 +149,9 @@ Partial Public Class VisorPagosVentas
             .Fecha1.Value = grdDataGridPagos.CurrentRow.Cells("Fecha").Value
             .Fecha2.Value = grdDataGridPagos.CurrentRow.Cells("Fecha").Value
             .Venta.Text = grdDataGridPagos.CurrentRow.Cells("CodVenta").Value
-            .Clientes.Text = grdDataGridPagos.CurrentRow.Cells("CodCliente").Value
-            .Cajas.Text = grdDataGridPagos.CurrentRow.Cells("NroCaja").Value
-            .Vendedores.Text = grdDataGridPagos.CurrentRow.Cells("CodVendedor").Value
+            .Clientes.Text = Convert.ToString(grdDataGridPagos.CurrentRow.Cells("CodCliente").Value)
+            .Cajas.Text = Convert.ToString(grdDataGridPagos.CurrentRow.Cells("NroCaja").Value)
+            .Vendedores.Text = Convert.ToString(grdDataGridPagos.CurrentRow.Cells("CodVendedor").Value)
         End With
         Dim Dat As MsgBoxResult
 
