@@ -556,7 +556,7 @@ Partial Public Class VisorPagosVentas
                 ' The page breaks when the next row would reach the footer band at altHoja - 70,
                 ' or once rango rows are on this page. linea has already moved past the printed
                 ' row, so the next page resumes at the following row.
-                If y >= altHoja - 75 Or Contador1 >= rango Then
+                If (y >= altHoja - 75 Or Contador1 >= rango) And linea < CantidadDeLineas Then
                     Contador1 = 0
                     flag1 = True
                     e.Graphics.DrawString("Sigue en Pagina " & nroPagina + 1 & "...", written, myBrush, anchohoja - 160, altHoja - 47)
