@@ -402,7 +402,7 @@ TelefonoCliente, CondicionInterCliente, Telefono2Cliente, Email, TipoDocCliente,
                 ' A page ends when the next row would come within 75 units of MargenInferior or
                 ' when LineasPorPagina rows have been drawn, whichever comes first. The row that
                 ' triggers the break is already printed and counted in linea.
-                If MargenSuperior >= MargenInferior - 75 Or ContadorRegistros >= LineasPorPagina Then
+                If (MargenSuperior >= MargenInferior - 75 Or ContadorRegistros >= LineasPorPagina) And linea < CantDeLineas Then
                     ContadorRegistros = 0
                     CambiaPagina = True
                     ' The continuation note is drawn inside the footer band of the page that is
