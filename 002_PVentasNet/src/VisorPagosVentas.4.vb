@@ -60,7 +60,7 @@ Partial Public Class VisorPagosVentas
                                 ConfigComerciodbDatatable.Clear()
                                 ConfigComerciodbAdapter.Fill(ConfigComerciodbDatatable)
                                 If ConfigComerciodbDatatable.Rows.Count <> 0 Then
-                                    Digitos = ConfigComerciodbDatatable.Rows(0)("DigitosInicioCodLocal")
+                                    Digitos = ConfigComerciodbDatatable.Rows(0)("DigitosInicioCodLocal").ToString
                                     If Digitos = "" Then
                                         Digitos = "24"
                                     End If
@@ -179,6 +179,7 @@ Partial Public Class VisorPagosVentas
                 End With
                 Exit While
             Catch ex As Exception
+                dbConnection.Close()
                 MsgBox(ex.Message)
                 If MsgBox("Error al guardar Saldo Cliente, ¿Reintentar?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                     Exit While
@@ -242,6 +243,7 @@ Partial Public Class VisorPagosVentas
         Dim consulta As String = "Select * from Articulos where codbarras=? order by codbarras"
         While True
             Dim Stock As Single
+            Dim ArticulodbDataReader As OleDbDataReader
 
             Try
                 Dim cmd As New OleDbCommand()
@@ -258,7 +260,7 @@ Partial Public Class VisorPagosVentas
                     Cod = CajadbDatatable.Rows(j).Item("CodBarras")
                 End If
                 ComandoConsulta.Parameters.Add("@CodBarras", OleDbType.WChar, 13).Value = Cod
-                Dim ArticulodbDataReader As OleDbDataReader = ComandoConsulta.ExecuteReader()
+                ArticulodbDataReader = ComandoConsulta.ExecuteReader()
 
                 ' If no article matches, reading Stock throws and the retry prompt appears.
                 ArticulodbDataReader.Read()
@@ -278,6 +280,7 @@ Partial Public Class VisorPagosVentas
 
                 Exit While
             Catch ex As Exception
+                If ArticulodbDataReader IsNot Nothing AndAlso Not ArticulodbDataReader.IsClosed Then ArticulodbDataReader.Close()
                 MsgBox(ex.Message)
                 If MsgBox("Error al guardar Stock de Articulos, ¿Reintentar?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                     Exit While
