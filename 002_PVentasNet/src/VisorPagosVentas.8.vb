@@ -134,7 +134,7 @@ Partial Public Class VisorPagosVentas
                 NroIngresosBrutos = myDataTable.Rows(0)("NroIngresosBrutos")
                 Email = myDataTable.Rows(0)("Email")
                 Sucursal = myDataTable.Rows(0)("Sucursal")
-                DigitosInicioCodLocal = myDataTable.Rows(0)("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = myDataTable.Rows(0)("DigitosInicioCodLocal").ToString
 
                 Dim IvaDbCommand As OleDb.OleDbDataAdapter
                 IvaDbCommand = New OleDb.OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
