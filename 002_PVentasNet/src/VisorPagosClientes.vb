@@ -205,7 +205,7 @@ Public Class VisorPagosClientes
                 NroIngresosBrutos = dbRows(0)("NroIngresosBrutos")
                 Email = dbRows(0)("Email")
                 Sucursal = dbRows(0)("Sucursal")
-                DigitosInicioCodLocal = dbRows(0)("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = dbRows(0)("DigitosInicioCodLocal").ToString
                 '----------------------------------------------------------------
                 Dim dbAdapter2 As New OleDb.OleDbDataAdapter("Select * from IVAVendedor order by Codigo", InicioCarga.dbConnection)
                 Dim dbDataRow2 As DataRow
