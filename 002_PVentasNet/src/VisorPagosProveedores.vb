@@ -627,7 +627,7 @@ Public Class VisorPagosProveedores
                 NroIngresosBrutos = dbDataRow("NroIngresosBrutos")
                 Email = dbDataRow("Email")
                 Sucursal = dbDataRow("Sucursal")
-                DigitosInicioCodLocal = dbDataRow("DigitosInicioCodLocal")
+                DigitosInicioCodLocal = dbDataRow("DigitosInicioCodLocal").ToString
 
                 '' Busco la descripcion del tipo de iva
                 Dim dbAdapter1 As New OleDb.OleDbDataAdapter("Select * from IVAComprador order by Codigo", dbConnection)
