@@ -100,7 +100,6 @@ Public Class ActualizarPrecios
     Dim CodigoSeccion As String
 
     Dim cmd As New OleDbCommand
-    Dim GuardarConfirmado As Boolean = False
 
     Dim linea_actual As Integer = 0
     Dim linea_producto As Integer = 0
@@ -744,23 +743,21 @@ Public Class ActualizarPrecios
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        GuardarCambios()
         ' Reloading with the current filters replaces the grid with what the database now holds.
         ' Any row whose UPDATE failed shows its stored values again.
-        If GuardarConfirmado Then CargarGrilla()
+        If GuardarCambios() Then CargarGrilla()
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Me.Close()
     End Sub
 
-    Sub GuardarCambios()
+    Function GuardarCambios() As Boolean
         Dim Respuesta As Byte
         ' The question covers every row currently loaded, which means the filtered set.
         Respuesta = MsgBox("Se guardarán todos los cambios hechos en la Grilla en el Total de Registros Filtrados, ¿Continuar?", MsgBoxStyle.YesNo)
 
-        GuardarConfirmado = (Respuesta <> vbNo)
-        If Respuesta = vbNo Then Exit Sub
+        If Respuesta = vbNo Then Return False
 
         Try
             cmd.CommandType = CommandType.Text
@@ -808,7 +805,8 @@ Public Class ActualizarPrecios
             dbConnection.Close()
             MsgBox(ex.Message)
         End Try
-    End Sub
+        Return True
+    End Function
 
     Private Sub JrBtnNet15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JrBtnNet15.Click
         MsgBox("- Para Cambiar el Costos, Utilidades o precios se procede de la siguiente forma: Después de aplicar los filtros " & _

@@ -3,8 +3,6 @@ Imports System.Data.OleDb
 Partial Public Class ActualizarStock
     Inherits System.Windows.Forms.Form
 
-    Private GuardarConfirmado As Boolean
-
 #Region " Inicializacion Grilla"
 
     Sub ConfigGrid()
@@ -447,8 +445,7 @@ Partial Public Class ActualizarStock
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
         ' Reloading after the save shows the stored values and recomputes the stock totals.
-        GuardarCambios()
-        If GuardarConfirmado Then CargarGrilla()
+        If GuardarCambios() Then CargarGrilla()
 
     End Sub
 
@@ -460,14 +457,13 @@ Partial Public Class ActualizarStock
 
 #End Region
 
-    Sub GuardarCambios()
+    Function GuardarCambios() As Boolean
 
         ' Grid edits and the bulk changes from Button2 reach the database only through this
         ' method.
         Dim Resp As Byte = MsgBox("Se guardarán todos los cambios hechos en la Grilla en el Total de Registros Filtrados, ¿Continuar?", MsgBoxStyle.YesNo)
 
-        GuardarConfirmado = (Resp <> MsgBoxResult.No)
-        If Resp = MsgBoxResult.No Then Exit Sub
+        If Resp = MsgBoxResult.No Then Return False
 
         Try
 
@@ -498,8 +494,9 @@ Partial Public Class ActualizarStock
         Finally
             If dbConnection.State = ConnectionState.Open Then dbConnection.Close()
         End Try
+        Return True
 
-    End Sub
+    End Function
 
     Private Sub JrBtnNet15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JrBtnNet15.Click
 

@@ -8,7 +8,6 @@ Partial Public Class BalanceDeStock
     Private ReadOnly dbAdapter As New OleDb.OleDbDataAdapter
     Private ReadOnly dbDataTable As New DataTable
     Private Totalregistros As Long
-    Private GuardarConfirmado As Boolean
     ''' <summary>
     ''' This holds the zero-based row being processed, or -1 when there are no rows.
     ''' </summary>
@@ -209,21 +208,19 @@ Partial Public Class BalanceDeStock
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Reloading after the save shows the stored values and recomputes the differences.
-        GuardarCambios()
-        If GuardarConfirmado Then CargarGrilla()
+        If GuardarCambios() Then CargarGrilla()
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Me.Close()
     End Sub
-    Public Sub GuardarCambios()
+    Public Function GuardarCambios() As Boolean
         Dim ffmin As Byte
 
         ffmin = MsgBox("Se guardarán todos los cambios hechos en la Grilla en el Total de Registros Filtrados, ¿Continuar?", MsgBoxStyle.YesNo)
         ' MsgBox returns 7 (MsgBoxResult.No) when the user declines, so nothing is written. Any
         ' other answer goes on to save every loaded row.
-        GuardarConfirmado = (ffmin <> 7)
-        If ffmin = 7 Then Exit Sub
+        If ffmin = 7 Then Return False
 
         cmd.CommandType = CommandType.Text
         cmd.Connection = dbConnection
@@ -251,7 +248,8 @@ Partial Public Class BalanceDeStock
         Finally
             dbConnection.Close()
         End Try
-    End Sub
+        Return True
+    End Function
 
     Private Sub JrBtnNet15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JrBtnNet15.Click
         MsgBox("- Para Cambiar el Stock Minimo o el Stock se procede de la siguiente forma: Después de aplicar los filtros necesarios para ajustar la selección a lo requerido, procedemos a cambiar en la grilla el Stock y dando 'Enter' confirmamos y pasamos al inmadiato inferiror en la columna. Para el Stock Minimo se procede de la misma forma. Para que los cambios realizados sean permanentes debemos presionar 'Guardar Cambios' y para imprimir el listado, 'Imprimir'. Otra forma es utilizar las opciones de sumar, restar o reemplazar por valor fijo y luego el botón Aplicar.", MsgBoxStyle.Information, "Ayuda del actualizador de Stock")
