@@ -517,12 +517,7 @@ Partial Public Class DeudasClientes
 
         Catch ex As Exception
             MsgBox(ex.Message)
-            If ImpresoraHasar IsNot Nothing Then
-                Try
-                    ImpresoraHasar.Finalizar()
-                Catch
-                End Try
-            End If
+            CerrarSesion(ImpresoraHasar)
         End Try
 
     End Sub

@@ -91,12 +91,7 @@ Partial Public Class DeudasClientes
             HasarFiscal.Finalizar()
         Catch e As Exception
             MsgBox(e.Message)
-            If HasarFiscal IsNot Nothing Then
-                Try
-                    HasarFiscal.Finalizar()
-                Catch
-                End Try
-            End If
+            CerrarSesion(HasarFiscal)
         End Try
     End Sub
     Public Sub ImprimirticketSerie()

@@ -652,17 +652,6 @@ Friend Class FrmComandosFiscales
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Closes the session of a HASAR object after a failed command. Errors while closing are ignored.
-    ''' </summary>
-    Private Sub CerrarSesion(ByVal Printer1 As HASAR)
-        If Printer1 Is Nothing Then Exit Sub
-        Try
-            Printer1.Finalizar()
-        Catch
-        End Try
-    End Sub
-
     Public Sub AbreCajaEP()
         Try
             Call InicioCarga.CambiarCursor()

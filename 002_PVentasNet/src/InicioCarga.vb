@@ -161,6 +161,17 @@ Module InicioCarga
         Cursor.Current = Cursors.Default
     End Sub
 
+    ''' <summary>
+    ''' Closes the session of a HASAR object after a failed command. Errors while closing are ignored.
+    ''' </summary>
+    Public Sub CerrarSesion(ByVal Printer1 As FiscalPrinterLib.HASAR)
+        If Printer1 Is Nothing Then Exit Sub
+        Try
+            Printer1.Finalizar()
+        Catch
+        End Try
+    End Sub
+
     Public Sub DoEvents()
         Application.DoEvents()
     End Sub

@@ -514,12 +514,7 @@ Partial Public Class PagoVentas
 
 
         Catch ex As Exception
-            If HASAR1 IsNot Nothing Then
-                Try
-                    HASAR1.Finalizar()
-                Catch
-                End Try
-            End If
+            CerrarSesion(HASAR1)
         End Try
 
     End Sub

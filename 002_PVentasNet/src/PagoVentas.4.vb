@@ -156,12 +156,7 @@ Partial Public Class PagoVentas
             HASAR.Finalizar()
             NumTicket = RegistroDocImpreso.ToString
         Catch ex As Exception
-            If HASAR IsNot Nothing Then
-                Try
-                    HASAR.Finalizar()
-                Catch
-                End Try
-            End If
+            CerrarSesion(HASAR)
         End Try
 
     End Sub
