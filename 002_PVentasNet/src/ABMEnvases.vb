@@ -231,7 +231,7 @@ Friend Class ABMEnvases
             ' Reselects the saved row by its code after the reload.
             For i As Integer = 0 To grdDataGrid.RowCount - 1
                 grdDataGrid.ClearSelection()
-                ' Like treats *, ?, # and [ in the code as wildcards. The first matching row wins.
+                ' The code is matched as the number it holds, as the insert stores it. The first matching row wins.
                 If UCase(grdDataGrid.Rows(i).Cells("Codigo").Value.ToString) Like CStr(Val(txtFields0.Text)) Then
                     grdDataGrid.Refresh()
                     grdDataGrid.Rows(i).Cells(0).Selected = True
