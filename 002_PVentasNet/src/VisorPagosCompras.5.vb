@@ -82,7 +82,7 @@ Partial Public Class VisorPagosCompras
                                 "Descripcion, " & _
                                 "unidades, " & _
                                 "PrecioUnitario, " & _
-                                "PrecioVenta, " & _
+                                "PrecioCompra, " & _
                                 "CodBarras, " & _
                                 "CodOperacion, " & _
                                 "TasaIVA as " & My.MySettings.Default.IVA + _
@@ -213,12 +213,14 @@ Partial Public Class VisorPagosCompras
                         Dim newImage As Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath.ToString & "/ImagenLogo.tmp")
                         ' The 53-unit image height matches the 53 added to height below.
                         e.Graphics.DrawImage(newImage, 10, e.MarginBounds.Top, 155, 53)
+                        newImage.Dispose()
                     End If
                 Else
                     If (Not (IsNothing(My.MySettings.Default.Logo)) And (My.MySettings.Default.Logo <> "") And Not (IsNothing(My.MySettings.Default.FuenteLogo))) Then
                         Dim FuenteLogo As System.Drawing.Font = New System.Drawing.Font(My.MySettings.Default.FuenteLogo.Name, 12, FontStyle.Regular)
                         Dim ColorLetra As System.Drawing.Brush = New SolidBrush(My.MySettings.Default.ColorLogoFore)
                         e.Graphics.DrawString(My.MySettings.Default.Logo, FuenteLogo, ColorLetra, 10, e.MarginBounds.Top)
+                        FuenteLogo.Dispose() : ColorLetra.Dispose()
 
                     End If
                 End If
@@ -275,9 +277,9 @@ Partial Public Class VisorPagosCompras
 
         height = CInt(height + FontHeight)
         ' After the first full pass, copias still 0 asks for one more page and restarts at row 0,
-        ' so the item list prints twice. With 5 rows, linea ends at 5, which is at least 4, and
+        ' so the item list prints twice. With 5 rows, linea ends at 5, which is at least 5, and
         ' the repeat fires.
-        If linea >= HistoricodbDatatable.Rows.Count - 1 And copias < 1 Then
+        If linea >= HistoricodbDatatable.Rows.Count And copias < 1 Then
             copias += 1
             linea = 0
             Imprimir = True
@@ -344,5 +346,6 @@ Partial Public Class VisorPagosCompras
             NumTicket = NroVenta
 
         End If
+        Font.Dispose() : Brush.Dispose() : Font1.Dispose()
     End Sub
 End Class

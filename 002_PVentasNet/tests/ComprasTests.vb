@@ -328,6 +328,31 @@ Public Class ComprasTests
     End Sub
 
     <Fact>
+    Public Sub ReimprimirElTicketDeUnaCompraTrasUnaNotaDeCreditoDeVenta()
+        ArrancarConArticulos()
+        Global.PVentasNet.My.MySettings.Default.ImpresoraTickets = Global.PVentasNet.My.MySettings.Default.Impresora
+        Ejecutar("UPDATE ConfiguracionCaja SET Impresora=4")
+        Dim Hoy = DateTime.Now.AddMinutes(-1).ToString("yyyy-MM-dd HH:mm:ss")
+        Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, Compra, Recargo, Bonificacion, DevEnvases, TotalCompra, CodTipoPago, Pago, Vuelto, CodProveedor, CantArticulos, NroCaja, CodVendedor, CodTipoFactura) VALUES (5, '" & Hoy & "', 24, 0, 0, 0, 24, 1, 24, 0, 7, 2, 1, 0, 0)")
+        Ejecutar("INSERT INTO HistoricoCompras (Fecha, CodBarras, CodSeccion, Descripcion, Porcentaje, Stock, CodUnidad, Costo, PrecioUnitario, Unidades, PrecioCompra, TipoFactura, CodOperacion, TasaIVA, CodVendedor, CodProveedor, NroOrden, NroCompra, NroCaja) VALUES " &
+                 "('" & Hoy & "', '1001', 1, 'Yerba', 1, 5, 1, 10, 12, 2, 24, '', '+', 21, 0, 7, 1, 5, 1)")
+        ' A credit note of a sale opened from Pagos Ventas leaves this flag on for the session.
+        Global.PVentasNet.InicioCarga.NotaCredito = True
+        Pantalla.EnUi(Sub() MyProject.Forms.Principal.PagosComprasToolStripMenuItem1.PerformClick())
+        Dim Documentos As VisorPagosCompras = Pantalla.EnUi(Function() MyProject.Forms.VisorPagosCompras)
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Pantalla.EnUi(Sub()
+                          Documentos.grdDataGrid.CurrentCell = Documentos.grdDataGrid.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+                          Documentos.Button9.PerformClick()
+                      End Sub)
+        ' The ticket prints its item with the line's cost.
+        Dim Ticket = TextoImpreso(Desde, "Duplicado del Ticket")
+        Assert.Contains("yerba", Ticket)
+        Assert.Contains(Format(24, "C2"), Ticket)
+        Assert.Equal({"Se agregará a la base de datos la caja nº 1"}, Pantalla.Mensajes.ToArray())
+    End Sub
+
+    <Fact>
     Public Sub PedidoDeLoQueFaltaDeUnProveedor()
         ArrancarConArticulos()
         Dim Desde = DateTime.Now.AddSeconds(-1)
