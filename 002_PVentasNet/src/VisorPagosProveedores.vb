@@ -48,7 +48,7 @@ Public Class VisorPagosProveedores
     Private DocRows() As DataRow
     ''' <summary>
     ''' Running account balance for the printed statement. It carries over from page to page and is
-    ''' set back to 0 only after the last row has been printed.
+    ''' set back to 0 when a preview starts and after the last row has been printed.
     ''' </summary>
     Private TotalNeto As Decimal = 0
     Private TotalIVA As Decimal = 0
@@ -57,10 +57,9 @@ Public Class VisorPagosProveedores
 
     Private Sub VisorPagosProveedores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Only the time part of Hora1 and Hora2 goes into the queries; the date part comes from
-        ' Fecha1 and Fecha2. These strings are converted with the current culture, which must read
-        ' the day before the month.
-        Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-        Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
+        ' Fecha1 and Fecha2.
+        Hora1.Value = Now.Date
+        Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
         CargarGrilla()
         ' Shown fires after Load, so the MOk in the Shown handler runs after this call.
         CambiarCursor()
@@ -71,10 +70,10 @@ Public Class VisorPagosProveedores
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-        Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
-        Fecha1.Value = Now.ToString("dd/MM/yyyy")
-        Fecha2.Value = Now.ToString("dd/MM/yyyy")
+        Hora1.Value = Now.Date
+        Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
+        Fecha1.Value = Now.Date
+        Fecha2.Value = Now.Date
         Proveedores.Text = ""
         CargarGrilla()
     End Sub
@@ -150,17 +149,21 @@ Public Class VisorPagosProveedores
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        On Error Resume Next
-        If IsNothing(grdDataGrid.CurrentRow.Cells(0).Value) Then Exit Sub
-        ' FechaPago feeds both a date and a time picker; only the date of Fecha1 and the time of
-        ' Hora1 are used.
-        Hora1.Value = grdDataGrid.CurrentRow.Cells("FechaPago").Value
-        ' The range runs from the selected payment up to now. The query keeps whole seconds only,
-        ' so one second is added to include payments recorded during the current second.
-        Hora2.Value = DateAdd(DateInterval.Second, 1, Now)
-        Fecha1.Value = grdDataGrid.CurrentRow.Cells("FechaPago").Value
-        Fecha2.Value = Now
-        CargarGrilla()
+        Try
+            If IsNothing(grdDataGrid.CurrentRow) OrElse IsNothing(grdDataGrid.CurrentRow.Cells(0).Value) Then Exit Sub
+            ' FechaPago feeds both a date and a time picker; only the date of Fecha1 and the time of
+            ' Hora1 are used.
+            Hora1.Value = grdDataGrid.CurrentRow.Cells("FechaPago").Value
+            ' The range runs from the selected payment up to now. The query keeps whole seconds only,
+            ' so one second is added to include payments recorded during the current second.
+            Hora2.Value = DateAdd(DateInterval.Second, 1, Now)
+            Fecha1.Value = grdDataGrid.CurrentRow.Cells("FechaPago").Value
+            Fecha2.Value = DateAdd(DateInterval.Second, 1, Now)
+            CargarGrilla()
+        Catch ex As Exception
+            MOk()
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -170,8 +173,8 @@ Public Class VisorPagosProveedores
     Sub Visualiza()
         Try
             ' The preview renders pages by raising PrintPage repeatedly, each call continuing from
-            ' linea, so the counters start from the first row here.
-            linea = 0 : nroPagina = 1
+            ' linea, so the counters start from the first row and the balance from 0 here.
+            linea = 0 : nroPagina = 1 : TotalNeto = 0
             ImprimirInformeCC.PrinterSettings.PrinterName = My.Settings.Impresora
             PrintPreviewDialog1.Document = ImprimirInformeCC
             ImprimirInformeCC.DefaultPageSettings.Landscape = My.Settings.Apaisada
@@ -300,7 +303,9 @@ Public Class VisorPagosProveedores
                             Dim altop As Integer = e.PageBounds.Height / 6
                             e.Graphics.DrawImage(MiImagen, New Rectangle(CType(40, Integer), CType(altop + 150, Integer), CType(width - 75, Integer), CType(Height - altop - 250, Integer)), 0, 0, width1, height1, _
                                                  GraphicsUnit.Pixel, imageAttributes)
+                            imageAttributes.Dispose()
                         End If
+                        MiImagen.Dispose()
                     End If
                 ElseIf Not My.Settings.SeleccionLogo Then
                     If Not My.Settings.Logo = "" And Not IsNothing(My.Settings.FuenteLogo) Then
@@ -308,6 +313,7 @@ Public Class VisorPagosProveedores
                         ' Centering counts each character as SizeInPoints wide, e.g. a
                         ' 10-character logo in 12 points starts 60 units left of the centre.
                         e.Graphics.DrawString(My.Settings.Logo, My.Settings.FuenteLogo, brush1, c2 - ((My.Settings.Logo.Length / 2) * My.Settings.FuenteLogo.SizeInPoints), 80)
+                        brush1.Dispose()
                     Else
                         e.Graphics.DrawString(NOMBREPrograma, bfont, brush, c2 - ((NOMBREPrograma.Length / 2) * bfont.SizeInPoints), 100)
                         uposicion += alto1
@@ -495,9 +501,9 @@ Public Class VisorPagosProveedores
                 linea += 1
                 ln += 1
                 uposicion += alto1
-                ' A page ends when the next row position reaches Height - 75 or q1 rows are on it;
-                ' linea already points at the first row of the next page.
-                If uposicion >= Height - 75 Or ln >= q1 Then MP = True : ln = 0 : e.Graphics.DrawString("Sigue en Pagina " & nroPagina + 1 & "...", bfont, brush, width - 160, Height - 47) : Exit For
+                ' A page ends when rows remain and the next row position reaches Height - 75 or q1
+                ' rows are on it; linea already points at the first row of the next page.
+                If (uposicion >= Height - 75 Or ln >= q1) AndAlso linea < A Then MP = True : ln = 0 : e.Graphics.DrawString("Sigue en Pagina " & nroPagina + 1 & "...", bfont, brush, width - 160, Height - 47) : Exit For
             Next
 
             uposicion = Height - 65
@@ -536,12 +542,15 @@ Public Class VisorPagosProveedores
             e.HasMorePages = False
             MsgBox(ex.Message)
         End Try
+        bfont.Dispose() : brush.Dispose() : bfont7.Dispose() : mfont.Dispose()
+        bfont9.Dispose() : bfont10.Dispose() : sfmt.Dispose()
     End Sub
 
     ''' <summary>
     ''' Fills supplier details by code. If the code is not found, the ByRef arguments keep the
-    ''' values the caller passed. A null in any text column throws on conversion, the remaining
-    ''' fields are skipped and the error is shown.
+    ''' values the caller passed. A null Email or Observaciones reads as an empty string; a null in
+    ''' any other text column throws on conversion, the remaining fields are skipped and the error
+    ''' is shown.
     ''' </summary>
     Sub BuscarProveedor(ByVal Codigo As Integer, ByRef Nombre As String, ByRef Domicilio As String, ByRef Localidad As String, ByRef Provincia As String, ByRef Telefono As String,
                         ByRef CondicionIVA As String, ByRef NroCUIT As String, ByRef Email As String, ByRef Saldo As String, ByRef FechaSaldo As String,
@@ -569,8 +578,8 @@ Public Class VisorPagosProveedores
                 Saldo = dbDataRow("Saldo")
                 FechaSaldo = dbDataRow("FechaSaldo").ToString
                 NombreContacto = dbDataRow("NombreContacto")
-                Email = dbDataRow("Email")
-                Observaciones = dbDataRow("Observaciones")
+                Email = dbDataRow("Email").ToString
+                Observaciones = dbDataRow("Observaciones").ToString
 
                 '' Busco la descripcion del tipo de iva
                 Dim dbAdapter1 As New OleDb.OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)

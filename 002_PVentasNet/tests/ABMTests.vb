@@ -1,3 +1,4 @@
+Imports System.Drawing.Printing
 Imports System.IO
 Imports System.Reflection
 Imports PVentasNet
@@ -269,6 +270,80 @@ Public Class ABMTests
         Pantalla.EnUi(Sub() P.Button1.PerformClick())
         Dim Texto = TextoExportado(Antes, "<th>NroCompra</th>")
         Assert.Matches("(?s)<td>9</td><td>C\.C\.</td><td>0</td><td>800</td>.*<td>Pago</td><td>Efectivo</td><td>800</td><td>0</td><td>-120[,.]25</td><td>679[,.]75</td>", Texto)
+    End Sub
+
+    ''' <summary>Opens the supplier's Ver Pagos from ABMs > Proveedores, runs accion on it and closes it.</summary>
+    Private Sub EnVerPagos(Codigo As String, accion As Action(Of VisorPagosProveedores))
+        Dim P = AbrirProveedores()
+        Pantalla.EnUi(Sub()
+                          P.txtFields101.Text = Codigo
+                          Evento(P.txtFields101, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                      End Sub)
+        Pantalla.Contestar(Of VisorPagosProveedores)(Sub(v) v.BeginInvoke(Sub()
+                                                                               accion(v)
+                                                                               v.Close()
+                                                                           End Sub))
+        Pantalla.EnUi(Sub() P.Button1.PerformClick())
+    End Sub
+
+    ''' <summary>The statement's preview (imprimir Informe Saldo ...), closed once drawn; returns the pages it drew.</summary>
+    Private Shared Function VistaPrevia(v As VisorPagosProveedores) As Integer
+        Dim Paginas As Integer = 0, Dibujadas As Integer = -1
+        Dim Contar As PrintPageEventHandler = Sub(s, e) Paginas += 1
+        Dim Fin As PrintEventHandler = Sub(s, e) If Dibujadas < 0 Then Dibujadas = Paginas
+        Dim Limite = DateTime.Now.AddSeconds(20)
+        AddHandler v.ImprimirInformeCC.PrintPage, Contar
+        AddHandler v.ImprimirInformeCC.EndPrint, Fin
+        Pantalla.Contestar(Function(f)
+                               If TypeOf f IsNot PrintPreviewDialog OrElse (Dibujadas < 0 AndAlso DateTime.Now < Limite) Then Return False
+                               f.Close()
+                               Return True
+                           End Function)
+        v.Button3.PerformClick()
+        RemoveHandler v.ImprimirInformeCC.PrintPage, Contar
+        RemoveHandler v.ImprimirInformeCC.EndPrint, Fin
+        Return Dibujadas
+    End Function
+
+    <Fact>
+    Public Sub EstadoDeCuentaQueLlenaLaHojaEsDeUnaPagina()
+        MySettings.Default.Impresora = New PrinterSettings().PrinterName
+        Proveedor(1, "Distribuidora Sur")
+        ' No email and no notes.
+        Ejecutar("UPDATE Proveedores SET Telefono='4401', CondIVA=1, NroDeCUIT='20-1' WHERE Codigo=1")
+        ' 30 purchases on account, as many rows as a sheet holds.
+        Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, CodTipoPago, Pago, Vuelto, CodProveedor) VALUES " &
+                 String.Join(", ", Enumerable.Range(1, 30).Select(Function(n) "(" & n & ", '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 10:" & n.ToString("00") & ":00', 2, 10, 0, 1)")))
+        Dim Paginas As Integer = -1
+        EnVerPagos("1", Sub(v) Paginas = VistaPrevia(v))
+        Assert.Equal(1, Paginas)
+        Assert.DoesNotContain("Error en datos Proveedores", Pantalla.Mensajes)
+    End Sub
+
+    <Fact>
+    Public Sub EstadoDeCuentaTrasUnaVistaPreviaInterrumpidaEmpiezaDeCero()
+        MySettings.Default.Impresora = New PrinterSettings().PrinterName
+        Proveedor(1, "Distribuidora Sur")
+        Ejecutar("UPDATE Proveedores SET Telefono='4401', CondIVA=1, NroDeCUIT='20-1' WHERE Codigo=1")
+        ' A purchase of 300, one with no amount, where the statement stops, and one of 800 the day after.
+        Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, CodTipoPago, Pago, Vuelto, CodProveedor) VALUES " &
+                 "(7, '" & Now.AddDays(-3).ToString("yyyy-MM-dd") & " 10:00:00', 2, 300, 0, 1), (8, '" & Now.AddDays(-2).ToString("yyyy-MM-dd") & " 10:00:00', 2, NULL, 0, 1), " &
+                 "(9, '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 10:00:00', 2, 800, 0, 1)")
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        EnVerPagos("1", Sub(v)
+                            ' Mono's preview keeps a PrintControllerWithStatusDialog that it finds on the
+                            ' document: this one sends the preview's pages to the PDF printer too.
+                            v.ImprimirInformeCC.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController())
+                            VistaPrevia(v)
+                            ' Again from the day of the purchase of 800.
+                            v.Fecha1.Value = DateTime.Today.AddDays(-1)
+                            VistaPrevia(v)
+                            v.ImprimirInformeCC.PrintController = Nothing
+                        End Sub)
+        ' The purchase of 800 alone: the balance starts from 0, not from the 300 of the first preview.
+        Dim Texto = TextoImpreso(Desde, "Fechas Incluidas:" & DateTime.Today.AddDays(-1).ToString("dd/MM/yyyy"))
+        Assert.Matches("C\.C\. +\$ ?800,00 +\$ ?800,00", Texto)
+        Assert.DoesNotContain("1.100,00", Texto)
     End Sub
 
     <Fact>
