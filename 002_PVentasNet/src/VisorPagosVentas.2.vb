@@ -15,10 +15,10 @@ Partial Public Class VisorPagosVentas
         ' A failure while setting the times only shows a message, and loading goes on with
         ' whatever values the pickers already hold.
         Try
-            ' The date text is built day first and read back by CDate, which parses it with the
+            ' The times are taken straight from today's date, so no text is parsed with the
             ' current culture.
-            Hora1.Value = CDate(Now.ToString("dd/MM/yyyy 00:00:00")) 'Cargamos la hora de inicio 00:00
-            Hora2.Value = CDate(Now.ToString("dd/MM/yyyy 23:59:59")) 'Cargamos la hora de finalizacion 23:59
+            Hora1.Value = Now.Date 'Cargamos la hora de inicio 00:00
+            Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59)) 'Cargamos la hora de finalizacion 23:59
 
         Catch ex As Exception
             MsgBox(ex.Message)
