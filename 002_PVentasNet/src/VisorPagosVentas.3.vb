@@ -104,10 +104,11 @@ Partial Public Class VisorPagosVentas
         Me.Venta.Text = grdDataGridPagos.CurrentRow.Cells("CodVenta").Value
         Me.Hora1.Value = grdDataGridPagos.CurrentRow.Cells("Fecha").Value
         ' The range becomes the row's own time up to one second later, with both ends inclusive,
-        ' so only payments in that second on that day match.
+        ' so only payments in that second match. Fecha2 moves on with Hora2, so a payment at
+        ' 23:59:59 gives a range that ends at 00:00:00 of the next day.
         Me.Hora2.Value = DateAdd(DateInterval.Second, 1, grdDataGridPagos.CurrentRow.Cells("Fecha").Value)
         Me.Fecha1.Value = grdDataGridPagos.CurrentRow.Cells("Fecha").Value
-        Me.Fecha2.Value = grdDataGridPagos.CurrentRow.Cells("Fecha").Value
+        Me.Fecha2.Value = DateAdd(DateInterval.Second, 1, grdDataGridPagos.CurrentRow.Cells("Fecha").Value)
         Me.Clientes.Text = Convert.ToString(grdDataGridPagos.CurrentRow.Cells("CodCliente").Value)
         Me.Cajas.Text = Convert.ToString(grdDataGridPagos.CurrentRow.Cells("NroCaja").Value)
         Me.Vendedores.Text = Convert.ToString(grdDataGridPagos.CurrentRow.Cells("CodVendedor").Value)
@@ -128,10 +129,10 @@ Partial Public Class VisorPagosVentas
         Me.Venta.Text = ""
         TabControl1.TabPages(0).Show()
         ' The default range covers today's date from 00:00:00 to 23:59:59.
-        Me.Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-        Me.Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
-        Me.Fecha1.Value = Now.ToString("dd/MM/yyyy")
-        Me.Fecha2.Value = Now.ToString("dd/MM/yyyy")
+        Me.Hora1.Value = Now.Date
+        Me.Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
+        Me.Fecha1.Value = Now.Date
+        Me.Fecha2.Value = Now.Date
         TabControl1.TabPages(1).Show()
         Me.Proveedor.Text = ""
         Me.Vendedores.Text = ""
@@ -147,7 +148,7 @@ Partial Public Class VisorPagosVentas
             .Hora1.Value = grdDataGridPagos.CurrentRow.Cells("Fecha").Value
             .Hora2.Value = DateAdd(DateInterval.Second, 1, grdDataGridPagos.CurrentRow.Cells("Fecha").Value)
             .Fecha1.Value = grdDataGridPagos.CurrentRow.Cells("Fecha").Value
-            .Fecha2.Value = grdDataGridPagos.CurrentRow.Cells("Fecha").Value
+            .Fecha2.Value = DateAdd(DateInterval.Second, 1, grdDataGridPagos.CurrentRow.Cells("Fecha").Value)
             .Venta.Text = grdDataGridPagos.CurrentRow.Cells("CodVenta").Value
             .Clientes.Text = Convert.ToString(grdDataGridPagos.CurrentRow.Cells("CodCliente").Value)
             .Cajas.Text = Convert.ToString(grdDataGridPagos.CurrentRow.Cells("NroCaja").Value)
@@ -197,7 +198,6 @@ Partial Public Class VisorPagosVentas
             CambiarCursor()
             Try
                 ' If the mapping fails, the error is swallowed and TipoDocImpreso stays 0.
-                ' Impresora 5 and 6 also stay 0, even though their document list is loaded.
                 TipoDocImpreso = 0
                 Select Case Impresora
                     Case 0
@@ -206,7 +206,7 @@ Partial Public Class VisorPagosVentas
                         TipoDocImpreso = CType(Me.TipoFacturaODocumento.SelectedValue, Integer)
                     Case 1
                         TipoDocImpreso = CType(Me.TipoFacturaODocumento.SelectedValue, Integer)
-                    Case 3, 4
+                    Case 3, 4, 5, 6
                         TipoDocImpreso = CType(Me.TipoFacturaODocumento.SelectedValue, Integer)
                 End Select
             Catch ex As Exception

@@ -280,6 +280,27 @@ Public Class VentasTests
     End Sub
 
     <Fact>
+    Public Sub DocumentosDeUnTipoConLaImpresora5()
+        Arrancar()
+        Global.PVentasNet.My.MySettings.Default.ImpresoraTickets = New System.Drawing.Printing.PrinterSettings().PrinterName
+        Sql("UPDATE ConfiguracionCaja SET Impresora=5 WHERE NroCaja=1")
+        Vender(Agua)
+        Pagar("100")
+        Vender(Agua, Agua)
+        Pagar("200", Sub(f) f.ComboDoc.Text = "Cotización")
+        ' Pagos Ventas filtered by the quotes shows the quote alone, with its total.
+        Menu(Function(p) p.PagosToolStripMenuItem)
+        Pantalla.Esperar(Function() Abierta(Of VisorPagosVentas)() IsNot Nothing)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of VisorPagosVentas)()
+                          f.TipoFacturaODocumento.Text = "Cotización"
+                          f.Button1.PerformClick()
+                          Assert.Equal("2", String.Join(";", f.grdDataGridPagos.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("CodVenta").Value)))
+                          Assert.EndsWith("200,00", f.JRBtnNet6.Texto)
+                      End Sub)
+    End Sub
+
+    <Fact>
     Public Sub NotaDeCreditoDeUnaVenta()
         Arrancar()
         Vender(Agua, Agua)
