@@ -232,6 +232,8 @@ Partial Public Class VisorPagosVentas
             ReImprime = False
         Catch ex As Exception
             ReImprime = False
+            ' A ticket page that fails while drawing ends here; the next print starts at row 0.
+            linea = 0 : copias = 1 : nroPagina = 1
 
             MsgBox("Error en configuración de impresora")
 
@@ -296,6 +298,7 @@ Partial Public Class VisorPagosVentas
 
                         ' The image is scaled to 155 by 53 pixels near the top-left corner.
                         e.Graphics.DrawImage(Imagen, posX, posY, 155, 53)
+                        Imagen.Dispose()
                         ' lQuedan is an Integer, so the Single height added here is rounded.
                         lQuedan += CursorY + 23
                     End If
@@ -349,7 +352,8 @@ Partial Public Class VisorPagosVentas
             e.Graphics.DrawString(Format(PrecioUnitario, "N" & CStr(D)).ToString, FontBody, Cepillo, 160, lQuedan)
             e.Graphics.DrawString(Format(PrecioVenta, "N" & CStr(D)).ToString, FontBody, Cepillo, 210, lQuedan)
 
-            ' subTotalGeneral is local, so it sums only the rows drawn in this PrintPage call.
+            ' subTotalGeneral is local, so it sums only the rows drawn in this PrintPage call; the
+            ' last page adds up every row again for the totals.
             subTotalGeneral += PrecioVenta
             linea += 1
             lImpresas += 1 'sumo esta transaccion a las impresas
@@ -368,7 +372,7 @@ Partial Public Class VisorPagosVentas
         ' After the last row, another copy is started from row 0 while copias is below the
         ' printer's Copies; totals and payments are drawn only once no copy remains, on the final
         ' page.
-        If linea >= HistoricodbDatatable.Rows.Count - 1 And copias < Me.ImprimirTicket.PrinterSettings.Copies Then
+        If linea >= HistoricodbDatatable.Rows.Count And copias < Me.ImprimirTicket.PrinterSettings.Copies Then
             copias += 1 : linea = 0 : sigo = True
         End If
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -381,6 +385,10 @@ Partial Public Class VisorPagosVentas
             e.HasMorePages = False
             ' Resetting linea and copias here readies the fields for the next print job.
             linea = 0 : copias = 1
+            subTotalGeneral = 0
+            For Each filaTotal As DataRow In HistoricodbDatatable.Rows
+                subTotalGeneral += filaTotal("PrecioVenta")
+            Next
             e.Graphics.DrawString("SubTotal : " & Format(subTotalGeneral, "C" & CStr(D)).ToString, FontBody, Cepillo, 5, lQuedan)
             lQuedan += CursorY
             If Recargo > 0 Then

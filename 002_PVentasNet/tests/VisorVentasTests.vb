@@ -93,6 +93,22 @@ Public Class VisorVentasTests
     End Sub
 
     <Fact>
+    Public Sub ReimprimirUnTicketDeVariasPaginasSumaTodosSusArticulos()
+        Arrancar()
+        MySettings.Default.Ticketera = True
+        MySettings.Default.TicketeraUSB = MySettings.Default.ImpresoraTickets
+        Sql("UPDATE Articulos SET Stock=100")
+        Vender(Enumerable.Repeat(Agua, 80).ToArray())
+        Pagar("8000")
+        Dim v = AbrirVisor()
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Pulsar(v, v.Button9)
+        ' The ticket printer's copy runs onto a second page; its subtotal counts the 80 items.
+        Dim Texto = TextoImpreso(Desde, "* Copia Ticket *")
+        Assert.Contains("SubTotal : $8.000,00", Texto)
+    End Sub
+
+    <Fact>
     Public Sub LaNotaDeCreditoDeUnaFacturaAMuestraElNetoSinIva()
         Arrancar()
         Sql("INSERT INTO Clientes VALUES (5, 'Juan Nota', 'Calle 2', 'Rosario', 'Santa Fe', '555', 1, '-', '20-2-2', 0, 0, '2024-01-01 00:00:00', '-', 'DNI', '2', 0, 0, '-', '-', 0)")
