@@ -164,6 +164,7 @@ Partial Public Class VisorPagosVentas
                             e.Graphics.DrawImage(img, New Rectangle(40, cortesMarcaDeAgua + 150, anchohoja - 75, altHoja - cortesMarcaDeAgua - 250), 0, 0, W, H, GraphicsUnit.Pixel, ia)
                             ''_________________________________________________________________
                         End If
+                        img.Dispose()
                     End If
                 ElseIf Not My.MySettings.Default.SeleccionLogo Then
                     ' cargar texto Logo
@@ -446,9 +447,8 @@ Partial Public Class VisorPagosVentas
                     e.Graphics.DrawString(Descripcion, myFont, myBrush, 40 + (anchoCol / 2), y)
                     e.Graphics.DrawString(Unidadess, myFont, myBrush, 140 + (anchoCol), y)
                     ' The stored unit price includes VAT. With 121 at 21%, the net price is 121 /
-                    ' 1.21 = 100. The division runs in Single, about seven significant digits,
-                    ' before the result is stored as Decimal.
-                    PrecioProducto2 = Convert.ToSingle(PrecioProducto) / (1 + (TasaIVAProducto / 100)) 'precio unitario sin iva
+                    ' 1.21 = 100. The division runs in Decimal.
+                    PrecioProducto2 = PrecioProducto / (1 + (CDec(TasaIVAProducto) / 100)) 'precio unitario sin iva
                     e.Graphics.DrawString(Format(PrecioProducto2, "C" & D), myFont, myBrush, 180 + (anchoCol), y)
                     ImporteAcumulado = Unidadess * PrecioProducto2
                     ' The first character of the operation code sets the sign. "+" and "C" add to
@@ -474,7 +474,7 @@ Partial Public Class VisorPagosVentas
                     ' VAT per line is gross minus net times units. For 121 at 21% and 2 units,
                     ' that is (121 - 100) * 2 = 42. The last column prints the gross 121 * 2 =
                     ' 242.
-                    Importe = (Convert.ToSingle(PrecioProducto) - Convert.ToSingle(PrecioProducto) / (1 + (TasaIVAProducto / 100))) * Convert.ToSingle(Unidadess)
+                    Importe = (PrecioProducto - PrecioProducto / (1 + (CDec(TasaIVAProducto) / 100))) * Unidadess
                     e.Graphics.DrawString(Format(Importe, "C" & D).ToString, myFont, myBrush, 410 + (anchoCol), y)
                     e.Graphics.DrawString(Format(PrecioProducto * Unidadess, "C" & D), myFont, myBrush, 490 + (anchoCol), y)
                     e.Graphics.DrawString(Codpres, myFont, myBrush, 480 + (anchoCol), y)
@@ -656,7 +656,6 @@ Partial Public Class VisorPagosVentas
                 Else
 
 
-                    MsgBox("Error")
                     ''Imprimir Articulos()
                     e.Graphics.DrawString(Cajaventas.ContadorArticulos.Texto.ToString, written, Rojo, anchohoja - 270, altHoja - 65)
 
@@ -676,6 +675,8 @@ Partial Public Class VisorPagosVentas
                 copias = copias + 1
                 linea = 0
                 nroPagina = 1
+                TotalNeto = 0
+                TotalIVA = 0
                 e.HasMorePages = True
                 Exit Sub
             End If
@@ -698,9 +699,33 @@ Partial Public Class VisorPagosVentas
 
         Catch ex As Exception
             ' Any error ends the job after the message. linea, copias, nroPagina and the totals
-            ' keep whatever values they had.
+            ' are reset as at the end of a job.
             e.HasMorePages = False
+            linea = 0
+            copias = 1
+            nroPagina = 1
+            TotalNeto = 0
+            TotalIVA = 0
             MsgBox(ex.Message)
+        Finally
+            myBrush.Dispose()
+            drawFormat.Dispose()
+            drawFont.Dispose()
+            drawFont11.Dispose()
+            Tamaño.Dispose()
+            written.Dispose()
+            drawFont2.Dispose()
+            myFont1.Dispose()
+            myFont11.Dispose()
+            myFont.Dispose()
+            myFontbold.Dispose()
+            Leyenda.Dispose()
+            myBrush0.Dispose()
+            Rojo.Dispose()
+            myFont2.Dispose()
+            drawFont19.Dispose()
+            TITULO.Dispose()
+            format1.Dispose()
         End Try
 
     End Sub

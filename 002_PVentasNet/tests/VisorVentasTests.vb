@@ -109,6 +109,25 @@ Public Class VisorVentasTests
     End Sub
 
     <Fact>
+    Public Sub ReimprimirUnaFacturaADeUnPrecioAltoMuestraSuNetoExacto()
+        Arrancar()
+        Sql("INSERT INTO Clientes VALUES (5, 'Juan Alto', 'Calle 2', 'Rosario', 'Santa Fe', '555', 1, '-', '20-2-2', 0, 0, '2024-01-01 00:00:00', '-', 'DNI', '2', 0, 0, '-', '-', 0)")
+        Sql("UPDATE Articulos SET PrecioFactura=500000")
+        Vender(Agua)
+        Pagar("500000", Sub(f)
+                            f.ComboDoc.Text = "Factura A"
+                            f.CodigoCliente.Text = "5"
+                            Tecla(f.CodigoCliente, Keys.Enter)
+                        End Sub)
+        Dim v = AbrirVisor()
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Pulsar(v, v.Button9)
+        ' 500.000 with IVA 21 is 413.223,14 net, as the sale printed it.
+        Dim Texto = TextoImpreso(Desde, "Juan Alto")
+        Assert.Contains("$413.223,14", Texto)
+    End Sub
+
+    <Fact>
     Public Sub LaNotaDeCreditoDeUnaFacturaAMuestraElNetoSinIva()
         Arrancar()
         Sql("INSERT INTO Clientes VALUES (5, 'Juan Nota', 'Calle 2', 'Rosario', 'Santa Fe', '555', 1, '-', '20-2-2', 0, 0, '2024-01-01 00:00:00', '-', 'DNI', '2', 0, 0, '-', '-', 0)")
