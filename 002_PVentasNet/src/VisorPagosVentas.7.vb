@@ -30,7 +30,7 @@ Partial Public Class VisorPagosVentas
         Dim Hubosaldo, CondIsenta As Boolean
         Dim CadenaaImprimirCom As String
         Dim dDoc As Byte
-        Dim Logo As System.Drawing.Image
+        Dim Logo As System.Drawing.Image = Nothing
         Dim TipoFactura As Char
         Dim CantidadArticulos As Single
 
@@ -371,20 +371,20 @@ TelefonoCliente, CondicionInterCliente, Telefono2Cliente, Email, TipoDocCliente,
                     End If
                     e.Graphics.DrawString(Format(SubIvaFila, "0.00"), FuenteCuerpo, BrushPapel, Medidor + 390, MargenSuperior)
                     SubTotalFila = UniArt * SubIvaFila
+                    TotalIVAFila = ((FilaPrecio - CDec(FilaPrecio / (1 + CDec(IvaTotal / 100)))) * UniArt)
 
                     Select Case Carac
                         Case "+"
-                            TotalNeto = TotalNeto + SubTotalFila
+                            TotalNeto = TotalNeto + (SubTotalFila - TotalIVAFila)
                         Case "-"
-                            TotalNeto = TotalNeto - SubTotalFila
+                            TotalNeto = TotalNeto - (SubTotalFila - TotalIVAFila)
                         Case "B"
-                            TotalNeto = TotalNeto - SubTotalFila
+                            TotalNeto = TotalNeto - (SubTotalFila - TotalIVAFila)
                         Case "C"
-                            TotalNeto = TotalNeto + SubTotalFila
+                            TotalNeto = TotalNeto + (SubTotalFila - TotalIVAFila)
                     End Select
 
                     e.Graphics.DrawString(Format(SubTotalFila, "0.00"), FuenteCuerpo, BrushPapel, Medidor + 470, MargenSuperior)
-                    TotalIVAFila = ((FilaPrecio - CDec(FilaPrecio / (1 + CDec(IvaTotal / 100)))) * UniArt)
                     Select Case Carac
                         Case "+"
                             TotalIVA = TotalIVA + TotalIVAFila
@@ -465,7 +465,6 @@ TelefonoCliente, CondicionInterCliente, Telefono2Cliente, Email, TipoDocCliente,
                     e.Graphics.DrawString("Artículos : " & Format(-CantidadArticulos, "0.#"), FuenteCuerpoMed, Brushes.Red, MargenDerecho - 270, MargenInferior - 65)
                     e.Graphics.DrawString("Total : " & Format(-PagoRows(0).Item("TotalVenta"), "C" & CStr(D)), FuenteCuerpoMed, Brushes.Red, MargenDerecho - 155, MargenInferior - 65)
                 Else
-                    MsgBox("Error")
 
                     e.Graphics.DrawString(CajaVentas.ContadorArticulos.Texto.ToString, FuenteCuerpoMed, Brushes.Red, MargenDerecho - 270, MargenInferior - 65)
                     e.Graphics.DrawString(CajaVentas.Totalizador.Texto.ToString, FuenteCuerpoMed, Brushes.Red, MargenDerecho - 155, MargenInferior - 65)
@@ -481,6 +480,8 @@ TelefonoCliente, CondicionInterCliente, Telefono2Cliente, Email, TipoDocCliente,
                 copias += 1
                 linea = 0
                 nroPagina = 1
+                TotalNeto = 0
+                TotalIVA = 0
                 e.HasMorePages = True
                 Exit Sub
             End If
@@ -497,9 +498,23 @@ TelefonoCliente, CondicionInterCliente, Telefono2Cliente, Email, TipoDocCliente,
             End If
         Catch ex As Exception
             ' Any failure while drawing ends the print job instead of asking for more pages.
-            ' linea, copias and the totals keep the values they had when it failed.
+            ' linea, copias, nroPagina and the totals are reset as at the end of a job.
             e.HasMorePages = False
+            linea = 0
+            copias = 1
+            nroPagina = 1
+            TotalNeto = 0
+            TotalIVA = 0
             MsgBox(ex.Message)
+        Finally
+            If Not IsNothing(Logo) Then Logo.Dispose()
+            FuenteCuerpoGrande.Dispose()
+            Fuente7.Dispose()
+            FuenteCuerpo.Dispose()
+            FuenteCuerpoMed.Dispose()
+            FuenteCuerpoNormal.Dispose()
+            BrushPapel.Dispose()
+            Formato.Dispose()
         End Try
     End Sub
 End Class

@@ -128,6 +128,35 @@ Public Class VisorVentasTests
     End Sub
 
     <Fact>
+    Public Sub LaCopiaDeUnaNotaDeCreditoSumaElIvaUnaVez()
+        Arrancar()
+        ' On half a sheet the totals fall on the printed part of the page.
+        MySettings.Default.MediaHoja = True
+        Vender(Agua, Agua)
+        Pagar("200")
+        Dim v = AbrirVisor()
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pulsar(v, v.Button10)
+        Pantalla.Esperar(Function() Abierta(Of VisorDetallesVentas)() IsNot Nothing)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of VisorDetallesVentas)()
+                          f.grdDataGridDetalles.Rows(0).Cells("Selección").Value = True
+                          f.grdDataGridDetalles.Rows(0).Cells("Cantidad").Value = "1"
+                          f.BeginInvoke(Sub() f.Button8.PerformClick())
+                      End Sub)
+        Pantalla.Esperar(Function() Abierta(Of VisorDetallesVentas)() Is Nothing)
+        Pantalla.EnUi(Sub() v.Button1.PerformClick())
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Pantalla.ContestarInputBox("2")
+        Pulsar(v, v.Button9)
+        ' The note of one Agua at 100 (IVA 21 included): 82,64 net and 17,36 IVA make the 100 returned.
+        Dim Texto = TextoImpreso(Desde, "Nota de Crédito N°:0000-1")
+        Assert.Contains("Total Neto : -$82,64", Texto)
+        Assert.Contains("Total : -$100,00", Texto)
+    End Sub
+
+    <Fact>
     Public Sub LaNotaDeCreditoDeUnaFacturaAMuestraElNetoSinIva()
         Arrancar()
         Sql("INSERT INTO Clientes VALUES (5, 'Juan Nota', 'Calle 2', 'Rosario', 'Santa Fe', '555', 1, '-', '20-2-2', 0, 0, '2024-01-01 00:00:00', '-', 'DNI', '2', 0, 0, '-', '-', 0)")
