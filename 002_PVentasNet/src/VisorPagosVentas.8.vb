@@ -189,7 +189,7 @@ Partial Public Class VisorPagosVentas
             VisorDetallesVentas.Hora2.Value = DateAdd(DateInterval.Second, 1, CDate(.CurrentRow.Cells("Fecha").Value))
 
             VisorDetallesVentas.Fecha1.Value = CDate(.CurrentRow.Cells("Fecha").Value)
-            VisorDetallesVentas.Fecha2.Value = CDate(.CurrentRow.Cells("Fecha").Value)
+            VisorDetallesVentas.Fecha2.Value = DateAdd(DateInterval.Second, 1, CDate(.CurrentRow.Cells("Fecha").Value))
 
             VisorDetallesVentas.Venta.Text = .CurrentRow.Cells("CodVenta").Value
             VisorDetallesVentas.Clientes.Text = .CurrentRow.Cells("CodCliente").Value
@@ -240,7 +240,7 @@ Partial Public Class VisorPagosVentas
         Hora2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGridPagos.CurrentRow.Cells("Fecha").Value))
 
         Fecha1.Value = CDate(grdDataGridPagos.CurrentRow.Cells("Fecha").Value)
-        Fecha2.Value = CDate(grdDataGridPagos.CurrentRow.Cells("Fecha").Value)
+        Fecha2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGridPagos.CurrentRow.Cells("Fecha").Value))
 
         Venta.Text = grdDataGridPagos.CurrentRow.Cells("CodVenta").Value
         Clientes.Text = grdDataGridPagos.CurrentRow.Cells("CodCliente").Value
@@ -322,8 +322,11 @@ Partial Public Class VisorPagosVentas
 
                 ' The connection is opened and closed around each row's statement.
                 dbConnection.Open()
-                myOleDbCommand.ExecuteNonQuery()
-                dbConnection.Close()
+                Try
+                    myOleDbCommand.ExecuteNonQuery()
+                Finally
+                    dbConnection.Close()
+                End Try
 
             Else
                 MsgBox("Error, no existe el cliente, el tipo de pago ya existe o el pago es cero")
