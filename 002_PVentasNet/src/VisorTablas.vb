@@ -86,6 +86,7 @@ Public Class VisorTablas
                 .DataSource = Me.txtNombreBase.Text
                 .CommandString = Me.txtSelect.Text
                 .ShowDialog()
+                .Dispose()
             End With
 
 
