@@ -38,8 +38,8 @@ Friend Class Zoom
         Arriba = False
 
         ' Only MouseUp sets Arriba to True; the DoEvents calls let that event run while this loop
-        ' spins.
-        Do While Arriba = False
+        ' spins. Closing the form (Escape) while the button is held ends the loop too.
+        Do While Arriba = False AndAlso Not Me.IsDisposed AndAlso Me.Visible
             If Button = 1 Then
                 Ancho = Ancho + DifAncho
                 Alto = Alto + DifAlto

@@ -286,6 +286,23 @@ Public Class CajaVentasTests
     End Sub
 
     <Fact>
+    Public Sub EscConElBotonApretadoSobreLaImagenCierraElZoom()
+        Arrancar()
+        Abrir()
+        Escanear(Agua)
+        ' Escape while the left button is still held on the picture (the picture growing): the zoom
+        ' closes, and the till's Ctrl+Z ends by disposing it.
+        Dim Ampliada As Zoom = Nothing
+        Pantalla.Contestar(Of Zoom)(Sub(z)
+                                        Ampliada = z
+                                        z.BeginInvoke(Sub() Evento(z.Image1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)))
+                                        z.BeginInvoke(Sub() Tecla(z, Keys.Escape))
+                                    End Sub)
+        Pulsar(Keys.Control Or Keys.Z)
+        Pantalla.Esperar(Function() Ampliada IsNot Nothing AndAlso Ampliada.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub ClienteNuevoConElMasDeLaCajaYDelPago()
         Arrancar()
         Pantalla.EnUi(Sub() MySettings.Default.Nivel = 2)
