@@ -30,12 +30,12 @@ Partial Public Class VisorPagosCompras
         Dim TipoDocumento As String
         Dim CodTipoPagos As Byte
         Dim TipoPago2 As Byte
-        Dim primera As Image
+        Dim primera As Image = Nothing
         Dim matrix1 As System.Drawing.Imaging.ColorMatrix
         Dim matrix2()() As Single
-        Dim attributes1 As System.Drawing.Imaging.ImageAttributes
+        Dim attributes1 As System.Drawing.Imaging.ImageAttributes = Nothing
         Dim Superior, nummatriz1, nummatriz2 As Integer
-        Dim backBrush As Brush
+        Dim backBrush As Brush = Nothing
         Dim n As Long
         Dim i, i2, j, MC As Integer
         Dim articulostotales As Single
@@ -435,20 +435,21 @@ Partial Public Class VisorPagosCompras
                     End If
                     e.Graphics.DrawString(Format(preciounitario2, "0.00"), prfont2, drawBrush, (Letra2) + 390, topmargin)
                     impo = cantidadvta * preciounitario2
+                    cantidadtotal = ((preciounitario - (preciounitario / (1 + (IncluyeIva / 100)))) * cantidadvta)
 
+                    ' impo includes the tax here, so the net total takes it without its tax.
                     Select Case laletradetipodeprecio
                         Case "+"
-                            TotalNeto = TotalNeto + impo
+                            TotalNeto = TotalNeto + (impo - cantidadtotal)
                         Case "-"
-                            TotalNeto = TotalNeto - impo
+                            TotalNeto = TotalNeto - (impo - cantidadtotal)
                         Case "B"
-                            TotalNeto = TotalNeto - impo
+                            TotalNeto = TotalNeto - (impo - cantidadtotal)
                         Case "C"
-                            TotalNeto = TotalNeto + impo
+                            TotalNeto = TotalNeto + (impo - cantidadtotal)
                     End Select
 
                     e.Graphics.DrawString(Format(impo, "0.00"), prfont2, drawBrush, (Letra2) + 470, topmargin)
-                    cantidadtotal = ((preciounitario - (preciounitario / (1 + (IncluyeIva / 100)))) * cantidadvta)
                     ' Tax is still accumulated here, although this layout prints no tax column.
                     Select Case laletradetipodeprecio
                         Case "+"
@@ -543,9 +544,8 @@ Partial Public Class VisorPagosCompras
 
                 If Tpago(2) = 2 Or Tpago(1) = 2 Or Tpago(0) = 2 Or InicioCarga.Cliente > 0 Or nomcliente <> "" Then
 
-                    ' When Proveedores.Text is empty but another part of the condition holds, CInt
-                    ' throws and the catch ends the job.
-                    If SaldoProveedor(CInt(Proveedores.Text)) > 0 Then
+                    ' When Proveedores.Text is empty the balance line is skipped.
+                    If Proveedores.Text <> "" AndAlso SaldoProveedor(CInt(Proveedores.Text)) > 0 Then
                         ' Val only accepts "." as the decimal separator, so a comma is swapped
                         ' first. Example: "1234,5" becomes 1234.5.
                         e.Graphics.DrawString("Su Saldo en Cuenta Corriente es: " & Format(Val(SaldoProveedor(CInt(Proveedores.Text)).ToString.Replace(",", ".")), "C" & InicioCarga.D), printFontheading, drawBrush, 35, topmargin)
@@ -599,6 +599,17 @@ Partial Public Class VisorPagosCompras
             e.HasMorePages = False
             MsgBox(ex.Message)
 
+        Finally
+            printFontheading.Dispose()
+            drawBrush.Dispose()
+            printFont.Dispose()
+            prfont2.Dispose()
+            prfont3.Dispose()
+            FontMedioGrande.Dispose()
+            formatoTexto.Dispose()
+            If primera IsNot Nothing Then primera.Dispose()
+            If backBrush IsNot Nothing Then backBrush.Dispose()
+            If attributes1 IsNot Nothing Then attributes1.Dispose()
         End Try
 
 

@@ -327,17 +327,13 @@ Public Class ComprasTests
         Assert.Equal({"Se agregará a la base de datos la caja nº 1", "Este listado puede tardar mucho tiempo dependiendo del las fechas seleccionadas, ¿Continuar?"}, Pantalla.Mensajes.ToArray())
     End Sub
 
-    <Fact>
-    Public Sub ReimprimirElTicketDeUnaCompraTrasUnaNotaDeCreditoDeVenta()
-        ArrancarConArticulos()
-        Global.PVentasNet.My.MySettings.Default.ImpresoraTickets = Global.PVentasNet.My.MySettings.Default.Impresora
-        Ejecutar("UPDATE ConfiguracionCaja SET Impresora=4")
+    ' Purchase 5 of today as Pago Compras stores it, one line of 2 x 12 from supplier 7; then the
+    ' reprint from Pagos Compras. Returns the print time.
+    Private Function ReimprimirCompra(ByVal CodTipoPago As Integer, ByVal CodTipoFactura As Integer) As DateTime
         Dim Hoy = DateTime.Now.AddMinutes(-1).ToString("yyyy-MM-dd HH:mm:ss")
-        Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, Compra, Recargo, Bonificacion, DevEnvases, TotalCompra, CodTipoPago, Pago, Vuelto, CodProveedor, CantArticulos, NroCaja, CodVendedor, CodTipoFactura) VALUES (5, '" & Hoy & "', 24, 0, 0, 0, 24, 1, 24, 0, 7, 2, 1, 0, 0)")
+        Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, Compra, Recargo, Bonificacion, DevEnvases, TotalCompra, CodTipoPago, Pago, Vuelto, CodProveedor, CantArticulos, NroCaja, CodVendedor, CodTipoFactura) VALUES (5, '" & Hoy & "', 24, 0, 0, 0, 24, " & CodTipoPago & ", 24, 0, 7, 2, 1, 0, " & CodTipoFactura & ")")
         Ejecutar("INSERT INTO HistoricoCompras (Fecha, CodBarras, CodSeccion, Descripcion, Porcentaje, Stock, CodUnidad, Costo, PrecioUnitario, Unidades, PrecioCompra, TipoFactura, CodOperacion, TasaIVA, CodVendedor, CodProveedor, NroOrden, NroCompra, NroCaja) VALUES " &
                  "('" & Hoy & "', '1001', 1, 'Yerba', 1, 5, 1, 10, 12, 2, 24, '', '+', 21, 0, 7, 1, 5, 1)")
-        ' A credit note of a sale opened from Pagos Ventas leaves this flag on for the session.
-        Global.PVentasNet.InicioCarga.NotaCredito = True
         Pantalla.EnUi(Sub() MyProject.Forms.Principal.PagosComprasToolStripMenuItem1.PerformClick())
         Dim Documentos As VisorPagosCompras = Pantalla.EnUi(Function() MyProject.Forms.VisorPagosCompras)
         Dim Desde = DateTime.Now.AddSeconds(-1)
@@ -345,11 +341,44 @@ Public Class ComprasTests
                           Documentos.grdDataGrid.CurrentCell = Documentos.grdDataGrid.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
                           Documentos.Button9.PerformClick()
                       End Sub)
+        Return Desde
+    End Function
+
+    <Fact>
+    Public Sub ReimprimirElTicketDeUnaCompraTrasUnaNotaDeCreditoDeVenta()
+        ArrancarConArticulos()
+        Global.PVentasNet.My.MySettings.Default.ImpresoraTickets = Global.PVentasNet.My.MySettings.Default.Impresora
+        Ejecutar("UPDATE ConfiguracionCaja SET Impresora=4")
+        ' A credit note of a sale opened from Pagos Ventas leaves this flag on for the session.
+        Global.PVentasNet.InicioCarga.NotaCredito = True
+        Dim Ticket = TextoImpreso(ReimprimirCompra(1, 0), "Ticket N°:0000-5")
         ' The ticket prints its item with the line's cost.
-        Dim Ticket = TextoImpreso(Desde, "Duplicado del Ticket")
         Assert.Contains("yerba", Ticket)
         Assert.Contains(Format(24, "C2"), Ticket)
         Assert.Equal({"Se agregará a la base de datos la caja nº 1"}, Pantalla.Mensajes.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ReimprimirUnaNotaDeCreditoEnCuentaSinFiltrarElProveedor()
+        ArrancarConArticulos()
+        Global.PVentasNet.My.MySettings.Default.MediaHoja = True
+        Ejecutar("UPDATE ConfiguracionCaja SET Impresora=1")
+        ' A credit note (document 9) on the supplier's account, with the supplier filter left empty:
+        ' it prints to its foot, with no error box.
+        Assert.Contains("Total Neto :", TextoImpreso(ReimprimirCompra(2, 9), "Nota de Crédito N°:0000-5"))
+        Assert.Equal({"Se agregará a la base de datos la caja nº 1"}, Pantalla.Mensajes.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub LaNotaDeCreditoDeUnaCompraSumaElIvaUnaVez()
+        ArrancarConArticulos()
+        Global.PVentasNet.My.MySettings.Default.MediaHoja = True
+        Ejecutar("UPDATE ConfiguracionCaja SET Impresora=1")
+        Ejecutar("UPDATE ConfigComercio SET RazonSocial='Almacen Del Credito'")
+        ' The note of 2 Yerba at 12 (IVA 21 included): 19,83 net and 4,17 IVA make the 24 it stores.
+        Dim Texto = TextoImpreso(ReimprimirCompra(1, 9), "Almacen Del Credito")
+        Assert.Contains("Total Neto :-$19,83", Texto)
+        Assert.Contains("Total :-$24,00", Texto)
     End Sub
 
     <Fact>
