@@ -145,7 +145,7 @@ Partial Public Class VisorPagosCompras
                     Telefono = .Item("Telefono")
                     CondicionIVA = .Item("CondIVA")
                     NroCUIT = .Item("NroDeCUIT")
-                    ' ToString turns a null into an empty string, so these three columns can be
+                    ' ToString turns a null into an empty string, so the columns read with it can be
                     ' null without throwing. The others can't.
                     CodRubroProvisto = .Item("CodRubroProvisto").ToString
                     Saldo = .Item("Saldo").ToString
