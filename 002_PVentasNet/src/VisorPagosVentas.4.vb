@@ -5,6 +5,7 @@ Partial Public Class VisorPagosVentas
     Inherits System.Windows.Forms.Form
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        Dim SaldosYStockAjustados As Boolean = False
         While True
             Try
                 Dim nroCaja, codCliente, CodTipoPago, NroVenta, CodTipoFactura As Integer
@@ -22,7 +23,7 @@ Partial Public Class VisorPagosVentas
                     ' 10:15:30 selects rows stamped from 10:15:30 through 10:15:31.
                     Hora2.Value = DateAdd(DateInterval.Second, 1, grdDataGridPagos.CurrentRow.Cells("Fecha").Value)
                     Fecha1.Value = grdDataGridPagos.CurrentRow.Cells("Fecha").Value
-                    Fecha2.Value = grdDataGridPagos.CurrentRow.Cells("Fecha").Value
+                    Fecha2.Value = DateAdd(DateInterval.Second, 1, grdDataGridPagos.CurrentRow.Cells("Fecha").Value)
                     Clientes.Text = grdDataGridPagos.CurrentRow.Cells("CodCliente").Value
                     Cajas.Text = grdDataGridPagos.CurrentRow.Cells("NroCaja").Value
                     Vendedores.Text = grdDataGridPagos.CurrentRow.Cells("CodVendedor").Value
@@ -49,13 +50,13 @@ Partial Public Class VisorPagosVentas
                         CodTipoFactura = grdDataGridPagos.Rows(i).Cells("CodTipoFactura").Value
                         ' Only type 2 payments with a client code of 0 or more, on an invoice type
                         ' other than 5, change the client's balance.
-                        If CodTipoPago = 2 And (codCliente >= 0) AndAlso (CodTipoFactura <> 5) Then
+                        If Not SaldosYStockAjustados AndAlso CodTipoPago = 2 And (codCliente >= 0) AndAlso (CodTipoFactura <> 5) Then
                             GuardaSaldoClientes(codCliente, Monto)
                         End If
                     Next
                     Do
                         Try
-                            If ActualizaStock Then
+                            If ActualizaStock AndAlso Not SaldosYStockAjustados Then
                                 Dim Digitos As String = "24"
                                 ConfigComerciodbDatatable.Clear()
                                 ConfigComerciodbAdapter.Fill(ConfigComerciodbDatatable)
@@ -101,6 +102,7 @@ Partial Public Class VisorPagosVentas
                             End If
                         End Try
                     Loop Until Stock = True
+                    SaldosYStockAjustados = True
 
                     Dim NonQueryCom As New OleDbCommand
                     With NonQueryCom
@@ -144,8 +146,8 @@ Partial Public Class VisorPagosVentas
                 End If
                 Exit While
             Catch ex As Exception
-                ' A retry starts again at the confirmation, so balances are adjusted again for the
-                ' rows then in the grid.
+                ' A retry starts again at the confirmation; balances and stock already adjusted
+                ' are not adjusted again.
                 dbConnection.Close()
                 MsgBox(ex.Message)
                 If MsgBox("Error al Eliminar Pagos y Ventas, ¿Reintentar?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
@@ -157,7 +159,7 @@ Partial Public Class VisorPagosVentas
 
     ''' <summary>
     ''' The new balance is the stored one minus Pago, e.g. 500 - 80 = 420. SaldoCliente yields 0
-    ''' when the client is missing or the read fails.
+    ''' when the client is missing; a failed read throws into the Catch, which offers a retry.
     ''' </summary>
     Public Sub GuardaSaldoClientes(ByVal Cliente As Integer, ByVal Pago As Decimal)
         While True
@@ -168,7 +170,7 @@ Partial Public Class VisorPagosVentas
                     .CommandType = CommandType.Text
                     .CommandText = "UPDATE Clientes SET Saldo= ? WHERE Codigo = ?"
                     .Parameters.Clear()
-                    .Parameters.Add("@Saldo", OleDbType.Currency).Value = SaldoCliente(Cliente) - Pago
+                    .Parameters.Add("@Saldo", OleDbType.Currency).Value = SaldoCliente(Cliente, True) - Pago
                     .Parameters.Add("@Codigo", OleDbType.Integer).Value = Cliente
                     .Connection = dbConnection
                     Application.DoEvents()
@@ -189,10 +191,11 @@ Partial Public Class VisorPagosVentas
     End Sub
 
     ''' <summary>
-    ''' Reloads the whole Clientes table on each call. It returns 0 for a null Saldo, for an unknown
-    ''' client (which also sets Fin), or when the read fails.
+    ''' Reloads the whole Clientes table on each call. It returns 0 for a null Saldo or for an unknown
+    ''' client (which also sets Fin). A failed read yields 0 too, or with Relanzar is thrown again, so
+    ''' a caller that stores a balance does not take it for 0; the tickets keep printing with 0.
     ''' </summary>
-    Public Function SaldoCliente(ByVal CodCliente As Integer) As Decimal
+    Public Function SaldoCliente(ByVal CodCliente As Integer, Optional ByVal Relanzar As Boolean = False) As Decimal
 
         Dim Saldo As Decimal
 
@@ -229,6 +232,7 @@ Partial Public Class VisorPagosVentas
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            If Relanzar Then Throw
         End Try
 
     End Function

@@ -280,6 +280,27 @@ Public Class VentasTests
     End Sub
 
     <Fact>
+    Public Sub BorrarUnaVentaDelUltimoSegundoDelDia()
+        Arrancar()
+        Sql("INSERT INTO Clientes (Codigo, Nombre, CuentaCorriente, Saldo) VALUES (5, 'Juan', 1, 30)")
+        VenderACuenta(5)
+        ' The sale was made at 23:59:59: the one-second range of the delete ends the next day.
+        Dim Fecha = Now.ToString("yyyy-MM-dd") & " 23:59:59"
+        Sql("UPDATE Pagos SET Fecha=?", Fecha)
+        Sql("UPDATE Historico SET Fecha=?", Fecha)
+        Menu(Function(p) p.PagosToolStripMenuItem)
+        Pantalla.Esperar(Function() Abierta(Of VisorPagosVentas)() IsNot Nothing)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of VisorPagosVentas)()
+                          f.BeginInvoke(Sub() f.Button8.PerformClick())
+                      End Sub)
+        Pantalla.Esperar(Function() CLng(Sql("select count(*) from Pagos")) = 0)
+        Assert.Equal(30D, CDec(Sql("select Saldo from Clientes where Codigo=5")))
+        Assert.Equal(10.0, CDbl(Sql("select Stock from Articulos")))
+    End Sub
+
+    <Fact>
     Public Sub DocumentosDeUnTipoConLaImpresora5()
         Arrancar()
         Global.PVentasNet.My.MySettings.Default.ImpresoraTickets = New System.Drawing.Printing.PrinterSettings().PrinterName
@@ -298,6 +319,35 @@ Public Class VentasTests
                           Assert.Equal("2", String.Join(";", f.grdDataGridPagos.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("CodVenta").Value)))
                           Assert.EndsWith("200,00", f.JRBtnNet6.Texto)
                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReintentarUnBorradoNoDevuelveDosVeces()
+        Arrancar()
+        Sql("INSERT INTO Clientes (Codigo, Nombre, CuentaCorriente, Saldo) VALUES (5, 'Juan', 1, 30)")
+        VenderACuenta(5)
+        ' The first delete of the sold items fails, as on a locked table; it is free again when the
+        ' user answers to retry.
+        Sql("CREATE TRIGGER Bloqueo BEFORE DELETE ON Historico BEGIN SELECT RAISE(ABORT, 'Tabla bloqueada'); END")
+        Menu(Function(p) p.PagosToolStripMenuItem)
+        Pantalla.Esperar(Function() Abierta(Of VisorPagosVentas)() IsNot Nothing)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.ContestarMensaje(DialogResult.OK)
+        Pantalla.Contestar(Function(f)
+                               If f.GetType().Name <> "MessageBoxForm" Then Return False
+                               Sql("DROP TRIGGER Bloqueo")
+                               f.DialogResult = DialogResult.Yes
+                               Return True
+                           End Function)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of VisorPagosVentas)()
+                          f.BeginInvoke(Sub() f.Button8.PerformClick())
+                      End Sub)
+        Pantalla.Esperar(Function() CLng(Sql("select count(*) from Pagos")) = 0)
+        Assert.Contains("Tabla bloqueada", String.Join(" | ", Pantalla.Mensajes))
+        Assert.Equal(30D, CDec(Sql("select Saldo from Clientes where Codigo=5")))
+        Assert.Equal(10.0, CDbl(Sql("select Stock from Articulos")))
     End Sub
 
     <Fact>
