@@ -476,7 +476,7 @@ Public Class VisorPromociones
 
     ''' <summary>
     ''' Reloads the list with the filter controls applied. Under On Error Resume Next a failing step
-    ''' is skipped and MOk is still reached.
+    ''' is skipped and MOk is still reached; a failing query shows its error.
     ''' </summary>
     Public Sub CargarGrilla()
         On Error Resume Next
@@ -504,9 +504,11 @@ Public Class VisorPromociones
         If Descripcion.Text <> "" Then cmd.Parameters.AddWithValue("@Descripcion", Descripcion.Text)
 
         dbDataTable.Clear()
+        Err.Clear()
         dbAdapter.SelectCommand = cmd
         dbAdapter.FillSchema(dbDataSet, SchemaType.Source, "Articulos") 'recuperar definición
         dbAdapter.Fill(dbDataTable)
+        If Err.Number <> 0 Then MsgBox(Err.Description)
         DataGrid1.DataSource = dbDataTable
 
 
@@ -1025,12 +1027,14 @@ Err_CargaSecciones_Click:
     ''' unless edited. CDate parses the cell text in the current culture.
     ''' </summary>
     Private Sub DataGrid1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid1.CellClick
+        If Me.DataGrid1.CurrentRow Is Nothing Then Exit Sub
         Descuento.Text = Me.DataGrid1.CurrentRow.Cells("Descuento %").Value.ToString
         DiaDesde.Value = CDate(Me.DataGrid1.CurrentRow.Cells("FechaDesde").Value.ToString)
         DiaHasta.Value = CDate(Me.DataGrid1.CurrentRow.Cells("FechaHasta").Value.ToString)
     End Sub
 
     Private Sub DataGrid1_CellContentClick_1(sender As Object, e As DataGridViewCellEventArgs) Handles DataGrid1.CellContentClick
+        If Me.DataGrid1.CurrentRow Is Nothing Then Exit Sub
         Descuento.Text = Me.DataGrid1.CurrentRow.Cells("Descuento %").Value.ToString
         DiaDesde.Value = CDate(Me.DataGrid1.CurrentRow.Cells("FechaDesde").Value.ToString)
         DiaHasta.Value = CDate(Me.DataGrid1.CurrentRow.Cells("FechaHasta").Value.ToString)
