@@ -173,10 +173,10 @@ Partial Public Class DeudasClientes
             End If
             ' The hours cover the whole current day, and the dates cover the last 12 months up to
             ' today.
-            VisorPagosClientes.Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-            VisorPagosClientes.Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
+            VisorPagosClientes.Hora1.Value = Now.Date
+            VisorPagosClientes.Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
             VisorPagosClientes.Fecha1.Value = DateAdd(DateInterval.Month, -12, Now)
-            VisorPagosClientes.Fecha2.Value = Now.ToString("dd/MM/yyyy")
+            VisorPagosClientes.Fecha2.Value = Now.Date
             VisorPagosClientes.Clientes.Text = grdDataGrid.CurrentRow.Cells.Item(0).Value.ToString
             ' The filter fields are filled before the report's load handler runs, because that
             ' handler reads them.
@@ -234,10 +234,10 @@ Partial Public Class DeudasClientes
             ' The report is shown first and filled afterwards. The fields are still set before its
             ' Button1_Click runs.
             VisorPagosVentas.Clientes.Text = grdDataGrid.CurrentRow.Cells.Item(0).Value.ToString
-            VisorPagosVentas.Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-            VisorPagosVentas.Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
+            VisorPagosVentas.Hora1.Value = Now.Date
+            VisorPagosVentas.Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
             VisorPagosVentas.Fecha1.Value = DateAdd(DateInterval.Month, -12, Now)
-            VisorPagosVentas.Fecha2.Value = Now.ToString("dd/MM/yyyy")
+            VisorPagosVentas.Fecha2.Value = Now.Date
             VisorPagosVentas.TipoPago.Text = "Cuenta Corriente"
             VisorPagosVentas.Button1_Click(sender, e)
             MOk()
