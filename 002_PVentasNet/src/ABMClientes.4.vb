@@ -352,13 +352,12 @@ Partial Class ABMClientes
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
-        ' The text is built day first and parsed back with CDate under the current culture, so it
-        ' assumes a day-first date format. Hora1 is today at midnight and Hora2 is today at
-        ' 23:59:59.
-        My.Forms.VisorPagosClientes.Hora1.Value = CDate(Now.ToString("dd/MM/yyyy 00:00:00"))
-        My.Forms.VisorPagosClientes.Hora2.Value = CDate(Now.ToString("dd/MM/yyyy 23:59:59"))
-        My.Forms.VisorPagosClientes.Fecha1.Value = CDate("01/10/2014")
-        My.Forms.VisorPagosClientes.Fecha2.Value = CDate(Now.ToString("dd/MM/yyyy"))
+        ' The values are taken straight from today's date, so no text is parsed with the current
+        ' culture. Hora1 is today at midnight and Hora2 is today at 23:59:59.
+        My.Forms.VisorPagosClientes.Hora1.Value = Now.Date
+        My.Forms.VisorPagosClientes.Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
+        My.Forms.VisorPagosClientes.Fecha1.Value = New Date(2014, 10, 1)
+        My.Forms.VisorPagosClientes.Fecha2.Value = Now.Date
         ' The history is filtered by the shown customer code; with no customer loaded the filter
         ' text is empty.
         My.Forms.VisorPagosClientes.Clientes.Text = TCodigo.Text
