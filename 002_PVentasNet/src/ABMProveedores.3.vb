@@ -459,11 +459,11 @@ Partial Friend Class ABMProveedores
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
             ' The time range covers the whole of a day, from midnight to 23:59:59.
-            VisorPagosProveedores.Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-            VisorPagosProveedores.Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
+            VisorPagosProveedores.Hora1.Value = Now.Date
+            VisorPagosProveedores.Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
             ' History runs from a fixed start date up to today.
-            VisorPagosProveedores.Fecha1.Value = "01/10/2014"
-            VisorPagosProveedores.Fecha2.Value = Now.ToString("dd/MM/yyyy")
+            VisorPagosProveedores.Fecha1.Value = New Date(2014, 10, 1)
+            VisorPagosProveedores.Fecha2.Value = Now.Date
             VisorPagosProveedores.Proveedores.Text = txtFields0.Text
             ' The viewer's search runs before ShowDialog, so the dialog opens already filtered to
             ' this supplier's code.
