@@ -916,10 +916,10 @@ Public Class DeudasProveedores
             If Not grdDataGrid.RowCount = 0 Then
 
                 ' The viewer opens on the last 12 months up to today, with a full-day time window.
-                VisorPagosProveedores.Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-                VisorPagosProveedores.Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
+                VisorPagosProveedores.Hora1.Value = Now.Date
+                VisorPagosProveedores.Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
                 VisorPagosProveedores.Fecha1.Value = DateAdd(DateInterval.Month, -12, Now)
-                VisorPagosProveedores.Fecha2.Value = Now.ToString("dd/MM/yyyy")
+                VisorPagosProveedores.Fecha2.Value = Now.Date
 
                 VisorPagosProveedores.Proveedores.Text = TCodigo.Text
                 ' Runs the viewer's search before Show, so it opens with results already loaded.
@@ -985,10 +985,10 @@ Public Class DeudasProveedores
             VisorPagosCompras.Show()
 
             VisorPagosCompras.Proveedores.Text = TCodigo.Text
-            VisorPagosCompras.Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-            VisorPagosCompras.Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
+            VisorPagosCompras.Hora1.Value = Now.Date
+            VisorPagosCompras.Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
             VisorPagosCompras.Fecha1.Value = DateAdd(DateInterval.Month, -12, Now)
-            VisorPagosCompras.Fecha2.Value = Now.ToString("dd/MM/yyyy")
+            VisorPagosCompras.Fecha2.Value = Now.Date
             VisorPagosCompras.TipoPago.Text = "Cuenta Corriente"
 
             VisorPagosCompras.Button1_Click(sender, e)
