@@ -94,9 +94,9 @@ Partial Public Class VisorDetallesVentas
             End With
             If Not (IsNothing(clientedbDataRow)) Then
                 With clientedbDataRow
-                    ' A DBNull in any of these columns makes its assignment throw. Outputs
-                    ' assigned before that point keep their new values, and the rest keep their
-                    ' old ones.
+                    ' A DBNull in any of these columns not read with ToString makes its assignment
+                    ' throw. Outputs assigned before that point keep their new values, and the rest
+                    ' keep their old ones.
                     Nombre = .Item("Nombre")
                     Domicilio = .Item("Domicilio")
                     Localidad = .Item("Localidad")
@@ -113,8 +113,8 @@ Partial Public Class VisorDetallesVentas
                     NroDocumento = .Item("NroDocumento")
                     CuentaCorriente = .Item("CuentaCorriente")
                     Mayorista = .Item("Mayorista")
-                    Email = .Item("Email")
-                    Observaciones = .Item("Observaciones")
+                    Email = .Item("Email").ToString
+                    Observaciones = .Item("Observaciones").ToString
                     Dim ivadbAdapter As New OleDbDataAdapter("Select * from IVAComprador order by codigo", InicioCarga.dbConnection)
                     Dim ivadbDataRow As DataRow
                     Dim ivadbDataSet As New DataSet()
@@ -207,8 +207,10 @@ Partial Public Class VisorDetallesVentas
     ''' <summary>
     ''' Returns the client's balance, or 0 when Saldo is DBNull. A missing client or an exception
     ''' also yields 0, because falling off the end of a Decimal function returns its default.
+    ''' With Relanzar the exception is thrown again instead, so a caller that stores a balance
+    ''' does not take a failed read for 0; the tickets keep printing with 0.
     ''' </summary>
-    Public Function SaldoCliente(ByVal CodCliente As Integer) As Decimal
+    Public Function SaldoCliente(ByVal CodCliente As Integer, Optional ByVal Relanzar As Boolean = False) As Decimal
         Try
             ClientesdbDatatable.Clear()
             ClientesdbAdapter.Fill(ClientesdbDatatable)
@@ -234,6 +236,7 @@ Partial Public Class VisorDetallesVentas
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            If Relanzar Then Throw
         End Try
     End Function
     ''' <summary>
