@@ -125,8 +125,8 @@ Partial Public Class VisorDetallesVentas
             Cmd.Parameters.Clear()
             ' OleDb binds parameters by position, not name. Keep the Add order matching the ?
             ' order: start date, end date, register.
-            Cmd.Parameters.Add("@Fecha1", OleDbType.Date).Value = Fecha1.Value.ToString("dd/MM/yyyy") & " " & Hora1.Value.ToString("HH:mm:ss")
-            Cmd.Parameters.Add("@Fecha2", OleDbType.Date).Value = Fecha2.Value.ToString("dd/MM/yyyy") & " " & Hora2.Value.ToString("HH:mm:ss")
+            Cmd.Parameters.Add("@Fecha1", OleDbType.Date).Value = New Date(Fecha1.Value.Year, Fecha1.Value.Month, Fecha1.Value.Day, Hora1.Value.Hour, Hora1.Value.Minute, Hora1.Value.Second)
+            Cmd.Parameters.Add("@Fecha2", OleDbType.Date).Value = New Date(Fecha2.Value.Year, Fecha2.Value.Month, Fecha2.Value.Day, Hora2.Value.Hour, Hora2.Value.Minute, Hora2.Value.Second)
             Cmd.Parameters.Add("@NroCaja", OleDbType.Integer).Value = Cajas.Text
 
             PagosdbDatatable.Clear()
@@ -416,8 +416,8 @@ Partial Public Class VisorDetallesVentas
                 cmdCliente.CommandText = "UPDATE Clientes SET Saldo= ? WHERE Codigo = ?"
                 cmdCliente.Parameters.Clear()
                 ' The current balance is read again on every attempt, so a retry uses the latest
-                ' stored value.
-                cmdCliente.Parameters.Add("@Saldo", OleDbType.Currency).Value = SaldoCliente(Cliente) - Pago
+                ' stored value. A failed read throws into the Catch, which offers a retry.
+                cmdCliente.Parameters.Add("@Saldo", OleDbType.Currency).Value = SaldoCliente(Cliente, True) - Pago
                 cmdCliente.Parameters.Add("@Codigo", OleDbType.Integer).Value = Cliente
 
                 cmdCliente.CommandType = CommandType.Text
