@@ -400,9 +400,11 @@ Erro:
     End Sub
     Private Sub grdDataGrid_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdDataGrid.CellClick
 
-        txtFields0.Text = grdDataGrid.CurrentRow.Cells(0).Value.ToString()
-        txtFields1.Text = grdDataGrid.CurrentRow.Cells(1).Value.ToString()
-        txtFields2.Text = grdDataGrid.CurrentRow.Cells(2).Value.ToString()
+        If grdDataGrid.RowCount > 0 Then
+            txtFields0.Text = grdDataGrid.CurrentRow.Cells(0).Value.ToString()
+            txtFields1.Text = grdDataGrid.CurrentRow.Cells(1).Value.ToString()
+            txtFields2.Text = grdDataGrid.CurrentRow.Cells(2).Value.ToString()
+        End If
 
         ' The row painted blue before is repainted white, then the current row is painted blue and
         ' remembered for Escape.
