@@ -92,12 +92,12 @@ Partial Public Class VisorDetallesVentas
         Venta.Text = ""
         Producto.Text = ""
         TabControl1.TabPages.Item(0).Show()
-        ' The string is turned back into a Date under the current culture, so this day-first
-        ' pattern assumes a day-first culture. Together, Hora1 and Hora2 span the whole day.
-        Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-        Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
-        Fecha1.Value = Now.ToString("dd/MM/yyyy")
-        Fecha2.Value = Now.ToString("dd/MM/yyyy")
+        ' The values are taken straight from today's date, so no text is parsed with the
+        ' current culture. Together, Hora1 and Hora2 span the whole day.
+        Hora1.Value = Now.Date
+        Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
+        Fecha1.Value = Now.Date
+        Fecha2.Value = Now.Date
         TabControl1.TabPages.Item(1).Show()
         Rubro.Text = ""
         Marca.Text = ""
@@ -224,9 +224,10 @@ Partial Public Class VisorDetallesVentas
         ' Hora2 is set one second after the sale's timestamp so that the time range includes it.
         ' For example, 10:15:30 gives a range of 10:15:30 to 10:15:31.
         Hora2.Value = DateAdd(DateInterval.Second, 1, (grdDataGridDetalles.CurrentRow.Cells("Fecha").Value()))
-        ' Both date ends use the sale's date, which narrows the filter to that single day.
+        ' The date ends take the same two moments, so a sale at 23:59:59 ends the range at
+        ' 00:00:00 of the next day.
         Fecha1.Value = grdDataGridDetalles.CurrentRow.Cells("Fecha").Value()
-        Fecha2.Value = grdDataGridDetalles.CurrentRow.Cells("Fecha").Value()
+        Fecha2.Value = DateAdd(DateInterval.Second, 1, (grdDataGridDetalles.CurrentRow.Cells("Fecha").Value()))
         Venta.Text = grdDataGridDetalles.CurrentRow.Cells("NroVenta").Value()
         Clientes.Text = Convert.ToString(grdDataGridDetalles.CurrentRow.Cells("CodCliente").Value())
         Cajas.Text = Convert.ToString(grdDataGridDetalles.CurrentRow.Cells("NroCaja").Value())
