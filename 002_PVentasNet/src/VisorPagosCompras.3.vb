@@ -9,11 +9,12 @@ Partial Public Class VisorPagosCompras
         If grdDataGrid.CurrentRow Is Nothing OrElse IsNothing(grdDataGrid.CurrentRow.Cells(0).Value) Then Exit Sub
         Compra.Text = grdDataGrid.CurrentRow.Cells("CodCompra").Value & ""
         Hora1.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
-        ' Both ends of the range are inclusive and both dates are the row's day, so the filter
-        ' narrows to one second, e.g. 10:15:30 to 10:15:31.
+        ' Both ends of the range are inclusive and the dates take the same two moments, so the
+        ' filter narrows to one second, e.g. 10:15:30 to 10:15:31, or 23:59:59 to 00:00:00 of the
+        ' next day.
         Hora2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value))
         Fecha1.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
-        Fecha2.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
+        Fecha2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value))
         Proveedores.Text = grdDataGrid.CurrentRow.Cells("CodProveedor").Value & ""
         Cajas.Text = grdDataGrid.CurrentRow.Cells("NroCaja").Value & ""
         Vendedores.Text = grdDataGrid.CurrentRow.Cells("CodVendedor").Value & ""
@@ -36,7 +37,7 @@ ErrorCargar:
         VisorDetallesCompras.Hora1.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
         VisorDetallesCompras.Hora2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value))
         VisorDetallesCompras.Fecha1.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
-        VisorDetallesCompras.Fecha2.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
+        VisorDetallesCompras.Fecha2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value))
 
         VisorDetallesCompras.Compra.Text = grdDataGrid.CurrentRow.Cells("CodCompra").Value & ""
         VisorDetallesCompras.Proveedor.Text = grdDataGrid.CurrentRow.Cells("CodProveedor").Value & ""
