@@ -33,11 +33,12 @@ Partial Public Class VisorPagosCompras
                         ' not the original selection.
                         Compra.Text = grdDataGrid.CurrentRow.Cells("CodCompra").Value
                         Hora1.Value = grdDataGrid.CurrentRow.Cells("Fecha").Value
-                        ' Hora2 is one second after Fecha. For example, 10:15:30 gives the window
-                        ' 10:15:30 to 10:15:31.
+                        ' Hora2 and Fecha2 are one second after Fecha. For example, 10:15:30 gives
+                        ' the window 10:15:30 to 10:15:31, and 23:59:59 ends it at 00:00:00 of the
+                        ' next day.
                         Hora2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value))
                         Fecha1.Value = grdDataGrid.CurrentRow.Cells("Fecha").Value
-                        Fecha2.Value = grdDataGrid.CurrentRow.Cells("Fecha").Value
+                        Fecha2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value))
                         Proveedores.Text = grdDataGrid.CurrentRow.Cells("CodProveedor").Value
                         Cajas.Text = grdDataGrid.CurrentRow.Cells("NroCaja").Value
                         Vendedores.Text = grdDataGrid.CurrentRow.Cells("CodVendedor").Value

@@ -216,6 +216,21 @@ Public Class CajaComprasTests
     End Sub
 
     <Fact>
+    Public Sub BorrarUnaCompraDelUltimoSegundoDelDia()
+        Arrancar()
+        Comprar()
+        ' The purchase recorded at 23:59:59 today: its one-second window ends on the next day.
+        Dim Fecha = Today.ToString("yyyy-MM-dd") & " 23:59:59"
+        Sql("UPDATE PagosProveedores SET Fecha=?", Fecha)
+        Sql("UPDATE HistoricoCompras SET Fecha=?", Fecha)
+        Dim Documentos = AbrirDocumentos()
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub() Documentos.Button8.PerformClick())
+        Assert.Equal("5.0|30.0|100", Sql("select group_concat(Stock, '|') || '|' || (select Saldo from Proveedores) from (select Stock from Articulos where CodBarras in ('1001','1002') order by CodBarras)"))
+        Assert.Equal(0L, Sql("select (select count(*) from HistoricoCompras) + (select count(*) from PagosProveedores)"))
+    End Sub
+
+    <Fact>
     Public Sub ReimprimirTicketFacturaYPuertoSerieYExportar()
         Arrancar()
         Sql("UPDATE ConfiguracionCaja SET NroCompra=41")
