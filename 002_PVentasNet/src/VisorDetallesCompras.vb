@@ -84,11 +84,12 @@ Public Class VisorDetallesCompras
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' Resets to today from 00:00:00 to 23:59:59 and clears every other filter before
-        ' reloading.
-        Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-        Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
-        Fecha1.Value = Now.ToString("dd/MM/yyyy")
-        Fecha2.Value = Now.ToString("dd/MM/yyyy")
+        ' reloading. The values are taken straight from today's date, so no text is parsed with
+        ' the current culture.
+        Hora1.Value = Now.Date
+        Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
+        Fecha1.Value = Now.Date
+        Fecha2.Value = Now.Date
         Vendedores.Text = ""
         Cajas.Text = ""
         Proveedor.Text = ""
@@ -111,9 +112,10 @@ Public Class VisorDetallesCompras
         ' one second past the row's time so the range still includes that exact timestamp.
         Hora1.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
         Hora2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value))
-        ' Both date pickers get the row's date, so the grid narrows to that single day and time.
+        ' The date pickers get the same two moments, so the grid narrows to that time; a row at
+        ' 23:59:59 ends the range at 00:00:00 of the next day.
         Fecha1.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
-        Fecha2.Value = CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value)
+        Fecha2.Value = DateAdd(DateInterval.Second, 1, CDate(grdDataGrid.CurrentRow.Cells("Fecha").Value))
         Compra.Text = CType(grdDataGrid.CurrentRow.Cells("NroCompra").Value, String)
         Proveedor.Text = CType(grdDataGrid.CurrentRow.Cells("CodProveedor").Value, String)
         Cajas.Text = CType(grdDataGrid.CurrentRow.Cells("NroCaja").Value, String)
