@@ -107,10 +107,10 @@ Public Class VisorPagosClientes
     ReadOnly HistoricodbDatatable As New DataTable
     '%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%
     Private Sub VisorPagosClientes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' The strings are turned back into dates with the current culture, so this needs a
-        ' day-first date format. Only the time part of Hora1 and Hora2 reaches the queries.
-        Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-        Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
+        ' The values are taken straight from today's date, so no text is parsed with the
+        ' current culture. Only the time part of Hora1 and Hora2 reaches the queries.
+        Hora1.Value = Now.Date
+        Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
         CargarGrilla()
         InicioCarga.CambiarCursor()
     End Sub
@@ -121,10 +121,10 @@ Public Class VisorPagosClientes
     ''' Resets the range to the whole current day and clears the client filter before reloading.
     ''' </summary>
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-        Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
-        Fecha1.Value = Now.ToString("dd/MM/yyyy")
-        Fecha2.Value = Now.ToString("dd/MM/yyyy")
+        Hora1.Value = Now.Date
+        Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
+        Fecha1.Value = Now.Date
+        Fecha2.Value = Now.Date
         Clientes.Text = ""
         CargarGrilla()
     End Sub
@@ -397,7 +397,9 @@ Public Class VisorPagosClientes
                             ' height plus 150 from the top.
                             Dim tamanioHoja As Integer = CInt(e.PageBounds.Height / 6)
                             e.Graphics.DrawImage(ImagenLogo, New Rectangle(40, tamanioHoja + 150, ancho - 75, altoPagina - tamanioHoja - 250), 0, 0, ancho2, alto2, GraphicsUnit.Pixel, attributes)
+                            attributes.Dispose()
                         End If
+                        ImagenLogo.Dispose()
                     End If
                 Else
                     If Not My.MySettings.Default.SeleccionLogo Then
@@ -406,6 +408,7 @@ Public Class VisorPagosClientes
                             ' The text is centred only roughly, by moving left half its length
                             ' times the font size in points.
                             e.Graphics.DrawString(My.MySettings.Default.Logo, My.MySettings.Default.FuenteLogo, brush, leftMargin - (My.MySettings.Default.Logo.Length / 2 * My.MySettings.Default.FuenteLogo.SizeInPoints), 80)
+                            brush.Dispose()
                         Else
                             e.Graphics.DrawString(NOMBREPrograma, PrintFont, fabrush, leftMargin - ((NOMBREPrograma.Length) / 2 * PrintFont.SizeInPoints), 100)
                             topMargin = CInt(topMargin + LineHeight)
@@ -591,15 +594,16 @@ Public Class VisorPagosClientes
                 e.Graphics.DrawString(Nota, PrintFont2, fabrush, 390 + cantcopiasImagen2, topMargin)
                 pVH = SaldoAnterior
                 ' TotalNeto is a form field, so the running balance carries over from one page to
-                ' the next. It is set back to 0 only after the last row has been printed.
+                ' the next. It is set back to 0 when a preview starts and after the last row has
+                ' been printed.
                 TotalNeto = SaldoFinal
                 linea = linea + 1
                 k = k + 1
                 topMargin = CInt((topMargin + LineHeight))
                 ' 75 units are kept clear above altoPagina for the footer bands drawn from
-                ' altoPagina - 70 down to altoPagina - 10. Reaching either that height or
-                ' CantLineas rows ends the page.
-                If topMargin >= altoPagina - 75 Or k >= CantLineas Then
+                ' altoPagina - 70 down to altoPagina - 10. While rows remain, reaching either that
+                ' height or CantLineas rows ends the page.
+                If (topMargin >= altoPagina - 75 Or k >= CantLineas) AndAlso linea < Totalizador Then
                     FlagMasDatos = True
                     k = 0
                     e.Graphics.DrawString("Sigue en Pagina " & nroPagina + 1 & "...", PrintFont, fabrush, ancho - 160, altoPagina - 47)
@@ -642,6 +646,10 @@ Public Class VisorPagosClientes
         Catch ex As Exception
             e.HasMorePages = False
             MsgBox(ex.Message)
+        Finally
+            ' The page's own fonts, brush and format go with the page, also past the Exit Sub above.
+            PrintFont.Dispose() : PrintFont1.Dispose() : PrintFont2.Dispose() : PrintFont3.Dispose()
+            PrintFont4.Dispose() : fabrush.Dispose() : MargenCabeceraInferior2.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -659,8 +667,9 @@ Public Class VisorPagosClientes
             dbAdapter.Fill(dbDatatable)
             dbcolumns(0) = dbDatatable.Columns("Codigo")
             dbDatatable.PrimaryKey = dbcolumns
-            ' An unknown client code leaves every ByRef argument unchanged. A null field throws
-            ' and is reported by the Catch, and fields read before it keep their new values.
+            ' An unknown client code leaves every ByRef argument unchanged. A null Email or
+            ' Observaciones reads as an empty string; any other null field throws and is reported
+            ' by the Catch, and fields read before it keep their new values.
             dbDataRow = dbDatatable.Rows.Find(Codigo)
             If Not dbDataRow Is Nothing Then
                 With dbDataRow
@@ -680,8 +689,8 @@ Public Class VisorPagosClientes
                     NroDocumento = .Item("NroDocumento")
                     CuentaCorriente = CBool(.Item("CuentaCorriente"))
                     Mayorista = CBool(.Item("Mayorista"))
-                    Email = .Item("Email")
-                    Observaciones = .Item("Observaciones")
+                    Email = .Item("Email").ToString()
+                    Observaciones = .Item("Observaciones").ToString()
                     '--------------------------------------------------------------------
                     Dim dbAdapter2 As New OleDb.OleDbDataAdapter("Select * from IVAComprador order by codigo", InicioCarga.dbConnection)
                     Dim dbDataRow2 As DataRow
@@ -737,10 +746,11 @@ Public Class VisorPagosClientes
     End Sub
     Public Sub Visualiza()
         Try
-            ' linea and nroPagina are reset before the preview, so it starts at the first row even
-            ' if an earlier run stopped partway.
+            ' linea, nroPagina and TotalNeto are reset before the preview, so it starts at the first
+            ' row and from a balance of 0 even if an earlier run stopped partway.
             linea = 0
             nroPagina = 1
+            TotalNeto = 0
             'Se especifica el nombre de la impresora
             ImprimirInformeCC.PrinterSettings.PrinterName = My.MySettings.Default.Impresora
             PrintPreviewDialog1.Document = ImprimirInformeCC
@@ -760,18 +770,22 @@ Public Class VisorPagosClientes
     ''' Narrows the range to run from the selected payment up to the present moment.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        On Error Resume Next
-        If Not IsNothing(grdDataGrid.CurrentRow.Cells(0).Value) Then
-            Hora1.Value = grdDataGrid.CurrentRow.Cells("FechaPago").Value
-            ' The range runs from the selected payment up to now. One extra second keeps a payment
-            ' made in the current second inside the inclusive upper bound. Fecha1 and Hora1 both
-            ' take the full FechaPago, since only the date of one and the time of the other are
-            ' used.
-            Hora2.Value = DateAdd(DateInterval.Second, 1, Now)
-            Fecha1.Value = grdDataGrid.CurrentRow.Cells("FechaPago").Value
-            Fecha2.Value = Now
-            CargarGrilla()
-        End If
+        Try
+            If grdDataGrid.CurrentRow IsNot Nothing AndAlso Not IsNothing(grdDataGrid.CurrentRow.Cells(0).Value) Then
+                Hora1.Value = grdDataGrid.CurrentRow.Cells("FechaPago").Value
+                ' The range runs from the selected payment up to now. One extra second keeps a payment
+                ' made in the current second inside the inclusive upper bound. Fecha1 and Hora1 both
+                ' take the full FechaPago, and Fecha2 and Hora2 the same moment, since only the date of
+                ' one and the time of the other are used.
+                Hora2.Value = DateAdd(DateInterval.Second, 1, Now)
+                Fecha1.Value = grdDataGrid.CurrentRow.Cells("FechaPago").Value
+                Fecha2.Value = DateAdd(DateInterval.Second, 1, Now)
+                CargarGrilla()
+            End If
+        Catch ex As Exception
+            InicioCarga.MOk()
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     ''' <summary>

@@ -1,3 +1,4 @@
+Imports System.Drawing.Printing
 Imports System.Reflection
 Imports PVentasNet
 Imports PVentasNet.My
@@ -207,6 +208,85 @@ Public Class MaestrosTests
         Pantalla.EnUi(Sub() f.Button1.PerformClick())
         Dim Texto = TextoExportado(Antes, "<th>NroCompra</th>")
         Assert.Matches("(?s)<td>5</td><td>C\.C\.</td><td>0</td><td>1000</td>.*<td>Pago</td><td>Efectivo</td><td>1000</td><td>0</td><td>-300[,.]5</td><td>699[,.]5</td>.*<td>6</td><td>C\.C\.</td><td>0</td><td>500</td>", Texto)
+    End Sub
+
+    ''' <summary>Customer 1, Perez, with all his data but no email and no notes, and the shop's data.</summary>
+    Private Shared Sub ClienteConSusDatos(Carpeta As String)
+        Ejecutar(Carpeta, "INSERT INTO Clientes (Codigo, Nombre, Domicilio, Localidad, Provincia, Telefono, CondicionIVA, NroIngBrutos, NroCUIT, LimiteDeCredito, Saldo, DatosDelTitular, TipoDocumento, NroDocumento, CuentaCorriente, Mayorista) " &
+                 "VALUES (1, 'Perez', 'San Martin 1', 'Rosario', 'Santa Fe', '4112233', 4, '11', '20-1', 0, 300, '', 'DNI', '1', 1, 0);" &
+                 "INSERT INTO ConfigComercio VALUES ('Almacen Sur', 'Mitre 1', 'Rosario', 'Santa Fe', '2000', '4400', 1, '30-1', '11', 'a@b.ar', '1', '24')")
+    End Sub
+
+    ''' <summary>Opens Perez's Ver Pagos from ABMs > Clientes, runs accion on it and closes it.</summary>
+    Private Shared Sub EnVerPagos(accion As Action(Of VisorPagosClientes))
+        Menu(Function(p) p.Clientes)
+        Dim f = Abierta(Of ABMClientes)()
+        Elegir("Perez")
+        Pantalla.EnUi(Sub() f.Command2.PerformClick())
+        Pantalla.Contestar(Of VisorPagosClientes)(Sub(v) v.BeginInvoke(Sub()
+                                                                            accion(v)
+                                                                            v.Close()
+                                                                        End Sub))
+        Pantalla.EnUi(Sub() f.Button1.PerformClick())
+    End Sub
+
+    ''' <summary>The statement's preview (Imprimir Informe), closed once drawn; returns the pages it drew.</summary>
+    Private Shared Function VistaPrevia(v As VisorPagosClientes) As Integer
+        Dim Paginas As Integer = 0, Dibujadas As Integer = -1
+        Dim Contar As PrintPageEventHandler = Sub(s, e) Paginas += 1
+        Dim Fin As PrintEventHandler = Sub(s, e) If Dibujadas < 0 Then Dibujadas = Paginas
+        Dim Limite = DateTime.Now.AddSeconds(20)
+        AddHandler v.ImprimirInformeCC.PrintPage, Contar
+        AddHandler v.ImprimirInformeCC.EndPrint, Fin
+        Pantalla.Contestar(Function(f)
+                               If TypeOf f IsNot PrintPreviewDialog OrElse (Dibujadas < 0 AndAlso DateTime.Now < Limite) Then Return False
+                               f.Close()
+                               Return True
+                           End Function)
+        v.Button3.PerformClick()
+        RemoveHandler v.ImprimirInformeCC.PrintPage, Contar
+        RemoveHandler v.ImprimirInformeCC.EndPrint, Fin
+        Return Dibujadas
+    End Function
+
+    <Fact>
+    Public Sub EstadoDeCuentaQueLlenaLaHojaEsDeUnaPagina()
+        Dim Carpeta = Pantalla.Arrancar()
+        MySettings.Default.Impresora = New PrinterSettings().PrinterName
+        ClienteConSusDatos(Carpeta)
+        ' 30 sales on account, as many rows as a sheet holds.
+        Ejecutar(Carpeta, "INSERT INTO Pagos (CodVenta, Fecha, CodTipoPago, Pago, Vuelto, CodCliente) VALUES " &
+                 String.Join(", ", Enumerable.Range(1, 30).Select(Function(n) "(" & n & ", '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 10:" & n.ToString("00") & ":00', 2, 10, 0, 1)")))
+        Dim Paginas As Integer = -1
+        EnVerPagos(Sub(v) Paginas = VistaPrevia(v))
+        Assert.Equal(1, Paginas)
+        Assert.DoesNotContain("Error en datos Clientes", Pantalla.Mensajes)
+    End Sub
+
+    <Fact>
+    Public Sub EstadoDeCuentaTrasUnaVistaPreviaInterrumpidaEmpiezaDeCero()
+        Dim Carpeta = Pantalla.Arrancar()
+        MySettings.Default.Impresora = New PrinterSettings().PrinterName
+        ClienteConSusDatos(Carpeta)
+        ' A sale on account of 300, one with no amount, where the statement stops, and one of 800 days later.
+        Ejecutar(Carpeta, "INSERT INTO Pagos (CodVenta, Fecha, CodTipoPago, Pago, Vuelto, CodCliente) VALUES " &
+                 "(7, '2019-05-13 10:00:00', 2, 300, 0, 1), (8, '2019-05-14 10:00:00', 2, NULL, 0, 1), (9, '2019-05-15 10:00:00', 2, 800, 0, 1)")
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        EnVerPagos(Sub(v)
+                       ' Mono's preview keeps a PrintControllerWithStatusDialog that it finds on the
+                       ' document: this one sends the preview's pages to the PDF printer too.
+                       v.ImprimirInformeCC.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController())
+                       VistaPrevia(v)
+                       ' Again from the day of the sale of 800.
+                       v.Fecha1.Value = New Date(2019, 5, 15)
+                       VistaPrevia(v)
+                       v.ImprimirInformeCC.PrintController = Nothing
+                   End Sub)
+        ' The sale of 800 alone: the balance starts from 0, not from the 300 of the first preview
+        ' (the preview prints its pages twice here, the second time after the balance was set back).
+        Dim Texto = TextoImpreso(Desde, "Fechas Incluidas:15/05/2019")
+        Assert.Matches("C\.C\. +\$ ?800,00 +\$ ?800,00", Texto)
+        Assert.DoesNotContain("1.100,00", Texto)
     End Sub
 
     <Fact>
