@@ -19,9 +19,10 @@ Public Class VisorMovimientos
     Private Sub VisorMovimientos_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
 
-            ' Only the time part of these values is used in the query.
-            Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-            Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
+            ' Only the time part of these values is used in the query. They are taken straight
+            ' from today's date, so no text is parsed with the current culture.
+            Hora1.Value = Now.Date
+            Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -94,10 +95,10 @@ Public Class VisorMovimientos
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
 
-        Hora1.Value = Now.ToString("dd/MM/yyyy 00:00:00")
-        Hora2.Value = Now.ToString("dd/MM/yyyy 23:59:59")
-        Fecha1.Value = Now.ToString("dd/MM/yyyy")
-        Fecha2.Value = Now.ToString("dd/MM/yyyy")
+        Hora1.Value = Now.Date
+        Hora2.Value = Now.Date.Add(New TimeSpan(23, 59, 59))
+        Fecha1.Value = Now.Date
+        Fecha2.Value = Now.Date
         Vendedores.Text = ""
         Cajas.Text = ""
         Movimientos.Text = ""
