@@ -644,8 +644,8 @@ Partial Public Class VisorDetallesVentas
                         e.Graphics.DrawString(Format(PunitSiva, "0.00"), JRPrintFont, MyBrush, lDivValue + 390, linea)
 
                         ' Document type 9 turns the quantity positive again after it has been
-                        ' printed. The net and VAT amounts of this row then enter the totals with
-                        ' the opposite sign.
+                        ' printed. The amount of this row then enters the totals with the
+                        ' opposite sign.
                         If InicioCarga.TipoDocImpreso = 9 Then Cant *= -1
 
                         PrecioTotalNeto = Cant * PunitSiva
@@ -659,15 +659,8 @@ Partial Public Class VisorDetallesVentas
 
                         e.Graphics.DrawString(Format(PrecioTotalNeto, "0.00"), JRPrintFont, MyBrush, lDivValue + 470, linea)
 
-                        'Imprmimos  la columna SUbtotal IVA
-                        PrecioTotalIva = Cant * (PrecioIva - PrecioIva / (1 + (PorcentajeIva / 100)))
-
-                        Select Case TipoOpera
-                            Case "+" : TotalIVA += PrecioTotalIva
-                            Case "-" : TotalIVA -= PrecioTotalIva
-                            Case "B" : TotalIVA -= PrecioTotalIva
-                            Case "C" : TotalIVA += PrecioTotalIva
-                        End Select
+                        ' PunitSiva is the price with its VAT here, so the row's VAT is already in
+                        ' TotalNeto and is not added to TotalIVA again.
                     End If
 
 

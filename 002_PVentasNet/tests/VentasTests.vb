@@ -377,4 +377,38 @@ Public Class VentasTests
         Assert.Equal("1:-100:1:1", Sql("select CodVenta || ':' || Pago || ':' || CodTipoPago || ':' || cast(CantArticulos as integer) from Pagos where CodTipoFactura=9"))
         Assert.Equal("-1:-100", Sql("select cast(Unidades as integer) || ':' || PrecioVenta from Historico where CodOperacion='-'"))
     End Sub
+
+    <Fact>
+    Public Sub LaNotaDeCreditoDeUnTicketImprimeLoDevuelto()
+        Arrancar()
+        Global.PVentasNet.My.MySettings.Default.ImpresoraTickets = New System.Drawing.Printing.PrinterSettings().PrinterName
+        ' On a landscape sheet the totals fall on the printed part of the page, clear of the red count.
+        Global.PVentasNet.My.MySettings.Default.Apaisada = True
+        Sql("UPDATE Articulos SET Descripcion='Soda Devuelta'")
+        Vender(Agua)
+        Pagar("100")
+        Menu(Function(p) p.PagosToolStripMenuItem)
+        Pantalla.Esperar(Function() Abierta(Of VisorPagosVentas)() IsNot Nothing)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of VisorPagosVentas)()
+                          f.BeginInvoke(Sub() f.Button10.PerformClick())
+                      End Sub)
+        Pantalla.Esperar(Function() Abierta(Of VisorDetallesVentas)() IsNot Nothing)
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of VisorDetallesVentas)()
+                          f.Comprobante.Checked = True
+                          f.grdDataGridDetalles.Rows(0).Cells("Selección").Value = True
+                          f.grdDataGridDetalles.Rows(0).Cells("Cantidad").Value = "1"
+                          f.BeginInvoke(Sub() f.Button8.PerformClick())
+                      End Sub)
+        Pantalla.Esperar(Function() Abierta(Of VisorDetallesVentas)() Is Nothing)
+        ' The ticket's price of 100 includes its IVA of 21: the note pays back the 100 it stores.
+        Dim Texto = TextoImpreso(Desde, "soda devuelta")
+        Assert.Equal(-100D, CDec(Sql("select Pago from Pagos where CodTipoFactura=9")))
+        Assert.Contains("Total Neto : $100,00", Texto)
+        Assert.Contains("Efectivo : $100,00", Texto)
+    End Sub
 End Class
