@@ -501,22 +501,22 @@ Partial Public Class VisorDetallesVentas
 
                         e.Graphics.DrawString(Format(PrecioSIVA, "0.00"), FuenteDatosVenta, Pincel, 390 + TotalLotes, YPosition)     ' Precio sin  IVA
                         PrecioSTotal = Cantidad * PrecioSIVA
+                        PIVAU = (PrecioU - PrecioU / (1 + (Piva / 100))) * Cantidad
 
                         Select Case TipoOp
 
                             Case "+"
-                                TotalNeto += PrecioSTotal
+                                TotalNeto += (PrecioSTotal - PIVAU)
                             Case "-"
-                                TotalNeto -= PrecioSTotal
+                                TotalNeto -= (PrecioSTotal - PIVAU)
                             Case "B"
-                                TotalNeto -= PrecioSTotal
+                                TotalNeto -= (PrecioSTotal - PIVAU)
                             Case "C"
-                                TotalNeto += PrecioSTotal
+                                TotalNeto += (PrecioSTotal - PIVAU)
                         End Select
 
                         e.Graphics.DrawString(Format(PrecioSTotal, "0.00"), FuenteDatosVenta, Pincel, 470 + TotalLotes, YPosition)    'Precio sub total sin IVA
 
-                        PIVAU = (PrecioU - PrecioU / (1 + (Piva / 100))) * Cantidad
                         Select Case TipoOp
 
                             Case "+"
