@@ -288,9 +288,9 @@ Partial Public Class PagoVentas
             End With
             ' An unknown client code leaves every ByRef output unchanged and shows no message.
             If Dr IsNot Nothing Then
-                ' Errors here are swallowed. Fields after the first DBNull or bad value keep the
-                ' caller's values, and the IVA lookup below then uses whatever CondicionIVA holds
-                ' at that point.
+                ' Errors here are swallowed. Fields after the first DBNull (not read with ToString)
+                ' or bad value keep the caller's values, and the IVA lookup below then uses
+                ' whatever CondicionIVA holds at that point.
                 Try
                     Nombre = Dr.Item("Nombre")
                     Domicilio = Dr.Item("Domicilio")
@@ -308,8 +308,8 @@ Partial Public Class PagoVentas
                     NroDocumento = Dr.Item("NroDocumento")
                     CuentaCorriente = Dr.Item("CuentaCorriente")
                     Mayorista = Dr.Item("Mayorista")
-                    Email = Dr.Item("Email")
-                    Observaciones = Dr.Item("Observaciones")
+                    Email = Dr.Item("Email").ToString
+                    Observaciones = Dr.Item("Observaciones").ToString
                 Catch ex As Exception
 
                 End Try
