@@ -1295,8 +1295,8 @@ Public Class ActualizarPrecios
                     Saldo = .Item("Saldo")
                     FechaSaldo = .Item("FechaSaldo").ToString
                     NombreContacto = .Item("NombreContacto")
-                    Email = .Item("Email")
-                    Observaciones = .Item("Observaciones")
+                    Email = .Item("Email").ToString
+                    Observaciones = .Item("Observaciones").ToString
                     Dim IVAdbAdapter As New OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
                     Dim IVAdbDataSet As New DataSet
                     Dim IVAdbDataTable As New DataTable
