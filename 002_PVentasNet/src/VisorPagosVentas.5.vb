@@ -352,9 +352,6 @@ Partial Public Class VisorPagosVentas
             e.Graphics.DrawString(Format(PrecioUnitario, "N" & CStr(D)).ToString, FontBody, Cepillo, 160, lQuedan)
             e.Graphics.DrawString(Format(PrecioVenta, "N" & CStr(D)).ToString, FontBody, Cepillo, 210, lQuedan)
 
-            ' subTotalGeneral is local, so it sums only the rows drawn in this PrintPage call; the
-            ' last page adds up every row again for the totals.
-            subTotalGeneral += PrecioVenta
             linea += 1
             lImpresas += 1 'sumo esta transaccion a las impresas
             lQuedan += CursorY
@@ -385,7 +382,7 @@ Partial Public Class VisorPagosVentas
             e.HasMorePages = False
             ' Resetting linea and copias here readies the fields for the next print job.
             linea = 0 : copias = 1
-            subTotalGeneral = 0
+            ' subTotalGeneral is local to this PrintPage call, so the last page adds up every row.
             For Each filaTotal As DataRow In HistoricodbDatatable.Rows
                 subTotalGeneral += filaTotal("PrecioVenta")
             Next
