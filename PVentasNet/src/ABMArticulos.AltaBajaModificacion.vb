@@ -205,7 +205,7 @@ Partial Friend Class ABMArticulos
     ''' Command1 rubro (5), Command3 marca (6), Command4 unidad (7), Command7 envase (8) and
     ''' Command5 proveedor (9).
     ''' </summary>
-    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuscarCodigo.Click
+    Private Sub BuscarCodigo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuscarCodigo.Click
         If BuscarCodigo.Enabled = False Then Return
         Sel = 1
         ItemSel.ShowDialog()
@@ -216,7 +216,7 @@ Partial Friend Class ABMArticulos
         End If
         Buscar.Focus()
     End Sub
-    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddRubro.Click
+    Private Sub AddRubro_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddRubro.Click
         If AddRubro.Enabled = False Then Return
         Sel = 5
         ItemSel.ShowDialog()
@@ -224,7 +224,7 @@ Partial Friend Class ABMArticulos
         If Salida = True Then CodigoRubro.Text = NroItem
         CodigoRubro.Focus()
     End Sub
-    Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddMarca.Click
+    Private Sub AddMarca_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddMarca.Click
         If AddMarca.Enabled = False Then Return
         Sel = 6
         ItemSel.ShowDialog()
@@ -232,7 +232,7 @@ Partial Friend Class ABMArticulos
         If Salida = True Then CodigoMarca.Text = NroItem
         CodigoMarca.Focus()
     End Sub
-    Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddUnidad.Click
+    Private Sub AddUnidad_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddUnidad.Click
         If AddUnidad.Enabled = False Then Return
         Sel = 7
         ItemSel.ShowDialog()
@@ -240,7 +240,7 @@ Partial Friend Class ABMArticulos
         If Salida = True Then CodigoUnidad.Text = NroItem
         CodigoUnidad.Focus()
     End Sub
-    Private Sub Command7_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddEnvase.Click
+    Private Sub AddEnvase_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddEnvase.Click
         If AddEnvase.Enabled = False Then Return
         Sel = 8
         ItemSel.ShowDialog()
@@ -248,7 +248,7 @@ Partial Friend Class ABMArticulos
         If Salida = True Then CodigoEnvase.Text = NroItem
         CodigoEnvase.Focus()
     End Sub
-    Private Sub Command5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddProveedor.Click
+    Private Sub AddProveedor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddProveedor.Click
         If AddProveedor.Enabled = False Then Return
         Sel = 9
         ItemSel.ShowDialog()

@@ -268,35 +268,35 @@ Partial Friend Class ABMArticulos
         End If
     End Sub
 
-    Private Sub TxtFields1_KeyDown(ByVal sender As System.Object, ByVal e As _
+    Private Sub CodigoBarras_KeyDown(ByVal sender As System.Object, ByVal e As _
        System.Windows.Forms.KeyEventArgs) Handles CodigoBarras.KeyDown
         Teclas(1, e.KeyCode)
     End Sub
 
-    Private Sub TxtFields1_TextChanged(ByVal sender As System.Object, ByVal e As _
+    Private Sub CodigoBarras_TextChanged(ByVal sender As System.Object, ByVal e As _
        System.EventArgs) Handles CodigoBarras.TextChanged
     End Sub
 
-    Private Sub TxtFields4_KeyDown(ByVal sender As System.Object, ByVal e As _
+    Private Sub TextoDescripcion_KeyDown(ByVal sender As System.Object, ByVal e As _
        System.Windows.Forms.KeyEventArgs) Handles TextoDescripcion.KeyDown
         Teclas(4, e.KeyCode)
     End Sub
 
-    Private Sub TxtFields4_TextChanged(ByVal sender As System.Object, ByVal e As _
+    Private Sub TextoDescripcion_TextChanged(ByVal sender As System.Object, ByVal e As _
        System.EventArgs) Handles TextoDescripcion.TextChanged
     End Sub
 
-    Private Sub TxtFields7_KeyDown(ByVal sender As System.Object, ByVal e As _
+    Private Sub CantidadStock_KeyDown(ByVal sender As System.Object, ByVal e As _
        System.Windows.Forms.KeyEventArgs) Handles CantidadStock.KeyDown
         Teclas(7, e.KeyCode)
     End Sub
 
-    Private Sub TxtFields7_TextChanged(ByVal sender As System.Object, ByVal e As _
+    Private Sub CantidadStock_TextChanged(ByVal sender As System.Object, ByVal e As _
        System.EventArgs) Handles CantidadStock.TextChanged
         Res = vali.ValidaDb(CantidadStock)
     End Sub
 
-    Private Sub TxtFields8_KeyDown(ByVal sender As System.Object, ByVal e As _
+    Private Sub Costo_KeyDown(ByVal sender As System.Object, ByVal e As _
        System.Windows.Forms.KeyEventArgs) Handles Costo.KeyDown
 
         Teclas(8, e.KeyCode)
@@ -347,7 +347,7 @@ Partial Friend Class ABMArticulos
 
     End Sub
 
-    Private Sub TxtFields8_TextChanged(ByVal sender As System.Object, ByVal e As _
+    Private Sub Costo_TextChanged(ByVal sender As System.Object, ByVal e As _
        System.EventArgs) Handles Costo.TextChanged
         ' This fires on every keystroke and also when CargaArticulos writes Costo. Prices are
         ' recomputed only in edit mode, so loading an article shows its stored prices instead of
@@ -391,12 +391,12 @@ Partial Friend Class ABMArticulos
         End If
     End Sub
 
-    Private Sub TxtFields9_KeyDown(ByVal sender As System.Object, ByVal e As _
+    Private Sub CantidadPorUnidad_KeyDown(ByVal sender As System.Object, ByVal e As _
        System.Windows.Forms.KeyEventArgs) Handles CantidadPorUnidad.KeyDown
         Teclas(9, e.KeyCode)
     End Sub
 
-    Private Sub TxtFields9_TextChanged(ByVal sender As System.Object, ByVal e As _
+    Private Sub CantidadPorUnidad_TextChanged(ByVal sender As System.Object, ByVal e As _
        System.EventArgs) Handles CantidadPorUnidad.TextChanged
     End Sub
 

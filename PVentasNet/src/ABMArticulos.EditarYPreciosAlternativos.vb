@@ -5,7 +5,7 @@ Partial Class ABMArticulos
     ''' VAT feeds every price, so a change here recomputes all three prices, each from its own
     ''' margin and the shared cost.
     ''' </summary>
-    Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PorcentajeIVA.TextChanged
+    Private Sub PorcentajeIVA_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PorcentajeIVA.TextChanged
         Res = vali.ValidaDbPos(PorcentajeIVA)
 
         ' Only one mode branch runs. If no VAT radio button is checked, no price is rewritten.
@@ -77,16 +77,16 @@ Partial Class ABMArticulos
         End If
     End Sub
 
-    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePickerFechaCaducidad.ValueChanged
+    Private Sub DateTimePickerFechaCaducidad_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePickerFechaCaducidad.ValueChanged
         ' The date is written with a fixed dd/MM/yyyy pattern, whatever the current culture.
         FechaCaducidad.Text = Format(DateTimePickerFechaCaducidad.Value, "dd/MM/yyyy")
     End Sub
 
-    Private Sub TextBox7_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FechaCaducidad.KeyDown
+    Private Sub FechaCaducidad_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FechaCaducidad.KeyDown
         Teclas(227, e.KeyCode)
     End Sub
 
-    Private Sub TextBox7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FechaCaducidad.TextChanged
+    Private Sub FechaCaducidad_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FechaCaducidad.TextChanged
         Res = vali.ValidaFe(FechaCaducidad)
     End Sub
 
@@ -94,29 +94,29 @@ Partial Class ABMArticulos
 
     End Sub
 
-    Private Sub TextBox6_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles StockNuevo.KeyDown
+    Private Sub StockNuevo_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles StockNuevo.KeyDown
 
         Teclas(226, e.KeyCode)
     End Sub
 
-    Private Sub TextBox6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StockNuevo.TextChanged
+    Private Sub StockNuevo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StockNuevo.TextChanged
 
     End Sub
 
-    Private Sub TextBox5_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FechaStock.KeyDown
+    Private Sub FechaStock_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FechaStock.KeyDown
 
         Teclas(325, e.KeyCode)
     End Sub
 
-    Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FechaStock.TextChanged
+    Private Sub FechaStock_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FechaStock.TextChanged
 
     End Sub
 
-    Private Sub TxtFields23_KeyDown1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Observaciones.KeyDown
+    Private Sub Observaciones_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Observaciones.KeyDown
         Teclas(323, e.KeyCode)
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditSeccion.Click
+    Private Sub EditSeccion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditSeccion.Click
         ' ShowDialog refuses a form that is already visible or is an MDI child, so both are
         ' cleared first.
         ABMSecciones.Visible = False
@@ -128,7 +128,7 @@ Partial Class ABMArticulos
         CodigoSeccion.Focus()
     End Sub
 
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditRubro.Click
+    Private Sub EditRubro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditRubro.Click
         ABMRubros.Visible = False
         QuitarMdiParent(ABMRubros)
         ABMRubros.ShowDialog()
@@ -136,7 +136,7 @@ Partial Class ABMArticulos
         CodigoRubro.Focus()
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditMarca.Click
+    Private Sub EditMarca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditMarca.Click
         ABMMarcas.Visible = False
         QuitarMdiParent(ABMMarcas)
         ABMMarcas.ShowDialog()
@@ -144,7 +144,7 @@ Partial Class ABMArticulos
         CodigoMarca.Focus()
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditUnidad.Click
+    Private Sub EditUnidad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditUnidad.Click
         ABMUnidades.Visible = False
         QuitarMdiParent(ABMUnidades)
         ABMUnidades.ShowDialog()
@@ -152,7 +152,7 @@ Partial Class ABMArticulos
         CodigoUnidad.Focus()
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditEnvase.Click
+    Private Sub EditEnvase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditEnvase.Click
         ABMEnvases.Visible = False
         QuitarMdiParent(ABMEnvases)
         ABMEnvases.ShowDialog()
@@ -160,7 +160,7 @@ Partial Class ABMArticulos
         CodigoEnvase.Focus()
     End Sub
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditProveedor.Click
+    Private Sub EditProveedor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditProveedor.Click
         ABMProveedores.Visible = False
         QuitarMdiParent(ABMProveedores)
         ABMProveedores.ShowDialog()
@@ -168,7 +168,7 @@ Partial Class ABMArticulos
         CodigoProveedor.Focus()
     End Sub
 
-    Private Sub LblLabels13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Util01.Click
+    Private Sub Util01_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Util01.Click
 
     End Sub
 
@@ -177,7 +177,7 @@ Partial Class ABMArticulos
         ImportarExcel.Show()
     End Sub
 
-    Private Sub PrecioFactura3_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrecioFactura3.TextChanged
+    Private Sub PrecioFactura3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrecioFactura3.TextChanged
         Res = vali.ValidaDbPesos(PrecioFactura3)
     End Sub
 

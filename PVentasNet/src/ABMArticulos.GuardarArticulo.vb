@@ -210,50 +210,50 @@ Partial Class ABMArticulos
     Sub Teclas(ByRef Index As Short, ByRef KeyCode As Short)
 
     If KeyCode = Keys.F8 And Index = 0 Then
-        Command2_Click(BuscarCodigo, New System.EventArgs())
+        BuscarCodigo_Click(BuscarCodigo, New System.EventArgs())
     End If
 
     If KeyCode = Keys.F8 And Index = 2 Then
-        Command1_Click(AddRubro, New System.EventArgs())
+        AddRubro_Click(AddRubro, New System.EventArgs())
     End If
     If KeyCode = Keys.F8 And Index = 3 Then
-        Command3_Click(AddMarca, New System.EventArgs())
+        AddMarca_Click(AddMarca, New System.EventArgs())
     End If
     If KeyCode = Keys.F8 And Index = 5 Then
-        Command4_Click(AddUnidad, New System.EventArgs())
+        AddUnidad_Click(AddUnidad, New System.EventArgs())
     End If
     If KeyCode = Keys.F8 And Index = 6 Then
-        Command7_Click(AddEnvase, New System.EventArgs())
+        AddEnvase_Click(AddEnvase, New System.EventArgs())
     End If
     If KeyCode = Keys.F8 And Index = 22 Then
-        Command5_Click(AddProveedor, New System.EventArgs())
+        AddProveedor_Click(AddProveedor, New System.EventArgs())
     End If
     If KeyCode = Keys.F8 And Index = 4 Then
-        Button1_Click(AddDescripcion, New System.EventArgs())
+        AddDescripcion_Click(AddDescripcion, New System.EventArgs())
     End If
     If KeyCode = Keys.F8 And Index = 223 Then
-        Button6_Click(AddSeccion, New System.EventArgs())
+        AddSeccion_Click(AddSeccion, New System.EventArgs())
     End If
 
 
     If KeyCode = Keys.F9 And Index = 223 Then
-        Button5_Click(EditSeccion, New System.EventArgs())
+        EditSeccion_Click(EditSeccion, New System.EventArgs())
     End If
 
     If KeyCode = Keys.F9 And Index = 2 Then
-        Button11_Click(EditRubro, New System.EventArgs())
+        EditRubro_Click(EditRubro, New System.EventArgs())
     End If
     If KeyCode = Keys.F9 And Index = 3 Then
-        Button10_Click(EditMarca, New System.EventArgs())
+        EditMarca_Click(EditMarca, New System.EventArgs())
     End If
     If KeyCode = Keys.F9 And Index = 5 Then
-        Button9_Click(EditUnidad, New System.EventArgs())
+        EditUnidad_Click(EditUnidad, New System.EventArgs())
     End If
     If KeyCode = Keys.F9 And Index = 6 Then
-        Button8_Click(EditEnvase, New System.EventArgs())
+        EditEnvase_Click(EditEnvase, New System.EventArgs())
     End If
     If KeyCode = Keys.F9 And Index = 22 Then
-        Button12_Click(EditProveedor, New System.EventArgs())
+        EditProveedor_Click(EditProveedor, New System.EventArgs())
     End If
 
     ' Esc clears the search, reloads the article list and moves focus to the barcode while
@@ -289,14 +289,14 @@ Partial Class ABMArticulos
 
     End Sub
 
-    Private Sub TxtFields0_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Buscar.KeyDown
+    Private Sub Buscar_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Buscar.KeyDown
         Dim Index As Short = 0
         Dim KeyCode As Short = e.KeyCode
         Teclas(Index, KeyCode)
 
     End Sub
 
-    Private Sub TxtFields0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Buscar.KeyPress
+    Private Sub Buscar_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Buscar.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         ' Enter in the search box loads the article for the typed code.
         If KeyAscii = 13 Then
@@ -304,11 +304,11 @@ Partial Class ABMArticulos
         End If
     End Sub
 
-    Private Sub TxtFields0_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Buscar.TextChanged
+    Private Sub Buscar_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Buscar.TextChanged
 
     End Sub
 
-    Private Sub ChkFields22_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArticuloAGranel.CheckedChanged
+    Private Sub ArticuloAGranel_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArticuloAGranel.CheckedChanged
         ' The check box caption mirrors its state as "Si" or "No".
         If ArticuloAGranel.Checked Then
             ArticuloAGranel.Text = "Si"
@@ -317,14 +317,14 @@ Partial Class ABMArticulos
         End If
     End Sub
 
-    Private Sub TxtFields14_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PorcentajeUtilidad.KeyDown
+    Private Sub PorcentajeUtilidad_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PorcentajeUtilidad.KeyDown
         ' Index 14 has no F8 or F9 entry in Teclas, so only the common keys act here.
         Dim Index As Short = 14
         Dim KeyCode As Short = e.KeyCode
         Teclas(Index, KeyCode)
     End Sub
 
-    Private Sub TxtFields14_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PorcentajeUtilidad.TextChanged
+    Private Sub PorcentajeUtilidad_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PorcentajeUtilidad.TextChanged
         Try
             Res = vali.ValidaDb(PorcentajeUtilidad)
             If SinIVA.Checked = True Then
@@ -361,13 +361,13 @@ Partial Class ABMArticulos
         End Try
     End Sub
 
-    Private Sub TxtFields2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodigoRubro.KeyDown
+    Private Sub CodigoRubro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodigoRubro.KeyDown
         Dim Index As Short = 2
         Dim KeyCode As Short = e.KeyCode
         Teclas(Index, KeyCode)
     End Sub
 
-    Private Sub TxtFields2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodigoRubro.TextChanged
+    Private Sub CodigoRubro_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodigoRubro.TextChanged
         ' The name label is cleared in both branches. For a non-empty code, CargaRubros then runs.
         Res = vali.ValidaEn(CodigoRubro)
         If CodigoRubro.Text = "" Then
@@ -378,13 +378,13 @@ Partial Class ABMArticulos
         End If
     End Sub
 
-    Private Sub TxtFields3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodigoMarca.KeyDown
+    Private Sub CodigoMarca_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodigoMarca.KeyDown
         Dim Index As Short = 3
         Dim KeyCode As Short = e.KeyCode
         Teclas(Index, KeyCode)
     End Sub
 
-    Private Sub TxtFields3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodigoMarca.TextChanged
+    Private Sub CodigoMarca_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodigoMarca.TextChanged
         Res = vali.ValidaEn(CodigoMarca)
         If CodigoMarca.Text = "" Then
             Label11.Text = ""
@@ -394,13 +394,13 @@ Partial Class ABMArticulos
         End If
     End Sub
 
-    Private Sub TxtFields5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodigoUnidad.KeyDown
+    Private Sub CodigoUnidad_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodigoUnidad.KeyDown
         Dim Index As Short = 5
         Dim KeyCode As Short = e.KeyCode
         Teclas(Index, KeyCode)
     End Sub
 
-    Private Sub TxtFields5_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodigoUnidad.TextChanged
+    Private Sub CodigoUnidad_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodigoUnidad.TextChanged
         Res = vali.ValidaEn(CodigoUnidad)
         If CodigoUnidad.Text = "" Then
             Label12.Text = ""
@@ -410,13 +410,13 @@ Partial Class ABMArticulos
         End If
     End Sub
 
-    Private Sub TxtFields6_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodigoEnvase.KeyDown
+    Private Sub CodigoEnvase_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodigoEnvase.KeyDown
         Dim Index As Short = 6
         Dim KeyCode As Short = e.KeyCode
         Teclas(Index, KeyCode)
     End Sub
 
-    Private Sub TxtFields6_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodigoEnvase.TextChanged
+    Private Sub CodigoEnvase_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodigoEnvase.TextChanged
         Res = vali.ValidaEn(CodigoEnvase)
         If CodigoEnvase.Text = "" Then
             Label13.Text = ""
@@ -426,13 +426,13 @@ Partial Class ABMArticulos
         End If
     End Sub
 
-    Private Sub TxtFields22_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodigoProveedor.KeyDown
+    Private Sub CodigoProveedor_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodigoProveedor.KeyDown
         Dim Index As Short = 22
         Dim KeyCode As Short = e.KeyCode
         Teclas(Index, KeyCode)
     End Sub
 
-    Private Sub TxtFields22_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodigoProveedor.TextChanged
+    Private Sub CodigoProveedor_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodigoProveedor.TextChanged
         Res = vali.ValidaEn(CodigoProveedor)
         If CodigoProveedor.Text = "" Then
             Label14.Text = ""

@@ -3,7 +3,7 @@ Imports System.IO
 Partial Friend Class ABMArticulos
     Inherits System.Windows.Forms.Form
 
-    Private Sub TxtFields15_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PrecioFactura.KeyDown
+    Private Sub PrecioFactura_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PrecioFactura.KeyDown
         Teclas(15, CShort(e.KeyCode))
         ' Only Enter (key code 13) recalculates, and only in edit mode with a nonzero cost, a price
         ' and, when VAT applies, an IVA entered. Teclas above still runs for every key.
@@ -66,12 +66,12 @@ Partial Friend Class ABMArticulos
 
     End Sub
 
-    Private Sub TxtFields15_TextChanged(sender As System.Object, e As System.EventArgs) Handles PrecioFactura.TextChanged
+    Private Sub PrecioFactura_TextChanged(sender As System.Object, e As System.EventArgs) Handles PrecioFactura.TextChanged
         ' Res keeps only the result of the latest validation, whichever field ran it.
         Res = vali.ValidaDbPesos(PrecioFactura)
     End Sub
 
-    Private Sub ChkFields22_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles ArticuloAGranel.KeyDown
+    Private Sub ArticuloAGranel_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles ArticuloAGranel.KeyDown
         Teclas(221, CShort(e.KeyCode))
 
     End Sub
@@ -84,13 +84,13 @@ Partial Friend Class ABMArticulos
     Private Sub TxtFields23_TextChanged(sender As System.Object, e As System.EventArgs)
     End Sub
 
-    Private Sub Command2_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles BuscarCodigo.KeyDown
+    Private Sub BuscarCodigo_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles BuscarCodigo.KeyDown
         Teclas(24, CShort(e.KeyCode))
 
     End Sub
 
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles AddDescripcion.Click
+    Private Sub AddDescripcion_Click(sender As System.Object, e As System.EventArgs) Handles AddDescripcion.Click
         If AddDescripcion.Enabled = False Then Return
         ' Sel is set before the shared selector opens. On return, Salida decides whether
         ' DescripcionItem is taken.
@@ -105,21 +105,21 @@ Partial Friend Class ABMArticulos
         TextoDescripcion.Focus()
     End Sub
 
-    Private Sub TextBox1_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles StockMinimo.KeyDown
+    Private Sub StockMinimo_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles StockMinimo.KeyDown
         Teclas(223, CShort(e.KeyCode))
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As System.Object, e As System.EventArgs) Handles StockMinimo.TextChanged
+    Private Sub StockMinimo_TextChanged(sender As System.Object, e As System.EventArgs) Handles StockMinimo.TextChanged
         Res = vali.ValidaDb(StockMinimo)
     End Sub
 
-    Private Sub TextBox2_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles StockPedido.KeyDown
+    Private Sub StockPedido_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles StockPedido.KeyDown
         Teclas(224, CShort(e.KeyCode))
 
     End Sub
 
-    Private Sub TextBox2_TextChanged(sender As System.Object, e As System.EventArgs) Handles StockPedido.TextChanged
+    Private Sub StockPedido_TextChanged(sender As System.Object, e As System.EventArgs) Handles StockPedido.TextChanged
         Res = vali.ValidaDb(StockPedido)
     End Sub
 
@@ -134,7 +134,7 @@ Partial Friend Class ABMArticulos
 
     End Sub
 
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles AgregarImagen.Click
+    Private Sub AgregarImagen_Click(sender As System.Object, e As System.EventArgs) Handles AgregarImagen.Click
         OpenFileDialog1.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyPictures
         OpenFileDialog1.Filter = "Archivos de Imagen (*.jpg,*.Bmp,*.Gif,*.Png,*,Ico)|*.jpg;*.Bmp;*.Gif;*.Png;*.Ico|" &
                                  "Todos los Archivos (*.*)|*.*"
@@ -155,7 +155,7 @@ Partial Friend Class ABMArticulos
         End If
     End Sub
 
-    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles BorrarImagen.Click
+    Private Sub BorrarImagen_Click(sender As System.Object, e As System.EventArgs) Handles BorrarImagen.Click
         ImagenPic.Image = Nothing
     End Sub
 
@@ -166,7 +166,7 @@ Partial Friend Class ABMArticulos
     Private Sub ImagenPic_Click(sender As Object, e As EventArgs) Handles ImagenPic.Click
     End Sub
 
-    Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles ImagenDeInternet.Click
+    Private Sub ImagenDeInternet_Click(sender As System.Object, e As System.EventArgs) Handles ImagenDeInternet.Click
 
         FrmBrowserArticulos.ShowDialog()
         ' Articles are loaded again once the browser dialog closes.
@@ -244,7 +244,7 @@ Partial Friend Class ABMArticulos
         ImagenPic.Image = My.Computer.Clipboard.GetImage()
     End Sub
 
-    Private Sub Button4_KeyDown(sender As Object, e As KeyEventArgs) Handles ImagenDeInternet.KeyDown
+    Private Sub ImagenDeInternet_KeyDown(sender As Object, e As KeyEventArgs) Handles ImagenDeInternet.KeyDown
         Dim fsender, modifiers As Short
         fsender = CShort(e.KeyCode)
         modifiers = CShort(e.KeyData \ &H10000)
@@ -252,7 +252,7 @@ Partial Friend Class ABMArticulos
         Teclas(0, fsender)
     End Sub
 
-    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles AddSeccion.Click
+    Private Sub AddSeccion_Click(sender As System.Object, e As System.EventArgs) Handles AddSeccion.Click
         If AddSeccion.Enabled = False Then Return
         Sel = 17
         ItemSel.ShowDialog()
@@ -266,12 +266,12 @@ Partial Friend Class ABMArticulos
         CodigoSeccion.Focus()
     End Sub
 
-    Private Sub TextBox3_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles CodigoSeccion.KeyDown
+    Private Sub CodigoSeccion_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles CodigoSeccion.KeyDown
         Teclas(223, CShort(e.KeyCode))
 
     End Sub
 
-    Private Sub TextBox3_TextChanged(sender As System.Object, e As System.EventArgs) Handles CodigoSeccion.TextChanged
+    Private Sub CodigoSeccion_TextChanged(sender As System.Object, e As System.EventArgs) Handles CodigoSeccion.TextChanged
         Res = vali.ValidaEn(CodigoSeccion)
         ' An empty code clears the label without querying the sections.
         If CodigoSeccion.Text = "" Then
@@ -325,7 +325,7 @@ Partial Friend Class ABMArticulos
     ''' prices below use the IVA text as it stood before this key. Every level keeps its own margin
     ''' but shares Costo and PorcentajeIVA.
     ''' </summary>
-    Private Sub TextBox4_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PorcentajeIVA.KeyDown
+    Private Sub PorcentajeIVA_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PorcentajeIVA.KeyDown
         Teclas(40, CShort(e.KeyCode))
 
         Res = vali.ValidaDbPos(PorcentajeIVA)
