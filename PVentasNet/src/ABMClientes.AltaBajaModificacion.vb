@@ -489,11 +489,11 @@ Partial Friend Class ABMClientes
         Close()
     End Sub
 
-    Private Sub txtFields101_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Buscar.TextChanged
+    Private Sub Buscar_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Buscar.TextChanged
         Res = vali.ValidaEn(Buscar)
     End Sub
 
-    Private Sub txtFields101_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Buscar.Enter
+    Private Sub Buscar_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Buscar.Enter
         With Buscar
             ' Selecting all text on entry lets the next typed search replace the previous one.
             .SelectionStart = 0
@@ -501,13 +501,13 @@ Partial Friend Class ABMClientes
         End With
     End Sub
 
-    Private Sub txtFields101_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Buscar.KeyDown
+    Private Sub Buscar_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Buscar.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Teclas(17, KeyCode)
     End Sub
 
-    Private Sub txtFields101_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Buscar.KeyPress
+    Private Sub Buscar_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Buscar.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         ' Enter reloads the list with the current search text.
         If KeyAscii = System.Windows.Forms.Keys.Enter Then

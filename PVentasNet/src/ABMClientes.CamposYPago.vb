@@ -164,11 +164,11 @@ Partial Class ABMClientes
         End If
     End Sub
 
-    Private Sub txtFields6_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles CondIVA.KeyDown
+    Private Sub CondIVA_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles CondIVA.KeyDown
         Teclas(6, e.KeyCode)
     End Sub
 
-    Private Sub txtFields6_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CondIVA.TextChanged
+    Private Sub CondIVA_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CondIVA.TextChanged
         ' Res is overwritten by each field's validation, so it only reflects the last field
         ' checked.
         Res = vali.ValidaEn(CondIVA)
@@ -182,129 +182,129 @@ Partial Class ABMClientes
         End If
     End Sub
 
-    Private Sub txtFields0_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TCodigo.KeyDown
+    Private Sub TCodigo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TCodigo.KeyDown
         Teclas(0, e.KeyCode)
     End Sub
 
-    Private Sub txtFields0_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TCodigo.TextChanged
+    Private Sub TCodigo_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TCodigo.TextChanged
         Res = vali.ValidaEn(TCodigo)
     End Sub
 
-    Private Sub txtFields1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Nombre.KeyDown
+    Private Sub Nombre_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Nombre.KeyDown
         Teclas(1, e.KeyCode)
     End Sub
 
-    Private Sub txtFields1_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Nombre.TextChanged
+    Private Sub Nombre_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Nombre.TextChanged
     End Sub
 
-    Private Sub txtFields2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Domicilio.KeyDown
+    Private Sub Domicilio_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Domicilio.KeyDown
         Teclas(2, e.KeyCode)
     End Sub
 
-    Private Sub txtFields2_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Domicilio.TextChanged
+    Private Sub Domicilio_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Domicilio.TextChanged
     End Sub
 
-    Private Sub txtFields3_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Localidad.KeyDown
+    Private Sub Localidad_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Localidad.KeyDown
         Teclas(3, e.KeyCode)
     End Sub
 
-    Private Sub txtFields3_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Localidad.TextChanged
+    Private Sub Localidad_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Localidad.TextChanged
     End Sub
 
-    Private Sub txtFields4_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Provincia.KeyDown
+    Private Sub Provincia_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Provincia.KeyDown
         Teclas(4, e.KeyCode)
     End Sub
 
-    Private Sub txtFields4_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Provincia.TextChanged
+    Private Sub Provincia_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Provincia.TextChanged
     End Sub
 
-    Private Sub txtFields5_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Telefono.KeyDown
+    Private Sub Telefono_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Telefono.KeyDown
         Teclas(5, e.KeyCode)
     End Sub
 
-    Private Sub txtFields5_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Telefono.TextChanged
+    Private Sub Telefono_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Telefono.TextChanged
     End Sub
 
-    Private Sub txtFields7_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles NroIngBrutos.KeyDown
+    Private Sub NroIngBrutos_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles NroIngBrutos.KeyDown
         Teclas(7, e.KeyCode)
     End Sub
 
-    Private Sub txtFields7_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NroIngBrutos.TextChanged
+    Private Sub NroIngBrutos_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NroIngBrutos.TextChanged
     End Sub
 
-    Private Sub txtFields8_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles NroCuit.KeyDown
+    Private Sub NroCuit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles NroCuit.KeyDown
         Teclas(8, e.KeyCode)
     End Sub
 
-    Private Sub txtFields8_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NroCuit.TextChanged
+    Private Sub NroCuit_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NroCuit.TextChanged
     End Sub
 
-    Private Sub txtFields9_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles LimiteCredito.KeyDown
+    Private Sub LimiteCredito_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles LimiteCredito.KeyDown
         Teclas(9, e.KeyCode)
     End Sub
 
-    Private Sub txtFields9_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles LimiteCredito.TextChanged
+    Private Sub LimiteCredito_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles LimiteCredito.TextChanged
         Res = vali.ValidaDbPesos(LimiteCredito)
     End Sub
 
-    Private Sub txtFields10_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Saldo.KeyDown
+    Private Sub Saldo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Saldo.KeyDown
         Teclas(10, e.KeyCode)
     End Sub
 
-    Private Sub txtFields10_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Saldo.TextChanged
+    Private Sub Saldo_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Saldo.TextChanged
         Res = vali.ValidaDbPesos(Saldo)
     End Sub
 
-    Private Sub txtFields11_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles DatosTitular.KeyDown
+    Private Sub DatosTitular_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles DatosTitular.KeyDown
         Teclas(11, e.KeyCode)
     End Sub
 
-    Private Sub txtFields11_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles DatosTitular.TextChanged
+    Private Sub DatosTitular_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles DatosTitular.TextChanged
     End Sub
 
-    Private Sub txtFields12_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TipoDocumento.KeyDown
+    Private Sub TipoDocumento_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TipoDocumento.KeyDown
         Teclas(12, e.KeyCode)
     End Sub
 
-    Private Sub txtFields12_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TipoDocumento.TextChanged
+    Private Sub TipoDocumento_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TipoDocumento.TextChanged
     End Sub
 
-    Private Sub txtFields13_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles NroDocumento.KeyDown
+    Private Sub NroDocumento_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles NroDocumento.KeyDown
         Teclas(13, e.KeyCode)
     End Sub
 
-    Private Sub txtFields13_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NroDocumento.TextChanged
+    Private Sub NroDocumento_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NroDocumento.TextChanged
     End Sub
 
-    Private Sub chkFields14_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CuentaCorriente.CheckedChanged
+    Private Sub CuentaCorriente_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CuentaCorriente.CheckedChanged
     End Sub
 
-    Private Sub chkFields14_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles CuentaCorriente.KeyDown
+    Private Sub CuentaCorriente_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles CuentaCorriente.KeyDown
         Teclas(14, e.KeyCode)
     End Sub
 
-    Private Sub chkFields15_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Mayorista.CheckedChanged
+    Private Sub Mayorista_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Mayorista.CheckedChanged
     End Sub
 
-    Private Sub chkFields15_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Mayorista.KeyDown
+    Private Sub Mayorista_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Mayorista.KeyDown
         Teclas(15, e.KeyCode)
     End Sub
 
-    Private Sub txtFields16_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Email.KeyDown
+    Private Sub Email_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Email.KeyDown
         Teclas(16, e.KeyCode)
     End Sub
 
-    Private Sub txtFields16_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Email.TextChanged
+    Private Sub Email_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Email.TextChanged
     End Sub
 
-    Private Sub txtFields17_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Observaciones.KeyDown
+    Private Sub Observaciones_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Observaciones.KeyDown
         ' Observaciones does not go through Teclas; Return moves straight to the save button.
         If e.KeyCode = Keys.Return Then
             cmdUpdate.Focus()
         End If
     End Sub
 
-    Private Sub txtFields17_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Observaciones.TextChanged
+    Private Sub Observaciones_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Observaciones.TextChanged
     End Sub
 
     Private Sub ABMClientes_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
@@ -340,13 +340,13 @@ Partial Class ABMClientes
         End If
     End Sub
 
-    Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Pago.KeyDown
+    Private Sub Pago_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Pago.KeyDown
         If e.KeyCode = Keys.Return Then
             cmdUpdate.Focus()
         End If
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Pago.TextChanged
+    Private Sub Pago_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Pago.TextChanged
         ' The payment amount uses ValidaDb, while the limit and balance fields use ValidaDbPesos.
         Res = vali.ValidaDb(Pago)
     End Sub
