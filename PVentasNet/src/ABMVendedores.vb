@@ -47,14 +47,14 @@ Friend Class ABMVendedores
 
     End Sub
 
-    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Busqueda.Click
+    Private Sub Busqueda_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Busqueda.Click
         If Busqueda.Enabled = False Then Exit Sub
         Sel = 2
         ItemSel.ShowDialog()
         ItemSel.Dispose()
         If Salida Then
             Buscar.Text = NroItem
-            TxtFields101_KeyPress(Buscar, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
+            Buscar_KeyPress(Buscar, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
         End If
         Buscar.Focus()
     End Sub
@@ -80,7 +80,7 @@ Friend Class ABMVendedores
 
         On Error GoTo Handler
         Buscar.Text = ""
-        TxtFields101_KeyPress(Buscar, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
+        Buscar_KeyPress(Buscar, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
 
         Dim n As Integer
         If VendedoresdbDatatable.Rows.Count = 0 Then
@@ -139,7 +139,7 @@ Handler:
         cmd.ExecuteNonQuery()
         dbConnection.Close()
         'CARGAMOS DE NUEVO LOS DATOS
-        TxtFields101_KeyPress(Buscar, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
+        Buscar_KeyPress(Buscar, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
         Exit Sub
 
 Handler:
@@ -175,7 +175,7 @@ Handler:
         Busqueda.Enabled = True
         Buscar.ReadOnly = False
         Buscar.Text = Codigo.Text
-        TxtFields101_KeyPress(Buscar, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
+        Buscar_KeyPress(Buscar, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
         Buscar.Focus()
         Exit Sub
 
@@ -264,7 +264,7 @@ Handler:
         Busqueda.Enabled = True
         Buscar.ReadOnly = False
         Buscar.Text = Codigo.Text
-        TxtFields101_KeyPress(Buscar, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
+        Buscar_KeyPress(Buscar, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
         Buscar.Focus()
 
         Exit Sub
@@ -280,21 +280,21 @@ Handler:
         Me.Close()
     End Sub
 
-    Private Sub TxtFields101_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Buscar.TextChanged
+    Private Sub Buscar_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Buscar.TextChanged
         Res = vali.ValidaEn(Buscar)
     End Sub
 
-    Private Sub TxtFields1_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Buscar.Enter
+    Private Sub Buscar_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Buscar.Enter
         Buscar.SelectAll()
     End Sub
 
-    Private Sub TxtFields101_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Buscar.KeyDown
+    Private Sub Buscar_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Buscar.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Teclas(28, KeyCode)
     End Sub
 
-    Private Sub TxtFields101_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Buscar.KeyPress
+    Private Sub Buscar_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Buscar.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         If KeyAscii = 13 Then
             CargarVendedor()
@@ -303,7 +303,7 @@ Handler:
 
     Sub Teclas(ByRef Index As Short, ByRef KeyCode As Short)
         If KeyCode = 119 And Index = 28 Then
-            Call Command2_Click(Busqueda, New System.EventArgs())
+            Call Busqueda_Click(Busqueda, New System.EventArgs())
         End If
 
         If KeyCode = 123 Then
@@ -316,7 +316,7 @@ Handler:
 
         If (KeyCode = 27) Then
             Buscar.Text = ""
-            TxtFields101_KeyPress(Buscar, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
+            Buscar_KeyPress(Buscar, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
             Buscar.Focus()
         End If
 
@@ -416,7 +416,7 @@ Handler:
     End Sub
 
 
-    Private Sub txtFields0_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Codigo.KeyDown
+    Private Sub Codigo_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Codigo.KeyDown
         Dim KeyCode As Short = e.KeyCode
 
         Call Teclas(0, KeyCode)
@@ -424,84 +424,84 @@ Handler:
     End Sub
 
 
-    Private Sub txtFields0_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Codigo.TextChanged
+    Private Sub Codigo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Codigo.TextChanged
         Res = vali.ValidaEn(Codigo)
     End Sub
 
 
-    Private Sub txtFields10_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Nombre.KeyDown
+    Private Sub Nombre_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Nombre.KeyDown
         Dim KeyCode As Short = e.KeyCode
 
         Call Teclas(1, KeyCode)
     End Sub
 
 
-    Private Sub txtFields10_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Nombre.TextChanged
+    Private Sub Nombre_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Nombre.TextChanged
 
     End Sub
 
 
-    Private Sub txtFields2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Apellido.KeyDown
+    Private Sub Apellido_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Apellido.KeyDown
         Dim KeyCode As Short = e.KeyCode
 
         Call Teclas(2, KeyCode)
     End Sub
 
 
-    Private Sub txtFields2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Apellido.TextChanged
+    Private Sub Apellido_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Apellido.TextChanged
 
     End Sub
 
 
-    Private Sub txtFields3_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Direccion.KeyDown
+    Private Sub Direccion_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Direccion.KeyDown
         Dim KeyCode As Short = e.KeyCode
 
         Call Teclas(3, KeyCode)
     End Sub
 
 
-    Private Sub txtFields3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Direccion.TextChanged
+    Private Sub Direccion_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Direccion.TextChanged
 
     End Sub
 
 
-    Private Sub txtFields4_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Telefono.KeyDown
+    Private Sub Telefono_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Telefono.KeyDown
         Dim KeyCode As Short = e.KeyCode
 
         Call Teclas(4, KeyCode)
     End Sub
 
 
-    Private Sub txtFields4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Telefono.TextChanged
+    Private Sub Telefono_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Telefono.TextChanged
 
     End Sub
 
 
-    Private Sub txtFields5_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Turno.KeyDown
+    Private Sub Turno_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Turno.KeyDown
         Dim KeyCode As Short = e.KeyCode
 
         Call Teclas(5, KeyCode)
     End Sub
 
 
-    Private Sub txtFields5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Turno.TextChanged
+    Private Sub Turno_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Turno.TextChanged
 
     End Sub
 
 
-    Private Sub txtFields6_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TipoDoc.KeyDown
+    Private Sub TipoDoc_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TipoDoc.KeyDown
         Dim KeyCode As Short = e.KeyCode
 
         Call Teclas(6, KeyCode)
     End Sub
 
 
-    Private Sub txtFields6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipoDoc.TextChanged
+    Private Sub TipoDoc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipoDoc.TextChanged
 
     End Sub
 
 
-    Private Sub txtFields7_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles NroDoc.KeyDown
+    Private Sub NroDoc_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles NroDoc.KeyDown
         Dim KeyCode As Short = e.KeyCode
 
         Call Teclas(7, KeyCode)
@@ -522,7 +522,7 @@ Handler:
     End Sub
 
 
-    Private Sub txtFields9_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Observaciones.KeyDown
+    Private Sub Observaciones_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Observaciones.KeyDown
         Dim KeyCode As Short = e.KeyCode
 
         Call Teclas(10, KeyCode)
