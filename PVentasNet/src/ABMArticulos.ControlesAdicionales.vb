@@ -53,7 +53,6 @@ Partial Friend Class ABMArticulos
         ' KeyCode holds the key without its modifier bits, so Ctrl+A and A give the same value
         ' here. With Option Strict Off, the Keys value is narrowed to Short without a cast.
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         ' Only the bare key code is handed on, so a call here cannot tell a plain key from the
         ' same key held with Shift, Ctrl or Alt.
         Teclas(0, KeyCode)

@@ -220,9 +220,6 @@ Partial Friend Class ABMArticulos
         ' MouseButtons.Left is &H100000, so the left button gives 1 and the right button gives 2.
         ' Only a left press opens the zoom.
         Dim mButton As Short = CShort(e.Button \ &H100000)
-        Dim modifiers As Short = CShort(Control.ModifierKeys \ &H10000)
-        Dim x As Single = e.X
-        Dim y As Single = e.Y
         If mButton = 1 Then
             Zoom.Image1.Image = ImagenPic.Image
             Zoom.ShowDialog()
@@ -245,9 +242,8 @@ Partial Friend Class ABMArticulos
     End Sub
 
     Private Sub ImagenDeInternet_KeyDown(sender As Object, e As KeyEventArgs) Handles ImagenDeInternet.KeyDown
-        Dim fsender, modifiers As Short
+        Dim fsender As Short
         fsender = CShort(e.KeyCode)
-        modifiers = CShort(e.KeyData \ &H10000)
 
         Teclas(0, fsender)
     End Sub

@@ -503,7 +503,6 @@ Partial Friend Class ABMClientes
 
     Private Sub Buscar_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Buscar.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Teclas(17, KeyCode)
     End Sub
 

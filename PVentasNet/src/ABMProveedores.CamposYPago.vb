@@ -137,7 +137,6 @@ Partial Friend Class ABMProveedores
     End Sub
     Private Sub txtFields101_KeyDown(ByVal eventSender As Object, ByVal eventArgs As KeyEventArgs) Handles txtFields101.KeyDown
         Dim KeyCode As Short = CShort(eventArgs.KeyCode)
-        Dim Shift As Short = CShort(eventArgs.KeyData \ &H10000)
 
         Teclas(17, KeyCode)
     End Sub

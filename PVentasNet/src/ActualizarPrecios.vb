@@ -12,7 +12,6 @@ Public Class ActualizarPrecios
     ''' </summary>
     Private Sub ActualizarPrecios_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = (e.KeyCode And &HFFFF)
-        Dim Shift As Short = e.KeyData \ &H10000
         ' On Error Resume Next lets Rows(0) on an empty grid fail without a message.
         On Error Resume Next
         If KeyCode = Keys.F12 Then
@@ -300,7 +299,6 @@ Public Class ActualizarPrecios
 
     Private Sub Text1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Text1.KeyDown
         Dim KeyCode As Short = (e.KeyCode And &HFFFF)
-        Dim Shift As Short = e.KeyData \ &H10000
 
         If KeyCode = Keys.F12 Then
             Me.Close()
