@@ -408,7 +408,6 @@ Partial Friend Class ABMClientes
     ''' Prints a receipt according to the Impresora setting and the document chosen in ComboDoc.
     ''' </summary>
     Sub Imprimir()
-        Dim FechaHoy As Date = Now
         Try
             ' Set to 0 first because any failure in the mapping below is swallowed, leaving
             ' TipoDocImpreso at 0.

@@ -481,7 +481,6 @@ Partial Class ABMClientes
         ' prompt to fill in the store data. A null column becomes empty text.
         Dim PVentasdbAdapter As OleDbDataAdapter = New OleDbDataAdapter("Select * from ConfigComercio order by RazonSocial", dbConnection)
         Dim PVentasdbRow() As DataRow
-        Dim PVentasDB As DataSet = New DataSet
         Dim PVentasdbDatatable As DataTable = New DataTable
         Try
             'Localizar Codigo deseado, tablas 
@@ -504,7 +503,6 @@ Partial Class ABMClientes
                 DigitosInicioCodLocal = PVentasdbRow(0).Item("DigitosInicioCodLocal").ToString
                 'Localizar Codigo deseado, tablas IVAVendedor
                 Dim IVAVendedordbAdapter As OleDbDataAdapter = New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
-                Dim IVAVendedorDB As DataSet = New DataSet
                 Dim IVAVendedordbDatatable As DataTable = New DataTable
                 IVAVendedordbDatatable.Clear()
                 IVAVendedordbAdapter.Fill(IVAVendedordbDatatable)
@@ -563,7 +561,6 @@ Partial Class ABMClientes
 
         Dim PVentasdbAdapter As OleDbDataAdapter = New OleDbDataAdapter("Select * from Clientes order by codigo", dbConnection)
         Dim PVentasdbRow As DataRow
-        Dim PVentasDB As DataSet = New DataSet
         Dim PVentasdbDatatable As DataTable = New DataTable
 
 
@@ -606,7 +603,6 @@ Partial Class ABMClientes
 
                     'Localizar Codigo deseado, tablas IVAComprador
                     Dim IVACompradordbAdapter As OleDbDataAdapter = New OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
-                    Dim IVACompradorDB As DataSet = New DataSet
                     Dim IVACompradordbDatatable As DataTable = New DataTable
                     IVACompradordbDatatable.Clear()
                     IVACompradordbAdapter.Fill(IVACompradordbDatatable)

@@ -16,7 +16,6 @@ Partial Friend Class ABMClientes
             Dim lalo As Single
             Dim x As Single
             Dim Mystr As String
-            Dim Mycenteralign As New StringFormat()
             Dim altoFont As Single
             Dim MaxNroLinea As Int32
             Dim NroLinea As Int32
@@ -278,9 +277,7 @@ Partial Friend Class ABMClientes
                 Dim Art As String = TCodigo.Text.ToString
                 Dim Detalle As String = "Pago de Cuenta Corriente: "
                 Dim SubTotalCIVA As Decimal = 0
-                Dim IVAAplic As Decimal = 0
                 Dim IVa As Decimal = 0
-                Dim Operacion As Integer = 0
                 Dim Signo As Char = ""
                 y = 315
                 ' NroLinea is 1, so this prints the single payment line when linea is 0. It prints

@@ -14,7 +14,6 @@ Partial Friend Class ABMProveedores
         Dim sSQL As String = "Select * from Proveedores order by codigo"
         Dim dbProvedoresAdapter As New OleDbDataAdapter(sSQL, InicioCarga.dbConnection)
         Dim dbProvDataRow As DataRow
-        Dim dbProvDataSet As New DataSet
         Dim dbProvDatatable As New DataTable
 
         Try
@@ -50,7 +49,6 @@ Partial Friend Class ABMProveedores
                 'En base a la condicion del proveedor buscamos la descripcion del tipo de IVA
                 Dim dbCompIVAAdapter As New OleDbDataAdapter("Select * from IVAComprador order by codigo", InicioCarga.dbConnection)
                 Dim dbCompIVADataRow As DataRow
-                Dim dbCompIVADataSet As New DataSet
                 Dim dbCompIVADatatable As New DataTable
                 dbCompIVADatatable.Clear()
                 dbCompIVAAdapter.Fill(dbCompIVADatatable)
@@ -86,7 +84,6 @@ Partial Friend Class ABMProveedores
         Dim sSQL As String = "Select * from ConfigComercio order by RazonSocial"
         Dim dbConfiguracion As New OleDbDataAdapter(sSQL, InicioCarga.dbConnection)
         Dim ConfigurdbDataRow As DataRow
-        Dim ConfigurdbDataSet As New DataSet
         Dim ConfigurdbDatatable As New DataTable
 
         Try
@@ -118,7 +115,6 @@ Partial Friend Class ABMProveedores
                 'En base a la condicion del comercio buscamos la descripcion del tipo de IVA
                 Dim dbCompIVAAdapter As New OleDbDataAdapter("Select * from IVAComprador order by Codigo", InicioCarga.dbConnection)
                 Dim dbCompIVADataRow As DataRow
-                Dim dbCompIVADataSet As New DataSet
                 Dim dbCompIVADatatable As New DataTable
                 dbCompIVADatatable.Clear()
                 dbCompIVAAdapter.Fill(dbCompIVADatatable)

@@ -15,7 +15,6 @@ Partial Friend Class ABMProveedores
     ''' printer 0 or any other value prints nothing.
     ''' </summary>
     Sub Imprimir()
-        Dim T As DateTime = Now
         Try
             ' If reading ComboDoc fails, the empty Catch leaves the type at 0, so the Ticket X
             ' branch is taken.

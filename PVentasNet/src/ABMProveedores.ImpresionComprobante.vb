@@ -29,7 +29,6 @@ Partial Class ABMProveedores
             MYG = .Top
             MXG = .Left
 
-            Dim Texto As String = ""
             Dim MYT As Integer
             MYT = .Top
 
@@ -99,8 +98,6 @@ Partial Class ABMProveedores
 
             alto = gran.GetHeight(e.Graphics)
             alto1 = drg.GetHeight(e.Graphics)
-
-            Dim formato As New StringFormat
 
             Altofont = drg.GetHeight(e.Graphics)
             Altofont1 = pb.GetHeight(e.Graphics)
@@ -403,9 +400,7 @@ Partial Class ABMProveedores
 
                 Dim Grav As String = "Pago de Cuenta Corriente: "
                 Dim PrecioVenta As Decimal = 0.0
-                Dim TotalLineaCI As Decimal = 0.0
                 Dim IVA As Decimal = 0.0
-                Dim TipoPagaRes As Integer = 0
                 Dim DeboCred As Char = ""
                 ' The body starts at 315, just below the column title band that ends at 310.
                 MYT = 315

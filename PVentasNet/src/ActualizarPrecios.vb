@@ -863,7 +863,6 @@ Public Class ActualizarPrecios
     ''' </summary>
     Sub BuscarConfiguracionComercio(ByRef Razonsocial As String, ByRef Direccion As String, ByRef Localidad As String, ByRef Provincia As String, ByRef CodPostal As String, ByRef Telefono As String, ByRef CondIVA As String, ByRef NroDeCUIT As String, ByRef NroIngresosBrutos As String, ByRef Email As String, ByRef Sucursal As String, ByRef DigitosInicioCodLocal As String, ByRef Descripcion As String, ByRef CodImp As String)
         Dim dbAdapter As New OleDbDataAdapter("Select * from ConfigComercio order by RazonSocial", dbConnection)
-        Dim dbDataSet As New DataSet
         Dim dbDataTable As New DataTable
         Dim dbDataRow() As DataRow
         Try
@@ -888,7 +887,6 @@ Public Class ActualizarPrecios
                 DigitosInicioCodLocal = dbDataRow(0).Item("DigitosInicioCodLocal").ToString
 
                 Dim dbAdapter2 As New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
-                Dim dbDataSet2 As New DataSet
                 Dim dbDataTable2 As New DataTable
                 Dim dbDataRow2 As DataRow
                 dbDataTable2.Clear()
@@ -985,12 +983,10 @@ Public Class ActualizarPrecios
 
         'Definiendo Tipos de letras
         Dim Formatocadena As New SolidBrush(Color.Black)
-        Dim tNegrita As New Font("arial", 7, FontStyle.Regular)
         Dim tNegrita8 As New Font("arial", TamañoFuente, FontStyle.Regular)
         Dim tNegrita12 As New Font("arial", 9, FontStyle.Bold)
         Dim tNegrita14 As New Font("arial", 10, FontStyle.Regular)
         Dim tNegrita20 As New Font("arial", 20, FontStyle.Bold)
-        Dim formato As New StringFormat
         Dim altonj As Single = tNegrita8.GetHeight(e.Graphics)
         Dim altonjCap As Single = tNegrita12.GetHeight(e.Graphics)
         Dim Descrip As Integer = My.Settings.MC
@@ -1269,7 +1265,6 @@ Public Class ActualizarPrecios
     ''' </summary>
     Sub BuscarProveedor(ByVal Codigo As Integer, ByRef Nombre As String, ByRef Domicilio As String, ByRef Localidad As String, ByRef Provincia As String, ByRef Telefono As String, ByRef CondicionIVA As String, ByRef NroCUIT As String, ByRef Email As String, ByRef Saldo As String, ByRef FechaSaldo As String, ByRef NombreContacto As String, ByRef Observaciones As String, ByRef Descripcion As String, ByRef CodImp As String)
         Dim dbAdapter2 As New OleDbDataAdapter("Select * from Proveedores order by codigo", dbConnection)
-        Dim dbDataSet2 As New DataSet
         Dim dbDataTable2 As New DataTable
         Dim dbDataRow2 As DataRow
         Try
@@ -1296,7 +1291,6 @@ Public Class ActualizarPrecios
                     Email = .Item("Email").ToString
                     Observaciones = .Item("Observaciones").ToString
                     Dim IVAdbAdapter As New OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
-                    Dim IVAdbDataSet As New DataSet
                     Dim IVAdbDataTable As New DataTable
                     Dim IVAdbDataRow As DataRow
                     IVAdbDataTable.Clear()
