@@ -13,8 +13,6 @@ Partial Friend Class ABMClientes
         Else
             Dim lineheight, Encabezado_alto, lastPixel, maxLine, y As Integer
             Dim Mywidth As Integer
-            Dim lalo As Single
-            Dim x As Single
             Dim Mystr As String
             Dim altoFont As Single
             Dim MaxNroLinea As Int32
@@ -23,8 +21,6 @@ Partial Friend Class ABMClientes
             Dim TamanoEncabezado As Int32
             Dim TamañoLetra As Integer
             TamañoLetra = My.Settings.TamañoFuente.SizeInPoints
-            lalo = e.MarginBounds.Top
-            x = e.MarginBounds.Left
             Mystr = ""
             y = e.MarginBounds.Top
             lineheight = 0

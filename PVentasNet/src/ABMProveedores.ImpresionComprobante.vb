@@ -23,12 +23,6 @@ Partial Class ABMProveedores
         Dim AnchoHoja As Integer
 
         With e.MarginBounds
-            Dim MYG As Single
-            Dim MXG As Single
-
-            MYG = .Top
-            MXG = .Left
-
             Dim MYT As Integer
             MYT = .Top
 
@@ -90,14 +84,9 @@ Partial Class ABMProveedores
             Dim pbn As New Font("arial", 10, FontStyle.Regular)
 
             'las variables contenedoras para obtenener el tamaño de las letras
-            Dim alto As Integer
-            Dim alto1 As Integer
             'variables
             Dim Altofont As Single
             Dim Altofont1 As Single
-
-            alto = gran.GetHeight(e.Graphics)
-            alto1 = drg.GetHeight(e.Graphics)
 
             Altofont = drg.GetHeight(e.Graphics)
             Altofont1 = pb.GetHeight(e.Graphics)

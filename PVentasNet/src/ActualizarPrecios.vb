@@ -919,9 +919,6 @@ Public Class ActualizarPrecios
     ''' </summary>
     Public Sub ImprimeArticulos(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim tnormal As New Font("arial", 10, FontStyle.Regular)                     'Tipo de Fuentes
-        Dim alto As Integer = tnormal.GetHeight(e.Graphics)
-        Dim posi As Single                                                          'Decalración de variable
-        Dim posln As Single                                                         'Decalraración de variable
         Dim r As Integer
         Dim TamLinea As Integer
         Dim TotalPaginas As Integer
@@ -930,13 +927,7 @@ Public Class ActualizarPrecios
         Dim Incremento As Integer
         Dim TamañoFuente As Integer
         Dim PasoLineas As Integer
-        Dim porciva As String
 
-        With e.MarginBounds
-            posi = .Top
-            posln = .Left
-        End With
-        porciva = ""
         Lineas = 0
         Paginas = 1
         PasoLineas = 0
@@ -970,7 +961,6 @@ Public Class ActualizarPrecios
         ' LineasPagina is set to 0 here, so the header block below runs on every page, including
         ' the database lookups it makes.
         LineasPagina = 0
-        Dim Bandera As Boolean = False
         With e.PageSettings.Bounds
             TamLinea = .Width - 15
         End With
@@ -1191,7 +1181,6 @@ Public Class ActualizarPrecios
                 LineasPagina = LineasPagina + 1
                 r = r + altonj
                 linea = linea + 1
-                Bandera = False
                 ' A page ends when the next line would fall within 90 units of the usable height
                 ' or the row cap is reached. nroPagina is advanced first, so the footer names the
                 ' page that follows. The next call resumes at linea with a fresh header.
