@@ -362,9 +362,9 @@ Partial Class ABMProveedores
 
                         MYT = 295
 
-                        e.Graphics.DrawString("Codigo", pb, blk, CInt(30), MYT)
+                        e.Graphics.DrawString("Codigo", pb, blk, 30, MYT)
 
-                        e.Graphics.DrawString("Descripcion", pb, blk, CInt(160), MYT)
+                        e.Graphics.DrawString("Descripcion", pb, blk, 160, MYT)
 
                         e.Graphics.DrawString("Tipo Pago", pb, blk, CInt(Marg + 240), MYT)
 
@@ -471,7 +471,7 @@ Partial Class ABMProveedores
 
                         e.Graphics.DrawString(Codigo1, drg, blk, 25, MYT)
 
-                        e.Graphics.DrawString(Grav.ToString, drg, blk, CInt(160), MYT)
+                        e.Graphics.DrawString(Grav, drg, blk, 160, MYT)
 
                         e.Graphics.DrawString(TipoPago.Text, drg, blk, CInt(Marg + 240), MYT)
 
