@@ -276,8 +276,8 @@ Partial Class ABMArticulos
         SendKeys.Send("{TAB}")
     End If
 
-    ' 90 is Keys.Z. The zoom view opens only when no add or edit is in progress.
-    If KeyCode = 90 And ABMsel = 0 Then
+    ' Z opens the zoom view, but only when no add or edit is in progress.
+    If KeyCode = Keys.Z And ABMsel = 0 Then
         With Zoom
             .Image1.Image = ImagenPic.Image
             .ShowDialog()

@@ -518,11 +518,11 @@ Partial Friend Class ABMClientes
     ''' Command2_Click. The other Index values route F8 to the other commands.
     ''' </summary>
     Public Sub Teclas(ByRef Index As Short, ByRef KeyCode As Short)
-        If KeyCode = 119 And Index = 17 Then Call Command2_Click(Command2, New System.EventArgs())
-        If KeyCode = 119 And Index = 3 Then Call Command3_Click(Command3, New System.EventArgs())
-        If KeyCode = 119 And Index = 4 Then Call Command4_Click(Command4, New System.EventArgs())
-        If KeyCode = 119 And Index = 6 Then Call Command1_Click(Command1, New System.EventArgs())
-        If KeyCode = 27 Then 'ESC
+        If KeyCode = System.Windows.Forms.Keys.F8 And Index = 17 Then Call Command2_Click(Command2, New System.EventArgs())
+        If KeyCode = System.Windows.Forms.Keys.F8 And Index = 3 Then Call Command3_Click(Command3, New System.EventArgs())
+        If KeyCode = System.Windows.Forms.Keys.F8 And Index = 4 Then Call Command4_Click(Command4, New System.EventArgs())
+        If KeyCode = System.Windows.Forms.Keys.F8 And Index = 6 Then Call Command1_Click(Command1, New System.EventArgs())
+        If KeyCode = System.Windows.Forms.Keys.Escape Then 'ESC
             Buscar.Text = ""
             CargarCliente()
             Buscar.Focus()

@@ -275,8 +275,8 @@ Friend Class ABMMarcas
         End If
         If KeyCode = System.Windows.Forms.Keys.F12 Then
             Me.Close()
-        ElseIf KeyCode = 39 Then
-        ElseIf KeyCode = 37 Then
+        ElseIf KeyCode = System.Windows.Forms.Keys.Right Then
+        ElseIf KeyCode = System.Windows.Forms.Keys.Left Then
         End If
     End Sub
 

@@ -286,9 +286,9 @@ Friend Class ABMSecciones
         ElseIf KeyCode = System.Windows.Forms.Keys.Return And ModoEdicion And Index = 2 Then
             cmdUpdate.Focus()
         End If
-        If KeyCode = 39 Then
+        If KeyCode = System.Windows.Forms.Keys.Right Then
         End If
-        If KeyCode = 37 Then
+        If KeyCode = System.Windows.Forms.Keys.Left Then
         End If
 	End Sub
 	
