@@ -59,7 +59,7 @@ Friend Class ABMSecciones
 		End Try
 	End Sub
 	
-    Private Sub ABMRubros_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
+    Private Sub ABMSecciones_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         ' With an empty grid, Rows(0) raises an error, which On Error Resume Next skips.
         On Error Resume Next
         grdDataGrid.Focus()
@@ -67,11 +67,11 @@ Friend Class ABMSecciones
 
     End Sub
 
-    Private Sub ABMRubros_Deactivate(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Deactivate
+    Private Sub ABMSecciones_Deactivate(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Deactivate
 
     End Sub
 
-    Private Sub ABMRubros_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub ABMSecciones_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
 
         SeccionesdbAdapter.FillSchema(SeccionesdbDataset, SchemaType.Source, "Secciones")
@@ -86,7 +86,7 @@ Friend Class ABMSecciones
 
     End Sub
 
-    Private Sub ABMRubros_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
+    Private Sub ABMSecciones_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
 
     End Sub
 
@@ -314,7 +314,7 @@ Friend Class ABMSecciones
 
     End Sub
 
-    Private Sub ABMRubros_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub ABMSecciones_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Index As Short = 3
         Dim KeyCode As Short = CShort(e.KeyCode)
         Teclas(Index, KeyCode)

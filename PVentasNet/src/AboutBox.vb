@@ -3,7 +3,7 @@ Imports System.IO
 Public NotInheritable Class AboutBox
     Private ArchivoBD As String
 
-    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AboutBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set the title of the form.
         Dim ApplicationTitle As String
         ' In Visual Basic, Nothing compares equal to "", so a missing title also falls back to the

@@ -117,7 +117,7 @@ Public Class ActualizarPrecios
     Dim Pago As Decimal = 0
     Dim Vuelto As Decimal = 0
 
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ActualizarPrecios_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         RubrosdbAdapter.FillSchema(RubrosdbDataset, SchemaType.Source, "Rubros")
         RubrosdbAdapter.Fill(RubrosdbDatatable)
@@ -475,7 +475,7 @@ Public Class ActualizarPrecios
 
             ' The condition "rubro >= ''" gives a base clause, so each filter in Cadena can be
             ' appended starting with " and ". The select list and its aliases must match the one
-            ' in Form3_Load, because the grid columns bind to these names.
+            ' in ActualizarPrecios_Load, because the grid columns bind to these names.
             Dim dbCommand As New OleDbCommand("select (rubros.rubro  & ' - ' & marcas.marca & ' - ' & Articulos.descripcion & ' - ' & Envases.Envase + ' - ' & Articulos.cantidadxunidad & ' ' + unidades.unidad) as Descripcion, " & _
                                               "Articulos.CodBarras, Costo, Utilidades, Articulos.PrecioFactura, Utilidades2, Articulos.PrecioFactura2, Utilidades3, Articulos.PrecioFactura3 from ((((Articulos inner join Rubros " & _
                                               "on (Articulos.CodRubro=Rubros.Codigo)) inner join  Marcas on (Articulos.CodMarca=Marcas.Codigo))  " & _
