@@ -47,7 +47,7 @@ Partial Class ABMArticulos
 
 
                     SQL.Parameters.Add("@Costo", OleDbType.Currency).Value = Costo.Text
-                    SQL.Parameters.Add("@CantidadXUnidad", OleDbType.WChar, 60).Value = Mid(CantidadPorUnidad.Text.ToString, 1, 60)
+                    SQL.Parameters.Add("@CantidadXUnidad", OleDbType.WChar, 60).Value = Mid(CantidadPorUnidad.Text, 1, 60)
                     SQL.Parameters.Add("@Utilidades", OleDbType.Double).Value = PorcentajeUtilidad.Text
 
                     SQL.Parameters.Add("@PrecioFactura", OleDbType.Currency).Value = PrecioFactura.Text
@@ -99,7 +99,7 @@ Partial Class ABMArticulos
                     SQL.Parameters.Add("@FechaPedido", OleDbType.DBDate).Value = FechaPedidoMask.Text
 
                     SQL.Parameters.Add("@Costo", OleDbType.Currency).Value = Costo.Text
-                    SQL.Parameters.Add("@CantidadPorUnidad", OleDbType.WChar, 60).Value = Mid(CantidadPorUnidad.Text.ToString, 1, 60)
+                    SQL.Parameters.Add("@CantidadPorUnidad", OleDbType.WChar, 60).Value = Mid(CantidadPorUnidad.Text, 1, 60)
                     SQL.Parameters.Add("@Utilidades", OleDbType.Double).Value = PorcentajeUtilidad.Text
                     SQL.Parameters.Add("@PrecioFactura", OleDbType.Currency).Value = PrecioFactura.Text
 

@@ -270,7 +270,7 @@ Partial Friend Class ABMClientes
                 Dim cantidad As Decimal = 0
                 Dim precio As Decimal = 0
                 Dim SubtotalIVA As Decimal = 0
-                Dim Art As String = TCodigo.Text.ToString
+                Dim Art As String = TCodigo.Text
                 Dim Detalle As String = "Pago de Cuenta Corriente: "
                 Dim SubTotalCIVA As Decimal = 0
                 Dim IVa As Decimal = 0
@@ -280,7 +280,7 @@ Partial Friend Class ABMClientes
                 ' nothing if that line already went out on an earlier page.
                 For IndiceLinea As Long = linea To (NroLinea - 1)
                     Signo = Mid("+", 1, 1)
-                    Art = TCodigo.Text.ToString
+                    Art = TCodigo.Text
                     Detalle = "Pago de Cuenta Corriente:"
                     cantidad = 1
                     SubTotalCIVA = Decimal.Parse(Pago.Text.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)

@@ -385,7 +385,7 @@ Partial Class ABMProveedores
                 Dim Cantidad As Decimal = 0.0
                 Dim preciou As Decimal = 0.0
                 Dim stocks2 As Decimal = 0.0
-                Dim Codigo1 As String = txtFields0.Text.ToString
+                Dim Codigo1 As String = txtFields0.Text
 
                 Dim Grav As String = "Pago de Cuenta Corriente: "
                 Dim PrecioVenta As Decimal = 0.0
@@ -399,7 +399,7 @@ Partial Class ABMProveedores
                     ' DeboCred is always "+", so only the adding branches of the Select Case
                     ' blocks run; "-" and "B" subtract, "+" and "C" add.
                     DeboCred = CChar(Mid("+", 1, 1))
-                    Codigo1 = txtFields0.Text.ToString
+                    Codigo1 = txtFields0.Text
                     Grav = "Pago de Cuenta Corriente:"
                     Cantidad = 1
                     ' The amount paid, read as the payment row stored it. Text that does not

@@ -1351,7 +1351,7 @@ Public Class ActualizarPrecios
             SelSeccionesdbAdapter.Fill(SelSeccionesdbDatatable)
             For i = 0 To SelSeccionesdbDatatable.Rows.Count - 1
                 With SelSeccionesdbDatatable.Rows
-                    If UCase(SelSeccionesdbDatatable.Rows(i).Item("Seccion").ToString) = UCase(Seccion.Text.ToString) Then
+                    If UCase(SelSeccionesdbDatatable.Rows(i).Item("Seccion").ToString) = UCase(Seccion.Text) Then
                         CodigoSeccion = SelSeccionesdbDatatable.Rows(i).Item("Codigo").ToString
                         Exit For
                     Else
