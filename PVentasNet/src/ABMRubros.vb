@@ -149,9 +149,9 @@ ErrCarga:
             ' An empty code means no row has been loaded, so there is nothing to delete.
             If txtFields0.Text = "" Then Exit Sub
             'eliminacion
-            Dim auxfilas As Int32
-            auxfilas = MsgBox("¿Esta Seguro de Eliminar el Registro Seleccionado?", MsgBoxStyle.YesNo)
-            If auxfilas = MsgBoxResult.No Then Exit Sub
+            Dim Respuesta As Int32
+            Respuesta = MsgBox("¿Esta Seguro de Eliminar el Registro Seleccionado?", MsgBoxStyle.YesNo)
+            If Respuesta = MsgBoxResult.No Then Exit Sub
 
             cmd.CommandType = CommandType.Text
             cmd.CommandText = "DELETE Rubros.* from Rubros WHERE Codigo=?"
