@@ -4,7 +4,7 @@ Partial Public Class ActualizarStock
     Public WithEvents Text1 As System.Windows.Forms.TextBox
     Public WithEvents Label1 As System.Windows.Forms.Label
 
-    Private Sub ActualizarPrecios_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub ActualizarStock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Dim ctl As New Control
         Dim nIdx As Short
@@ -76,7 +76,7 @@ Partial Public Class ActualizarStock
         End If
     End Sub
 
-    Private Sub Form3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ActualizarStock_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         RubrosdbAdapter.FillSchema(RubrosdbDataset, SchemaType.Source, "Rubros")
         RubrosdbAdapter.Fill(RubrosdbDatatable)
         Rubro.DataSource = RubrosdbDatatable

@@ -19,7 +19,7 @@ Partial Public Class BalanceDeStock
     Friend WithEvents stockmin As System.Windows.Forms.CheckBox
     Friend WithEvents stock As System.Windows.Forms.CheckBox
 
-    Private Sub ActualizarPrecios_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub BalanceDeStock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Dim KeyCode As Short = CShort(e.KeyCode)
         ' Dividing KeyData by &H10000 moves the modifier bits (Shift, Ctrl, Alt) down into the low
@@ -81,7 +81,7 @@ Partial Public Class BalanceDeStock
     End Sub
 
 
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BalanceDeStock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Each lookup combo is bound to its table and then has Text set to "", so no entry shows
         ' as chosen when the form opens.
         Me.RubrosdbAdapter.FillSchema(Me.RubrosdbDataset, System.Data.SchemaType.Source, "Rubros")

@@ -167,7 +167,7 @@ Partial Friend Class CajaCompras
                     BuffContenido.Text = ""
                     BuffCodigo.Text = ""
                     Porcentaje.Text = CStr(100)
-                    Command2_Click(BotArticulos, New System.EventArgs())
+                    BotArticulos_Click(BotArticulos, New System.EventArgs())
                 End If
             End If
         Catch excp As Exception
@@ -175,7 +175,7 @@ Partial Friend Class CajaCompras
         End Try
     End Sub
 
-	Private Sub Text2_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles CodigoBarras.KeyPress
+	Private Sub CodigoBarras_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles CodigoBarras.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
 		' Enter in the barcode field starts the lookup; scanners usually send it after the code.
@@ -184,7 +184,7 @@ Partial Friend Class CajaCompras
 		End If
 	End Sub
 	
-	Private Sub Text3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Porcentaje.TextChanged
+	Private Sub Porcentaje_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Porcentaje.TextChanged
 		Dim Res As Boolean
 		Res = vali.ValidaDbPos(Porcentaje)
 		
@@ -202,12 +202,12 @@ Partial Friend Class CajaCompras
 		End If
 	End Sub
 	
-	Private Sub Text3_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Porcentaje.Enter
+	Private Sub Porcentaje_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Porcentaje.Enter
 		Porcentaje.SelectionStart = 0
 		Porcentaje.SelectionLength = Len(Porcentaje.Text)
 	End Sub
 	
-	Private Sub Text3_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Porcentaje.KeyPress
+	Private Sub Porcentaje_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Porcentaje.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
 		If KeyAscii = 13 Then
@@ -219,17 +219,17 @@ Partial Friend Class CajaCompras
 		End If
 	End Sub
 	
-	Private Sub Text5_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffStock.TextChanged
+	Private Sub BuffStock_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffStock.TextChanged
 		Res = vali.ValidaDbPos(BuffCantidad)
 	End Sub
 
-	Private Sub Text5_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles BuffStock.KeyDown
+	Private Sub BuffStock_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles BuffStock.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 
 	End Sub
 	
-	Private Sub Text6_KeyDown(ByVal sender As Object, ByVal EventArgs As System.Windows.Forms.KeyEventArgs) Handles BuffPrecioUnidad.KeyDown
+	Private Sub BuffPrecioUnidad_KeyDown(ByVal sender As Object, ByVal EventArgs As System.Windows.Forms.KeyEventArgs) Handles BuffPrecioUnidad.KeyDown
 		Dim KeyCode As Short = EventArgs.KeyCode
 		Dim Shift As Short = EventArgs.KeyData \ &H10000
 
@@ -247,7 +247,7 @@ Partial Friend Class CajaCompras
 		End If
 	End Sub
 
-	Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecioUnidad.TextChanged
+	Private Sub BuffPrecioUnidad_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecioUnidad.TextChanged
 		Dim Res As Boolean
 		Res = vali.ValidaDbPesos(BuffPrecioUnidad)
 
@@ -266,12 +266,12 @@ Partial Friend Class CajaCompras
 
 	End Sub
 
-	Private Sub Text6_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecioUnidad.Enter
+	Private Sub BuffPrecioUnidad_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecioUnidad.Enter
 		BuffPrecioUnidad.SelectionStart = 0
 		BuffPrecioUnidad.SelectionLength = Len(BuffPrecioUnidad.Text)
 	End Sub
 	
-	Private Sub Text6_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffPrecioUnidad.KeyPress
+	Private Sub BuffPrecioUnidad_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffPrecioUnidad.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
 		If KeyAscii = 13 And BuffPrecioUnidad.Text <> "" Then
@@ -298,16 +298,16 @@ Partial Friend Class CajaCompras
 		End If
 	End Sub
 	
-	Private Sub Text7_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecio.TextChanged
+	Private Sub BuffPrecio_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecio.TextChanged
 		Res = vali.ValidaDbPesos(BuffPrecio)
 	End Sub
 	
-	Private Sub Text7_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecio.Enter
+	Private Sub BuffPrecio_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecio.Enter
 		BuffPrecio.SelectionStart = 0
 		BuffPrecio.SelectionLength = Len(BuffPrecio.Text)
 	End Sub
 	
-	Private Sub Text7_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffPrecio.KeyPress
+	Private Sub BuffPrecio_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffPrecio.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
 		If KeyAscii = 13 Then
@@ -348,7 +348,7 @@ Partial Friend Class CajaCompras
 			JrBtnNet18_Click(JrBtnNet18, New System.EventArgs())
 		End If
 		If KeyCode = System.Windows.Forms.Keys.F8 Then
-			Command2_Click(BotArticulos, New System.EventArgs())
+			BotArticulos_Click(BotArticulos, New System.EventArgs())
 		End If
 		' Ctrl with /, 7 or 5 all move to the percentage field.
 		If (KeyCode = System.Windows.Forms.Keys.Divide And Control) Or (KeyCode = System.Windows.Forms.Keys.D7 And Control) Or (KeyCode = System.Windows.Forms.Keys.D5 And Control) Then Porcentaje.Focus()
@@ -367,7 +367,7 @@ Partial Friend Class CajaCompras
 			Me.Close()
 		End If
 		If KeyCode = System.Windows.Forms.Keys.F4 Then
-			JRBtnNet4_Click(Compradores, New System.EventArgs())
+			Compradores_Click(Compradores, New System.EventArgs())
 		End If
 		If (KeyCode = System.Windows.Forms.Keys.Z And Control) Then
 			Zoom.Image1.Image = ImagenPic.Image
@@ -417,7 +417,7 @@ Partial Friend Class CajaCompras
 		Documento()
 	End Sub
 	
-	Private Sub JRBtnNet4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Compradores.Click
+	Private Sub Compradores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Compradores.Click
 		Vendedor()
 	End Sub
 	

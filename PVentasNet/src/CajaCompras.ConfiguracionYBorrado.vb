@@ -401,11 +401,11 @@ Partial Friend Class CajaCompras
 		End Try
 	End Sub
 	
-	Private Sub Text1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BuffCantidad.MouseClick
+	Private Sub BuffCantidad_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BuffCantidad.MouseClick
 		' Clicking selects the whole quantity so that typing replaces it.
 		BuffCantidad.SelectAll()
 	End Sub
-	Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffCantidad.TextChanged
+	Private Sub BuffCantidad_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffCantidad.TextChanged
 		Res = vali.ValidaDbPos(BuffCantidad)
 		If BuffCodigo.Text = "" Then
 			
@@ -434,13 +434,13 @@ Partial Friend Class CajaCompras
 		End If
 	End Sub
 	
-	Private Sub Text1_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffCantidad.Enter
+	Private Sub BuffCantidad_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffCantidad.Enter
 		BuffCantidad.SelectAll()
 	End Sub
 	
-	Private Sub Text1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles BuffCantidad.KeyDown
+	Private Sub BuffCantidad_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles BuffCantidad.KeyDown
 	End Sub
-	Private Sub Text1_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffCantidad.KeyPress
+	Private Sub BuffCantidad_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffCantidad.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		' 13 is the Enter key.
 		If KeyAscii = 13 Then
@@ -471,7 +471,7 @@ Partial Friend Class CajaCompras
 	End Sub
 
 
-	Private Sub Text2_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CodigoBarras.Enter
+	Private Sub CodigoBarras_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CodigoBarras.Enter
 		CodigoBarras.SelectAll()
 	End Sub
 	

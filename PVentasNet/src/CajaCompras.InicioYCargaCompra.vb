@@ -317,7 +317,7 @@ Partial Friend Class CajaCompras
     ''' Every resize rebuilds the grid columns and then fits the grid to the form. Height example:
     ''' form 800, JrBtnNet16 50, Panel2 100 and grid top 213 give 800 - 50 - 100 - 213 - 60 = 377.
     ''' </summary>
-    Private Sub CajaVentas_Resize(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
+    Private Sub CajaCompras_Resize(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
         ConfigGrid()
         Me.DataGrid1.Width = Me.Width - 40
         Me.DataGrid1.Height = Me.Height - Me.JrBtnNet16.Height - Me.Panel2.Height - Me.DataGrid1.Top - 60

@@ -15,7 +15,7 @@ Partial Class CajaCompras
     ''' global ImprimeListado changes at once, even if the database write then fails and the user
     ''' stops retrying.
     ''' </summary>
-    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImprimirListado.CheckedChanged
+    Private Sub ImprimirListado_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImprimirListado.CheckedChanged
 
 
         Dim blnOk As Boolean = False
@@ -131,7 +131,7 @@ Partial Class CajaCompras
     ''' <summary>
     ''' Same save and retry scheme as the print option, for ActualizarPrecios.
     ''' </summary>
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActualizarCostosyPrecios.CheckedChanged
+    Private Sub ActualizarCostosyPrecios_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActualizarCostosyPrecios.CheckedChanged
 
         Dim blnOk As Boolean = False
         Dim i As Integer = 0
@@ -227,7 +227,7 @@ Partial Class CajaCompras
     ''' <summary>
     ''' Same save and retry scheme as the print option, for ActualizarStock.
     ''' </summary>
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActualizarStock.CheckedChanged
+    Private Sub ActualizarStock_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActualizarStock.CheckedChanged
 
         Dim blnOk As Boolean = False
         Dim i As Integer = 0
@@ -510,7 +510,7 @@ Partial Class CajaCompras
     ''' Unlike the three options above, this one is kept in the application's user settings, not in
     ''' ConfiguracionCaja.
     ''' </summary>
-    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StockIndirecto.CheckedChanged
+    Private Sub StockIndirecto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StockIndirecto.CheckedChanged
         If StockIndirecto.Checked = True Then
             My.MySettings.Default.ExportarImportarStock = True
         Else
@@ -525,7 +525,7 @@ Partial Class CajaCompras
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BorraFecha.Click
+    Private Sub BorraFecha_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BorraFecha.Click
 
 
         FechaCaducidad.Text = ""

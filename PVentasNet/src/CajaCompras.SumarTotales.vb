@@ -18,7 +18,7 @@ Partial Friend Class CajaCompras
     End Sub
 
 
-    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BotArticulos.Click
+    Private Sub BotArticulos_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BotArticulos.Click
         InicioCarga.CambiarCursor()
         '--------------------------------Carga Items a Seleccionar-----
         InicioCarga.Sel = 18 'articulos 

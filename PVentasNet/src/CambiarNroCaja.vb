@@ -1,6 +1,6 @@
 Public Class CambiarNroCaja
 
-    Private Sub BorrarCaja_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CambiarNroCaja_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Label3.Text = "Caja N° " & NroCaja
     End Sub
 

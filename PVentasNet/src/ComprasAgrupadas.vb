@@ -181,7 +181,7 @@ Public Class ComprasAgrupadas
     ''' Fills every filter combo from its table and applies the printer options, then clears the
     ''' filters and loads the grid.
     ''' </summary>
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ComprasAgrupadas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         RubrosdbAdapter.FillSchema(RubrosdbDataset, SchemaType.Source, "Rubros")
         RubrosdbAdapter.Fill(RubrosdbDatatable)
@@ -421,15 +421,15 @@ Public Class ComprasAgrupadas
 
     End Sub
 
-    Private Sub DataGrid1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridCompras.CellContentClick
+    Private Sub DataGridCompras_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridCompras.CellContentClick
 
     End Sub
 
-    Private Sub DataGrid1_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridCompras.CellEnter
+    Private Sub DataGridCompras_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridCompras.CellEnter
 
     End Sub
 
-    Private Sub DataGrid1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridCompras.KeyDown
+    Private Sub DataGridCompras_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridCompras.KeyDown
 
     End Sub
 
