@@ -13,7 +13,7 @@ Public Class BackUpenlaNube2
     Private WithEvents MFTP As New Ftp
     Private restaurado As Boolean = False
 
-    Private Sub BackUpenlaNube_Load(sender As Object, e As EventArgs) _
+    Private Sub BackUpenlaNube2_Load(sender As Object, e As EventArgs) _
         Handles MyBase.Load
         If My.Settings.ServidorFTP = "" And My.Settings.UsuarioFTP = "" And
      My.Settings.ContraseñaFTP = "" And My.Settings.ServidorHTTP = "" Then
