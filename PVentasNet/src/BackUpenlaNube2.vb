@@ -121,7 +121,7 @@ Public Class BackUpenlaNube2
 
                         Dim FechaUlt As String = My.Computer.FileSystem.GetFileInfo(ArchivoDestino).LastWriteTime
                         Dim RES As Integer = MsgBox("El Archivo Descargado a sido modificado en la fecha: " & FechaUlt & " si Continua reemplazará a la base de datos Ventas.mdb ¿continuar?", MsgBoxStyle.YesNo)
-                        If RES = 7 Then
+                        If RES = MsgBoxResult.No Then
                             descargando.Visible = False
                             Exit Sub
                         End If

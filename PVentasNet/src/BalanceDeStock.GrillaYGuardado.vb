@@ -218,9 +218,9 @@ Partial Public Class BalanceDeStock
         Dim ffmin As Byte
 
         ffmin = MsgBox("Se guardarán todos los cambios hechos en la Grilla en el Total de Registros Filtrados, ¿Continuar?", MsgBoxStyle.YesNo)
-        ' MsgBox returns 7 (MsgBoxResult.No) when the user declines, so nothing is written. Any
+        ' MsgBox returns MsgBoxResult.No when the user declines, so nothing is written. Any
         ' other answer goes on to save every loaded row.
-        If ffmin = 7 Then Return False
+        If ffmin = MsgBoxResult.No Then Return False
 
         cmd.CommandType = CommandType.Text
         cmd.Connection = dbConnection

@@ -98,8 +98,8 @@ Partial Friend Class CajaCompras
             	InicioCarga.dbConnection.Close()
                 MsgBox(ex.Message)
 				Dim result As MsgBoxResult = MsgBox("Error al Cargar Vendedor, ¿Reintentar?", MsgBoxStyle.YesNo)
-				' 7 is the No answer; Yes loops back and repeats the whole pick.
-				If result = 7 Then
+				' No ends the loop; Yes loops back and repeats the whole pick.
+				If result = MsgBoxResult.No Then
 					Exit Do
 				End If
             End Try
@@ -115,11 +115,11 @@ Partial Friend Class CajaCompras
             Try
                 ok = True
                 If CajadbDataTable.Rows.Count = 0 Then
-                    Dim Fallar As Boolean = MsgBox("¡No Existen Registros Activos!", 64)
+                    Dim Fallar As Boolean = MsgBox("¡No Existen Registros Activos!", MsgBoxStyle.Information)
                 Else
                     Dim Raspar As Byte = MsgBox("¿Está seguro de eliminar la Compra seleccionada?", MsgBoxStyle.YesNo)
-                    ' 6 is the Yes answer; any other answer deletes nothing.
-                    If Raspar = 6 Then
+                    ' Any answer other than Yes deletes nothing.
+                    If Raspar = MsgBoxResult.Yes Then
                         
                         ' The order number is read from the first cell of the grid's current row,
                         ' so a row must be selected.
@@ -156,7 +156,7 @@ Partial Friend Class CajaCompras
 				InicioCarga.dbConnection.Close()               
                 MsgBox(ex.Message)
                 Dim result As MsgBoxResult = MsgBox("Error al Eliminar Compras, ¿Reintentar?", MsgBoxStyle.YesNo)
-                If result = 7 Then
+                If result = MsgBoxResult.No Then
                     Exit Do
                 End If
             End Try
@@ -173,10 +173,10 @@ Partial Friend Class CajaCompras
             Try
                 ok = True
                 If CajadbDataTable.Rows.Count = 0 Then
-                    Dim Fallar As Boolean = MsgBox("¡No Existen Registros Activos!", 64)
+                    Dim Fallar As Boolean = MsgBox("¡No Existen Registros Activos!", MsgBoxStyle.Information)
                 Else
                     Dim Raspar As Byte = MsgBox("¿Está seguro de eliminar Todas las Compras?", MsgBoxStyle.YesNo)
-                    If Raspar = 6 Then
+                    If Raspar = MsgBoxResult.Yes Then
                         BorrarCompras()
                     End If
                 End If
@@ -187,7 +187,7 @@ Partial Friend Class CajaCompras
             	ok = False
                 MsgBox(ex.Message)
                 Dim result As MsgBoxResult = MsgBox("Error al Cnancelar Compra, ¿Reintentar?", MsgBoxStyle.YesNo)
-                If result = 7 Then
+                If result = MsgBoxResult.No Then
                     Exit Do
                 End If
             End Try
@@ -248,7 +248,7 @@ Partial Friend Class CajaCompras
 				If cont >= 2 Then
 	                MsgBox(ex.Message)
 	                Dim result As MsgBoxResult = MsgBox("Error al Borrar Compras, ¿Reintentar?", MsgBoxStyle.YesNo)
-	                If result = 7 Then
+	                If result = MsgBoxResult.No Then
 	                    Exit Do
 	                End If
                 End If
