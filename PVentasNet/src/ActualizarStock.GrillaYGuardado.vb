@@ -86,7 +86,6 @@ Partial Public Class ActualizarStock
     Private Sub Text1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Text1.KeyDown
 
         Dim KeyCode As Short = e.KeyCode
-        Dim Shift As Short = e.KeyData \ &H10000
         ' &H7B is Keys.F12, which closes the form. &H1B is Keys.Escape, which clears the search
         ' and returns the selection to the first row.
         If KeyCode = &H7B Then

@@ -120,8 +120,7 @@ Friend Class Back
             Me.Cursor = Cursors.WaitCursor
             If DesArchivo = ArchivoDestino Then
                 Me.Cursor = Cursors.Default
-                Dim resp As Double
-                resp = MsgBox("No se puede copiar el Archivo a su mismo directorio", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "Backup")
+                MsgBox("No se puede copiar el Archivo a su mismo directorio", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "Backup")
                 Exit Sub
             End If
             If _Option1_0.Checked = True Then

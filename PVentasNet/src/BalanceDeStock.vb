@@ -336,7 +336,6 @@ Partial Public Class BalanceDeStock
 
     Private Sub Text1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Text1.KeyDown
         Dim KeyCode As Short = CShort(e.KeyCode)
-        Dim Shift As Short = CShort(e.KeyData \ &H10000)
 
         If KeyCode = 123 Then
             Me.Close()

@@ -224,14 +224,10 @@ Partial Friend Class CajaCompras
 	End Sub
 
 	Private Sub BuffStock_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles BuffStock.KeyDown
-		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
-
 	End Sub
 	
 	Private Sub BuffPrecioUnidad_KeyDown(ByVal sender As Object, ByVal EventArgs As System.Windows.Forms.KeyEventArgs) Handles BuffPrecioUnidad.KeyDown
 		Dim KeyCode As Short = EventArgs.KeyCode
-		Dim Shift As Short = EventArgs.KeyData \ &H10000
 
 		' Only a warning when the text after the Divisa prefix is longer than 8 characters. Enter
 		' still goes on to the KeyPress handler.

@@ -115,7 +115,7 @@ Partial Friend Class CajaCompras
             Try
                 ok = True
                 If CajadbDataTable.Rows.Count = 0 Then
-                    Dim Fallar As Boolean = MsgBox("¡No Existen Registros Activos!", MsgBoxStyle.Information)
+                    MsgBox("¡No Existen Registros Activos!", MsgBoxStyle.Information)
                 Else
                     Dim Raspar As Byte = MsgBox("¿Está seguro de eliminar la Compra seleccionada?", MsgBoxStyle.YesNo)
                     ' Any answer other than Yes deletes nothing.
@@ -173,7 +173,7 @@ Partial Friend Class CajaCompras
             Try
                 ok = True
                 If CajadbDataTable.Rows.Count = 0 Then
-                    Dim Fallar As Boolean = MsgBox("¡No Existen Registros Activos!", MsgBoxStyle.Information)
+                    MsgBox("¡No Existen Registros Activos!", MsgBoxStyle.Information)
                 Else
                     Dim Raspar As Byte = MsgBox("¿Está seguro de eliminar Todas las Compras?", MsgBoxStyle.YesNo)
                     If Raspar = MsgBoxResult.Yes Then
@@ -447,7 +447,7 @@ Partial Friend Class CajaCompras
 			' Only "0" and empty text are rejected here; Enter with any other quantity moves on to
 			' the price.
 			If BuffCantidad.Text = "0" Or BuffCantidad.Text = "" Then
-				Dim Fallar As Boolean = MsgBox("¡La Cantidad no puede ser Nula!")
+				MsgBox("¡La Cantidad no puede ser Nula!")
 				BuffCantidad.SelectAll()
 			Else
 				' With Modo on and all three fields filled, the line price is recomputed on Enter

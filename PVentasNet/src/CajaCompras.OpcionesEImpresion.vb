@@ -490,10 +490,6 @@ Partial Class CajaCompras
     ''' A left click shows the product image in the zoom form as a modal dialog.
     ''' </summary>
     Private Sub ImagenPic_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ImagenPic.MouseDown
-        Dim X As Integer
-        Dim Y As Integer
-        X = CInt(e.X)
-        Y = CInt(e.Y)
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             My.Forms.Zoom.Image1.Image = ImagenPic.Image
             My.Forms.Zoom.ShowDialog()
