@@ -363,8 +363,8 @@ Partial Public Class ActualizarStock
                 Telefono = dbrow("Telefono").ToString
                 CondicionIVA = dbrow("CondIVA").ToString
                 NroCUIT = dbrow("NroDeCUIT").ToString
-                Saldo = CStr(dbrow("Saldo").ToString)
-                FechaSaldo = CStr(dbrow("FechaSaldo").ToString)
+                Saldo = dbrow("Saldo").ToString
+                FechaSaldo = dbrow("FechaSaldo").ToString
                 NombreContacto = dbrow("NombreContacto").ToString
                 Email = dbrow("Email").ToString
                 Observaciones = dbrow("Observaciones").ToString

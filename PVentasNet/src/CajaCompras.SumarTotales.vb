@@ -106,7 +106,7 @@ Partial Friend Class CajaCompras
                         ' The row's current NroOrden finds the record; the new sequential number
                         ' goes in the second placeholder, so lines are renumbered 1..n in table
                         ' order.
-                        cmd.Parameters.Add("@NroOrden2", OleDbType.Integer).Value = CStr(.Item("NroOrden").ToString)
+                        cmd.Parameters.Add("@NroOrden2", OleDbType.Integer).Value = .Item("NroOrden").ToString
                         cmd.ExecuteNonQuery()
                     End With
 
