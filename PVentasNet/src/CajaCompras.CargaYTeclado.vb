@@ -210,7 +210,7 @@ Partial Friend Class CajaCompras
 	Private Sub Porcentaje_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Porcentaje.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
-		If KeyAscii = 13 Then
+		If KeyAscii = System.Windows.Forms.Keys.Return Then
 			CodigoBarras.Focus()
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)
@@ -270,7 +270,7 @@ Partial Friend Class CajaCompras
 	Private Sub BuffPrecioUnidad_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffPrecioUnidad.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
-		If KeyAscii = 13 And BuffPrecioUnidad.Text <> "" Then
+		If KeyAscii = System.Windows.Forms.Keys.Return And BuffPrecioUnidad.Text <> "" Then
 			RegPrecioUnitario = CDec(BuffPrecioUnidad.Text)
 			
 			Dim Res As Boolean
@@ -306,7 +306,7 @@ Partial Friend Class CajaCompras
 	Private Sub BuffPrecio_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffPrecio.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
-		If KeyAscii = 13 Then
+		If KeyAscii = System.Windows.Forms.Keys.Return Then
 			' With no item loaded, Enter just returns to the barcode field and adds nothing.
 			If BuffCodigo.Text = "" Then
 				CodigoBarras.Focus()
