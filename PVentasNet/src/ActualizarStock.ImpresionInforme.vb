@@ -169,9 +169,9 @@ Partial Public Class ActualizarStock
         SeguirImprim = False
 
         Dim CantLineas As Integer
-        Dim tempo As Integer
+        Dim partesHoja As Integer
         CantLineas = 0
-        tempo = 1
+        partesHoja = 1
         lineasxhoja = 0
         ' The point size is truncated to an Integer. For example 8.25 becomes 8.
         TamFuente = My.Settings.TamañoFuente.SizeInPoints
@@ -186,7 +186,7 @@ Partial Public Class ActualizarStock
                 ' Half sheet is used only when the rows fit. For example an 8 point row font
                 ' allows at most 12 rows.
                 If CantLineas <= 20 - TamFuente Then
-                    tempo = 2
+                    partesHoja = 2
                     lineasxhoja = 9
                     lineasxpaginaMax = 15
                 Else
@@ -203,9 +203,9 @@ Partial Public Class ActualizarStock
         Dim separador_hoja As Integer
         ' For example an 850 wide page gives 835.
         ancho_maximo = e.PageSettings.Bounds.Width - 15
-        ' Page height split by tempo, minus a margin. For example a 1100 high page gives 1100 - 50
+        ' Page height split by partesHoja, minus a margin. For example a 1100 high page gives 1100 - 50
         ' = 1050, and on half sheet 1100 / 2 - 15 = 535.
-        separador_hoja = e.PageSettings.Bounds.Height / tempo - lineasxpaginaMax
+        separador_hoja = e.PageSettings.Bounds.Height / partesHoja - lineasxpaginaMax
 
         fuenteHojaTitulo = New System.Drawing.Font("arial", 10, FontStyle.Bold)
         fuenteHoja = New System.Drawing.SolidBrush(System.Drawing.Color.Black)

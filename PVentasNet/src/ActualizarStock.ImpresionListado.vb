@@ -33,7 +33,7 @@ Partial Public Class ActualizarStock
         'variables- datos comercio
         Dim CodImp, CodigoPostal, situacionIVA, CondIVA, descripcion_dato, mail_dato, DescripcionIVAComer, codLocal, NombreFantasia As String
         Dim TipoFactura As Char
-        Dim sActiveModel, email As String
+        Dim domicilio_dato, email As String
         Dim TipoDoc As Byte
         Dim enc As String
         Dim img As Image
@@ -218,7 +218,7 @@ Partial Public Class ActualizarStock
                 End If
                 'datos Proveedor
                 nombre_dato = ""
-                sActiveModel = ""
+                domicilio_dato = ""
                 situacionIVA = ""
                 NroCuit = ""
                 contador_dato = ""
@@ -233,13 +233,13 @@ Partial Public Class ActualizarStock
                     ' business values here and are overwritten with the supplier's. This call must
                     ' stay after the business lines are drawn. The code is read with Val, as the
                     ' filter reads it.
-                    BuscarProveedor(CInt(Val(Proveedor.Text)), nombre_dato, sActiveModel, Ciudad, ProvComercio, TelefonoComercio, situacionIVA, NroCuit, email, contador_dato, enc, direccio_dato, coment_dato, descripcion_dato, CodImp)
+                    BuscarProveedor(CInt(Val(Proveedor.Text)), nombre_dato, domicilio_dato, Ciudad, ProvComercio, TelefonoComercio, situacionIVA, NroCuit, email, contador_dato, enc, direccio_dato, coment_dato, descripcion_dato, CodImp)
                     linea = 175
                     e.Graphics.DrawString("Proveedor: " & Proveedor.Text & " " & nombre_dato, Normal, brush, 35, linea)
                     linea = CInt(linea + AltoEncabezado)
                     e.Graphics.DrawString(My.MySettings.Default.IT & ": " & NroCuit & "  Cond. " & My.MySettings.Default.IVA & ": " & CodImp & " " & descripcion_dato, Normal, brush, 35, linea)
                     linea = CInt(linea + AltoEncabezado)
-                    e.Graphics.DrawString("Domicilio: " & sActiveModel & "  Localidad: " & Ciudad & " Provincia: " & ProvComercio, Normal, brush, 35, linea)
+                    e.Graphics.DrawString("Domicilio: " & domicilio_dato & "  Localidad: " & Ciudad & " Provincia: " & ProvComercio, Normal, brush, 35, linea)
                     linea = CInt(linea + AltoEncabezado)
                     linea = CInt(linea + AltoEncabezado)
                     linea = CInt(linea + AltoEncabezado)

@@ -149,7 +149,7 @@ Partial Public Class BalanceDeStock
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
-            Dim chau As String
+            Dim CumpleCondicion As String
             ' Changes are made in the grid only; nothing reaches the database until GuardarCambios
             ' runs. A non-numeric SumaResta or Valor stops the loop at the current row. Rows
             ' before it keep their changes.
@@ -172,23 +172,23 @@ Partial Public Class BalanceDeStock
                     If stockmin.Checked = True Then DataGrid1.Rows(i).Cells("StockMinimo").Value = CDec(Valor.Text)
                 End If
 
-                chau = ""
+                CumpleCondicion = ""
 
                 Select Case Operador2.Text
                     ' The Boolean result is stored as text ("True"/"False"). If Operador2 is not
-                    ' one of the six operators, chau stays empty.
-                    Case ">" : chau = DataGrid1.Rows(i).Cells("Diferencia").Value > Val(ValorStock2.Text)
-                    Case ">=" : chau = DataGrid1.Rows(i).Cells("Diferencia").Value >= Val(ValorStock2.Text)
-                    Case "<" : chau = DataGrid1.Rows(i).Cells("Diferencia").Value < Val(ValorStock2.Text)
-                    Case "<=" : chau = DataGrid1.Rows(i).Cells("Diferencia").Value <= Val(ValorStock2.Text)
-                    Case "=" : chau = DataGrid1.Rows(i).Cells("Diferencia").Value = Val(ValorStock2.Text)
-                    Case "<>" : chau = DataGrid1.Rows(i).Cells("Diferencia").Value <> Val(ValorStock2.Text)
+                    ' one of the six operators, CumpleCondicion stays empty.
+                    Case ">" : CumpleCondicion = DataGrid1.Rows(i).Cells("Diferencia").Value > Val(ValorStock2.Text)
+                    Case ">=" : CumpleCondicion = DataGrid1.Rows(i).Cells("Diferencia").Value >= Val(ValorStock2.Text)
+                    Case "<" : CumpleCondicion = DataGrid1.Rows(i).Cells("Diferencia").Value < Val(ValorStock2.Text)
+                    Case "<=" : CumpleCondicion = DataGrid1.Rows(i).Cells("Diferencia").Value <= Val(ValorStock2.Text)
+                    Case "=" : CumpleCondicion = DataGrid1.Rows(i).Cells("Diferencia").Value = Val(ValorStock2.Text)
+                    Case "<>" : CumpleCondicion = DataGrid1.Rows(i).Cells("Diferencia").Value <> Val(ValorStock2.Text)
                 End Select
 
                 ' Stock is replaced by Diferencia only where the comparison holds. With ">" and 0,
                 ' a row with Diferencia 6 gets Stock 6, and a row with -2 is left as is.
                 If RadioButton3.Checked = True Then
-                    If chau = True Then DataGrid1.Rows(i).Cells("Stock").Value = DataGrid1.Rows(i).Cells("Diferencia").Value
+                    If CumpleCondicion = True Then DataGrid1.Rows(i).Cells("Stock").Value = DataGrid1.Rows(i).Cells("Diferencia").Value
                 End If
 
                 If Totalregistros = 0 Then RegistroActual = -1
@@ -215,12 +215,12 @@ Partial Public Class BalanceDeStock
         Me.Close()
     End Sub
     Public Function GuardarCambios() As Boolean
-        Dim ffmin As Byte
+        Dim Resp As Byte
 
-        ffmin = MsgBox("Se guardarán todos los cambios hechos en la Grilla en el Total de Registros Filtrados, ¿Continuar?", MsgBoxStyle.YesNo)
+        Resp = MsgBox("Se guardarán todos los cambios hechos en la Grilla en el Total de Registros Filtrados, ¿Continuar?", MsgBoxStyle.YesNo)
         ' MsgBox returns MsgBoxResult.No when the user declines, so nothing is written. Any
         ' other answer goes on to save every loaded row.
-        If ffmin = MsgBoxResult.No Then Return False
+        If Resp = MsgBoxResult.No Then Return False
 
         cmd.CommandType = CommandType.Text
         cmd.Connection = dbConnection

@@ -87,13 +87,13 @@ Partial Public Class BalanceDeStock
                             ' Row 3 halves the alpha and row 4 adds 0.5 to red, green and blue.
                             ' The logo is therefore redrawn faded and lightened as a watermark
                             ' behind the item rows.
-                            Dim Myjun(4)() As Single
-                            Myjun(0) = New Single() {1, 0, 0, 0, 0}
-                            Myjun(1) = New Single() {0, 1, 0, 0, 0}
-                            Myjun(2) = New Single() {0, 0, 1, 0, 0}
-                            Myjun(3) = New Single() {0, 0, 0, 0.5F, 0}
-                            Myjun(4) = New Single() {0.5F, 0.5F, 0.5F, 0, 0}
-                            matrizColor = New System.Drawing.Imaging.ColorMatrix(Myjun)
+                            Dim elementosMatriz(4)() As Single
+                            elementosMatriz(0) = New Single() {1, 0, 0, 0, 0}
+                            elementosMatriz(1) = New Single() {0, 1, 0, 0, 0}
+                            elementosMatriz(2) = New Single() {0, 0, 1, 0, 0}
+                            elementosMatriz(3) = New Single() {0, 0, 0, 0.5F, 0}
+                            elementosMatriz(4) = New Single() {0.5F, 0.5F, 0.5F, 0, 0}
+                            matrizColor = New System.Drawing.Imaging.ColorMatrix(elementosMatriz)
                             atributosdeImagen.SetColorMatrix(matrizColor, Drawing.Imaging.ColorMatrixFlag.Default, Drawing.Imaging.ColorAdjustType.Default)
                             Dim binAncho As Integer = ImagenLogo.Width
                             Dim binAlto As Integer = ImagenLogo.Height

@@ -117,9 +117,9 @@ Partial Friend Class CajaCompras
                 If CajadbDataTable.Rows.Count = 0 Then
                     MsgBox("¡No Existen Registros Activos!", MsgBoxStyle.Information)
                 Else
-                    Dim Raspar As Byte = MsgBox("¿Está seguro de eliminar la Compra seleccionada?", MsgBoxStyle.YesNo)
+                    Dim Respuesta As Byte = MsgBox("¿Está seguro de eliminar la Compra seleccionada?", MsgBoxStyle.YesNo)
                     ' Any answer other than Yes deletes nothing.
-                    If Raspar = MsgBoxResult.Yes Then
+                    If Respuesta = MsgBoxResult.Yes Then
                         
                         ' The order number is read from the first cell of the grid's current row,
                         ' so a row must be selected.
@@ -175,8 +175,8 @@ Partial Friend Class CajaCompras
                 If CajadbDataTable.Rows.Count = 0 Then
                     MsgBox("¡No Existen Registros Activos!", MsgBoxStyle.Information)
                 Else
-                    Dim Raspar As Byte = MsgBox("¿Está seguro de eliminar Todas las Compras?", MsgBoxStyle.YesNo)
-                    If Raspar = MsgBoxResult.Yes Then
+                    Dim Respuesta As Byte = MsgBox("¿Está seguro de eliminar Todas las Compras?", MsgBoxStyle.YesNo)
+                    If Respuesta = MsgBoxResult.Yes Then
                         BorrarCompras()
                     End If
                 End If

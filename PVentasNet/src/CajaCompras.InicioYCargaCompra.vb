@@ -442,8 +442,8 @@ Partial Friend Class CajaCompras
                 dbConnection.Close()
                 MsgBox(ex.Message)
                 ' Answering No leaves the loop; Yes runs the whole pass again from the top.
-                Dim StockFaltante As MsgBoxResult = MsgBox("Error al Cargar Compra, ¿Reintentar?", MsgBoxStyle.YesNo)
-                If StockFaltante = MsgBoxResult.No Then
+                Dim result As MsgBoxResult = MsgBox("Error al Cargar Compra, ¿Reintentar?", MsgBoxStyle.YesNo)
+                If result = MsgBoxResult.No Then
                     Exit Do
                 End If
             End Try
