@@ -1098,14 +1098,14 @@ L0:
     End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
-        verdetalleventas()
+        verdetallecompras()
     End Sub
 
     ''' <summary>
     ''' Opens the payments viewer with the same date, time, till and seller filters. The article,
     ''' supplier, payment and document filters are not passed.
     ''' </summary>
-    Sub verdetalleventas()
+    Sub verdetallecompras()
         InicioCarga.CambiarCursor()
         VisorPagosCompras.Fecha1.Value = Fecha1.Value
         VisorPagosCompras.Fecha2.Value = Fecha2.Value
