@@ -203,8 +203,8 @@ Partial Public Class ActualizarStock
         Dim separador_hoja As Integer
         ' For example an 850 wide page gives 835.
         ancho_maximo = e.PageSettings.Bounds.Width - 15
-        ' Page height split by partesHoja, minus a margin. For example a 1100 high page gives 1100 - 50
-        ' = 1050, and on half sheet 1100 / 2 - 15 = 535.
+        ' Page height split by partesHoja, minus a margin. For example a 1100 high page gives
+        ' 1100 - 50 = 1050, and on half sheet 1100 / 2 - 15 = 535.
         separador_hoja = e.PageSettings.Bounds.Height / partesHoja - lineasxpaginaMax
 
         fuenteHojaTitulo = New System.Drawing.Font("arial", 10, FontStyle.Bold)
