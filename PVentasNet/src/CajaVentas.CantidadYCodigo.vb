@@ -5,7 +5,7 @@ Partial Friend Class CajaVentas
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffCantidad.TextChanged
+    Private Sub BuffCantidad_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffCantidad.TextChanged
         Res = vali.ValidaDbPos(BuffCantidad)
 
         If BuffCodigo.Text = "" Then
@@ -41,11 +41,11 @@ Partial Friend Class CajaVentas
 
     End Sub
 
-    Private Sub Text1_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffCantidad.Enter
+    Private Sub BuffCantidad_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffCantidad.Enter
         BuffCantidad.SelectAll()
     End Sub
 
-    Private Sub Text1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles BuffCantidad.KeyDown
+    Private Sub BuffCantidad_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles BuffCantidad.KeyDown
         ' KeyDown runs before KeyPress; a quantity longer than seven characters only raises a
         ' warning and is not stopped here.
         If eventArgs.KeyCode = System.Windows.Forms.Keys.Return And Me.BuffCantidad.TextLength > 7 Then
@@ -53,7 +53,7 @@ Partial Friend Class CajaVentas
         End If
     End Sub
 
-    Private Sub Text1_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffCantidad.KeyPress
+    Private Sub BuffCantidad_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffCantidad.KeyPress
         If Asc(eventArgs.KeyChar) = 13 Then
 
             If BuffCantidad.Text = "0" Or BuffCantidad.Text = "" Then
@@ -110,11 +110,11 @@ Partial Friend Class CajaVentas
 
     End Sub
 
-    Private Sub Text2_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CodigoBarras.Enter
+    Private Sub CodigoBarras_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CodigoBarras.Enter
         CodigoBarras.SelectAll()
     End Sub
 
-    Private Sub Text2_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles CodigoBarras.KeyPress
+    Private Sub CodigoBarras_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles CodigoBarras.KeyPress
         Dim KeyAscii As Single = Asc(eventArgs.KeyChar)
 
         If Asc(eventArgs.KeyChar) = 13 Then

@@ -13,7 +13,7 @@ Partial Friend Class CajaVentas
     Public WithEvents Label2 As System.Windows.Forms.Label
     Public WithEvents BuscarCliente As System.Windows.Forms.Button
 
-    Private Sub Combo1_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles CodigoOperacion.KeyPress
+    Private Sub CodigoOperacion_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles CodigoOperacion.KeyPress
         ' Any key pressed in CodigoOperacion sends focus back to the code box, so the next scan
         ' lands there.
         CodigoBarras.Focus()
@@ -23,7 +23,7 @@ Partial Friend Class CajaVentas
     ''' Sel is 1 only while the picker is open and goes back to 0 once it closes, whatever the
     ''' outcome.
     ''' </summary>
-    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BotArticulos.Click
+    Private Sub BotArticulos_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BotArticulos.Click
         Sel = 1
         ' Clearing DescripcionItem first keeps an earlier pick from being added again if this one
         ' sets nothing.

@@ -557,13 +557,13 @@ Partial Class CajaVentas
         End Try
     End Sub
 
-    Private Sub Text1_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
+    Private Sub BuffCantidad_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
     Handles BuffCantidad.KeyUp
 
 
     End Sub
 
-    Private Sub Text1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
+    Private Sub BuffCantidad_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
     Handles BuffCantidad.MouseClick
         BuffCantidad.SelectAll()
 

@@ -1,7 +1,7 @@
 Partial Friend Class CajaVentas
     Inherits System.Windows.Forms.Form
 
-    Private Sub Text3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Porcentaje.TextChanged
+    Private Sub Porcentaje_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Porcentaje.TextChanged
         Dim Cancel As Boolean = vali.ValidaDbPos(Porcentaje)
         ' An emptied field is put back to 100. This assignment raises TextChanged again, which
         ' then computes with 100.
@@ -14,11 +14,11 @@ Partial Friend Class CajaVentas
             RegPrecioVenta = Format(CDbl(BuffCantidad.Text) * CDbl(BuffPrecioUnidad.Text) * CDbl(Porcentaje.Text) / 100, "N" & D)
         End If
     End Sub
-    Private Sub Text3_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Porcentaje.Enter
+    Private Sub Porcentaje_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Porcentaje.Enter
         ' Selecting all lets a typed value replace the old one.
         Porcentaje.SelectAll()
     End Sub
-    Private Sub Text3_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Porcentaje.KeyPress
+    Private Sub Porcentaje_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Porcentaje.KeyPress
         Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         ' 13 is Enter, which sends focus back to the barcode field.
         If KeyAscii = 13 Then
@@ -29,11 +29,11 @@ Partial Friend Class CajaVentas
             eventArgs.Handled = True
         End If
     End Sub
-    Private Sub Text5_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffStock.TextChanged
+    Private Sub BuffStock_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffStock.TextChanged
         Res = vali.ValidaDb(BuffStock)
     End Sub
 
-    Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecioUnidad.TextChanged
+    Private Sub BuffPrecioUnidad_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecioUnidad.TextChanged
         Dim Cancel As Boolean = vali.ValidaDbPesos(BuffPrecioUnidad)
         ' An empty quantity counts as 1.
         If BuffCantidad.Text = "" Then BuffCantidad.Text = "1"
@@ -45,12 +45,12 @@ Partial Friend Class CajaVentas
             End If
         End If
     End Sub
-    Private Sub Text6_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecioUnidad.Enter
+    Private Sub BuffPrecioUnidad_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecioUnidad.Enter
         ' Selecting all lets a typed price replace the old one.
         BuffPrecioUnidad.SelectionStart = 0
         BuffPrecioUnidad.SelectionLength = Len(BuffPrecioUnidad.Text)
     End Sub
-    Private Sub Text6_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles BuffPrecioUnidad.KeyDown
+    Private Sub BuffPrecioUnidad_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles BuffPrecioUnidad.KeyDown
         ' This is only a warning. More than 8 characters from position Divisa().Length onward
         ' still lets Enter through.
         If eventArgs.KeyCode = Keys.Enter And Mid(BuffPrecioUnidad.Text, Divisa().Length).Length > 8 Then
@@ -64,7 +64,7 @@ Partial Friend Class CajaVentas
             End If
         End If
     End Sub
-    Private Sub Text6_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffPrecioUnidad.KeyPress
+    Private Sub BuffPrecioUnidad_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffPrecioUnidad.KeyPress
         Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         ' Enter stores the unit price. Only in Modo is the line total recomputed, and in both
         ' cases focus goes to the quantity.
@@ -84,14 +84,14 @@ Partial Friend Class CajaVentas
             eventArgs.Handled = True
         End If
     End Sub
-    Private Sub Text7_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecio.TextChanged
+    Private Sub BuffPrecio_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecio.TextChanged
         Res = vali.ValidaDbPesos(BuffPrecio)
     End Sub
-    Private Sub Text7_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecio.Enter
+    Private Sub BuffPrecio_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BuffPrecio.Enter
         BuffPrecio.SelectionStart = 0
         BuffPrecio.SelectionLength = Len(BuffPrecio.Text)
     End Sub
-    Private Sub Text7_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffPrecio.KeyPress
+    Private Sub BuffPrecio_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles BuffPrecio.KeyPress
         Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         If KeyAscii = 13 Then
             ' In Modo, a typed total replaces the computed one. Modo is cleared before
@@ -121,7 +121,7 @@ Partial Friend Class CajaVentas
             If KeyCodes = 116 Then JRBtnNet8_Click(JRBtnNet8, New System.EventArgs()) 'F5 ELIMINAR VENTA
             If KeyCodes = 117 Then JRBtnNet7_Click(JRBtnNet7, New System.EventArgs()) 'F6 CANCELAR LA VENTA
             If KeyCodes = 118 Then JrBtnNet18_Click(JrBtnNet18, New System.EventArgs()) 'F7 CAMBIAR CANTIDAD
-            If KeyCodes = 119 Then Command2_Click(BotArticulos, New System.EventArgs()) 'F8
+            If KeyCodes = 119 Then BotArticulos_Click(BotArticulos, New System.EventArgs()) 'F8
 
             ' 111 is the keypad Divide key, and 55 and 53 are the 7 and 5 digit keys. With
             ' Control, any of them moves focus to the percentage.
@@ -183,7 +183,7 @@ Partial Friend Class CajaVentas
             End If
 
             If KeyCodes = 121 Then JrBtnNet2_Click(JrBtnNet2, New System.EventArgs()) 'F10 cerrar
-            If KeyCodes = 122 Then JRBtnNet4_Click(Vendedores, New System.EventArgs()) 'F11 VENDEDOR
+            If KeyCodes = 122 Then Vendedores_Click(Vendedores, New System.EventArgs()) 'F11 VENDEDOR
             If KeyCodes = 90 And Control = True Then
                 ' Zoom is shown modally and disposed afterwards, so the next use starts from a new
                 ' instance.
@@ -300,7 +300,7 @@ Partial Friend Class CajaVentas
         End Try
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImprimirComprobante.CheckedChanged
+    Private Sub ImprimirComprobante_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImprimirComprobante.CheckedChanged
         Dim cont As Integer
         Dim Salir As Boolean = False
         Dim result As MsgBoxResult
@@ -378,7 +378,7 @@ Partial Friend Class CajaVentas
         Loop Until Salir = True
         CodigoBarras.Focus()
     End Sub
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActualizarStock.CheckedChanged
+    Private Sub ActualizarStock_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActualizarStock.CheckedChanged
         Dim cont As Integer
         Dim Salir As Boolean = False
         Dim result As MsgBoxResult
@@ -502,7 +502,7 @@ Partial Friend Class CajaVentas
         End Try
     End Sub
 
-    Private Sub JRBtnNet4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vendedores.Click
+    Private Sub Vendedores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vendedores.Click
         Vendedor()
     End Sub
 

@@ -154,7 +154,7 @@ Partial Class CajaVentas
     End Function
 
 
-    Private Sub CheckBox1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PararEnPrecios.CheckedChanged
+    Private Sub PararEnPrecios_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PararEnPrecios.CheckedChanged
 
         If PararEnPrecios.Checked = True Then
             My.Settings.PararEnPrecios = True

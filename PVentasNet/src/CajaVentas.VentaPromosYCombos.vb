@@ -304,7 +304,7 @@ Partial Friend Class CajaVentas
                         BuffCodigo.Text = ""
                         Porcentaje.Text = 100
                         CodigoOperacion.Text = "+ SUMA ÍTEM"
-                        Command2_Click(BotArticulos, New EventArgs)
+                        BotArticulos_Click(BotArticulos, New EventArgs)
                     End If
                 End If
             Loop While Combo = True
