@@ -7,7 +7,7 @@ Public Class ConfigTipoImpresora
     Private ConfiguracionCajadbDataRow As DataRow
     Private ReadOnly cmd As New OleDbCommand
 
-    Private Sub ConfigImpresion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ConfigTipoImpresora_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Binding replaces the designer's list for ComboHasar, so a Hasar Modelo is a position in
         ' this enum's values, not in the designer item list.
@@ -244,7 +244,7 @@ Err: If dbConnection.State = ConnectionState.Open Then dbConnection.Close()
 
     End Sub
 
-    Private Sub ConfigImpresion_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
+    Private Sub ConfigTipoImpresora_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
         Me.GuadarConfigImpre()
     End Sub
 End Class

@@ -42,7 +42,7 @@ Public Class ConfiguracionLogo
     Private Sub ConfiguracionLogo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
     End Sub
-    Private Sub ConfiguracionComercio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ConfiguracionLogo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not IsNothing(My.Settings.Logo) Then
             ' Assigning the text fires Logo_TextChanged, which saves it straight back.
             Me.Logo.Text = My.Settings.Logo

@@ -141,12 +141,12 @@ Public Class ConfiguracionRegionalyGeneral
     ''' KeyPress fires before the typed character reaches Text, so this stores the previous text.
     ''' The TextChanged handler that follows stores the complete value.
     ''' </summary>
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DenominIVA.KeyPress
+    Private Sub DenominIVA_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DenominIVA.KeyPress
         If RadioButton3.Checked = True Then My.MySettings.Default.IVA = DenominIVA.Text
         My.MySettings.Default.Save()
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DenominIVA.TextChanged
+    Private Sub DenominIVA_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DenominIVA.TextChanged
         If RadioButton3.Checked = True Then My.MySettings.Default.IVA = DenominIVA.Text
         My.MySettings.Default.Save()
     End Sub
@@ -178,12 +178,12 @@ Public Class ConfiguracionRegionalyGeneral
         My.MySettings.Default.Save()
     End Sub
 
-    Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles IdentTribut.KeyPress
+    Private Sub IdentTribut_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles IdentTribut.KeyPress
         If RadioButton4.Checked = True Then My.MySettings.Default.IT = IdentTribut.Text
         My.MySettings.Default.Save()
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IdentTribut.TextChanged
+    Private Sub IdentTribut_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IdentTribut.TextChanged
         If RadioButton4.Checked = True Then My.MySettings.Default.IT = IdentTribut.Text
         My.MySettings.Default.Save()
     End Sub
@@ -191,12 +191,12 @@ Public Class ConfiguracionRegionalyGeneral
     ''' <summary>
     ''' Stores the text as it was before the key press; TextChanged then saves the full number.
     ''' </summary>
-    Private Sub TextBox3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NumeroComprobante.KeyPress
+    Private Sub NumeroComprobante_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NumeroComprobante.KeyPress
         My.MySettings.Default.NCF = NumeroComprobante.Text
         My.MySettings.Default.Save()
     End Sub
 
-    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumeroComprobante.TextChanged
+    Private Sub NumeroComprobante_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumeroComprobante.TextChanged
         My.MySettings.Default.NCF = NumeroComprobante.Text
         My.MySettings.Default.Save()
     End Sub
@@ -351,7 +351,7 @@ Public Class ConfiguracionRegionalyGeneral
     ''' The percentage is stored as typed, with no check. Label6 allows negative values and expects
     ''' 0 when unused.
     ''' </summary>
-    Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PorcetajeZona.TextChanged
+    Private Sub PorcetajeZona_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PorcetajeZona.TextChanged
         My.MySettings.Default.PorcentajeZona = PorcetajeZona.Text
         My.MySettings.Default.Save()
     End Sub
@@ -377,7 +377,7 @@ Public Class ConfiguracionRegionalyGeneral
         My.MySettings.Default.Save()
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreciosEnDolares.CheckedChanged
+    Private Sub PreciosEnDolares_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreciosEnDolares.CheckedChanged
         If PreciosEnDolares.Checked = True Then
             My.MySettings.Default.PreciosEnDolares = True
         Else
