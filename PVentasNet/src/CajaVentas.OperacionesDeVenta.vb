@@ -54,7 +54,6 @@ Partial Class CajaVentas
 
 
         Dim Exito As Boolean
-        Dim Error_Renamed As Exception
         Dim N As MsgBoxResult
         Dim PrecioAnt, CantidadAnt, OrdenAnt As Object
         Dim Insertado As Boolean
@@ -157,8 +156,7 @@ Partial Class CajaVentas
                 End If
 
                 dbConnection.Close()
-                Error_Renamed = ex
-                MsgBox(Error_Renamed.Message)
+                MsgBox(ex.Message)
                 N = MsgBox("Error al Cargar Venta, ¿Reintentar?", MsgBoxStyle.YesNo)
                 If N = vbNo Then Exit Do
             End Try
@@ -168,7 +166,6 @@ Partial Class CajaVentas
 
     Public Sub Vendedor()
         Dim Exito As Boolean
-        Dim Error_Renamed As Exception
         Dim N As MsgBoxResult
 
         Do
@@ -269,8 +266,7 @@ Partial Class CajaVentas
             Catch ex As Exception
                 Exito = False
                 dbConnection.Close()
-                Error_Renamed = ex
-                MsgBox(Error_Renamed.Message)
+                MsgBox(ex.Message)
                 N = MsgBox("Error al Cargar Vendedor, ¿Reintentar?", MsgBoxStyle.YesNo)
                 If N = vbNo Then Exit Do
             End Try
@@ -280,7 +276,6 @@ Partial Class CajaVentas
 
     Public Sub EliminarVentas()
         Dim Exito As Boolean
-        Dim Error_Renamed As Exception
         Dim N As MsgBoxResult
         Dim NroOrden As Integer
         Do
@@ -320,8 +315,7 @@ Partial Class CajaVentas
             Catch ex As Exception
                 Exito = False
                 dbConnection.Close()
-                Error_Renamed = ex
-                MsgBox(Error_Renamed.Message)
+                MsgBox(ex.Message)
                 N = MsgBox("Error al Eliminar Ventas, ¿Reintentar?", MsgBoxStyle.YesNo)
                 If N = vbNo Then Exit Do
             End Try
@@ -329,7 +323,6 @@ Partial Class CajaVentas
     End Sub
     Public Sub CancelarVenta()
         Dim Exito As Boolean
-        Dim Error_Renamed As Exception
         Dim N As MsgBoxResult
         Do
             Try
@@ -351,8 +344,7 @@ Partial Class CajaVentas
 
             Catch ex As Exception
                 Exito = False
-                Error_Renamed = ex
-                MsgBox(Error_Renamed.Message)
+                MsgBox(ex.Message)
                 N = MsgBox("Error al Cnancelar Venta, ¿Reintentar?", MsgBoxStyle.YesNo)
                 If N = vbNo Then Exit Do
             End Try
@@ -362,7 +354,6 @@ Partial Class CajaVentas
     Public Sub BorrarVentas()
 
         Dim Exito As Boolean
-        Dim Error_Renamed As Exception
         Dim N As MsgBoxResult
         Dim Try_Renamed As Integer
         Try_Renamed = 0
@@ -407,9 +398,8 @@ Partial Class CajaVentas
             Catch ex As Exception
                 Exito = False
                 dbConnection.Close()
-                Error_Renamed = ex
                 If Try_Renamed >= 2 Then
-                    MsgBox(Error_Renamed.Message)
+                    MsgBox(ex.Message)
                     N = MsgBox("Error al Borrar Ventas, ¿Reintentar?", MsgBoxStyle.YesNo)
                     If N = vbNo Then Exit Do
 
