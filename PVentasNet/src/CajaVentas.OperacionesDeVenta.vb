@@ -355,12 +355,12 @@ Partial Class CajaVentas
 
         Dim Exito As Boolean
         Dim N As MsgBoxResult
-        Dim Try_Renamed As Integer
-        Try_Renamed = 0
+        Dim Intentos As Integer
+        Intentos = 0
 
         Do
             Try
-                Try_Renamed = Try_Renamed + 1
+                Intentos = Intentos + 1
 
                 cmd.CommandType = CommandType.Text
                 cmd.CommandText = "DELETE Caja.* from caja where NroCaja=?"
@@ -398,7 +398,7 @@ Partial Class CajaVentas
             Catch ex As Exception
                 Exito = False
                 dbConnection.Close()
-                If Try_Renamed >= 2 Then
+                If Intentos >= 2 Then
                     MsgBox(ex.Message)
                     N = MsgBox("Error al Borrar Ventas, ¿Reintentar?", MsgBoxStyle.YesNo)
                     If N = vbNo Then Exit Do
