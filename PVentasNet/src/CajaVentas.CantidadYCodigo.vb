@@ -115,8 +115,6 @@ Partial Friend Class CajaVentas
     End Sub
 
     Private Sub CodigoBarras_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles CodigoBarras.KeyPress
-        Dim KeyAscii As Single = Asc(eventArgs.KeyChar)
-
         If Asc(eventArgs.KeyChar) = 13 Then
             Venta()
         End If

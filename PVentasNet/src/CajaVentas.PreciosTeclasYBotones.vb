@@ -510,9 +510,6 @@ Partial Friend Class CajaVentas
         MsgBox("- Para cambiar la cantidad antes de ingresar el artículo se debe posicionar en la casilla 'Cantidad' presionando las tecla 'N' (Nuevo Artículo, borra buffer) , '*' o 'K' (buffer vacio o 'Esc') luego ingresar el factor númerico y luego presioner 'Enter' para repetir el Artículo (buffer lleno) o  'Enter' para posicionar en la casilla de código (Buffer vacio) y luego ingresar el código seguido de 'Enter' (o con el lector de código), . - Para cambiar el porcentage es el mismo procedimiento pero en la casilla '%', presionando las teclas '/' o '%'. - Una vez que se ha cargado un artículo queda cargado el 'Buffer' de esta forma si queremos repetir el artículo solo tenemos que dar un 'Enter' y se puede cambiar antes la cantidad con '*' o 'k'. Tambien se pueden cambiar el Porcentage, el Precio/Unidad y el precio antes de dar 'Enter' con el Buffer cargado. - Otra forma de cambiar la cantidad es primero cambiar la casilla 'Cantidad' con 'k' o '*' luego posicionandonos en el listado con la tecla 'L' luego con las teclas arriba o abajo posicionarme en la linea a modificar (el listado esta posicionado en la última linea por defecto por lo que no es necesario selaccionar la linea si se trata del último ingreso) y luego presionar 'F7'. - Para borrar el 'Buffer' Presionar 'ESC'. - Para eliminar un Ítem: si es el últmo presionar 'F5', Para seleccionar otra linea presionar 'L' luego arriba o abajo y presionar 'F5'", MsgBoxStyle.Information, "Ayuda Ventas")
     End Sub
     Private Sub ImagenPic_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ImagenPic.MouseDown
-        Dim X As Integer = e.X
-        Dim Y As Integer = e.Y
-
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             Zoom.Image1.Image = ImagenPic.Image
             Zoom.ShowDialog()

@@ -228,8 +228,6 @@ Partial Class CajaVentas
 
     Private Sub ImprimirPresupuesto_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPresupuesto.PrintPage
 
-        Dim top As Single = e.MarginBounds.Top
-        Dim left As Single = e.MarginBounds.Left
         Const margen As Integer = 5
         Try
 
@@ -252,13 +250,8 @@ Partial Class CajaVentas
 
             Dim fuente8Normal As New Font("arial", 8, FontStyle.Regular)
             Dim fuente8Bold As New Font("arial", 8, FontStyle.Bold)
-            Dim fuente7Normal As New Font("arial", 7, FontStyle.Regular)
             Dim fuente12Bold As New Font("arial", 12, FontStyle.Bold)
             Dim fuente8bolditalic As New Font("arial", 8, FontStyle.Bold)
-            Dim fuente9Normal As New Font("arial", 9, FontStyle.Regular)
-            Dim alturaTotales As Integer = fuente12Bold.GetHeight(e.Graphics)
-            Dim alturaRenglon As Integer = fuente8bolditalic.GetHeight(e.Graphics)
-            Dim fmt As New StringFormat()
             Dim altoFuente As Single = fuente8bolditalic.GetHeight(e.Graphics)
 
 
@@ -467,7 +460,6 @@ Partial Class CajaVentas
 
             Dim ClientesdbAdapter As New OleDbDataAdapter("Select * from Clientes order by codigo", dbConnection)
 
-            Dim ClientesdbDataSet As New DataSet
             Dim ClientesdbDataTable As New DataTable
 
             If My.Settings.Nivel = 2 Then
@@ -558,7 +550,6 @@ Partial Class CajaVentas
         CambiarCursor()
 
         Dim VendedoresdbAdapter As New OleDbDataAdapter("Select * from Vendedores order by Nombre", dbConnection)
-        Dim VendedoresdbDataSet As New DataSet
         Dim VendedoresdbDataTable As New DataTable
 
         VendedoresdbAdapter.Fill(VendedoresdbDataTable)

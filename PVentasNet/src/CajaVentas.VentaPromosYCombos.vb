@@ -320,7 +320,6 @@ Partial Friend Class CajaVentas
         ' becomes "".
         Dim dataAdapter As New OleDbDataAdapter("Select * from Promociones where [Fecha Desde]<=#" & Format(Now, "MM/dd/yyyy") & "# and [Fecha Hasta]>=#" & Format(Now, "MM/dd/yyyy") & "# and CodProducto=?", dbConnection)
         dataAdapter.SelectCommand.Parameters.AddWithValue("@CodProducto", If(Codigo, ""))
-        Dim dataSet As New DataSet()
         Dim dataTable As New DataTable
         dataTable.Clear()
         dataAdapter.Fill(dataTable)
@@ -342,7 +341,6 @@ Partial Friend Class CajaVentas
     Public Function BuscarCombo(ByVal Codigo As String) As Boolean
         Dim dataAdapter As New OleDbDataAdapter("Select * from Combos where [Fecha Desde]<=#" & Format(Now, "MM/dd/yyyy") & "# and [Fecha Hasta]>=#" & Format(Now, "MM/dd/yyyy") & "# and CodProducto=?", dbConnection)
         dataAdapter.SelectCommand.Parameters.AddWithValue("@CodProducto", If(Codigo, ""))
-        Dim dataSet As New DataSet()
         Dim dataTable As New DataTable
         dataTable.Clear()
         dataAdapter.Fill(dataTable)

@@ -212,7 +212,6 @@ Err: If dbConnection.State = ConnectionState.Open Then dbConnection.Close()
         Try
             Dim DirOrigen As String = "http://downloads.example/epson.zip"
             Dim DirDestino As String
-            Dim dir As String = My.Application.Info.DirectoryPath
             DirDestino = My.Computer.FileSystem.SpecialDirectories.Desktop & "\epson.zip"
             My.Computer.Network.DownloadFile(New Uri(DirOrigen), DirDestino, "", "", True, 500, True)
 
@@ -229,7 +228,6 @@ Err: If dbConnection.State = ConnectionState.Open Then dbConnection.Close()
         Try
             Dim DirOrigen As String = "http://downloads.example/hasar.zip"
             Dim DirDestino As String
-            Dim dir As String = My.Application.Info.DirectoryPath
             DirDestino = My.Computer.FileSystem.SpecialDirectories.Desktop & "\hasar.zip"
             My.Computer.Network.DownloadFile(New Uri(DirOrigen), DirDestino, "", "", True, 500, True)
 

@@ -30,7 +30,6 @@ Public Class DescargarBase
         End Try
     End Sub
     Private Sub Download(ByRef archivoHTTP As String)
-        Dim DirLocal As String = Me.DirLocal
         Dim tiempo As Integer = CInt(DateAndTime.Timer)
         Try
             If DirLocal <> "" Then
