@@ -8,7 +8,7 @@ Public Class EditorTablas
     Private lwItemActual As ListViewItem
 
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub EditorTablas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txtCampo1.Text = ""
         ' Empty values fall back to VisorTablas' text boxes, so that form must be filled before
         ' this one loads.

@@ -15,7 +15,7 @@ Public Class ExtraccionDeCaja
     Private ReadOnly Velocidades() As Integer = {0, 75, 110, 150, 300, 600, 1200, 2400, 4800, 9600, 19200, 38400, 57600, 76800, 115200}
 
 
-    Private Sub CierreDeCaja_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ExtraccionDeCaja_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim HoraUltimoCierre As Date
         JrBtnNet1.Texto = "Extracciónes de Caja N° " & InicioCarga.NroCaja
         HoraUltimoCierre = BuscarHoraÚltimoCierre(InicioCarga.NroCaja)

@@ -56,7 +56,7 @@ Public Class GeneradorPromociones
     ''' </summary>
     Dim Lista As Char = "1"c
 
-    Private Sub ActualizarPrecios_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub GeneradorPromociones_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Si presiona F12 se sale
         Dim KeyCode As Short = e.KeyCode
         Dim shift As Short = CShort(Int(e.KeyData / 65536))
@@ -108,7 +108,7 @@ Public Class GeneradorPromociones
         End If
     End Sub
 
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub GeneradorPromociones_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The promotion end date defaults to one week from now; DiaDesde keeps its own default.
         DiaHasta.Value = DateAdd(DateInterval.Day, 7, Now())
@@ -480,7 +480,7 @@ Public Class GeneradorPromociones
 
         ' "rubro >= ''" gives the WHERE clause a first condition, so every optional filter can be
         ' appended as " and ...". The grid columns bind to the aliases Descripcion, CodBarras,
-        ' PrecioFactura and Stock, so this select list must match the one in Form3_Load.
+        ' PrecioFactura and Stock, so this select list must match the one in GeneradorPromociones_Load.
         cmd = New OleDb.OleDbCommand("select (rubros.rubro  & ' - ' & marcas.marca & ' - ' & Articulos.descripcion & ' - ' & Envases.Envase + ' - ' & Articulos.cantidadxunidad & ' ' + unidades.unidad) as Descripcion, Articulos.CodBarras, " & campoPrecio & " as PrecioFactura , Articulos.Stock from ((((Articulos inner join Rubros on (Articulos.CodRubro=Rubros.Codigo)) inner join  Marcas on (Articulos.CodMarca=Marcas.Codigo))  inner join Envases on (Articulos.CodEnvase=Envases.Codigo)) inner join Unidades on (Articulos.CodUnidad=Unidades.Codigo)) where rubro >= '' " & Cadena & " order by rubros.rubro, Marcas.Marca, Articulos.Descripcion, Envases.Envase, Articulos.cantidadxunidad, Unidades.unidad ", InicioCarga.dbConnection)
         ' OLE DB matches ? placeholders by position, not by name. These four calls must stay in
         ' the same order as the pieces in Cadena (Rubro, Marca, Envase, Descripcion), and each one

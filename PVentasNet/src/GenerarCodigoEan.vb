@@ -117,7 +117,7 @@ ManejoError:
         End If
     End Sub
 
-    Private Sub formMenuPrincipal_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub GenerarCodigoEan_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Grafico = imgEAN.CreateGraphics()
         IniciarAr()
     End Sub

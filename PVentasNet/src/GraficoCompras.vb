@@ -25,7 +25,7 @@ Public Class GraficoCompras
     Dim copias As Integer = 1
     Dim img As System.Drawing.Bitmap
 
-    Private Sub GraficoVentas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub GraficoCompras_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ConfiguracionCajadbDataTable.Clear()
         ConfiguracionCajadbAdapter.FillSchema(ConfiguracionCajadbDataset, SchemaType.Source, "ConfiguracionCaja")
         ConfiguracionCajadbAdapter.Fill(ConfiguracionCajadbDataTable)

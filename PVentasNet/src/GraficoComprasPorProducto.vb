@@ -52,7 +52,7 @@ Public Class GraficoComprasPorProducto
     Private img As Bitmap 'IMAGEN QUE DEBE IMPRIMIRSE juntamente con lo enlistado.
     Dim PorcientoFinal As Double = 0.0 'Porciento total en impresion
 
-    Private Sub GraficoVentas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub GraficoComprasPorProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' FillSchema loads column types and keys before Fill, so the later primary key lookup
         ' works on typed columns.

@@ -44,7 +44,7 @@ Public Class GraficoVentasPorProducto
     Dim TotalesPrecios(30) As Double
     Dim Porciento(30) As Double
 
-    Private Sub GraficoVentas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub GraficoVentasPorProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ArticulosdbAdapter.FillSchema(ArticulosdbDataset, SchemaType.Source, "Articulos")
         ArticulosdbAdapter.Fill(ArticulosdbDatatable)

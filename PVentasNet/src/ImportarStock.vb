@@ -144,7 +144,7 @@ Public Class ImportarStock
     ''' KeyPreview is on, so these keys reach the form before the focused control. On Error Resume
     ''' Next covers Rows(0) when the grid is empty.
     ''' </summary>
-    Private Sub ActualizarPrecios_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub ImportarStock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = e.KeyCode
         Dim shift As Short = e.KeyData \ &H10000
         On Error Resume Next
@@ -861,7 +861,7 @@ L0:
         ImportarDatos()
     End Sub
 
-    Private Sub ImportarArticulos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ImportarStock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Importar Stock"
         JrBtnNet1.Texto = "Importar Stock"
         ' NumericUpDown throws if the saved value is outside its range, which is 1 to 100 with the

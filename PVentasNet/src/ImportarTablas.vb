@@ -20,7 +20,7 @@ Public Class ImportarArticulos
     ''' clears the search, and F1 and F2 toggle global and code search. The reset steps select Rows(0)
     ''' only when it exists.
     ''' </summary>
-    Private Sub ActualizarPrecios_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub ImportarArticulos_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyCode = Keys.F12 Then
             Me.Close()

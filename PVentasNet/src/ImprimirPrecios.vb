@@ -64,7 +64,7 @@ Public Class ImprimirPrecios
     ''' KeyPreview is on, so this runs before the focused control's own handler. With focus on
     ''' Text1, Escape and F12 are handled here and again in Text1_KeyDown.
     ''' </summary>
-    Private Sub ActualizarPrecios_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub ImprimirPrecios_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyAscii As Short = CShort(e.KeyCode)
         Dim Shift As Short = CShort(e.KeyData \ &H10000)
         ' Errors are skipped, so Rows(0) on an empty grid does not stop the handler.
@@ -111,7 +111,7 @@ Public Class ImprimirPrecios
             Text1.Focus()
         End If
     End Sub
-    Private Sub Form3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ImprimirPrecios_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         RubrosdbAdapter.FillSchema(RubrosdbDataset, SchemaType.Source, "Rubros")
         RubrosdbAdapter.Fill(RubrosdbDatatable)
         Rubro.DataSource = RubrosdbDatatable
