@@ -422,7 +422,7 @@ Partial Public Class DeudasClientes
         GenerarExcel(grdDataGrid)
     End Sub
 
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Borrar.Click
+    Private Sub Borrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Borrar.Click
         Nota.Text = ""
     End Sub
 

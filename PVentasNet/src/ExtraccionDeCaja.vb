@@ -181,7 +181,7 @@ Public Class ExtraccionDeCaja
             cmdUpdate.Focus()
         End If
     End Sub
-    Private Sub MontoInicial_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Monto.TextChanged
+    Private Sub Monto_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Monto.TextChanged
         Vali.ValidaDbPesos(Monto)
     End Sub
     Private Sub cmdUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdUpdate.Click

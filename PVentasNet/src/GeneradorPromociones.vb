@@ -549,7 +549,7 @@ Public Class GeneradorPromociones
         Text1.Focus()
     End Sub
 
-    Private Sub ImprimirArticulos_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPrecioArticulos.PrintPage
+    Private Sub ImprimirPrecioArticulos_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPrecioArticulos.PrintPage
         Dim FuenteArticulos As New Font("arial", 10, FontStyle.Bold)
         Dim FuentePrecio As New Font("arial", 24, FontStyle.Bold)
         Dim Alto_Fuente As Integer = FuenteArticulos.GetHeight(e.Graphics)

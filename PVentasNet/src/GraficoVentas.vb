@@ -52,10 +52,10 @@ Public Class GraficoVentas
     End Sub
 
 
-    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles cantidad.CheckedChanged
+    Private Sub cantidad_CheckedChanged(sender As Object, e As EventArgs) Handles cantidad.CheckedChanged
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles montos.CheckedChanged
+    Private Sub montos_CheckedChanged(sender As Object, e As EventArgs) Handles montos.CheckedChanged
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs)

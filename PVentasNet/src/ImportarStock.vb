@@ -616,7 +616,7 @@ Public Class ImportarStock
     ''' Runs once per page. linea_actual, linea_producto and copias persist between calls, so
     ''' Button6 and Button8 reset them first. Each line's y is linea_actual × FontHeight.
     ''' </summary>
-    Private Sub ImprimirArticulos_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPrecioArticulos.PrintPage
+    Private Sub ImprimirPrecioArticulos_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPrecioArticulos.PrintPage
         Dim boldFont As New Font("arial", 10, FontStyle.Regular)
         Dim titleFont As New Font("arial", 12, FontStyle.Bold)
         Dim FontHeight As Integer = CInt(boldFont.GetHeight(e.Graphics))

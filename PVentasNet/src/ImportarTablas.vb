@@ -533,7 +533,7 @@ Public Class ImportarArticulos
     Dim i As Integer = 0
     Dim j As Integer = 0
 
-    Private Sub ImprimirArticulos_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPrecioArticulos.PrintPage
+    Private Sub ImprimirPrecioArticulos_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPrecioArticulos.PrintPage
 
         Dim fnt As New Font("arial", 10, FontStyle.Regular)
         Dim fntBold As New Font("arial", 12, FontStyle.Bold)

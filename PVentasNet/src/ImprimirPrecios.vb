@@ -531,7 +531,7 @@ Public Class ImprimirPrecios
     ''' Draws one page of shelf labels from ticked rows: four lines of description, the price in 24
     ''' point, and either the code text or a barcode.
     ''' </summary>
-    Private Sub ImprimirArticulos_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPrecioArticulos.PrintPage
+    Private Sub ImprimirPrecioArticulos_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPrecioArticulos.PrintPage
         Dim fuente8 As New Font("arial", 10, FontStyle.Bold)
         Dim fuente24 As New Font("arial", 24, FontStyle.Bold)
         Dim prod_por_pag, espaciadoX As Integer
