@@ -329,8 +329,6 @@ Partial Public Class DeudasClientes
 
     Public Sub Imprimir()
 
-        Dim fecha As Date
-        fecha = Now
         Try
             ' The document type is read again from the combo, so a choice changed after loading is
             ' honoured when printing.

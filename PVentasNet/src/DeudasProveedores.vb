@@ -1065,7 +1065,6 @@ Public Class DeudasProveedores
             Exit Sub
         End If
 
-        Dim leftMargin, topMargin As Single
         Dim renglon As String = ""
         Dim yPos As Integer = e.MarginBounds.Top
         Dim renglones As Integer = 0
@@ -1113,14 +1112,11 @@ Public Class DeudasProveedores
         Dim lineajrF2 As Single = Ticketfuente3.GetHeight(e.Graphics)
         Dim lineajrF4 As Single = fuente4.GetHeight(e.Graphics)
         Dim MC As Integer = My.Settings.MC
-        leftMargin = e.MarginBounds.Left
         Dim CharY As Integer = CInt(Ticketfuente3.SizeInPoints / 2)
         ' The column offset scales with the configured MC and half the ticket font size. For
         ' example, MC 30 with a 10 pt font gives 30 × 5 = 150.
         Dim nroEspacios As Integer = MC * CharY
         Dim puntoX As Integer = CInt(ejeX / 2)
-
-        topMargin = e.MarginBounds.Top
 
         Try
             If renglones = 0 Then

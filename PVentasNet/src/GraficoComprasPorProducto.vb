@@ -214,9 +214,6 @@ Public Class GraficoComprasPorProducto
         ' MouseButtons.Left is &H100000, so this gives 1 only for the left button. Right gives 2
         ' and middle gives 4.
         Dim IntBtn As Short = e.Button \ &H100000
-        Dim IntMod As Short = Control.ModifierKeys \ &H10000
-        Dim FltX, fltY As Single
-        FltX = e.X : fltY = e.Y
         If IntBtn = 1 Then
             Zoom.Image1.Image = ImagenPic.Image 'Copiar imagen a la Imagen Precargada en Zoom
             Zoom.ShowDialog()

@@ -222,15 +222,8 @@ Public Class GraficoVentasPorProducto
 
     Private Sub ImagenPic_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ImagenPic.MouseDown
         Dim button_pressed As Short
-        Dim key_pressed As Short
-        Dim x As Single
-        Dim y As Single
-        ' MouseButtons.Left is &H100000, so a left click gives 1 and a right click gives 2. The
-        ' modifier keys are reduced the same way, with Shift giving 1.
+        ' MouseButtons.Left is &H100000, so a left click gives 1 and a right click gives 2.
         button_pressed = e.Button \ &H100000
-        key_pressed = ModifierKeys \ &H10000
-        x = e.X
-        y = e.Y
         If button_pressed = 1 Then
             Zoom.Image1.Image = ImagenPic.Image
             Zoom.ShowDialog()

@@ -20,7 +20,6 @@ Dim miConexion As System.Data.OleDb.OleDbConnection
 Dim miComando As System.Data.OleDb.OleDbDataAdapter
 
 Dim dataset As New System.Data.DataSet
-Dim dataTable As System.Data.DataTable
 
 hojadeExcel = "ARTICULOS"
 ' HDR=Yes turns the first row into column names.
@@ -35,8 +34,6 @@ miComando = New System.Data.OleDb.OleDbDataAdapter _
 
 miConexion.Open()
 miComando.Fill(dataset, "MiTabla")
-
-dataTable = dataset.Tables("MiTabla")
 
 TablaDEGrilla.DataSource = dataset
 TablaDEGrilla.DataMember = "MiTabla"
