@@ -192,8 +192,7 @@ Public Class ExtraccionDeCaja
         Dim Rta As Byte
         Dim HoraUltimoCierre As Date
         Rta = MsgBox("Se Guardará el monto de Extracción de caja ¿Continuar?", MsgBoxStyle.YesNo)
-        ' 7 is the No result of the Yes/No box.
-        If Rta = 7 Then
+        If Rta = MsgBoxResult.No Then
             Exit Sub
         Else
             Try

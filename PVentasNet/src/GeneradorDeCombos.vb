@@ -183,8 +183,7 @@ Public Class GeneradorDeCombos
         Dim Mod1 As Boolean = False
 
         Dim Rest As Byte = MsgBox("Se generará el Combo según el o los artículos seleccionados, sus cantidades, el Precio Final y las fechas dadas, si este ya existiera será actualizado ¿Continuar?", MsgBoxStyle.YesNo)
-        ' MsgBox returns 7 when the user answers No.
-        If Rest = 7 Then Exit Sub
+        If Rest = MsgBoxResult.No Then Exit Sub
 
         Try
             If Me.PrecioFinal.Text <> "" Then

@@ -817,8 +817,7 @@ Mensaje: MsgBox(Err.Description)
         Dim PromocionesGeneradas As Integer = 0
         Dim Rta As Byte
         Rta = MsgBox("Se generarán las promociones según la selección, el porcentaje y las fechas dadas, si estas ya existieran serán actualizadas ¿Continuar?", MsgBoxStyle.YesNo)
-        ' 7 is the No answer of MsgBox.
-        If Rta = 7 Then Exit Sub
+        If Rta = MsgBoxResult.No Then Exit Sub
 
         Try
 
