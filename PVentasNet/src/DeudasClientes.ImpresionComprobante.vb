@@ -20,53 +20,23 @@ Partial Public Class DeudasClientes
         If InicioCarga.TipoDocImpreso = 9 Then
 
         Else
-            Dim AltoEncabezado, AnchoEncabezado, AnchoA4, AT4, Alto, i,
-                TotalX, filas, LineasXtick, XCopia, DIF2, DIF, TAMTK As Integer
+            Dim AltoEncabezado, AnchoA4, Alto, i,
+                TotalX, filas, LineasXtick As Integer
             Dim YY As Long
-            Dim sFila, DetProductos, DET, Det2, NOMB,
-            LLL, LL1, LL2, L3, L4, TX0, TX1, TX2, TX3, TX4, TX5, TX6, TX7, TX8,
-            STipoDocumento, fec, Modalidad As String
-            Dim Cant, EXC, Iva3, EXE, SubTotalIVA, SubTotalNeto, Precio As Decimal
-            Dim ptos As Single
+            Dim sFila, STipoDocumento As String
+            Dim Cant, Iva3, EXE, SubTotalIVA, SubTotalNeto, Precio As Decimal
             Dim TipoDoc As Char
             Dim LOGO As Image
-            Dim TotalCantidades As String
-            Dim blnAgregoMas1Pagina, IMP, blnEncabezado As Boolean
-            Dim NomClien,
-            RazSoc,
-            DirCli,
-            LocCli,
-            PostCli,
-            ProvCli,
-            asc1,
-            Telcli,
-            CUIT,
-            NROIB,
-            IVag,
-            WEB As String
 
             Dim MatrizPtos As Integer
-            Dim registrodocumento As String
-            Dim filesDOC() As DataRow
             'Para la cuenta corriente del cliente
-            Dim DevDinero, IngDinero, MontoDocumento, ImporteNetoTotal, ImporteIVATotal As Decimal
-            Dim condVta, cajero, flp1, flp2, flp3 As String
-            Dim ok, imprimirtcp, DescuentoUsado, bEsProducto As Boolean
-            Dim asc3, asc4, ADOMICILIO, CLOCALIDAD, CoP, NumCli, NCUIT, NINGBRUTOS, CONDICIONIVA, CONDICIONIVACOMERCIO, ciudadtar, EMAIL As String
-            Dim CondIVA As Byte
-            Dim CondicionDinero As String
+            Dim NumCli As String
             Dim ImporteABonar As Decimal
-            Dim fac1, bdep, cod_ClienteDeposito As String
-            Dim Ingreso, bserv, blncancelado As Boolean
-            Dim MontoDeposito, Deuda, Pend As Decimal
-            Dim Fecha_DePago As Date
-            Dim cantmadre As Decimal
             Dim maxX As Single = e.MarginBounds.Top
             Dim maxY As Single = e.MarginBounds.Left
             Dim NombreCliente As String = ""
             Dim margentop As Integer = e.MarginBounds.Top
-            Dim imprimeFicha2, facciono, imprimirDoc, TipoNC As Boolean
-            Dim fac2, fac3 As String
+            Dim imprimirDoc As Boolean
             Dim x As Integer = 0
 
             imprimirDoc = False
@@ -101,7 +71,6 @@ Partial Public Class DeudasClientes
             ' Example: a page 827 hundredths of an inch wide gives AnchoA4 812 and mitadceldas
             ' 406.
             AnchoA4 = e.PageSettings.Bounds.Width - 15
-            Dim PosEnY, PosEnYY As Single
 
             ' Usable height of the page. Example: a page 1100 hundredths of an inch high gives
             ' 1100 - 50 = 1050 on a full sheet and 1100 / 2 - 15 = 535 on a half sheet.
@@ -137,7 +106,6 @@ Partial Public Class DeudasClientes
             IncrementoY = CInt(MiFuente9.SizeInPoints / 2)
             FilaTabla = i * IncrementoY
             Dim mitadceldas As Integer = Round(AnchoA4 / 2)
-            Dim cuadrodetotales, inicio_cta_cte As Integer
 
             Try
                 ' x was set to 0 above, so the header block is drawn on every page, including

@@ -269,7 +269,6 @@ L0:     MsgBox(Err.Description)
         Dim f As New Font("arial", 10, FontStyle.Regular)
         Dim f2 As New Font("arial", 12, FontStyle.Bold)
         Dim altura As Integer
-        Dim pos_y As Integer
 
         altura = f.GetHeight(e.Graphics)
 

@@ -270,8 +270,6 @@ Public Class ImprimirPrecios
                 ' separators are skipped below.
                 Palabra = Text1.Text.Split(New Char() {" "c, ","c, "."c, ":"c, vbTab})
                 ' Recorrer cada palabra en la cadena de caracteres
-                Dim Cont As Long
-                Dim i As Long
                 Dim fila As Long
                 Dim AcumString As Boolean = False
                 For Each Pal In Palabra
@@ -535,7 +533,7 @@ Public Class ImprimirPrecios
         Dim fuente8 As New Font("arial", 10, FontStyle.Bold)
         Dim fuente24 As New Font("arial", 24, FontStyle.Bold)
         Dim prod_por_pag, espaciadoX As Integer
-        Dim altolineasfuente8, altolineasfuente24, espaciadoY, cant_prod_pag As Integer
+        Dim altolineasfuente8, altolineasfuente24, cant_prod_pag As Integer
 
         altolineasfuente8 = fuente8.GetHeight(e.Graphics)
         altolineasfuente24 = fuente24.GetHeight(e.Graphics)
@@ -555,7 +553,6 @@ Public Class ImprimirPrecios
         ' over between calls. The While loop advances i itself; the For only counts rows of
         ' labels.
         For Pasada = i To DataGrid1.RowCount - 1
-            Dim codigo As String
             Dim Descrip() As String
             ' Slots run from 0 to prod_por_pag inclusive. A row holds three labels without barcode
             ' (x = 50, 300, 550) and two with barcode (x = 50, 450).
@@ -808,27 +805,19 @@ L0: MsgBox(Err.Description)
         Dim fsubtitulos As New Font("arial", 10, FontStyle.Regular)
         Dim fsubtitulos2 As New Font("arial", 20, FontStyle.Bold)
         Dim ancho As Integer
-        Dim ancho_descrip As Single
         Dim MargenIzq As Single
         Dim MargenSup As Single
         Dim largo As Integer
         Dim AnchoCodigo As Integer
-        Dim InicioListaArticulos As Integer
-        Dim AnchoPrecio As Integer
         Dim Conteo As Long
         Dim CantPag As Integer
         Dim cant_max_prod_pag As Integer
-        Dim EspacioEnCuadrado As Single
         Dim altolineasfuente As Integer = fuente.GetHeight(e.Graphics)
         Dim Pag_completa As Boolean
         Dim LF As String = ""
         Dim OrgX As Integer
         Dim CantLin As Single
 
-        Dim AnchoLinea As Single
-        Dim MargenMin As Single
-        Dim MargenXRect As Single
-        Dim MargenYRect As Single
         Dim AjusteY As Single
         Dim CantProd As Integer
 
@@ -841,7 +830,6 @@ L0: MsgBox(Err.Description)
         Dim ItemSinLote As Byte = 0
 
         'cargar el tamaño de la fuente de Configuración de imporesora.
-        Dim LlegoAlFinal As Boolean
         'Imprimirá media hoja si la cantidad es menor o igual a 20 menos el tamaño de la fuente
         CantLin = (20 - My.Settings.TamañoFuente.SizeInPoints)
 
@@ -891,13 +879,9 @@ L0: MsgBox(Err.Description)
         End With
 
 
-        Dim espaciadoX, espaciadoYsubtitulos As Integer
+        Dim espaciadoX As Integer
         Dim prod_por_pag As Integer
-        Dim vLinea() As String
-        Dim AjusteX As Integer
-        Dim AjusteY2 As Single
         Dim LineaActual As Integer
-        Dim AnchoCColumnaDesc As Integer
 
 
         OrgX = 20
@@ -910,10 +894,6 @@ L0: MsgBox(Err.Description)
         End With
         Dim Cant_col As Integer = 2
         LineaActual = 0
-        Dim AuxLinea As Integer
-        Dim fNro, fCodBarras, fPrecio As Integer
-        Dim row As DataGridViewRow
-        Dim Cajita As DataGridViewCell
         Try
 
             ' Conteo is always 0 here, so the header is drawn on every page.
@@ -1304,8 +1284,8 @@ L0: MsgBox(Err.Description)
     Private Sub ImprimirCatalogo_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirCatalogo.PrintPage
         Dim fuente8 As New Font("arial", 10, FontStyle.Bold)
         Dim fuente24 As New Font("arial", 24, FontStyle.Bold)
-        Dim prod_por_pag, espaciadoX As Integer
-        Dim altolineasfuente8, altolineasfuente24, espaciadoY, cant_prod_pag, AumFuente As Integer
+        Dim espaciadoX As Integer
+        Dim altolineasfuente8, altolineasfuente24 As Integer
 
         altolineasfuente8 = fuente8.GetHeight(e.Graphics)
         altolineasfuente24 = fuente24.GetHeight(e.Graphics)
@@ -1323,22 +1303,15 @@ L0: MsgBox(Err.Description)
         Dim MargenSup As Single
         Dim largo As Integer
         Dim AnchoCodigo As Integer
-        Dim InicioListaArticulos As Integer
-        Dim AnchoPrecio As Integer
         Dim Conteo As Long
         Dim CantPag As Integer
         Dim cant_max_prod_pag As Integer
-        Dim EspacioEnCuadrado As Single
         Dim altolineasfuente As Integer = fuente.GetHeight(e.Graphics)
         Dim Pag_completa As Boolean
         Dim LF As String = ""
         Dim OrgX As Integer
         Dim CantLin As Single
 
-        Dim AnchoLinea As Single
-        Dim MargenMin As Single
-        Dim MargenXRect As Single
-        Dim MargenYRect As Single
         Dim AjusteY As Single
         Dim CantProd As Integer
 
@@ -1351,7 +1324,6 @@ L0: MsgBox(Err.Description)
         Dim ItemSinLote As Byte = 0
 
         'cargar el tamaño de la fuente de Configuración de imporesora.
-        Dim LlegoAlFinal As Boolean
         'Imprimirá media hoja si la cantidad es menor o igual a 20 menos el tamaño de la fuente
         CantLin = (20 - My.Settings.TamañoFuente.SizeInPoints)
 
@@ -1395,13 +1367,7 @@ L0: MsgBox(Err.Description)
         End With
 
 
-        Dim espaciadoYsubtitulos As Integer
-
-        Dim vLinea() As String
-        Dim AjusteX As Integer
-        Dim AjusteY2 As Single
         Dim LineaActual As Integer
-        Dim AnchoCColumnaDesc As Integer
 
 
         OrgX = 20
@@ -1412,9 +1378,6 @@ L0: MsgBox(Err.Description)
         Dim Cant_col As Integer = 2
         LineaActual = 0
         Dim AuxLinea As Integer
-        Dim fNro, fCodBarras, fPrecio As Integer
-        Dim row As DataGridViewRow
-        Dim Cajita As DataGridViewCell
         Try
 
             If Conteo = 0 Then
@@ -1546,7 +1509,6 @@ L0: MsgBox(Err.Description)
                 Dim CualquierEmail As String = ""
                 Dim Cuit As String = ""
                 Dim IngBrutos As String = ""
-                Dim sFilterProveedor As String
                 Dim MenosPunto As Integer = 15
 
             End If
