@@ -69,8 +69,7 @@ Public Class ImprimirPrecios
         Dim Shift As Short = CShort(e.KeyData \ &H10000)
         ' Errors are skipped, so Rows(0) on an empty grid does not stop the handler.
         On Error Resume Next
-        ' 123 is the value of Keys.F12.
-        If KeyAscii = 123 Then 'presionó F12 = Salir
+        If KeyAscii = Keys.F12 Then 'presionó F12 = Salir
             Me.Close()
         End If
 
@@ -230,7 +229,7 @@ Public Class ImprimirPrecios
     Private Sub Text1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Text1.KeyDown
         Dim KeyAscii As Short = CShort(e.KeyCode)
         Dim Shift As Short = CShort(e.KeyData \ &H10000)
-        If KeyAscii = 123 Then 'presionó F12 = Salir
+        If KeyAscii = Keys.F12 Then 'presionó F12 = Salir
             Me.Close()
         End If
         If KeyAscii = Keys.Escape Then
