@@ -341,7 +341,7 @@ Partial Public Class PagoVentas
 
 #Region "EVENTOS"
 
-    Private Sub ImprimirFacturaBCX_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirFacturaABCX.PrintPage
+    Private Sub ImprimirFacturaABCX_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirFacturaABCX.PrintPage
         ' The preprinted-sheet setting takes priority, so quotes also go through the preprinted
         ' layout when it is on.
         If My.MySettings.Default.HojaPreimpresa = True Then

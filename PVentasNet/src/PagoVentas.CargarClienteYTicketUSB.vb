@@ -96,7 +96,7 @@ Partial Public Class PagoVentas
     End Sub
 #Region "TextBox1_Importe dinero al cobrar Efectivo"
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub Pago1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles Pago1.TextChanged
 
         Res = vali.ValidaDbPesos(Pago1)
@@ -107,11 +107,11 @@ Partial Public Class PagoVentas
 
 #Region "TextBox2"
 
-    Private Sub TextBox2_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pago2.GotFocus
+    Private Sub Pago2_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pago2.GotFocus
         Pago2.SelectAll()
     End Sub
 
-    Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Pago2.KeyPress
+    Private Sub Pago2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Pago2.KeyPress
 
         Dim tecla As Integer = Asc(e.KeyChar)
 
@@ -182,7 +182,7 @@ Partial Public Class PagoVentas
 
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub Pago2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles Pago2.TextChanged
 
         Res = vali.ValidaDbPesos(Pago2)
@@ -193,11 +193,11 @@ Partial Public Class PagoVentas
 
 #Region "TextBox3"
 
-    Private Sub TextBox3_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pago3.GotFocus
+    Private Sub Pago3_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pago3.GotFocus
         Pago3.SelectAll()
     End Sub
 
-    Private Sub TextBox3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Pago3.KeyPress
+    Private Sub Pago3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Pago3.KeyPress
 
         Dim tecla As Integer = Asc(e.KeyChar)
 
@@ -261,7 +261,7 @@ Partial Public Class PagoVentas
 
     End Sub
 
-    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub Pago3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles Pago3.TextChanged
 
         Res = vali.ValidaDbPesos(Pago3)
@@ -301,7 +301,7 @@ Partial Public Class PagoVentas
         CodigoCliente.Text = ""
         ' This runs the customer code's Enter handler after the code has been emptied, the same
         ' way a typed Enter would.
-        TextBox4_KeyPress(CodigoCliente, New System.Windows.Forms.KeyPressEventArgs(CChar(ChrW(Keys.Enter))))
+        CodigoCliente_KeyPress(CodigoCliente, New System.Windows.Forms.KeyPressEventArgs(CChar(ChrW(Keys.Enter))))
         CodigoCliente.ReadOnly = True
 
         TipoPago1.Texto = "Efectivo"
@@ -352,7 +352,7 @@ Partial Public Class PagoVentas
         VueltoPago.Texto = "Su Vuelto: " & Format(0, "C" & D)
 
         CodigoCliente.Text = ""
-        TextBox4_KeyPress(CodigoCliente, New System.Windows.Forms.KeyPressEventArgs(CChar(ChrW(Keys.Enter))))
+        CodigoCliente_KeyPress(CodigoCliente, New System.Windows.Forms.KeyPressEventArgs(CChar(ChrW(Keys.Enter))))
         CodigoCliente.ReadOnly = True
 
         TipoPago1.Texto = "Efectivo"

@@ -202,7 +202,7 @@ Partial Public Class PagoVentas
         End Try
     End Sub
 
-    Private Sub ImprimirPresupuesto_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImprimirCotizacion.PrintPage
+    Private Sub ImprimirCotizacion_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImprimirCotizacion.PrintPage
         ' A quote cannot be printed from a sale that is already a quote.
         If InicioCarga.Presupuesto = False Then
             NumTicket = InicioCarga.NroVenta
@@ -248,13 +248,13 @@ Partial Public Class PagoVentas
         End Try
     End Function
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BorrarNota.Click
+    Private Sub BorrarNota_Click(sender As Object, e As EventArgs) Handles BorrarNota.Click
 
         Nota.Text = ""
 
     End Sub
 
-    Private Sub JrBtnNet16_Click(sender As Object, e As EventArgs) Handles AgregarNota.Click
+    Private Sub AgregarNota_Click(sender As Object, e As EventArgs) Handles AgregarNota.Click
         ' Pressing the toggle on unlocks the note for typing. Pressing it off locks the note again
         ' and sends focus back to payment.
         If AgregarNota.Value = True Then

@@ -3,13 +3,13 @@ Imports System.Data.OleDb
 Partial Public Class PagoVentas
     Inherits System.Windows.Forms.Form
 
-    Private Sub JRBtnNet8_Click(sender As System.Object, e As System.EventArgs) Handles BorrarPagos.Click
+    Private Sub BorrarPagos_Click(sender As System.Object, e As System.EventArgs) Handles BorrarPagos.Click
         Dim Resp As Byte
         Resp = MsgBox("¿Está seguro de Borrar los Pagos?", MsgBoxStyle.YesNo)
         ' Clears the entered payments only after the cashier confirms.
         If Resp = MsgBoxResult.Yes Then Reiniciar()
     End Sub
-    Private Sub JRBtnNet7_Click(sender As System.Object, e As System.EventArgs) Handles CancelarPagos.Click
+    Private Sub CancelarPagos_Click(sender As System.Object, e As System.EventArgs) Handles CancelarPagos.Click
         Dim Resp As Byte
         Resp = MsgBox("¿Está seguro de cancelar el pago?", MsgBoxStyle.YesNo)
         ' Closes the form without saving only after the cashier confirms.
@@ -338,7 +338,7 @@ Partial Public Class PagoVentas
             End Try
         Loop Until Registrado
     End Sub
-    Private Sub TextBox4_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles CodigoCliente.KeyPress
+    Private Sub CodigoCliente_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles CodigoCliente.KeyPress
         Dim keyAscii As Short = CShort(Asc(e.KeyChar))
 
         Select Case keyAscii
@@ -348,7 +348,7 @@ Partial Public Class PagoVentas
         End Select
     End Sub
 
-    Private Sub Command2_Click(sender As System.Object, e As System.EventArgs) Handles ElejirCliente.Click
+    Private Sub ElejirCliente_Click(sender As System.Object, e As System.EventArgs) Handles ElejirCliente.Click
         ' Does nothing while the button is disabled.
         If ElejirCliente.Enabled = False Then Exit Sub
         ' Sel is set to 4 only while the selector is open and is reset to 0 afterwards.
@@ -364,7 +364,7 @@ Partial Public Class PagoVentas
         End If
     End Sub
 
-    Private Sub TextBox4_TextChanged(sender As System.Object, e As System.EventArgs) Handles CodigoCliente.TextChanged
+    Private Sub CodigoCliente_TextChanged(sender As System.Object, e As System.EventArgs) Handles CodigoCliente.TextChanged
         Dim f As Validar = vali
         ' Runs on every change, so Res always holds the check for the current text.
         Res = f.ValidaEn(CodigoCliente)

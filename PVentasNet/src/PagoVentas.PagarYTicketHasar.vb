@@ -7,7 +7,7 @@ Imports System.Runtime.InteropServices
 Partial Public Class PagoVentas
     Inherits System.Windows.Forms.Form
 
-    Private Sub JRBtnNet9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pagar.Click
+    Private Sub Pagar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pagar.Click
         'El boton Pagar Cancela el Saldo y actualiza el stock
         ' Registra las ventas en HistoricoDeVentas
         Dim i As Integer

@@ -300,7 +300,7 @@ Partial Public Class PagoVentas
 
     End Sub
 
-    Private Sub TextBox9_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RecargoVenta.KeyPress
+    Private Sub RecargoVenta_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RecargoVenta.KeyPress
 
         Try
 
@@ -351,7 +351,7 @@ Partial Public Class PagoVentas
         End Try
     End Sub
 
-    Private Sub TextBox9_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RecargoVenta.TextChanged
+    Private Sub RecargoVenta_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RecargoVenta.TextChanged
 
 
         ' The box is checked on every change, and the result is kept in Res.
@@ -361,7 +361,7 @@ Partial Public Class PagoVentas
 
 
 
-    Private Sub TextBox10_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BonificacionVenta.KeyPress
+    Private Sub BonificacionVenta_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BonificacionVenta.KeyPress
 
         Try
             If Asc(e.KeyChar) = 13 Then
@@ -404,13 +404,13 @@ Partial Public Class PagoVentas
         End Try
     End Sub
 
-    Private Sub TextBox10_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BonificacionVenta.TextChanged
+    Private Sub BonificacionVenta_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BonificacionVenta.TextChanged
 
 
         Res = vali.ValidaDbPesos(BonificacionVenta)
     End Sub
 
-    Private Sub TextBox11_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DevolucionEnvases.KeyPress
+    Private Sub DevolucionEnvases_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DevolucionEnvases.KeyPress
 
 
         Try
@@ -453,7 +453,7 @@ Partial Public Class PagoVentas
         End Try
     End Sub
 
-    Private Sub TextBox11_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DevolucionEnvases.TextChanged
+    Private Sub DevolucionEnvases_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DevolucionEnvases.TextChanged
 
 
         Res = vali.ValidaDbPesos(DevolucionEnvases)
@@ -465,7 +465,7 @@ Partial Public Class PagoVentas
         ImprimeABCX(e)
     End Sub
 
-    Private Sub CmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AgregarCliente.Click
+    Private Sub AgregarCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AgregarCliente.Click
 
 
         CambiarCursor()

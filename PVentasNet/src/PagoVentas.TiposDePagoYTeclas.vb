@@ -10,7 +10,7 @@ Imports System.Drawing.Printing
 Partial Public Class PagoVentas
     Inherits System.Windows.Forms.Form
 
-    Sub JrBtnNet2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipoPago1.Click
+    Sub TipoPago1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipoPago1.Click
         Sel = 14
         ' DescripcionItem is cleared first so a dialog closed without a choice leaves it empty. In
         ' that case focus does not move to the amount box.
@@ -28,7 +28,7 @@ Partial Public Class PagoVentas
         End If
     End Sub
 
-    Sub JrBtnNet3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipoPago2.Click
+    Sub TipoPago2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipoPago2.Click
         Sel = 14
         DescripcionItem = ""
         ItemSel.ShowDialog()
@@ -48,7 +48,7 @@ Partial Public Class PagoVentas
         End If
     End Sub
 
-    Sub JrBtnNet4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipoPago3.Click
+    Sub TipoPago3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipoPago3.Click
         Sel = 14
         DescripcionItem = ""
         ItemSel.ShowDialog()
@@ -68,7 +68,7 @@ Partial Public Class PagoVentas
         End If
     End Sub
 
-    Private Sub JRBtnNet6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubTotalVenta.Click
+    Private Sub SubTotalVenta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubTotalVenta.Click
     End Sub
 
     Private Sub Pago_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -254,7 +254,7 @@ Partial Public Class PagoVentas
             ' The note toggle is flipped before its click handler runs, so the handler sees the
             ' new state.
             AgregarNota.Value = Not AgregarNota.Value
-            JrBtnNet16_Click(AgregarNota, New System.EventArgs())
+            AgregarNota_Click(AgregarNota, New System.EventArgs())
         End If
         If KeyCode = Keys.F1 Then
             If Comprobante.Checked Then
@@ -265,11 +265,11 @@ Partial Public Class PagoVentas
         End If
         If KeyCode = Keys.F2 Then
             If TipoPago3.Visible Then
-                JrBtnNet4_Click(TipoPago3, New System.EventArgs())
+                TipoPago3_Click(TipoPago3, New System.EventArgs())
             ElseIf TipoPago2.Visible Then
-                JrBtnNet3_Click(TipoPago2, New System.EventArgs())
+                TipoPago2_Click(TipoPago2, New System.EventArgs())
             ElseIf TipoPago1.Visible Then
-                JrBtnNet2_Click(TipoPago1, New System.EventArgs())
+                TipoPago1_Click(TipoPago1, New System.EventArgs())
             End If
         End If
         If KeyCode = Keys.F3 Then
@@ -282,20 +282,20 @@ Partial Public Class PagoVentas
             End If
         End If
         If KeyCode = Keys.F9 Then
-            JRBtnNet9_Click(Pagar, New System.EventArgs())
+            Pagar_Click(Pagar, New System.EventArgs())
         End If
         If KeyCode = Keys.F5 Then
-            JRBtnNet8_Click(BorrarPagos, New System.EventArgs())
+            BorrarPagos_Click(BorrarPagos, New System.EventArgs())
         End If
         If KeyCode = Keys.F12 Then
-            JRBtnNet7_Click(CancelarPagos, New System.EventArgs())
+            CancelarPagos_Click(CancelarPagos, New System.EventArgs())
         End If
         If KeyCode = Keys.F8 Then
-            Command2_Click(ElejirCliente, New System.EventArgs())
+            ElejirCliente_Click(ElejirCliente, New System.EventArgs())
         End If
         ' Escape does the same as F5 and clears the payments.
         If KeyCode = Keys.Escape Then
-            JRBtnNet8_Click(BorrarPagos, New System.EventArgs())
+            BorrarPagos_Click(BorrarPagos, New System.EventArgs())
         End If
 
         ' The keys handled above work even while a note is being typed. R, B, D and the second F12
@@ -321,11 +321,11 @@ Partial Public Class PagoVentas
         End If
     End Sub
 
-    Private Sub TextBox1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pago1.GotFocus
+    Private Sub Pago1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pago1.GotFocus
         Pago1.SelectAll()
     End Sub
 
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Pago1.KeyPress
+    Private Sub Pago1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Pago1.KeyPress
         ' Only Enter (13) commits the payment. Marking it handled keeps the key out of the text
         ' box.
         If Asc(e.KeyChar) = 13 Then
