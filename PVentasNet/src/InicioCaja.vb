@@ -263,7 +263,7 @@ Public Class InicioCaja
         End If
     End Sub
 
-    Private Sub PrecioFinal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MontoInicial.TextChanged
+    Private Sub MontoInicial_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MontoInicial.TextChanged
         Vali.ValidaDbPesos(MontoInicial)
     End Sub
 
@@ -395,7 +395,7 @@ Public Class InicioCaja
         End Try
     End Function
 
-    Private Sub cmdRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancelar.Click
+    Private Sub cmdCancelar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancelar.Click
         Me.Close()
     End Sub
 

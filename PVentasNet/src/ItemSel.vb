@@ -1414,7 +1414,7 @@ Friend Class ItemSel
         End Try
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As System.EventArgs) Handles BusquedaGlobal.CheckedChanged
+    Private Sub BusquedaGlobal_CheckedChanged(sender As Object, e As System.EventArgs) Handles BusquedaGlobal.CheckedChanged
         Try
             ' Clearing the text raises TextChanged, which refilters with an empty pattern.
             Text1.Text = ""
@@ -1428,7 +1428,7 @@ Friend Class ItemSel
         End Try
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(sender As Object, e As System.EventArgs) Handles BusquedaPorCodigo.CheckedChanged
+    Private Sub BusquedaPorCodigo_CheckedChanged(sender As Object, e As System.EventArgs) Handles BusquedaPorCodigo.CheckedChanged
 
         Try
             Text1.Text = ""

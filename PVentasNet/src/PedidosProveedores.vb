@@ -54,7 +54,7 @@ Public Class PedidosProveedores
     Dim PagoRows(), DocRows() As DataRow
     Dim Total, SubTotal As Decimal
 
-    Private Sub ActualizarPrecios_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub PedidosProveedores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyAscii As Short = CShort(e.KeyCode)
         Dim shift As Short = CShort(e.KeyData \ &H10000)
         ' Resume Next lets the reset run on an empty grid, where Rows(0) throws. KeyPreview is on,
@@ -100,7 +100,7 @@ Public Class PedidosProveedores
         End If
 
     End Sub
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PedidosProveedores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         RubrosdbAdapter.FillSchema(RubrosdbDataset, SchemaType.Source, "Rubros")
         RubrosdbAdapter.Fill(RubrosdbDatatable)
