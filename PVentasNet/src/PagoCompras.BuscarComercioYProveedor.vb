@@ -10,7 +10,6 @@ Partial Public Class PagoCompras
                              ByRef NroIngresosBrutos As String, ByRef Email As String, ByRef Sucursal As String, ByRef DigitosInicioCodLocal As String, ByRef Descripcion As String, ByRef CodImp As String)
         Dim ConfigComerciodbAdapter As New OleDbDataAdapter("Select * from ConfigComercio order by RazonSocial", dbConnection)
         Dim ConfigComerciodbDataRow() As DataRow
-        Dim ConfigComerciodbDataSet As New DataSet()
         Dim ConfigComerciodbDatatable As New DataTable()
         Try
             ConfigComerciodbDatatable.Clear()
@@ -35,7 +34,6 @@ Partial Public Class PagoCompras
                 'Buscar Descripcion Condicion de IVA
                 DigitosInicioCodLocal = (ConfigComerciodbDataRow(0).Item("DigitosInicioCodLocal").ToString)
                 Dim IVAVendedordbAdapter As New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
-                Dim IVAVendedordbDataSet As New DataSet()
                 Dim IVAVendedordbDatatable As New DataTable()
                 IVAVendedordbDatatable.Clear()
                 IVAVendedordbAdapter.Fill(IVAVendedordbDatatable)
@@ -72,7 +70,6 @@ Partial Public Class PagoCompras
         ' SaldoProveedores reuses.
         Dim ProveedoresdbAdapter As New OleDbDataAdapter("Select * from Proveedores order by codigo", dbConnection)
         Dim ProveedoresdbDataRow As DataRow
-        Dim ProveedoresdbDataSet As New DataSet()
         Dim ProveedoresdbDatatable As New DataTable()
         Try
             ProveedoresdbDatatable.Clear()
@@ -103,7 +100,6 @@ Partial Public Class PagoCompras
                 Observaciones = ProveedoresdbDataRow.Item("Observaciones").ToString
                 'Buscar Descripcion Condicion de IVA
                 Dim IVACompradordbAdapter As New OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
-                Dim IVACompradordbDataSet As New DataSet()
                 Dim IVACompradordbDatatable As New DataTable()
                 IVACompradordbDatatable.Clear()
                 IVACompradordbAdapter.Fill(IVACompradordbDatatable)

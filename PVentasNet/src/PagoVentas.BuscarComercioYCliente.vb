@@ -218,7 +218,6 @@ Partial Public Class PagoVentas
         'Trae los datos de configuracion para la Impresora Fiscal , sobre todo lo enviado por el Archivo
         Dim TablaConfigComercio As New OleDb.OleDbDataAdapter("Select * from ConfigComercio order by RazonSocial", dbConnection)
         Dim Dr As DataRow()
-        Dim DS As DataSet = New DataSet
         Dim DT As New DataTable
         Try
             DT.Clear()
@@ -243,7 +242,6 @@ Partial Public Class PagoVentas
                 Sucursal = Dr(0).Item("Sucursal")
                 DigitosInicioCodLocal = Dr(0).Item("DigitosInicioCodLocal").ToString
                 Dim TablaIVAVendedor As New OleDb.OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
-                Dim DS1 As DataSet = New DataSet
                 Dim DT1 As New DataTable
                 DT1.Clear()
                 TablaIVAVendedor.Fill(DT1)
@@ -274,7 +272,6 @@ Partial Public Class PagoVentas
     Public Sub BuscarCliente(ByVal Codigo As Integer, ByRef Nombre As String, ByRef Domicilio As String, ByRef Localidad As String, ByRef Provincia As String, ByRef CodPostal As String, ByRef Telefono As String, ByRef CondicionIVA As String, ByRef NroCUIT As String, ByRef NroIngBrutos As String, ByRef Email As String, ByRef LimiteDeCredito As String, ByRef Saldo As String, ByRef FechaSaldo As String, ByRef DatosDelTitular As String, ByRef TipoDocumento As String, ByRef NroDocumento As String, ByRef CuentaCorriente As Boolean, ByRef Mayorista As Boolean, ByRef Observaciones As String, ByRef Descripcion As String, ByRef CodImp As String)
         Dim TablaCliente As New OleDb.OleDbDataAdapter("Select * from Clientes order by codigo", dbConnection)
         Dim Dr As DataRow
-        Dim DS As DataSet = New DataSet
         Dim DT As New DataTable
         'Borro el Adapter para recargar con los datos de la base
         Try
@@ -314,7 +311,6 @@ Partial Public Class PagoVentas
 
                 End Try
                 Dim TablaIVAComprador As New OleDb.OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
-                Dim DS1 As DataSet = New DataSet
                 Dim DT1 As New DataTable
                 DT1.Clear()
                 TablaIVAComprador.Fill(DT1)

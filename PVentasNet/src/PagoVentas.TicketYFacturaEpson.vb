@@ -472,7 +472,6 @@ Partial Public Class PagoVentas
 
         Dim VendedoresDataAdapter As New OleDbDataAdapter("Select * from Vendedores order by Nombre", dbConnection)
 
-        Dim VendedoresDataSet As New DataSet
         Dim VendedoresDatatable As New DataTable
 
         VendedoresDataAdapter.Fill(VendedoresDatatable)

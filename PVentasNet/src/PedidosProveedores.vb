@@ -951,7 +951,6 @@ FalloGrilla:
         Dim dbAdapter As New OleDbDataAdapter("Select * from Proveedores order by codigo", dbConnection)
         Dim r As DataRow
 
-        Dim ds As New DataSet
         Dim dt As New DataTable
         Dim PrimaryKeys(1) As DataColumn
         Try
@@ -979,7 +978,6 @@ FalloGrilla:
                 Email = r.Item("Email")
                 Observaciones = r.Item("Observaciones")
                 Dim dbAdapterIVA As New OleDbDataAdapter("Select * from IVAVendedor order by codigo", dbConnection)
-                Dim dsIVA As New DataSet
                 Dim dtIVA As New DataTable
                 Dim PrimaryKeysIVA(1) As DataColumn
                 Dim DatosItemIVA As DataRow
@@ -1007,7 +1005,6 @@ FalloGrilla:
         End Try
     End Sub
     Public Sub BuscarConfiguracionComercio(ByRef Razonsocial As String, ByRef Direccion As String, ByRef Localidad As String, ByRef Provincia As String, ByRef CodPostal As String, ByRef Telefono As String, ByRef CondIVA As String, ByRef NroDeCUIT As String, ByRef NroIngresosBrutos As String, ByRef Email As String, ByRef Sucursal As String, ByRef DigitosInicioCodLocal As String, ByRef Descripcion As String, ByRef CodImp As String)
-        Dim ds As New DataSet
         Dim dt As New DataTable
         Try
             Dim dbAdapter As New OleDbDataAdapter("Select * from ConfigComercio Where RazonSocial=? order by RazonSocial", dbConnection)
@@ -1033,7 +1030,6 @@ FalloGrilla:
                 DigitosInicioCodLocal = dt.Rows(0).Item("DigitosInicioCodLocal").ToString
 
                 Dim dbAdapterIVA As New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
-                Dim dsIVA As New DataSet
                 Dim dtIVA As New DataTable
                 Dim PrimaryKeysIVA(1) As DataColumn
                 Dim DatosItemIVA As DataRow
