@@ -39,7 +39,6 @@ Friend Class ItemSel
     ''' </summary>
     Private Sub ItemSel_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         ' On an empty grid Rows(0) throws, and On Error Resume Next skips that line and goes on.
         On Error Resume Next
 
@@ -1206,7 +1205,6 @@ Friend Class ItemSel
 
     Private Sub Text1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Text1.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         If KeyCode = System.Windows.Forms.Keys.F12 Then Me.Close()
 

@@ -3,14 +3,13 @@ Module ModuleBarcode
 
     Public Sub DrawBarcode39(ByVal bc_string As String, ByRef obj As Object, ByVal Borrar As Boolean, ByVal x As Single, ByVal y As Single, ByVal Alto As Single, ByVal Imprimir As Boolean)
         Dim NarrowBarWidth_X As Byte ' in pixels
-        Dim hide_human_string As Boolean ' if true, don't show Human readable string
         ' to create a particular barcode's symbol's font, create a string array where:
         ' symbol_string(a) = n1, n2, ..., nm
         ' where a is the ASCII code for the character, and n1 - nn are the widths of the
         ' bars and spaces in modules where each bar is preceded by one space.
         Dim symbol_string(90) As String
         Dim c As String, ascii_value As Object, pen_black, pen_white, pen_black_wide, pen_white_wide As Pen
-        Dim bar As Short, pixel As Short, gr As Graphics
+        Dim pixel As Short, gr As Graphics
         Dim W_Text As Object, H_Text As Single, i As Object, k As Object, Codigo As String
         NarrowBarWidth_X = 2
         pen_black = New Pen(Brushes.Black, NarrowBarWidth_X)
@@ -73,7 +72,6 @@ Module ModuleBarcode
         ' Text is uppercased before it is measured and looked up, so a-z reach the entries for
         ' 65-90 and the printed text matches the bars.
         bc_string = UCase(bc_string)
-        Dim pixeles As Single
         ' Clear the PictureBox.
         If Borrar = True Then
             gr.Clear(Color.White)
@@ -203,7 +201,7 @@ Module ModuleBarcode
 
     End Sub
     Private Sub DibujarCodigoBarrasEAN(ByVal Codigo As String, ByRef Objeto As Object, ByVal x As Long, ByVal y As Long, ByVal Borrar As Boolean, ByVal Alto As Integer, ByVal MargenIzq As Integer, ByVal MargenSup As Integer)
-        Dim t, PosX, AltoBarra, AnchoBarrita, PosCar As Integer
+        Dim t, AnchoBarrita, PosCar As Integer
         Dim i, k, AnchoBarra As Short
         Dim b, c As Long
         Dim d As Integer

@@ -380,8 +380,6 @@ Partial Public Class PagoCompras
 
     End Sub
     Private Sub ImprimirTicket_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirTicket.PrintPage
-        Dim Y As Single = e.MarginBounds.Top
-        Dim X As Single = e.MarginBounds.Left
 
         Dim fontDecripcion As Font = New Drawing.Font("arial", 8, FontStyle.Bold)
         Dim ObjBrush As New SolidBrush(Color.Black)

@@ -10,8 +10,6 @@ Partial Public Class PagoCompras
     ''' by deciding e.HasMorePages.
     ''' </summary>
     Public Sub ImprimeABCX(ByVal e As PrintPageEventArgs)
-        Dim MargenSuperior As Single = e.MarginBounds.Top
-        Dim MargenIzquierdo As Single = e.MarginBounds.Left
         Dim RazonSocial As String = ""
         Dim MaxLinArticulo As Integer = 0
         Dim Apagar As Integer = 1

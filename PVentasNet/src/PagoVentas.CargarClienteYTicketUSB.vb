@@ -386,8 +386,6 @@ Partial Public Class PagoVentas
     Sub TicketUSB(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
 
         'Crear objetos
-        Dim LineaYcabecera As Single = e.MarginBounds.Top
-        Dim DireccionXcabecera As Single = e.MarginBounds.Left
         Dim FuenteNormal As New Font("arial", 8, FontStyle.Regular)
         Dim FuenteCabecera As New Font("arial", 8, FontStyle.Bold)
         Dim PincelCabecera As New SolidBrush(Color.Black)

@@ -34,7 +34,6 @@ Partial Public Class PagoVentas
         ' Line height is measured against the printer's Graphics, so spacing follows the printer's
         ' resolution.
         Dim AltoLinea As Single = lpuCuerpo.GetHeight(e.Graphics)
-        Dim AltoLineaBold As Single = lpuCuerpoBold.GetHeight(e.Graphics)
         TipoDoc = InicioCarga.TipoDocImpreso
         DocumentosCajadbDataTable2.Clear()
         DocumentosCajadbAdapter2.Fill(DocumentosCajadbDataTable2)
@@ -94,16 +93,13 @@ Partial Public Class PagoVentas
             e.Graphics.DrawString("Cantidad", lpuCuerpoBold, Brocha, 500, posicion)
             e.Graphics.DrawString("Precio/U", lpuCuerpoBold, Brocha, 600, posicion)
             e.Graphics.DrawString("Importe", lpuCuerpoBold, Brocha, 700, posicion)
-            Dim Item As Decimal = 0
             Dim Cantidad As Decimal = 0
             Dim ItemPreUnit As Decimal = 0
             Dim Descripciones As String = ""
             Dim Code As String = ""
             Dim ItemPreUnitS As Decimal = 0
             Dim ItemImporte As Decimal = 0
-            Dim ItemIVA As Decimal = 0
             Dim ItemIVAF As Decimal = 0
-            Dim NLineas As Integer = 0
             Dim tipoFila As Char = Nothing
             ' Item lines start two line heights below the column header at 240, and each line
             ' moves down one line height.

@@ -23,7 +23,6 @@ Partial Public Class PagoVentas
         Dim linestopago As Integer
 
         Dim hPos As Integer = e.MarginBounds.Top
-        Dim vPos As Single = e.MarginBounds.Left
         Dim Prod As String = ""
         Dim Total As Integer = 0
         Dim apaisada As Integer = 1
@@ -78,9 +77,7 @@ Partial Public Class PagoVentas
         printfontTit = New Font("arial", 10, FontStyle.Regular)
 
         ' Posición Titulo del Reporte
-        Dim altotitulo As Integer = printfontbol.GetHeight(e.Graphics)
         Dim anchotitulo As Integer = CInt(pagewidth / 2)
-        Dim altoReg As Integer = printfontreg.GetHeight(e.Graphics)
         Stringformat = New StringFormat()
         lineheight = printfontreg.GetHeight(e.Graphics)
         ' fuente y alto para Razon Social

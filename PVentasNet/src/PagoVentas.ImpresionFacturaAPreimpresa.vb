@@ -62,9 +62,7 @@ Partial Public Class PagoVentas
 
 
         Dim renglon As Integer = 0
-        Dim MasPaginas As Boolean = False
 
-        Dim TotalIvaRen As Decimal
 
         Dim Width As Integer
         Dim Height As Integer
@@ -78,15 +76,11 @@ Partial Public Class PagoVentas
         Dim fuenteTitulos As New Font("arial", 9, FontStyle.Bold)
         Dim fuentetotal As New Font("arial", 10, FontStyle.Regular)
 
-        Dim FactorRenglonEncabezado As Integer = fuenteEncabezado.GetHeight(e.Graphics)
-        Dim FactorRengon As Integer = fuenteRenglon.GetHeight(e.Graphics)
         Dim strFormat As New StringFormat()
         Dim LineHeight As Single = fuenteRenglon.GetHeight(e.Graphics)
-        Dim LineHeightTitulo As Single = fuenteTitulos.GetHeight(e.Graphics)
         MC = My.Settings.MC
         Dim F As Integer = fuenteRenglon.SizeInPoints / 2
 
-        Dim MCF As Integer = MC * F
 
         Dim mitadpagina As Integer
         'Para medio A4
@@ -119,8 +113,6 @@ Partial Public Class PagoVentas
             DocumentoF = vbNullChar
         End If
 
-        'dimensiones del renglon
-        Dim FactorRenglon As Integer
 
         Try
             Dim Localidad As String = ""

@@ -56,7 +56,6 @@ Public Class PedidosProveedores
 
     Private Sub PedidosProveedores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyAscii As Short = CShort(e.KeyCode)
-        Dim shift As Short = CShort(e.KeyData \ &H10000)
         ' Resume Next lets the reset run on an empty grid, where Rows(0) throws. KeyPreview is on,
         ' so with focus in Text1 both this handler and Text1_KeyDown run for F12 and Escape.
         On Error Resume Next
@@ -272,7 +271,6 @@ Public Class PedidosProveedores
     End Sub
     Private Sub Text1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Text1.KeyDown
         Dim KeyAscii As Short = CShort(e.KeyCode)
-        Dim shift As Short = CShort(e.KeyData \ &H10000)
 
         If KeyAscii = System.Windows.Forms.Keys.F12 Then
             Me.Close()
@@ -634,7 +632,6 @@ FalloGrilla:
     End Sub
     Private Sub ImprimirArticulos_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirArticulos.PrintPage
         Dim fnt As New Font("arial", 10, FontStyle.Regular)
-        Dim FontHeight As Integer = fnt.GetHeight(e.Graphics)
 
         Dim x As Single 'lugar actual en el eje de las y
         Dim y As Single  'lugar actual en el eje de las x
@@ -691,12 +688,9 @@ FalloGrilla:
         Dim fuente9b As New Font("arial", 9, FontStyle.Bold)
         Dim fuente10r As New Font("arial", 10, FontStyle.Regular)
         Dim fuente18 As New Font("Arial", 20, FontStyle.Bold)
-        Dim formato As New StringFormat
         Dim FontAlturaNormal As Single = fuenteNormal.GetHeight(e.Graphics)
         Dim FontAlturaNegrita As Single = fuente9b.GetHeight(e.Graphics)
         MC = My.MySettings.Default.MC
-        Dim CentroHoja As Integer = fuenteNormal.SizeInPoints / 2
-        Dim PosicionColumna As Integer = MC * CentroHoja
         Dim PosicionMedioRenglon As Integer = WidthCanvas / 2
 
         Try
@@ -827,8 +821,6 @@ FalloGrilla:
                     e.Graphics.DrawRectangle(Pens.Black, 20, HeightCanvas - 30, WidthCanvas - 40, 20)
                 End If
                 Dim NCliente, RSCliente, CodIVACliente, CodigoProveedor, ObservacionesProveedor, DirProveedor, CUITProveedor, CondIVAProveedor, FAltaProveedor, DescripcionProveedor As String
-                Dim EsCliente As Boolean = False
-                Dim EsProveedor As Boolean = False
                 Dim Saldo, Observaciones As String
 
                 NCliente = "" : RSCliente = "" : CodIVACliente = "" : Saldo = "" : Observaciones = "" : CodigoProveedor = "" : ObservacionesProveedor = "" : DescripcionProveedor = "" : DirProveedor = "" : CUITProveedor = "" : CondIVAProveedor = "" : FAltaProveedor = ""
@@ -1104,7 +1096,6 @@ FalloGrilla:
     End Sub
     Public Sub CargaCodSecciones()
         Dim Columna As Long
-        Dim i As Integer
 
         On Error GoTo QueboTodo
 
