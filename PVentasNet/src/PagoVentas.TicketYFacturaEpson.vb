@@ -68,11 +68,11 @@ Partial Public Class PagoVentas
 
         For I = 0 To CajaVentas.DataGrid1.RowCount - 1
 
-            Descrip = CType(Mid(CajaVentas.DataGrid1.Rows(I).Cells("Descripcion").Value.ToString, 1, MaxCarac), String)
-            Cantidad = CType(Mid(CajaVentas.DataGrid1.Rows(I).Cells("Cantidad").Value.ToString, 1, 10), String)
+            Descrip = Mid(CajaVentas.DataGrid1.Rows(I).Cells("Descripcion").Value.ToString, 1, MaxCarac)
+            Cantidad = Mid(CajaVentas.DataGrid1.Rows(I).Cells("Cantidad").Value.ToString, 1, 10)
             ' The price text starts after the marker characters and the trimmed currency symbol.
             ' With a one-character Divisa it starts at position 4.
-            PrecioU = CType(Mid(CajaVentas.DataGrid1.Rows(I).Cells("codprecio").Value.ToString, 3 + Len(Trim(Divisa)), 20), String)
+            PrecioU = Mid(CajaVentas.DataGrid1.Rows(I).Cells("codprecio").Value.ToString, 3 + Len(Trim(Divisa)), 20)
             IvaVenta = Mid(CajaVentas.DataGrid1.Rows(I).Cells("codprecio").Value.ToString, 1, 1)
             Iva2 = CajadbDatatable.Rows(I).Item("IVA")
 
@@ -94,21 +94,21 @@ Partial Public Class PagoVentas
             ' Quantity is scaled by 1000 and price and rate by 100. For example, 1,5 units, price
             ' 12,50 and IVA 21 are sent as 1500, 1250 and 2100. Any leftover decimal comma becomes
             ' a dot.
-            Respuesta = AxPrinterFiscal1.SendTicketItem(Descrip, CStr(Cantidad * 1000).ToString().Replace(",", "."), CStr(PrecioU * 100).ToString().Replace(",", "."), CStr(Iva2 * 100).ToString().Replace(",", "."), Letra, 1, 0, 0)
+            Respuesta = AxPrinterFiscal1.SendTicketItem(Descrip, CStr(Cantidad * 1000).Replace(",", "."), CStr(PrecioU * 100).Replace(",", "."), CStr(Iva2 * 100).Replace(",", "."), Letra, 1, 0, 0)
 
         Next I
 
         ' Surcharge, discount and container return are printed from the form-level fields. A field
         ' changes only when Enter is pressed in its own box with text present.
         If Recargo > 0 Then
-            Respuesta = AxPrinterFiscal1.SendTicketPayment("Recargo...", CStr(Recargo * 100).ToString().Replace(",", "."), "R")
+            Respuesta = AxPrinterFiscal1.SendTicketPayment("Recargo...", CStr(Recargo * 100).Replace(",", "."), "R")
         End If
         If Bonificacion > 0 Then
-            Respuesta = AxPrinterFiscal1.SendTicketPayment("Bonificacion...", CStr(Bonificacion * 100).ToString().Replace(",", "."), "T")
+            Respuesta = AxPrinterFiscal1.SendTicketPayment("Bonificacion...", CStr(Bonificacion * 100).Replace(",", "."), "T")
         End If
 
         If DevEnv > 0 Then
-            Respuesta = AxPrinterFiscal1.SendTicketPayment("Dev.Envases...", CStr(DevEnv * 100).ToString().Replace(",", "."), "D")
+            Respuesta = AxPrinterFiscal1.SendTicketPayment("Dev.Envases...", CStr(DevEnv * 100).Replace(",", "."), "D")
         End If
 
         ' Only slots with a non-zero payment type are sent. Tpago, TpagoCadena and Pagos must each
@@ -117,7 +117,7 @@ Partial Public Class PagoVentas
 
             If Tpago(u) > 0 Then
 
-                Respuesta = AxPrinterFiscal1.SendTicketPayment(TpagoCadena(u), CStr(Pagos(u) * 100).ToString().Replace(",", "."), "T")
+                Respuesta = AxPrinterFiscal1.SendTicketPayment(TpagoCadena(u), CStr(Pagos(u) * 100).Replace(",", "."), "T")
             End If
         Next
 
@@ -237,9 +237,9 @@ Partial Public Class PagoVentas
         CajaVentas.DataGrid1.Sort(CajaVentas.DataGrid1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
 
         For I = 0 To CajaVentas.DataGrid1.RowCount - 1
-            Descrip = CType(Mid(CajaVentas.DataGrid1.Rows(I).Cells("Descripcion").Value.ToString, 1, MaxCarac), String)
-            Cantidad = CType(Mid(CajaVentas.DataGrid1.Rows(I).Cells("Cantidad").Value.ToString, 1, 10), String)
-            PrecioU = CType(Mid(CajaVentas.DataGrid1.Rows(I).Cells("codprecio").Value.ToString, 3 + Len(Trim(Divisa)), 20), String)
+            Descrip = Mid(CajaVentas.DataGrid1.Rows(I).Cells("Descripcion").Value.ToString, 1, MaxCarac)
+            Cantidad = Mid(CajaVentas.DataGrid1.Rows(I).Cells("Cantidad").Value.ToString, 1, 10)
+            PrecioU = Mid(CajaVentas.DataGrid1.Rows(I).Cells("codprecio").Value.ToString, 3 + Len(Trim(Divisa)), 20)
             IvaVenta = Mid(CajaVentas.DataGrid1.Rows(I).Cells("codprecio").Value.ToString, 1, 1)
             Iva2 = CajadbDatatable.Rows(I).Item("IVA")
 
@@ -269,7 +269,7 @@ Partial Public Class PagoVentas
             ' The comma is removed rather than swapped for a dot. Under a comma-decimal culture
             ' Format gives "100,00" for 100, sent as "10000", the amount times 100. Under a dot
             ' culture "100.00" is sent as is.
-            Respuesta = AxPrinterFiscal1.SendInvoiceItem(Descrip, (Cantidad * 1000).ToString().Replace(",", ""), Format(PreU, "#.00").Replace(",", ""), CStr(Iva2 * 100).ToString().Replace(",", ""), Letra, "1", "0", "", "", "", "0", "0")
+            Respuesta = AxPrinterFiscal1.SendInvoiceItem(Descrip, (Cantidad * 1000).ToString().Replace(",", ""), Format(PreU, "#.00").Replace(",", ""), CStr(Iva2 * 100).Replace(",", ""), Letra, "1", "0", "", "", "", "0", "0")
 
         Next I
 
