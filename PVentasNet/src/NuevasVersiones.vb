@@ -20,12 +20,12 @@ Public Class NuevasVersiones
     Private Sub Download(ByRef archivoHTTP As String)
         On Error Resume Next
 
-        Dim borrar As Integer
-        borrar = DateAndTime.Timer
+        Dim InicioDescarga As Integer
+        InicioDescarga = DateAndTime.Timer
         If DirLocal <> "" Then
 
             My.Computer.Network.DownloadFile(New Uri(archivoHTTP), ArchivoDestino, "", "", True, 500, True)
-            MsgBox("Descarga completa en: " & Format(CLng(DateAndTime.Timer - borrar) \ 60, "0") & " min. " & Format((DateAndTime.Timer - borrar) Mod 60, "0") & " seg.")
+            MsgBox("Descarga completa en: " & Format(CLng(DateAndTime.Timer - InicioDescarga) \ 60, "0") & " min. " & Format((DateAndTime.Timer - InicioDescarga) Mod 60, "0") & " seg.")
         End If
 
     End Sub
