@@ -37,9 +37,6 @@ Partial Public Class PagoVentas
                 ' saved one by one.
                 Application.DoEvents()
                 oleDBCmd.CommandType = CommandType.Text
-                Dim Table As DataTable
-                Table = Me.CajadbDatatable
-                Table = Nothing
                 ' When the first payment type is 6, the row is saved without Costo,
                 ' PrecioUnitario, PrecioVenta, CodOperacion and TasaIVA; any other type takes the
                 ' full insert below.
