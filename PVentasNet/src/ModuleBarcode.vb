@@ -10,7 +10,7 @@ Module ModuleBarcode
         Dim symbol_string(90) As String
         Dim c As String, ascii_value As Object, pen_black, pen_white, pen_black_wide, pen_white_wide As Pen
         Dim pixel As Short, gr As Graphics
-        Dim W_Text As Object, H_Text As Single, i As Object, k As Object, Codigo As String
+        Dim H_Text As Single, i As Object, k As Object, Codigo As String
         NarrowBarWidth_X = 2
         pen_black = New Pen(Brushes.Black, NarrowBarWidth_X)
         pen_white = New Pen(Brushes.White, NarrowBarWidth_X)
@@ -81,7 +81,6 @@ Module ModuleBarcode
         If pixel < 1 Then pixel = 1
         sz = gr.MeasureString(bc_string, f)
         H_Text = sz.Height
-        W_Text = sz.Width
 
         ' The text is wrapped in Chr(1) and Chr(2) so the patterns in entries 1 and 2 are drawn
         ' before and after it. Those entries must stay assigned, or the ends draw nothing.

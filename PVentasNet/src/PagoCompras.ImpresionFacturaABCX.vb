@@ -21,9 +21,8 @@ Partial Public Class PagoCompras
         Dim Linea_Y, LineaVerticalFinal, LineaVerticalMitad, LineasPorHoja As Integer
         Dim TituloRecibo, FntPiePagina, FuenteTicket, FuenteMediaCarta, FuenteCartaImporte As Font
         Dim Pincel As SolidBrush
-        Dim AlturaTitulo, AltoIntLinea As Integer
+        Dim AltoIntLinea As Integer
         Dim AlturaLineaNrmal, AlturaLineaTicket As Single
-        Dim Formato As StringFormat
         Dim I As Byte
         Dim X As Integer
         Dim conta As Integer
@@ -97,9 +96,7 @@ Partial Public Class PagoCompras
         FuenteTicket = New Font("arial", TamañoDeLinea, FontStyle.Regular)
         FuenteMediaCarta = New Font("arial", 9, FontStyle.Bold)
         FuenteCartaImporte = New Font("arial", 10, FontStyle.Regular)
-        AlturaTitulo = CInt(TituloRecibo.GetHeight(e.Graphics))
         AltoIntLinea = CInt(FuenteTicket.GetHeight(e.Graphics))
-        Formato = New StringFormat
         AlturaLineaNrmal = FuenteTicket.GetHeight(e.Graphics)
         AlturaLineaTicket = FuenteMediaCarta.GetHeight(e.Graphics)
         MC = My.Settings.MC

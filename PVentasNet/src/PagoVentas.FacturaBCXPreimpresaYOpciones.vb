@@ -5,7 +5,7 @@ Partial Public Class PagoVentas
 
     Public Sub ImprimeFacturaBCXPreimpresa(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim NroItems As Integer
-        Dim NroLineas, AnchoPage As Integer
+        Dim AnchoPage As Integer
         Dim Brocha As SolidBrush
         Dim TipoDoc As Byte
         Dim DatoCliente As String = ""
@@ -24,7 +24,6 @@ Partial Public Class PagoVentas
         ' The usable width leaves a 15-unit right margin, and the footer is placed 150 units in
         ' from that edge.
         AnchoPage = e.PageSettings.Bounds.Width - 15
-        NroLineas = e.PageSettings.Bounds.Height
         Dim lpuTitulo As New Font("arial", 10, (FontStyle.Regular Or FontStyle.Bold))
         Brocha = New SolidBrush(Color.Black)
         Dim lpuCuerpo As New Font("arial", 10, FontStyle.Regular)

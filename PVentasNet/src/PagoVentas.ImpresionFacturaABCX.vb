@@ -107,8 +107,6 @@ Partial Public Class PagoVentas
         Dim RazonSocial As String = ""
         Dim NombreFantasia As String = ""
 
-        Dim CantLin As Integer = 0
-
         CondicionTIva = ""
         CondicionCliente = ""
         cuit = ""
@@ -319,7 +317,6 @@ Partial Public Class PagoVentas
             Aliva = 0
             Prod = ""
             Prod_Desc = ""
-            CantLin = 0
             Dim KER As Char = Nothing
             ' Item rows start just under the column-title band.
             hPos = 315

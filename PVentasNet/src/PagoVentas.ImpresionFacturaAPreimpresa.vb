@@ -63,7 +63,6 @@ Partial Public Class PagoVentas
 
         Dim renglon As Integer = 0
 
-
         Dim Width As Integer
         Dim Height As Integer
 
@@ -80,11 +79,6 @@ Partial Public Class PagoVentas
         Dim LineHeight As Single = fuenteRenglon.GetHeight(e.Graphics)
         MC = My.Settings.MC
         Dim F As Integer = fuenteRenglon.SizeInPoints / 2
-
-
-        Dim mitadpagina As Integer
-        'Para medio A4
-        mitadpagina = Width / 2
 
         Dim Flag As Byte 'flag para decidir el formato y tipo de factura a imprimir
         Flag = InicioCarga.TipoDocImpreso
@@ -112,7 +106,6 @@ Partial Public Class PagoVentas
             ' ".
             DocumentoF = vbNullChar
         End If
-
 
         Try
             Dim Localidad As String = ""
@@ -173,7 +166,6 @@ Partial Public Class PagoVentas
             Dim Descripcion As String
             Dim Cantidad As Decimal
             Dim PrecioNeto As Decimal
-            Dim PrecioBruto As Decimal
             Dim PrecioBrutoIva As Decimal
             Dim PrecioNetoIva As Decimal
 
@@ -197,7 +189,6 @@ Partial Public Class PagoVentas
             Codigo = ""
             Descripcion = ""
             PNSIVA = 0
-            PrecioBruto = 0
             IVA1 = 0
 
             I = 0
@@ -437,7 +428,6 @@ Partial Public Class PagoVentas
             Dim Descripcion As String
             Dim Cantidad As Decimal
             Dim PrecioNeto As Decimal
-            Dim PrecioBruto As Decimal
             Dim PrecioBrutoIva As Decimal
             Dim PrecioNetoIva As Decimal
 
@@ -461,7 +451,6 @@ Partial Public Class PagoVentas
             Codigo = ""
             Descripcion = ""
             PNSIVA = 0
-            PrecioBruto = 0
             IVA1 = 0
 
             I = 0

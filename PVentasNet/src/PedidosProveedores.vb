@@ -633,13 +633,7 @@ FalloGrilla:
     Private Sub ImprimirArticulos_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirArticulos.PrintPage
         Dim fnt As New Font("arial", 10, FontStyle.Regular)
 
-        Dim x As Single 'lugar actual en el eje de las y
-        Dim y As Single  'lugar actual en el eje de las x
-
         Dim Tope, primerItem, ultimoItem As Integer
-
-        x = e.MarginBounds.Top
-        y = e.MarginBounds.Left
 
         '**************manejo de items*****************
 
@@ -674,8 +668,6 @@ FalloGrilla:
         Tope = e.MarginBounds.Top
         primerItem = 0
 
-        Dim huboPaginaPar As Boolean
-        huboPaginaPar = False
         Dim WidthCanvas As Integer = e.PageSettings.Bounds.Width - 15
         ' Usable height is the page height divided by Copia, minus Renglones. PageSettings.Bounds
         ' is in hundredths of an inch. For example, an 1100-high page gives 1050 in the normal
