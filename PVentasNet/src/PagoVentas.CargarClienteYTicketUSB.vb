@@ -94,7 +94,7 @@ Partial Public Class PagoVentas
             MsgBox(ex.Message)
         End Try
     End Sub
-#Region "TextBox1_Importe dinero al cobrar Efectivo"
+#Region "Pago1_Importe dinero al cobrar Efectivo"
 
     Private Sub Pago1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles Pago1.TextChanged
@@ -105,7 +105,7 @@ Partial Public Class PagoVentas
 
 #End Region
 
-#Region "TextBox2"
+#Region "Pago2"
 
     Private Sub Pago2_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pago2.GotFocus
         Pago2.SelectAll()
@@ -191,7 +191,7 @@ Partial Public Class PagoVentas
 
 #End Region
 
-#Region "TextBox3"
+#Region "Pago3"
 
     Private Sub Pago3_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pago3.GotFocus
         Pago3.SelectAll()
