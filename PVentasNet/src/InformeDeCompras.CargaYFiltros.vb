@@ -4,7 +4,7 @@ Imports System.Drawing.Printing
 Partial Public Class InformeDeCompras
     Inherits System.Windows.Forms.Form
 
-    Private Sub InformeDiario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InformeDeCompras_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Clearing first keeps rows from piling up if the till list is loaded again into the same
         ' table.

@@ -4,7 +4,7 @@ Imports System.Drawing.Printing
 Partial Public Class InformeDeVentas
     Inherits System.Windows.Forms.Form
 
-    Private Sub InformeDiario_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub InformeDeVentas_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Clearing first means reopening the form does not stack rows from an earlier load.
         ' FillSchema brings in the table's key before Fill.
         ConfiguracionCajadbDataTable.Clear()

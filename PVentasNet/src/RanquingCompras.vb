@@ -103,7 +103,7 @@ Public Class RanquingCompras
     ''' Each lookup combo is bound to its table with autocomplete and then blanked, so an empty box
     ''' means no filter on that field.
     ''' </summary>
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RanquingCompras_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         RubrosdbAdapter.FillSchema(RubrosdbDataset, SchemaType.Source, "Rubros")
         RubrosdbAdapter.Fill(RubrosdbDatatable)
@@ -336,13 +336,13 @@ Public Class RanquingCompras
 
 
     End Sub
-    Private Sub DataGrid1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridCompras.CellContentClick
+    Private Sub DataGridCompras_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridCompras.CellContentClick
 
 
     End Sub
 
 
-    Private Sub DataGrid1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridCompras.KeyDown
+    Private Sub DataGridCompras_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridCompras.KeyDown
 
 
     End Sub

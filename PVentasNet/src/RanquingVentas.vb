@@ -131,7 +131,7 @@ Public Class RanquingVentas
     ''' no filter value chosen. Cargaropciones must run after the combos are bound, and the filters
     ''' are cleared before the first ranking is loaded.
     ''' </summary>
-    Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub RanquingVentas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         RubrosdbAdapter.FillSchema(RubrosdbDataset, SchemaType.Source, "Rubros")
         RubrosdbAdapter.Fill(RubrosdbDatatable)
@@ -378,16 +378,16 @@ Public Class RanquingVentas
 
     End Sub
 
-    Private Sub DataGrid1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridVentas.CellContentClick
+    Private Sub DataGridVentas_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridVentas.CellContentClick
 
     End Sub
 
-    Private Sub DataGrid1_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridVentas.CellEnter
+    Private Sub DataGridVentas_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridVentas.CellEnter
 
 
     End Sub
 
-    Private Sub DataGrid1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridVentas.KeyDown
+    Private Sub DataGridVentas_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridVentas.KeyDown
 
 
     End Sub

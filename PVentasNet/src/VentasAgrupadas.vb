@@ -77,7 +77,7 @@ Public Class VentasAgrupadas
     ''' Fills every filter combo from its table and applies the printer options, then clears the
     ''' filters and loads the grid.
     ''' </summary>
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VentasAgrupadas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         RubrosdbAdapter.FillSchema(RubrosdbDataset, SchemaType.Source, "Rubros")
         RubrosdbAdapter.Fill(RubrosdbDatatable)
