@@ -162,9 +162,7 @@ Public Class VentasAgrupadas
                 columns(0) = ConfiguracionCajadbDataTable.Columns("NroCaja")
                 ConfiguracionCajadbDataTable.PrimaryKey = columns
 
-                Dim FilaCaja As DataRowCollection = ConfiguracionCajadbDataTable.Rows
-                ConfiguracionCajadbDataRow = FilaCaja.Find(InicioCarga.NroCaja)
-                FilaCaja = Nothing
+                ConfiguracionCajadbDataRow = ConfiguracionCajadbDataTable.Rows.Find(InicioCarga.NroCaja)
                 If Not IsNothing(ConfiguracionCajadbDataRow) Then
                     ' Missing values fall back to 0, and NomDocImpreso falls back to "Ticket". IIf
                     ' evaluates both branches, which is harmless here because both only read the
@@ -390,11 +388,9 @@ Public Class VentasAgrupadas
                 ' Set the PrimaryKey property to the
                 ' array that contains the DataColumn.
                 CondivaVendedordbDatatable.PrimaryKey = columns
-                Dim Fila As DataRowCollection = CondivaVendedordbDatatable.Rows
                 ' CondIVA holds a code. Its description and CodImp come from IVAVendedor, keyed by
                 ' Codigo; if no row matches, both are left unchanged.
-                CondivaVendedorRow = Fila.Find(CondIVA)
-                Fila = Nothing
+                CondivaVendedorRow = CondivaVendedordbDatatable.Rows.Find(CondIVA)
                 If Not IsNothing(CondivaVendedorRow) Then
                     With CondivaVendedorRow
                         Descripcion = .Item("Descripcion").ToString
