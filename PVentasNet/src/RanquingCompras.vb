@@ -397,7 +397,6 @@ Public Class RanquingCompras
 
         Dim dbAdapter4 As New OleDbDataAdapter("Select * from ConfigComercio order by RazonSocial", InicioCarga.dbConnection)
         Dim row4() As DataRow
-        Dim dbDataSet4 As New DataSet
         Dim dbDataTable4 As New DataTable
         Try
             dbDataTable4.Clear()
@@ -421,7 +420,6 @@ Public Class RanquingCompras
                 DigitosInicioCodLocal = row4(0)("DigitosInicioCodLocal").ToString
                 Dim dbAdapter4A As New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", InicioCarga.dbConnection)
                 Dim rowIVA As DataRow
-                Dim DBdataset4A As New DataSet
                 Dim DBdatatable4A As New DataTable
                 DBdatatable4A.Clear()
                 dbAdapter4A.Fill(DBdatatable4A)
@@ -458,7 +456,6 @@ Public Class RanquingCompras
         Dim hightrec As Single
         Dim MC As Int32
         Dim mitad As Int32
-        Dim interlinea As Integer = CInt(fuenterec.GetHeight(e.Graphics))
         Dim MargenSuperior As Single
         Dim startx As Integer
         Dim starty As Single
@@ -517,7 +514,6 @@ Public Class RanquingCompras
         Dim fuenterecBoldpeq As New Font("arial", CInt(9), FontStyle.Bold)
         Dim fuenterecmediapeq As New Font("arial", CInt(10), FontStyle.Regular)
         Dim fuentetituloinformepeq As New Font("arial", CInt(20), FontStyle.Bold)
-        Dim specs As New StringFormat
         hightpeq = fuenterecPeq.GetHeight(e.Graphics)
         hightrec = fuenterecBoldpeq.GetHeight(e.Graphics)
         MC = My.Settings.MC
@@ -645,15 +641,8 @@ Public Class RanquingCompras
                 Dim Domicilio As String = ""
                 Dim CondicionIVA As String = ""
                 Dim NroCUIT As String = ""
-                Dim CodPost As String = ""
-                Dim Telefon As String = ""
                 Dim SaldoActual As String = ""
                 Dim FechaSaldoActual As String = ""
-                Dim CodProveed As String = ""
-                Dim CompraActual As String = ""
-                Dim FechaCompraActual As String = ""
-                Dim ProveedorRestringido As Boolean = False
-                Dim ImprimeSaldo As Boolean = False
                 Dim Observaciones As String = ""
                 Dim CondIVANom As String = ""
                 ' Val returns 0 for empty or non-numeric text, so the supplier block appears only
@@ -817,7 +806,6 @@ Public Class RanquingCompras
 
         Dim dbAdapter3 As New OleDbDataAdapter("Select * from Proveedores order by codigo", InicioCarga.dbConnection)
         Dim rowProvee As DataRow
-        Dim dbDataSet3 As New DataSet
         Dim dbDataTable3 As New DataTable
         Try
             dbDataTable3.Clear()
@@ -846,7 +834,6 @@ Public Class RanquingCompras
                 Observaciones = rowProvee("Observaciones")
                 Dim dbAdapter3A As New OleDbDataAdapter("Select * from IVAVendedor order by codigo", InicioCarga.dbConnection)
                 Dim rowIVA As DataRow
-                Dim DBdataset3A As New DataSet
                 Dim DBdatatable3A As New DataTable
                 DBdatatable3A.Clear()
                 dbAdapter3A.Fill(DBdatatable3A)

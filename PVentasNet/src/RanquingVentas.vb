@@ -448,12 +448,10 @@ Public Class RanquingVentas
 
         Dim dbAdapter As New OleDbDataAdapter("Select * from ConfigComercio order by RazonSocial", dbConnection)
         Dim dbrow As DataRow()
-        Dim dbDataSet3 As New DataSet
         Dim dbDataTable3 As New DataTable
         Dim Columns As DataColumn()
 
         Dim dbAdapter2 As OleDbDataAdapter
-        Dim dbDataSet2 As DataSet
         Dim dbDataTable2 As DataTable
         Dim dbrow2 As DataRow
 
@@ -477,7 +475,6 @@ Public Class RanquingVentas
 
                 dbAdapter2 = New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
 
-                dbDataSet2 = New DataSet
                 dbDataTable2 = New DataTable
                 dbDataTable2.Clear()
                 dbAdapter2.Fill(dbDataTable2)
@@ -521,10 +518,6 @@ Public Class RanquingVentas
         Dim fuente_default As New Font("arial", CInt(My.Settings.TamañoFuente.SizeInPoints), FontStyle.Regular)
 
         Dim fuente_grande As New Font("arial", 20, FontStyle.Bold)
-
-        Dim sf As New StringFormat()
-
-        Dim altura_texto As Integer = CInt(fuente.GetHeight(e.Graphics))
 
         Dim fuente_alto As Single
         Dim fuente_alto2 As Single
@@ -590,7 +583,6 @@ Public Class RanquingVentas
 
         Dim text_brush As New SolidBrush(Color.Black)
 
-        Dim encabezado_texto As New Font("arial", 7, FontStyle.Regular)
         Dim fuente_resumen As New Font("arial", 9, FontStyle.Bold)
         Dim simbolo_moneda_dinero As New Font("arial", 10, FontStyle.Regular)
 
@@ -918,10 +910,8 @@ Public Class RanquingVentas
         Dim dbAdapter As New OleDbDataAdapter("Select * from Clientes order by codigo", dbConnection)
         Dim Columns As DataColumn()
         Dim rowQuery As DataRow
-        Dim dbDataSet As New DataSet
         Dim dbDataTable As New DataTable
         Dim dbAdapter2 As OleDbDataAdapter
-        Dim dbDataSet2 As DataSet
         Dim dbDataTable2 As DataTable
         Dim dbrow2 As DataRow
         Try
@@ -963,7 +953,6 @@ Public Class RanquingVentas
 
                 dbAdapter2 = New OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
 
-                dbDataSet2 = New DataSet
                 dbDataTable2 = New DataTable
                 dbDataTable2.Clear()
                 dbAdapter2.Fill(dbDataTable2)

@@ -354,7 +354,6 @@ Public Class VentasAgrupadas
     Sub BuscarConfiguracionComercio(ByRef Razonsocial As String, ByRef Direccion As String, ByRef Localidad As String, ByRef Provincia As String, ByRef CodPostal As String, ByRef Telefono As String, ByRef CondIVA As String, ByRef NroDeCUIT As String, ByRef NroIngresosBrutos As String, ByRef Email As String, ByRef Sucursal As String, ByRef DigitosInicioCodLocal As String, ByRef Descripcion As String, ByRef CodImp As String)
         Dim ConfiguracionComercio As New OleDbDataAdapter("Select * from ConfigComercio order by RazonSocial", dbConnection)
         Dim ConfiguracionRows() As DataRow
-        Dim ConfiguracionDataset As New DataSet
         Dim ConfiguracionDatatable As New DataTable
         Dim CondivaVendedordbAdapter As OleDbDataAdapter
         Dim CondivaVendedorRow As DataRow
@@ -378,7 +377,6 @@ Public Class VentasAgrupadas
                 Sucursal = ConfiguracionRows(0)("Sucursal")
                 DigitosInicioCodLocal = ConfiguracionRows(0)("DigitosInicioCodLocal").ToString
                 CondivaVendedordbAdapter = New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
-                Dim CondivaVendedordbDataset As New DataSet
                 Dim CondivaVendedordbDatatable As New DataTable
                 CondivaVendedordbDatatable.Clear()
                 CondivaVendedordbAdapter.Fill(CondivaVendedordbDatatable)
@@ -416,7 +414,6 @@ Public Class VentasAgrupadas
         Dim FuenteDescripcion As Integer
         Dim LimiteBoder As Integer
         Dim BrushTicket As SolidBrush
-        Dim TicketLineas As StringFormat
         Dim FuenteBase As New Font("arial", 10, FontStyle.Regular)
         Dim Ticket0001, Ticket0002, Ticket0003, Ticket0004, Ticket0005 As Font
         Dim LeftMargin As Single
@@ -430,7 +427,6 @@ Public Class VentasAgrupadas
         Dim TopMargin As Integer
         Dim Grilla As Integer
         Dim Niveles As Integer
-        Dim Inch As Integer = FuenteBase.GetHeight(e.Graphics)
         Dim Continuar As Boolean
         Dim TamañoFuente As Integer
         Dim Izquierda As Integer
@@ -503,7 +499,6 @@ Public Class VentasAgrupadas
         Ticket0003 = New Font("arial", 9, FontStyle.Bold)
         Ticket0004 = New Font("arial", 10, FontStyle.Regular)
         Ticket0005 = New Font("arial", 20, FontStyle.Bold)
-        TicketLineas = New StringFormat
 
         ' LETRAS
         Vertical = Ticket0001.GetHeight(e.Graphics)
