@@ -1039,14 +1039,14 @@ Public Class RanquingVentas
         ' grid must hold at least that many rows. Only the first serie.Value rows are plotted;
         ' these are the top sellers as long as the grid keeps its descending Cantidad sort.
         Totalregistros = dbDataTable.Rows.Count
-        For i As Short = CShort(0) To CShort(serie.Value - 1)
-            If CShort(i) < Totalregistros Then
+        For i As Short = 0 To CShort(serie.Value - 1)
+            If i < Totalregistros Then
                 ' Points.Add(i) creates the point with i as its Y value. YValues then replaces it
                 ' with the row's quantity, and the code becomes the axis label.
                 Chart1.Series(0).Points.Add(i)
-                Chart1.Series(0).Points(CInt(i)).YValues = New Double() {CDbl(DataGridVentas.Rows(CInt(i)).Cells("Cantidad").Value)}
-                Chart1.Series(0).Points(CInt(i)).AxisLabel = CStr(DataGridVentas.Rows(CInt(i)).Cells("codigo").Value)
-                Chart1.Series(0).Points(CInt(i)).Label = CStr(DataGridVentas.Rows(CInt(i)).Cells("Cantidad").Value)
+                Chart1.Series(0).Points(i).YValues = New Double() {CDbl(DataGridVentas.Rows(i).Cells("Cantidad").Value)}
+                Chart1.Series(0).Points(i).AxisLabel = CStr(DataGridVentas.Rows(i).Cells("codigo").Value)
+                Chart1.Series(0).Points(i).Label = CStr(DataGridVentas.Rows(i).Cells("Cantidad").Value)
             End If
         Next
     End Sub
