@@ -137,7 +137,7 @@ Public Class Rest
         End If
 
         ' Si ocurrió un error, qué hacer?
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorAlRestaurar
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -213,7 +213,7 @@ Public Class Rest
         Exit Sub
 ' Any runtime error from here on, such as a failed copy, ends the restore with its description and
 ' leaves the form open.
-Err_Renamed:
+ErrorAlRestaurar:
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.Critical, "¡Error!")
     End Sub
