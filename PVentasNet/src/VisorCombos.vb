@@ -62,7 +62,7 @@ Public Class VisorCombos
     ''' KeyPreview is on for the form, so these keys reach this handler before the focused control.
     ''' With Text1 focused, F12 and Esc are handled here and again in Text1_KeyDown.
     ''' </summary>
-    Private Sub ActualizarPrecios_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub VisorCombos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyAscii As Short = CShort(e.KeyCode)
         ' Modifier flags sit above the low 16 bits of KeyData, so this gives 1 for Shift, 2 for
         ' Ctrl and 4 for Alt (Ctrl+Shift = 3).
@@ -118,7 +118,7 @@ Public Class VisorCombos
         End If
 
     End Sub
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VisorCombos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The end date defaults to a week from now; DiaDesde keeps the picker's initial value.
         DiaHasta.Value = DateAdd(DateInterval.Day, 7, Now)
         RubrosdbAdapter.FillSchema(RubrosdbDataset, SchemaType.Source, "Rubros")
@@ -610,7 +610,7 @@ Public Class VisorCombos
     End Sub
 
 
-    Private Sub ImprimirArticulos_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPrecioArticulos.PrintPage
+    Private Sub ImprimirPrecioArticulos_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPrecioArticulos.PrintPage
         Dim fuente = New Font("arial", 10, FontStyle.Bold)
         Dim fuente2 = New Font("arial", 24, FontStyle.Bold)
         Dim altura1 As Integer = CInt(fuente.GetHeight(e.Graphics))

@@ -41,7 +41,7 @@ Public Class VisorDetallesCompras
     Private ReadOnly ConfiguracionCajadbDataTable As New DataTable
     Private ReadOnly ConfiguracionCajadbDataRow As DataRow
 
-    Private Sub VisorDetallesVentas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VisorDetallesCompras_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.SeccionesdbAdapter.FillSchema(Me.SeccionesdbDataset, SchemaType.Source, "Secciones")
         Me.SeccionesdbAdapter.Fill(Me.SeccionesdbDatatable)
         Seccion.DataSource = SeccionesdbDatatable

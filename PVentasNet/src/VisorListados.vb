@@ -34,7 +34,7 @@ Public Class VisorListados
     Private dbDataSet11 As New DataSet
     Private dbDataTable11 As New DataTable
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VisorListados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The store details load for every listing, before the Case, since every report shows
         ' them.

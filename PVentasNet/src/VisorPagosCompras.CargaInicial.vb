@@ -1,7 +1,7 @@
 Partial Public Class VisorPagosCompras
     Inherits System.Windows.Forms.Form
 
-    Private Sub VisorPagos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VisorPagosCompras_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' If setting the times throws, the message is shown and the rest of the load still runs.
             Me.Hora1.Value = Now.Date

@@ -11,7 +11,7 @@ Partial Public Class VisorPagosVentas
     ''' Prepares the filters when the form opens: today's full time range, payment types and cash
     ''' registers bound with nothing chosen, then the first grid load.
     ''' </summary>
-    Private Sub VisorPagos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub VisorPagosVentas_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' A failure while setting the times only shows a message, and loading goes on with
         ' whatever values the pickers already hold.
         Try

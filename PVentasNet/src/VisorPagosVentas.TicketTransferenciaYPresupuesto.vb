@@ -450,7 +450,7 @@ Partial Public Class VisorPagosVentas
 
     End Sub
 
-    Private Sub ImprimirPresupuesto_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirCotizacion.PrintPage
+    Private Sub ImprimirCotizacion_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirCotizacion.PrintPage
         ImprimeABCX(e)
     End Sub
 

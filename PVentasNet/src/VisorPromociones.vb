@@ -11,7 +11,7 @@ Public Class VisorPromociones
     ''' and Escape typed in Text1 are therefore handled by both. On Error Resume Next lets the
     ''' Rows(0) lines fail silently when the grid is empty.
     ''' </summary>
-    Private Sub ActualizarPrecios_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub VisorPromociones_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = CShort(e.KeyCode)
         Dim Shift As Short = CShort(e.KeyData \ &H10000)
         On Error Resume Next
@@ -92,7 +92,7 @@ Public Class VisorPromociones
     ''' DiaHasta starts seven days ahead and keeps the current time of day. DiaDesde is not set here
     ''' and keeps the value the control was created with.
     ''' </summary>
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VisorPromociones_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Fecha Hasta : Una semana despues de hoy 
         '-----------------------------------------------------------
@@ -581,7 +581,7 @@ Public Class VisorPromociones
     ''' linea_actual and linea_producto carry the position between PrintPage calls, so each print
     ''' run must reset them first.
     ''' </summary>
-    Private Sub ImprimirArticulos_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPrecioArticulos.PrintPage
+    Private Sub ImprimirPrecioArticulos_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirPrecioArticulos.PrintPage
         Dim Fuentechica As New Font("arial", 10, FontStyle.Bold)
         Dim Fuentegrande As New Font("arial", 24, FontStyle.Bold)
         Dim linealetra As Integer = Fuentechica.GetHeight(e.Graphics)

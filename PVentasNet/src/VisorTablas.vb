@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 
 Public Class VisorTablas
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VisorTablas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.txtNombreBase.Text = "C:\Users\Usuario\Desktop\SISTEMAS\BDVentas\ventas.mdb"
         ADONETUtil.ArchivoDatos = Me.txtNombreBase.Text
         ' The connection string is built here from the startup path only. Browsing or dropping
@@ -162,7 +162,7 @@ Public Class VisorTablas
         End If
     End Sub
 
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub VisorTablas_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
             ' dbConnection is Nothing if no query was ever shown. The empty Catch absorbs that.
             If InicioCarga.dbConnection.State = ConnectionState.Open Then
