@@ -142,7 +142,7 @@ Partial Public Class VisorPagosCompras
 
                             Dim Ypos As Integer = CInt(e.PageBounds.Height / 6)
 
-                            e.Graphics.DrawImage(ImagenLogo, New Rectangle(CInt(40), CInt(Ypos + 150), MaxW - 75, MaxH - Ypos - 250), 0, 0, width, height, GraphicsUnit.Pixel, atributes)
+                            e.Graphics.DrawImage(ImagenLogo, New Rectangle(40, Ypos + 150, MaxW - 75, MaxH - Ypos - 250), 0, 0, width, height, GraphicsUnit.Pixel, atributes)
                         End If
                     End If
                 Else
@@ -363,11 +363,11 @@ Partial Public Class VisorPagosCompras
                 Else
                     signo = CChar(Mid(CajaCompras.DataGrid1.Rows(CInt(i)).Cells("codprecio").Value.ToString, 1, 1))
                     descuentoRecargo = CajaCompras.DataGrid1.Rows(CInt(i)).Cells("CodBarras").Value.ToString
-                    DescrArt = Mid(CType(CajaCompras.DataGrid1.Rows(CInt(i)).Cells("Descripcion").Value.ToString, String).ToLower, 1, CantChars)
+                    DescrArt = Mid(CajaCompras.DataGrid1.Rows(CInt(i)).Cells("Descripcion").Value.ToString.ToLower, 1, CantChars)
                     If InicioCarga.TipoDocImpreso = 1 Then
-                        DescrArt = Mid(CType(CajaCompras.DataGrid1.Rows(CInt(i)).Cells("Descripcion").Value.ToString, String).ToLower, 1, (CantChars - 15))
+                        DescrArt = Mid(CajaCompras.DataGrid1.Rows(CInt(i)).Cells("Descripcion").Value.ToString.ToLower, 1, (CantChars - 15))
                     Else
-                        DescrArt = Mid(CType(CajaCompras.DataGrid1.Rows(CInt(i)).Cells("Descripcion").Value.ToString, String).ToLower, 1, (CantChars + 10))
+                        DescrArt = Mid(CajaCompras.DataGrid1.Rows(CInt(i)).Cells("Descripcion").Value.ToString.ToLower, 1, (CantChars + 10))
                     End If
 
                     prec = CType(CajadbDatatable.Rows(CInt(i)).Item("PrecioUnitario"), Decimal)

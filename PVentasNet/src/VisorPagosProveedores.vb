@@ -301,7 +301,7 @@ Public Class VisorPagosProveedores
                             Dim width1 As Integer = MiImagen.Width
                             Dim height1 As Integer = MiImagen.Height
                             Dim altop As Integer = e.PageBounds.Height / 6
-                            e.Graphics.DrawImage(MiImagen, New Rectangle(CType(40, Integer), CType(altop + 150, Integer), CType(width - 75, Integer), CType(Height - altop - 250, Integer)), 0, 0, width1, height1, _
+                            e.Graphics.DrawImage(MiImagen, New Rectangle(40, altop + 150, width - 75, Height - altop - 250), 0, 0, width1, height1, _
                                                  GraphicsUnit.Pixel, imageAttributes)
                             imageAttributes.Dispose()
                         End If
