@@ -607,14 +607,14 @@ Partial Public Class VisorDetallesVentas
                         e.Graphics.DrawString(Format(PrecioTotalNeto, "C" & InicioCarga.D), JRPrintFont, MyBrush, 260 + lDivValue, linea)
 
                         'Imprimimos % IVA
-                        e.Graphics.DrawString(Format(PorcentajeIva, "00.00").ToString, JRPrintFont, MyBrush, 350 + lDivValue, linea)
+                        e.Graphics.DrawString(Format(PorcentajeIva, "00.00"), JRPrintFont, MyBrush, 350 + lDivValue, linea)
 
                         'Imprmimos  la columna SUbtotal IVA
                         PrecioTotalIva = Cant * (PrecioIva - PrecioIva / (1 + (PorcentajeIva / 100)))
 
                         ' The VAT per line is the quantity times the VAT part of the price.
                         ' Example: -2 units at 121 with 21 % give -2 * (121 - 100) = -42.
-                        e.Graphics.DrawString(Format(PrecioTotalIva, "C" & InicioCarga.D).ToString, JRPrintFont, MyBrush, 410 + lDivValue, linea)
+                        e.Graphics.DrawString(Format(PrecioTotalIva, "C" & InicioCarga.D), JRPrintFont, MyBrush, 410 + lDivValue, linea)
 
                         'Imprimimos la Columna Total 
                         e.Graphics.DrawString(Format(PrecioIva * Cant, "C" & InicioCarga.D), JRPrintFont, MyBrush, 490 + lDivValue, linea)

@@ -462,12 +462,12 @@ Partial Public Class VisorDetallesVentas
                         End Select
 
                         e.Graphics.DrawString(Format(PrecioSTotal, "C" & D), FuenteDatosVenta, Pincel, 260 + TotalLotes, YPosition)    'Precio sub total sin IVA
-                        e.Graphics.DrawString(Format(Piva, "00.00").ToString, FuenteDatosVenta, Pincel, 350 + TotalLotes, YPosition)   'Imprimimos el IVA
+                        e.Graphics.DrawString(Format(Piva, "00.00"), FuenteDatosVenta, Pincel, 350 + TotalLotes, YPosition)   'Imprimimos el IVA
 
                         ' VAT part of the line. With 121 at 21% and 2 units, (121 - 100) * 2 =
                         ' 42, while the last column shows 121 * 2 = 242.
                         PIVAU = (PrecioU - PrecioU / (1 + (Piva / 100))) * Cantidad
-                        e.Graphics.DrawString(Format(PIVAU, "C" & D).ToString, FuenteDatosVenta, Pincel, 410 + TotalLotes, YPosition) 'Pintamos el SubTotal de IVA
+                        e.Graphics.DrawString(Format(PIVAU, "C" & D), FuenteDatosVenta, Pincel, 410 + TotalLotes, YPosition) 'Pintamos el SubTotal de IVA
                         e.Graphics.DrawString(Format(PrecioU * Cantidad, "C" & D), FuenteDatosVenta, Pincel, 490 + TotalLotes, YPosition)
 
                         ' The operation code is drawn just left of the total-with-VAT column.

@@ -49,7 +49,7 @@ Partial Public Class VisorDetallesVentas
                     SerialPort1.Write(grdDataGridDetalles.Rows(i).Cells("PrecioUnitario").Value.ToString + " ")
                     ' The "C" format plus InicioCarga.D gives currency with that many decimals;
                     ' for example, D = 2 turns 7 into "C2" and prints two decimals.
-                    SerialPort1.WriteLine(Format((grdDataGridDetalles.Rows(i).Cells("Cantidad").Value * grdDataGridDetalles.Rows(i).Cells("PrecioUnitario").Value), "C" & InicioCarga.D).ToString)
+                    SerialPort1.WriteLine(Format((grdDataGridDetalles.Rows(i).Cells("Cantidad").Value * grdDataGridDetalles.Rows(i).Cells("PrecioUnitario").Value), "C" & InicioCarga.D))
                     d = grdDataGridDetalles.Rows(i).Cells("Cantidad").Value * grdDataGridDetalles.Rows(i).Cells("PrecioUnitario").Value
                     ' The trimmed code is stored in a Char, so only its first character is
                     ' compared below.

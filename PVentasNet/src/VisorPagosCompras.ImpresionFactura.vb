@@ -402,9 +402,9 @@ Partial Public Class VisorPagosCompras
                             TotalNeto = TotalNeto + totalOperacion
                     End Select
                     e.Graphics.DrawString(Format(totalOperacion, "C" & D), FontCant, MyBrush, 260 + MargenColumnas, Tmargin)
-                    e.Graphics.DrawString(Format(iva, "00.00").ToString, FontCant, MyBrush, 350 + MargenColumnas, Tmargin)
+                    e.Graphics.DrawString(Format(iva, "00.00"), FontCant, MyBrush, 350 + MargenColumnas, Tmargin)
                     subIVAdescontado = (prec - (prec / (1 + (iva / 100)))) * cantidad
-                    e.Graphics.DrawString(Format(subIVAdescontado, "C" & D).ToString, FontCant, MyBrush, 410 + MargenColumnas, Tmargin)
+                    e.Graphics.DrawString(Format(subIVAdescontado, "C" & D), FontCant, MyBrush, 410 + MargenColumnas, Tmargin)
 
                     e.Graphics.DrawString(Format(prec * cantidad, "C" & D), FontCant, MyBrush, 490 + MargenColumnas, Tmargin)
 

@@ -267,8 +267,8 @@ Partial Public Class VisorPagosCompras
             height = CInt(height + FontHeight)
             ' "C" & D formats as currency with D decimals. Unit price and line total sit at x 160
             ' and 240.
-            e.Graphics.DrawString(Format(HistoricodbDatatable.Rows(CInt(Fila)).Item("PrecioUnitario"), "C" & D).ToString, Font1, Brush, 160, height)
-            e.Graphics.DrawString(Format(HistoricodbDatatable.Rows(CInt(Fila)).Item("PrecioCompra"), "C" & D).ToString, Font1, Brush, 240, height)
+            e.Graphics.DrawString(Format(HistoricodbDatatable.Rows(CInt(Fila)).Item("PrecioUnitario"), "C" & D), Font1, Brush, 160, height)
+            e.Graphics.DrawString(Format(HistoricodbDatatable.Rows(CInt(Fila)).Item("PrecioCompra"), "C" & D), Font1, Brush, 240, height)
             linea += 1 : i = i + 1 : height = CInt(height + FontHeight)
             ' Stops once the next row would start at or past the bottom margin and asks for
             ' another page.
@@ -310,7 +310,7 @@ Partial Public Class VisorPagosCompras
             If Bonificacion > 0 Then e.Graphics.DrawString("Bonificacion... " & Format(CDec(Bonificacion), "C" & D), Font, Brush, 5, height) : height = CInt(height + FontHeight)
             If DevEnv > 0 Then e.Graphics.DrawString("Dev.Envases... " & Format(CDec(DevEnv), "C" & D), Font, Brush, 5, height) : height = CInt(height + FontHeight)
             height = CInt(height + FontHeight)
-            e.Graphics.DrawString("Total Compra " & Format(PagoRows(0).Item("TotalCompra"), "C" & D).ToString, Font, Brush, 5, height) : height = CInt(height + FontHeight)
+            e.Graphics.DrawString("Total Compra " & Format(PagoRows(0).Item("TotalCompra"), "C" & D), Font, Brush, 5, height) : height = CInt(height + FontHeight)
             For f As Integer = 0 To PagoRows.Length - 1
                 Tpago(f) = PagoRows(f).Item("CodTipoPago")
             Next

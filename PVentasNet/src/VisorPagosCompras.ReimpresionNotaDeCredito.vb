@@ -406,9 +406,9 @@ Partial Public Class VisorPagosCompras
                     End Select
 
                     e.Graphics.DrawString(Format(impo, "C" & InicioCarga.D), prfont2, drawBrush, 260 + Letra2, topmargin)
-                    e.Graphics.DrawString(Format(IncluyeIva, "00.00").ToString, prfont2, drawBrush, 350 + Letra2, topmargin)
+                    e.Graphics.DrawString(Format(IncluyeIva, "00.00"), prfont2, drawBrush, 350 + Letra2, topmargin)
                     cantidadtotal = (preciounitario - (preciounitario / (1 + (IncluyeIva / 100)))) * cantidadvta
-                    e.Graphics.DrawString(Format(cantidadtotal, "C" & InicioCarga.D).ToString, prfont2, drawBrush, 410 + Letra2, topmargin)
+                    e.Graphics.DrawString(Format(cantidadtotal, "C" & InicioCarga.D), prfont2, drawBrush, 410 + Letra2, topmargin)
                     e.Graphics.DrawString(Format((preciounitario * cantidadvta), "C" & InicioCarga.D), prfont2, drawBrush, 490 + Letra2, topmargin)
 
                     e.Graphics.DrawString(laletradetipodeprecio, prfont2, drawBrush, 480 + Letra2, topmargin)

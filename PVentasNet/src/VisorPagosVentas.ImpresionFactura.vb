@@ -470,12 +470,12 @@ Partial Public Class VisorPagosVentas
                     End Select
 
                     e.Graphics.DrawString(Format(ImporteAcumulado, "C" & D), myFont, myBrush, 260 + (anchoCol), y)
-                    e.Graphics.DrawString(Format(TasaIVAProducto, "00.00").ToString, myFont, myBrush, 350 + (anchoCol), y)
+                    e.Graphics.DrawString(Format(TasaIVAProducto, "00.00"), myFont, myBrush, 350 + (anchoCol), y)
                     ' VAT per line is gross minus net times units. For 121 at 21% and 2 units,
                     ' that is (121 - 100) * 2 = 42. The last column prints the gross 121 * 2 =
                     ' 242.
                     Importe = (PrecioProducto - PrecioProducto / (1 + (CDec(TasaIVAProducto) / 100))) * Unidadess
-                    e.Graphics.DrawString(Format(Importe, "C" & D).ToString, myFont, myBrush, 410 + (anchoCol), y)
+                    e.Graphics.DrawString(Format(Importe, "C" & D), myFont, myBrush, 410 + (anchoCol), y)
                     e.Graphics.DrawString(Format(PrecioProducto * Unidadess, "C" & D), myFont, myBrush, 490 + (anchoCol), y)
                     e.Graphics.DrawString(Codpres, myFont, myBrush, 480 + (anchoCol), y)
 

@@ -349,8 +349,8 @@ Partial Public Class VisorPagosVentas
             Dim PrecioVenta As Decimal = HistoricodbDatatable.Rows(registro)("PrecioVenta")
             e.Graphics.DrawString(Unidades, FontBody, Cepillo, 5, lQuedan)
             e.Graphics.DrawString(Descripcion, FontBody, Cepillo, 30, lQuedan)
-            e.Graphics.DrawString(Format(PrecioUnitario, "N" & CStr(D)).ToString, FontBody, Cepillo, 160, lQuedan)
-            e.Graphics.DrawString(Format(PrecioVenta, "N" & CStr(D)).ToString, FontBody, Cepillo, 210, lQuedan)
+            e.Graphics.DrawString(Format(PrecioUnitario, "N" & CStr(D)), FontBody, Cepillo, 160, lQuedan)
+            e.Graphics.DrawString(Format(PrecioVenta, "N" & CStr(D)), FontBody, Cepillo, 210, lQuedan)
 
             linea += 1
             lImpresas += 1 'sumo esta transaccion a las impresas
@@ -386,7 +386,7 @@ Partial Public Class VisorPagosVentas
             For Each filaTotal As DataRow In HistoricodbDatatable.Rows
                 subTotalGeneral += filaTotal("PrecioVenta")
             Next
-            e.Graphics.DrawString("SubTotal : " & Format(subTotalGeneral, "C" & CStr(D)).ToString, FontBody, Cepillo, 5, lQuedan)
+            e.Graphics.DrawString("SubTotal : " & Format(subTotalGeneral, "C" & CStr(D)), FontBody, Cepillo, 5, lQuedan)
             lQuedan += CursorY
             If Recargo > 0 Then
                 e.Graphics.DrawString("Recargo : " & Format(Recargo, "C" & CStr(D)), FontHead, Cepillo, 5, lQuedan)
@@ -403,7 +403,7 @@ Partial Public Class VisorPagosVentas
             lQuedan += CursorY
             ' Worked example: subtotal 100, Recargo 10, Bonificacion 5, DevEnv 2 gives Total 103.
             subTotalGeneral += Recargo - Bonificacion - DevEnv
-            e.Graphics.DrawString("Total : " & Format(subTotalGeneral, "C" & CStr(D)).ToString, FontBody, Cepillo, 5, lQuedan)
+            e.Graphics.DrawString("Total : " & Format(subTotalGeneral, "C" & CStr(D)), FontBody, Cepillo, 5, lQuedan)
             lQuedan += CursorY
             ' Each payment row of this document fills one slot, in the order of PagoRows; the
             ' printout covers slots 0 to 2 only.

@@ -345,9 +345,9 @@ TelefonoCliente, CondicionInterCliente, Telefono2Cliente, Email, TipoDocCliente,
                     End Select
 
                     e.Graphics.DrawString(Format(SubTotalFila, "C" & CStr(D)), FuenteCuerpo, BrushPapel, 260 + Medidor, MargenSuperior)
-                    e.Graphics.DrawString(Format(IvaTotal, "00.00").ToString, FuenteCuerpo, BrushPapel, 350 + Medidor, MargenSuperior)
+                    e.Graphics.DrawString(Format(IvaTotal, "00.00"), FuenteCuerpo, BrushPapel, 350 + Medidor, MargenSuperior)
                     TotalIVAFila = ((FilaPrecio - CDec(FilaPrecio / (1 + CDec(IvaTotal / 100)))) * UniArt)
-                    e.Graphics.DrawString(Format(TotalIVAFila, "C" & CStr(D)).ToString, FuenteCuerpo, BrushPapel, 410 + Medidor, MargenSuperior)
+                    e.Graphics.DrawString(Format(TotalIVAFila, "C" & CStr(D)), FuenteCuerpo, BrushPapel, 410 + Medidor, MargenSuperior)
                     e.Graphics.DrawString(Format(FilaPrecio * UniArt, "C" & CStr(D)), FuenteCuerpo, BrushPapel, 490 + Medidor, MargenSuperior)
                     e.Graphics.DrawString(CStr(Carac), FuenteCuerpo, BrushPapel, 480 + Medidor, MargenSuperior)
                     Select Case Carac
