@@ -247,7 +247,6 @@ Partial Public Class VisorDetallesVentas
             Do
                 Try
                     dbConnection.Open()
-                    Dim ptr As Integer
                     Dim GuardoNroVenta As OleDbDataAdapter
                     ' This local shadows the module-level Cliente, so the history query filters by
                     ' the Clientes box, not by the customer read from the payments.

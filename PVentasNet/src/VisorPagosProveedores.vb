@@ -199,7 +199,7 @@ Public Class VisorPagosProveedores
         Dim lmargin As Integer = e.MarginBounds.Left
         Dim lineaTexto As String = ""
         Dim uposicion As Integer = e.MarginBounds.Top
-        Dim ln As Integer = 0, s As String, r1 As Integer
+        Dim ln As Integer = 0
         Dim MP As Boolean = False
         Dim A As Integer = 0
         Dim s1 As Integer = 1

@@ -19,7 +19,7 @@ Partial Public Class VisorPagosVentas
 
 
         ''Definiciones
-        Dim j As Integer, desp As Integer, anchohoja As Integer, alto As Integer, altETICKET As Integer, altHoja As Integer
+        Dim anchohoja As Integer, altHoja As Integer
         Dim myBrush As New SolidBrush(Color.Black)
         Dim drawFormat As New StringFormat
         Dim drawFont As New Font("arial", 10, FontStyle.Bold)
@@ -29,11 +29,7 @@ Partial Public Class VisorPagosVentas
         Dim written As New Font("arial", 9, FontStyle.Bold)
         Dim drawFont2 As New Font("arial", 10, FontStyle.Regular)
         Dim lineespacing As Single
-        Dim EspacioFinal As Single
         Dim anchoCol As Integer
-        Dim tamaño1 As Integer
-        Dim UndadLinea As Integer
-        Dim UnidadLinea, UltimaLinea As Integer
         Dim VarCF As Single
         Dim mitad As Integer
         Dim rec As Rectangle = e.MarginBounds
@@ -378,10 +374,8 @@ Partial Public Class VisorPagosVentas
             CajadbDatatable.Clear()
             CajadbAdapter.Fill(CajadbDatatable)
 
-            Dim SubTotal As Decimal
             Dim ImporteAcumulado As Decimal
             Dim Importe As Decimal
-            Dim Iva As Decimal
             Dim PrecioProducto2 As Decimal
             Dim codBarras As String = ""
             Dim Descripcion As String = ""
@@ -389,7 +383,6 @@ Partial Public Class VisorPagosVentas
             Dim PrecioProducto As Decimal
             Dim Unidadess As Decimal
             Dim TasaIVAProducto As Single = 0
-            Dim CantidadNimpresiones As Integer
             Dim Codpres As Char = ""
 
 
@@ -432,7 +425,6 @@ Partial Public Class VisorPagosVentas
 
                 e.HasMorePages = False
 
-                Dim m As Integer
                 If InicioCarga.TipoDocImpreso = 1 Then
                     If Not My.MySettings.Default.MatrizPuntosTickets Then
 
