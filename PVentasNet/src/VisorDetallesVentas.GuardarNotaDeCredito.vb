@@ -80,7 +80,6 @@ Partial Public Class VisorDetallesVentas
         ' code. If the code is not found, every ByRef output keeps its incoming value.
         Dim clientedbAdapter As New OleDbDataAdapter("Select * from Clientes order by codigo", InicioCarga.dbConnection)
         Dim clientedbDataRow As DataRow
-        Dim clientedbDataSet As New DataSet()
         Dim clientedbDataTable As New DataTable()
         Dim clientedbDataColumn(1) As DataColumn
 
@@ -117,7 +116,6 @@ Partial Public Class VisorDetallesVentas
                     Observaciones = .Item("Observaciones").ToString
                     Dim ivadbAdapter As New OleDbDataAdapter("Select * from IVAComprador order by codigo", InicioCarga.dbConnection)
                     Dim ivadbDataRow As DataRow
-                    Dim ivadbDataSet As New DataSet()
                     Dim ivadbDataTable As New DataTable()
                     Dim ivadbDataColumn(1) As DataColumn
 
@@ -151,7 +149,6 @@ Partial Public Class VisorDetallesVentas
     Public Sub BuscarConfiguracionComercio(ByRef Razonsocial As String, ByRef Direccion As String, ByRef Localidad As String, ByRef Provincia As String, ByRef CodPostal As String, ByRef Telefono As String, ByRef CondIVA As String, ByRef NroDeCUIT As String, ByRef NroIngresosBrutos As String, ByRef Email As String, ByRef Sucursal As String, ByRef DigitosInicioCodLocal As String, ByRef Descripcion As String, ByRef CodImp As String)
 
         Dim comercioAdapter As New OleDbDataAdapter("Select * from ConfigComercio order by RazonSocial", InicioCarga.dbConnection)
-        Dim comercioDataSet As New DataSet()
         Dim comercioDataTable As New DataTable()
 
         Try
@@ -178,7 +175,6 @@ Partial Public Class VisorDetallesVentas
 
                 Dim ivadbAdapter As New OleDbDataAdapter("Select * from IVAVendedor order by Codigo", InicioCarga.dbConnection)
                 Dim ivadbDataRow As DataRow
-                Dim ivadbDataSet As New DataSet()
                 Dim ivadbDataTable As New DataTable()
                 Dim ivadbDataColumn(1) As DataColumn
 

@@ -10,8 +10,6 @@ Partial Public Class VisorDetallesVentas
 
         Dim printFont, PrintFontNormal, PrintFontfooter, PrintFontnegrita As System.Drawing.Font
         Dim MyBrush As SolidBrush
-        Dim leftMargin As Single = e.MarginBounds.Top ' cambiado de e.MarginBounds.Left
-        Dim leftMargin1 As Single = e.MarginBounds.Left 'cambiado de e.MarginBounds.Top
         Dim linea, gridROW, n As Integer
         Dim t As Long
         Dim fin As Boolean
@@ -518,9 +516,7 @@ Partial Public Class VisorDetallesVentas
             Dim codbarras As String = ""
             Dim desc As String = ""
             Dim PrecioIva As Decimal = 0
-            Dim CoeficienteIVAlista As Decimal = 0
             Dim PorcentajeIva As Decimal = 0
-            Dim ItemDev As Integer = 0
 
             Dim TipoOpera As Char = Nothing
 

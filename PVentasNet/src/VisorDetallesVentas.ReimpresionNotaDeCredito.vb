@@ -389,9 +389,7 @@ Partial Public Class VisorDetallesVentas
             Dim CodBarras As String = ""
             Dim Descripcion As String = ""
             Dim PrecioU As Decimal = 0.0
-            Dim UdsxCaja As Decimal = 0.0
             Dim Piva As Decimal = 0.0
-            Dim Fila As Integer = 0
             Dim TipoOp As Char = Nothing
             ' Sale rows start just below the shaded column-title band, which ends at 310.
             YPosition = 315

@@ -238,8 +238,6 @@ Public Class VisorPagosClientes
         Dim altoPagina, mitadFuente, ancho As Integer
         Dim PrintFont, PrintFont1, PrintFont2, PrintFont3, PrintFont4 As Font
         Dim fabrush As New SolidBrush(Color.Black)
-        Dim yPos As Single = e.MarginBounds.Top
-        Dim xPos As Single = e.MarginBounds.Left
         Dim NembreDeudor As String = ""
         Dim topMargin As Integer = e.MarginBounds.Top
         Dim k As Integer = 0
@@ -354,8 +352,6 @@ Public Class VisorPagosClientes
         PrintFont2 = New Font("arial", tamañoFuente, FontStyle.Regular)
         PrintFont3 = New Font("arial", 9, FontStyle.Bold) 'Cabecera
         PrintFont4 = New Font("arial", 10, FontStyle.Regular) 'Cabecera de cliente
-        Dim MargenInferiorCorte As Integer = CInt(PrintFont.GetHeight(e.Graphics))
-        Dim MargenInferiorCorte2 As Integer = CInt(PrintFont2.GetHeight(e.Graphics))
         Dim MargenCabeceraInferior2 As StringFormat = New StringFormat()
         Dim LineHeight As Single = PrintFont2.GetHeight(e.Graphics)
         Dim LineHeight3 As Single = PrintFont3.GetHeight(e.Graphics)
@@ -544,9 +540,6 @@ Public Class VisorPagosClientes
                 topMargin = CInt(topMargin + LineHeight)
             End If
             Dim pVH As Decimal = 0
-            Dim compraDeudor As Decimal = 0
-            Dim pagoDeudor As Decimal = 0
-            Dim SaldoFinalDeudor As Decimal = 0
             NroComprobante = ""
             TipoPago = ""
             SaldoAnterior = 0

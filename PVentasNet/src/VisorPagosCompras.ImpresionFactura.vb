@@ -31,7 +31,6 @@ Partial Public Class VisorPagosCompras
         Dim FontPrecio As New Font("arial", 9, FontStyle.Bold)
         Dim FontCant As New Font("arial", CInt(My.MySettings.Default.TamañoFuente.SizeInPoints), FontStyle.Regular)
         Dim FontNeto As New Font("arial", 10, FontStyle.Regular)
-        Dim strFormat As New StringFormat
         Dim Lmargin, Tmargin As Single
         Dim CantChars As Integer
         Tmargin = e.MarginBounds.Top
@@ -81,8 +80,6 @@ Partial Public Class VisorPagosCompras
         ' Usable height of one page or half page. Example: page height 1100 on a half sheet gives
         ' 1100 / 2 - 15 = 535.
         Dim MaxH As Integer = CInt(e.PageSettings.Bounds.Height / Tamaño - hojaCompleta)
-        Dim saltoLinea As Integer = CInt(FontBoldTitulo.GetHeight(e.Graphics))
-        Dim salto As Integer = CInt(FontCant.GetHeight(e.Graphics))
         Dim heightText As Single = FontCant.GetHeight(e.Graphics)
         Dim heightPrecio As Single = FontPrecio.GetHeight(e.Graphics)
         CantChars = My.MySettings.Default.MC

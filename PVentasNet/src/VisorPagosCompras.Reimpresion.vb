@@ -191,8 +191,6 @@ Partial Public Class VisorPagosCompras
     ''' count survive between pages.
     ''' </summary>
     Private Sub ImprimirTicket_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImprimirTicket.PrintPage
-        Dim topMargin As Single = e.MarginBounds.Top
-        Dim leftMargin As Single = e.MarginBounds.Left
         Dim NumCopias As Integer = 2
         ' Descriptions are cut to MCP times two characters, so MCP 20 allows 40.
         Dim Ancho As Integer = MCP * NumCopias
@@ -232,7 +230,6 @@ Partial Public Class VisorPagosCompras
                 height = CInt(height + FontHeight)
             End If
 
-            Dim TIPOFACTURA As String = "Ticket"
             Dim RAZONSOCIAL, CUIT, DIRECCION As String
             RAZONSOCIAL = "" : CUIT = "" : DIRECCION = "" : Dim CLIENTECM As String = ""
             Dim IngBruto As String = "" : Dim IniActividad As String = "" : Dim CondIva As String = ""

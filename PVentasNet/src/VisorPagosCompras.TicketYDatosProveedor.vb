@@ -48,7 +48,6 @@ Partial Public Class VisorPagosCompras
                                     ByRef NroDeCUIT As String, ByRef NroIngresosBrutos As String, ByRef Email As String, ByRef Sucursal As String,
                                     ByRef DigitosInicioCodLocal As String, ByRef Descripcion As String, ByRef CodImp As String)
         Dim ConfigComAdapter As New OleDb.OleDbDataAdapter("Select * from ConfigComercio order by RazonSocial", dbConnection)
-        Dim dsConfigComercio As New DataSet
         Dim dtConfigComercio As New DataTable
         Dim drdrConfigComercio() As DataRow
 
@@ -120,7 +119,6 @@ Partial Public Class VisorPagosCompras
                                     ByRef Email As String, ByRef CodRubroProvisto As String, ByRef Saldo As String, ByRef FechaSaldo As String,
                                     ByRef Observaciones As String, ByRef Descripcion As String, ByRef CodImp As String)
         Dim ProveedoresAdapter As New OleDb.OleDbDataAdapter("Select * from Proveedores order by codigo", dbConnection)
-        Dim dsProv As New DataSet
         Dim dtProv As New DataTable
         Dim ProvDataRow As DataRow
 

@@ -195,9 +195,6 @@ Public Class VisorPagosProveedores
     ''' time.
     ''' </summary>
     Sub ImprimeABCX(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Dim alto As Integer = e.MarginBounds.Top
-        Dim lmargin As Integer = e.MarginBounds.Left
-        Dim lineaTexto As String = ""
         Dim uposicion As Integer = e.MarginBounds.Top
         Dim ln As Integer = 0
         Dim MP As Boolean = False
@@ -265,8 +262,6 @@ Public Class VisorPagosProveedores
         Dim mfont As Font = New Font("arial", CPI, FontStyle.Regular)
         Dim bfont9 As Font = New Font("arial", 9, FontStyle.Bold)
         Dim bfont10 As Font = New Font("arial", 10, FontStyle.Regular)
-        Dim hbfont As Integer = bfont.GetHeight(e.Graphics)
-        Dim hmfont As Integer = mfont.GetHeight(e.Graphics)
         Dim printWidth As Integer
         Dim sfmt As StringFormat = New StringFormat()
         Dim alto1 As Single = mfont.GetHeight(e.Graphics)
@@ -441,7 +436,6 @@ Public Class VisorPagosProveedores
             End If
 
             Dim yNE As Decimal = 0
-            Dim TotalVentas As Decimal = 0, Descuento As Decimal = 0, Recargo As Decimal = 0
 
             Dim Fecha As Date
 

@@ -35,7 +35,6 @@ Partial Public Class VisorPagosVentas
         Dim rec As Rectangle = e.MarginBounds
         Dim y As Integer = rec.Top
         Dim x As Single = rec.Left
-        Dim concepto As String = ""
         Dim CantidadDeLineas As Integer = 0
         Dim NroImpresiones As Integer = 1
         Dim registroInicio As Integer
@@ -98,8 +97,6 @@ Partial Public Class VisorPagosVentas
         Dim myFont2 As New System.Drawing.Font("arial", 14.0!, System.Drawing.FontStyle.Bold)
         Dim drawFont19 As New Font("arial", 9, FontStyle.Bold)
         Dim TITULO As New System.Drawing.Font("arial", 10.0!, System.Drawing.FontStyle.Regular)
-        Dim tamañoTitulo As Integer = myFont2.GetHeight(e.Graphics)
-        Dim Tamtxt As Integer = myFont.GetHeight(e.Graphics)
         Dim format1 As New StringFormat
         Dim Devolver As Single
         lineespacing = myFont.GetHeight(e.Graphics)
@@ -285,13 +282,11 @@ Partial Public Class VisorPagosVentas
                     e.Graphics.DrawRectangle(Pens.Black, 20, altHoja - 30, anchohoja - 40, 20)
                 End If
 
-                Dim Mensaje As String = ""
 
                 ''************************************************************
                 'BUSCO LA INFORMACION DEL CLIENTE
                 ''************************************************************
                 Dim DireccionCliente As String = ""
-                Dim CondicionIva As String = ""
                 Dim Localidad2 As String = ""
                 Dim Telefono2 As String = ""
                 Dim NumDoc As String = ""

@@ -259,7 +259,6 @@ Partial Public Class VisorPagosVentas
     ''' the first page of each copy.
     ''' </summary>
     Public Sub TicketUSB(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Dim x1 As Single = e.MarginBounds.Top
         Dim Ancho As Single = e.MarginBounds.Left
         'fuente para el cuerpo del ticket
         Dim FontBody As New Font("arial", 8, FontStyle.Regular)

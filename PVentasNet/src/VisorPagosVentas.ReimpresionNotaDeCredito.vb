@@ -2,7 +2,6 @@ Partial Public Class VisorPagosVentas
     Inherits System.Windows.Forms.Form
 
     Public Sub ImprimeABCXReimpresionNotaDeCredito(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Dim MargenSuperiorHoja As Single = CSng(e.MarginBounds.Top), MargenIzquierdo As Single = CSng(e.MarginBounds.Left)
         Dim RazonCliente As String = ""
         Dim MargenSuperior As Integer = e.MarginBounds.Top
         Dim ContadorRegistros As Integer = 0, CambiaPagina As Boolean = False
