@@ -63,7 +63,7 @@ Public Class VisorCombos
     ''' With Text1 focused, F12 and Esc are handled here and again in Text1_KeyDown.
     ''' </summary>
     Private Sub VisorCombos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        Dim KeyAscii As Short = CShort(e.KeyCode)
+        Dim KeyCode As Short = CShort(e.KeyCode)
         ' Modifier flags sit above the low 16 bits of KeyData, so this gives 1 for Shift, 2 for
         ' Ctrl and 4 for Alt (Ctrl+Shift = 3).
         Dim Shift As Short = CShort(CInt(e.KeyData) \ &H10000)
@@ -71,11 +71,11 @@ Public Class VisorCombos
         ' Rows(0) throws on an empty grid; Resume Next lets the remaining focus steps run.
         On Error Resume Next
 
-        If KeyAscii = 123 Then 'F12=Salir
+        If KeyCode = 123 Then 'F12=Salir
             Me.Close()
         End If
 
-        If KeyAscii = 27 Then 'escape
+        If KeyCode = 27 Then 'escape
             Text1.Text = "" 'Limpia el TextBox
             DataGrid1.ClearSelection()
             ' Restores the system highlight color that Enter in the search box turned red.
@@ -85,7 +85,7 @@ Public Class VisorCombos
             Text1.Focus()
         End If
 
-        If KeyAscii = 112 Then  'F1=Alternar búsqueda global
+        If KeyCode = 112 Then  'F1=Alternar búsqueda global
             ' Changing Checked raises CheckBox1_CheckedChanged, which clears the search and
             ' reselects the first row before the same steps repeat here.
             If CheckBox1.Checked = True Then
@@ -101,7 +101,7 @@ Public Class VisorCombos
             Text1.Focus()
         End If
 
-        If KeyAscii = 113 Then 'F2=Alternar búsqueda por código
+        If KeyCode = 113 Then 'F2=Alternar búsqueda por código
             ' Changing Checked raises CheckBox2_CheckedChanged, which also re-sorts the grid by
             ' code or by description.
             If CheckBox2.Checked = True Then
@@ -359,12 +359,12 @@ Public Class VisorCombos
     End Sub
 
     Private Sub Text1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Text1.KeyDown
-        Dim KeyAscii As Short = CShort(e.KeyCode)
+        Dim KeyCode As Short = CShort(e.KeyCode)
         Dim Shift As Short = CShort(CInt(e.KeyData) \ &H10000)
-        If KeyAscii = 123 Then 'F12=Salir
+        If KeyCode = 123 Then 'F12=Salir
             Close()
         End If
-        If KeyAscii = 27 Then 'Escape
+        If KeyCode = 27 Then 'Escape
             Text1.Text = "" 'Limpia el TextBox
             DataGrid1.ClearSelection()
             DataGrid1.DefaultCellStyle.SelectionBackColor = Color.FromKnownColor(System.Drawing.KnownColor.Highlight)
