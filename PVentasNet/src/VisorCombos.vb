@@ -64,9 +64,6 @@ Public Class VisorCombos
     ''' </summary>
     Private Sub VisorCombos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = CShort(e.KeyCode)
-        ' Modifier flags sit above the low 16 bits of KeyData, so this gives 1 for Shift, 2 for
-        ' Ctrl and 4 for Alt (Ctrl+Shift = 3).
-        Dim Shift As Short = CShort(CInt(e.KeyData) \ &H10000)
 
         ' Rows(0) throws on an empty grid; Resume Next lets the remaining focus steps run.
         On Error Resume Next
@@ -360,7 +357,6 @@ Public Class VisorCombos
 
     Private Sub Text1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Text1.KeyDown
         Dim KeyCode As Short = CShort(e.KeyCode)
-        Dim Shift As Short = CShort(CInt(e.KeyData) \ &H10000)
         If KeyCode = 123 Then 'F12=Salir
             Close()
         End If

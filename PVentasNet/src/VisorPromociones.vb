@@ -13,7 +13,6 @@ Public Class VisorPromociones
     ''' </summary>
     Private Sub VisorPromociones_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = CShort(e.KeyCode)
-        Dim Shift As Short = CShort(e.KeyData \ &H10000)
         On Error Resume Next
 
         If KeyCode = System.Windows.Forms.Keys.F12 Then
@@ -314,7 +313,6 @@ Public Class VisorPromociones
     End Sub
     Private Sub Text1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Text1.KeyDown
         Dim KeyCode As Short = CShort(e.KeyCode)
-        Dim Shift As Short = CShort(e.KeyData \ &H10000)
         If KeyCode = System.Windows.Forms.Keys.F12 Then
             Me.Close()
         End If

@@ -32,9 +32,6 @@ Friend Class Zoom
         ' Left is &H100000, giving 1, and Right is &H200000, giving 2; Middle gives 4 and changes
         ' nothing.
         Dim Button As Short = CShort(eventArgs.Button \ &H100000)
-        Dim Shift As Short = CShort(System.Windows.Forms.Control.ModifierKeys \ &H10000)
-        Dim X As Single = CSng(eventArgs.X)
-        Dim Y As Single = CSng(eventArgs.Y)
         Arriba = False
 
         ' Only MouseUp sets Arriba to True; the DoEvents calls let that event run while this loop
@@ -56,15 +53,10 @@ Friend Class Zoom
         Loop
     End Sub
     Private Sub Image1_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Image1.MouseUp
-        Dim Button As Short = CShort(eventArgs.Button \ &H100000)
-        Dim Shift As Short = CShort(System.Windows.Forms.Control.ModifierKeys \ &H10000)
-        Dim X As Single = CSng(eventArgs.X)
-        Dim Y As Single = CSng(eventArgs.Y)
         Arriba = True
     End Sub
     Private Sub Zoom_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = CShort(eventArgs.KeyCode)
-        Dim Shift As Short = CShort(eventArgs.KeyData \ &H10000)
         On Error Resume Next
         ' KeyPreview is True, so Escape reaches the form even while Image1 has focus.
         If KeyCode = System.Windows.Forms.Keys.Escape Then
