@@ -27,11 +27,7 @@ Partial Public Class VisorDetallesVentas
 
         Dim height As Integer
 
-        Dim line As Integer
-
         Dim JRPrintFont As System.Drawing.Font
-
-        Dim lDiv As Integer
 
         Dim LimiteMask As Integer
 
@@ -170,10 +166,6 @@ Partial Public Class VisorDetallesVentas
 
         PrintFontfooter = New System.Drawing.Font("arial", 10, FontStyle.Regular)
 
-        'Detectamos la altura de la Fuente
-        line = CInt(printFont.GetHeight(e.Graphics))
-
-        lDiv = CInt(JRPrintFont.GetHeight(e.Graphics))
         Dim formato As New StringFormat()
 
         altopreGridALF = JRPrintFont.GetHeight(e.Graphics) ' altura

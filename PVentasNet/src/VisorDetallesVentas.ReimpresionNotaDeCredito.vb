@@ -8,14 +8,10 @@ Partial Public Class VisorDetallesVentas
     ''' </summary>
     Public Sub ImprimeABCXReimpresionNotaDeCredito(e As System.Drawing.Printing.PrintPageEventArgs)
         Dim YPosition As Integer                 'Posicion Vertical Actual que vamos a imprimir
-        Dim topMargin As Single                  'Margen superior de la pagina
-        Dim leftMargin As Single                 'Margen Izquierdo de la pagina
         Dim anchoPagina As Integer
         Dim AltoPagina As Integer
         Dim AltoLinea As Single
         Dim AltoTitulo As Single
-        Dim AltoFilaTitulo As Integer
-        Dim AltoFilaDatos As Integer
         Dim FuenteTitulo As Font
         Dim FuenteDatosVenta As Font
         Dim FuenteDatosClientes As Font
@@ -46,8 +42,6 @@ Partial Public Class VisorDetallesVentas
 
         'Pasamos valores a las variables
         'Asignamos el area en la cual vamos a imprimir
-        topMargin = e.MarginBounds.Top      'Margen Superior del area de impresion
-        leftMargin = e.MarginBounds.Left    'Margen izquierdo del area de impresion
         Nombre = ""
         YPosition = e.MarginBounds.Top      'Inicializamos el punto de impresion al margen superior.....
         ContadorLotes = 0                   'Al principio del todo ponemos el Contador de lineas impresas a 0
@@ -103,10 +97,6 @@ Partial Public Class VisorDetallesVentas
         FuenteDatosVenta = New Font(Fuente, TamañoFuente, FontStyle.Regular)
         FuenteDatosClientes = New Font(Fuente, TamFuentedatosCliente, FontStyle.Bold)
         FuentedatosCabecera = New Font(Fuente, TamFuentedatosVenta, FontStyle.Regular)
-
-        'Calculamos el alto del texto de los titulos y de los datos
-        AltoFilaTitulo = FuenteTitulo.GetHeight(e.Graphics)
-        AltoFilaDatos = FuenteDatosVenta.GetHeight(e.Graphics)
 
         Formato = New StringFormat()
 

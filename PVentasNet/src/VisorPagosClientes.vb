@@ -209,7 +209,6 @@ Public Class VisorPagosClientes
                 '----------------------------------------------------------------
                 Dim dbAdapter2 As New OleDb.OleDbDataAdapter("Select * from IVAVendedor order by Codigo", InicioCarga.dbConnection)
                 Dim dbDataRow2 As DataRow
-                Dim dbDataset2 As New DataSet
                 Dim dbDatatable2 As New DataTable
                 Dim dbcolumns2(1) As DataColumn
                 dbDatatable2.Clear()
@@ -539,7 +538,6 @@ Public Class VisorPagosClientes
                 e.Graphics.DrawString("Notas", PrintFont3, fabrush, 390 + cantcopiasImagen2, topMargin)
                 topMargin = CInt(topMargin + LineHeight)
             End If
-            Dim pVH As Decimal = 0
             NroComprobante = ""
             TipoPago = ""
             SaldoAnterior = 0
@@ -585,7 +583,6 @@ Public Class VisorPagosClientes
                 End If
                 e.Graphics.DrawString(Format(SaldoFinal, "C" & InicioCarga.D), PrintFont2, fabrush, 280 + cantcopiasImagen2, topMargin)
                 e.Graphics.DrawString(Nota, PrintFont2, fabrush, 390 + cantcopiasImagen2, topMargin)
-                pVH = SaldoAnterior
                 ' TotalNeto is a form field, so the running balance carries over from one page to
                 ' the next. It is set back to 0 when a preview starts and after the last row has
                 ' been printed.
@@ -687,7 +684,6 @@ Public Class VisorPagosClientes
                     '--------------------------------------------------------------------
                     Dim dbAdapter2 As New OleDb.OleDbDataAdapter("Select * from IVAComprador order by codigo", InicioCarga.dbConnection)
                     Dim dbDataRow2 As DataRow
-                    Dim dbDataset2 As New DataSet
                     Dim dbDatatable2 As New DataTable
                     dbDatatable2.Clear()
                     dbAdapter2.Fill(dbDatatable2)

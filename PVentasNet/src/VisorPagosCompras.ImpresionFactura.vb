@@ -97,11 +97,9 @@ Partial Public Class VisorPagosCompras
 
         Dim prec As Decimal
         Dim ivadescontado As Decimal
-        Dim subNetodescontado As Decimal
         Dim subIVAdescontado As Decimal
         Dim iva As Decimal
 
-        Dim count As Integer
         Dim signo As Char
 
         Dim i As Long
@@ -328,9 +326,7 @@ Partial Public Class VisorPagosCompras
 
             prec = 0
             cantidad = 0
-            subNetodescontado = 0
             subIVAdescontado = 0
-            count = 0
             signo = Nothing
             totalOperacion = 0
             iva = 0

@@ -14,17 +14,14 @@ Partial Public Class VisorPagosCompras
         Dim letra As Integer
         Dim Letra2 As Integer
         Dim cuadroprint As Integer ''extended variable to know what is the size of the square bordered
-        Dim printy As Single ''extended coordinate for the way down
-        Dim leftmargin As Single
         Dim tmpHeight, tmpWidth As Single
         Dim topmargin As Integer
-        Dim coutpage, letrachica, kansmerde, contador, nrodocumentoencontrado, tamletra, alturaencabezado, alturadetalle As Integer
+        Dim coutpage, letrachica, kansmerde, contador, nrodocumentoencontrado, tamletra, alturaencabezado As Integer
         Dim flag As Boolean
         Dim laletradetipodeprecio As Char
         Dim letratipoticket As Char
         Dim auxvta, descripcionvta As String
         Dim Aplicaciva, IncluyeIva, impo, cantidadtotal, cantidadvta, preciounitario, preciounitario2 As Decimal
-        Dim ofprecio As Integer
         Dim ApellidoNo, direccion, localidad, provincia, codpostal1, Telefono, tipoiva, nrocuit, nroiibb, MailRetorno, codvendedor, vendedor, detalleiva, pais As String
         Dim nomcliente, nombrevendedor, direccioncliente, departamento1, nrocuitproveedor, piso1, pais1, TipoDocumento1, Observaciones, localidadcliente, provinciacliente, tipoivaproveedor As String
         Dim TipoDocumento As String
@@ -40,8 +37,6 @@ Partial Public Class VisorPagosCompras
         Dim i, i2, j, MC As Integer
         Dim articulostotales As Single
 
-        printy = (e.MarginBounds.Top)  '''extended top margin
-        leftmargin = (e.MarginBounds.Left) '''extended left margin
         nomcliente = ""
         topmargin = e.MarginBounds.Top
 
@@ -98,7 +93,6 @@ Partial Public Class VisorPagosCompras
         Dim prfont3 As New Font("arial", 9, FontStyle.Bold)
         Dim FontMedioGrande As New Font("arial", 10, FontStyle.Regular)
         alturaencabezado = CInt(printFontheading.GetHeight(e.Graphics))
-        alturadetalle = CInt(prfont2.GetHeight(e.Graphics))
         ''define the screen format display of the command
         Dim formatoTexto As New StringFormat()
         tmpHeight = prfont2.GetHeight(e.Graphics)
@@ -339,7 +333,6 @@ Partial Public Class VisorPagosCompras
             preciounitario = 0
             Aplicaciva = 0
             IncluyeIva = 0
-            ofprecio = 0
             laletradetipodeprecio = vbNullChar
             ' Item rows start below the column header box, which spans y 290 to 310.
             topmargin = 315

@@ -74,7 +74,6 @@ Partial Public Class VisorPagosCompras
                 DigitosInicioCodLocal = drdrConfigComercio(0).Item("DigitosInicioCodLocal").ToString
 
                 Dim IVAVendedorAdapter As New OleDb.OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
-                Dim dsIVA As New DataSet
                 Dim dtIVA As New DataTable
                 Dim IVADataRow As DataRow
 
@@ -153,7 +152,6 @@ Partial Public Class VisorPagosCompras
                 End With
 
                 Dim IVACompradorAdapter As New OleDb.OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
-                Dim dsIVA As New DataSet
                 Dim dtIVA As New DataTable
                 Dim IVADataRow As DataRow
 

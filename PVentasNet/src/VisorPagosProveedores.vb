@@ -435,7 +435,6 @@ Public Class VisorPagosProveedores
                 uposicion += alto1
             End If
 
-            Dim yNE As Decimal = 0
 
             Dim Fecha As Date
 
@@ -491,7 +490,7 @@ Public Class VisorPagosProveedores
                 ' After each row the running balance becomes SF, e.g. from 0, a purchase of 100
                 ' gives 100, a payment stored with SaldoFinal 40 gives 40, and a following
                 ' purchase of 25 gives 65.
-                yNE = SC : TotalNeto = SF
+                TotalNeto = SF
                 linea += 1
                 ln += 1
                 uposicion += alto1
@@ -577,7 +576,6 @@ Public Class VisorPagosProveedores
 
                 '' Busco la descripcion del tipo de iva
                 Dim dbAdapter1 As New OleDb.OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
-                Dim dbDataset1 As New DataSet
                 Dim dbDatatable1 As New DataTable
                 Dim dbDataRow1 As DataRow
                 dbDatatable1.Clear()
@@ -634,7 +632,6 @@ Public Class VisorPagosProveedores
 
                 '' Busco la descripcion del tipo de iva
                 Dim dbAdapter1 As New OleDb.OleDbDataAdapter("Select * from IVAComprador order by Codigo", dbConnection)
-                Dim dbDataset1 As New DataSet
                 Dim dbDatatable1 As New DataTable
                 Dim dbDataRow1 As DataRow
                 dbDatatable1.Clear()

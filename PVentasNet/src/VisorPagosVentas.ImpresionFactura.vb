@@ -30,7 +30,6 @@ Partial Public Class VisorPagosVentas
         Dim drawFont2 As New Font("arial", 10, FontStyle.Regular)
         Dim lineespacing As Single
         Dim anchoCol As Integer
-        Dim VarCF As Single
         Dim mitad As Integer
         Dim rec As Rectangle = e.MarginBounds
         Dim y As Integer = rec.Top
@@ -76,7 +75,6 @@ Partial Public Class VisorPagosVentas
         Dim Contador1 As Integer
         Dim flag1 As Boolean
         flag1 = False
-        VarCF = 0
 
         ' The 15 is subtracted so boxes and right-aligned text stay inside the physical page
         ' width.

@@ -12,7 +12,6 @@ Partial Public Class VisorPagosVentas
         Dim FuenteCuerpoGrande As Font, Fuente7 As Font, FuenteCuerpo As Font
         Dim FuenteCuerpoMed As Font, FuenteCuerpoNormal As Font
         Dim AjusteLinea As Single, GrillaLineas As Single
-        Dim alto As Integer, PosicionGrilla As Integer
         Dim TamFuente As Integer
         Dim CentradoH As Integer
         Dim Medidor As Integer
@@ -21,7 +20,6 @@ Partial Public Class VisorPagosVentas
         Dim CodigoArt, DescArt As String
         Dim UniArt As Decimal
         Dim IvaTotal, FilaPrecio, SubIvaFila, SubTotalFila, ImpresionStock, TotalIVAFila As Decimal
-        Dim PPuntos As Integer
         Dim Localidad, Provincia, CodigoPostal, Telefono, Email, CodigoLocalidad As String
         Dim RazonComercio, DomicilioComercio, Condicion_Fiscal, TipoCondicionFiscal, CuitComercio, IibbComercio, Fantasia_Comercio, ImpInter As String
         Dim DomicilioCliente, TelefonoCliente, CondicionInterCliente, Telefono2Cliente, TipoDocCliente, CUITCliente, CondFiscalCliente As String
@@ -68,8 +66,6 @@ Partial Public Class VisorPagosVentas
         FuenteCuerpo = New Font("arial", TamFuente, FontStyle.Regular)
         FuenteCuerpoMed = New Font("arial", 9, FontStyle.Bold)
         FuenteCuerpoNormal = New Font("arial", 10, FontStyle.Regular)
-        alto = CInt(FuenteCuerpoGrande.GetHeight(e.Graphics))
-        PosicionGrilla = CInt(FuenteCuerpo.GetHeight(e.Graphics))
         Formato = New StringFormat()
         AjusteLinea = FuenteCuerpo.GetHeight(e.Graphics)
         GrillaLineas = FuenteCuerpoMed.GetHeight(e.Graphics)
@@ -278,7 +274,7 @@ TelefonoCliente, CondicionInterCliente, Telefono2Cliente, Email, TipoDocCliente,
 
             SubTotalFila = 0 : UniArt = 0 : SubIvaFila = 0 : TotalIVAFila = 0
             CodigoArt = ""
-            DescArt = "" : FilaPrecio = 0 : ImpresionStock = 0 : IvaTotal = 0 : PPuntos = 0 : Carac = Nothing
+            DescArt = "" : FilaPrecio = 0 : ImpresionStock = 0 : IvaTotal = 0 : Carac = Nothing
             MargenSuperior = 315
             ' linea is kept outside this method, so each page resumes at the first row the
             ' previous page did not print. It only goes back to 0 when a copy starts or the print

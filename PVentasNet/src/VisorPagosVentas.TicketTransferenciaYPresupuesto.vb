@@ -40,9 +40,7 @@ Partial Public Class VisorPagosVentas
         Dim ClientesDbCommand As OleDb.OleDbDataAdapter
         ClientesDbCommand = New OleDb.OleDbDataAdapter("Select * from Clientes order by codigo", dbConnection)
 
-        Dim myDataSet As DataSet
         Dim myDataRow As DataRow
-        myDataSet = New DataSet()
         Dim DataTable As New DataTable
         Try
             DataTable.Clear()
@@ -80,7 +78,6 @@ Partial Public Class VisorPagosVentas
                 Dim IvaDbCommand As OleDb.OleDbDataAdapter
                 IvaDbCommand = New OleDb.OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
 
-                Dim IvaDataSet As New DataSet
                 Dim IvaDataTable As New DataTable
                 Dim IvaRow As DataRow
 
@@ -112,7 +109,6 @@ Partial Public Class VisorPagosVentas
     ''' matches, all the ByRef arguments stay unchanged.
     ''' </summary>
     Public Sub BuscarConfiguracionComercio(ByRef Razonsocial As String, ByRef Direccion As String, ByRef Localidad As String, ByRef Provincia As String, ByRef CodPostal As String, ByRef Telefono As String, ByRef CondIVA As String, ByRef NroDeCUIT As String, ByRef NroIngresosBrutos As String, ByRef Email As String, ByRef Sucursal As String, ByRef DigitosInicioCodLocal As String, ByRef Descripcion As String, ByRef CodImp As String)
-        Dim myDataSet As New DataSet
         Dim myDataTable As New DataTable
         Dim ConfigDbCommand As OleDb.OleDbDataAdapter
         Dim DataColumns(1) As DataColumn
@@ -139,7 +135,6 @@ Partial Public Class VisorPagosVentas
                 Dim IvaDbCommand As OleDb.OleDbDataAdapter
                 IvaDbCommand = New OleDb.OleDbDataAdapter("Select * from IVAVendedor order by Codigo", dbConnection)
 
-                Dim IvaDataSet As New DataSet
                 Dim IvaDataTable As New DataTable
                 Dim IvaRow As DataRow
 
