@@ -435,7 +435,6 @@ Public Class VisorPagosProveedores
                 uposicion += alto1
             End If
 
-
             Dim Fecha As Date
 
             Dim NC As String = ""

@@ -280,7 +280,6 @@ Partial Public Class VisorPagosVentas
                     e.Graphics.DrawRectangle(Pens.Black, 20, altHoja - 30, anchohoja - 40, 20)
                 End If
 
-
                 ''************************************************************
                 'BUSCO LA INFORMACION DEL CLIENTE
                 ''************************************************************
