@@ -6,7 +6,7 @@ Partial Public Class VisorDetallesVentas
     End Sub
 
     Public Sub ImprimirticketSerie()
-        Dim ch159 As String
+        Dim Cadena As String
         Dim maximo = My.MySettings.Default.MaximoCaracteres
         Dim d As Decimal
         Dim i As Long
@@ -18,16 +18,16 @@ Partial Public Class VisorDetallesVentas
             SerialPort1.PortName = My.MySettings.Default.Puerto
             SerialPort1.Open()
 
-            ch159 = (ChrW(27) + "!"c) + ChrW(8)
-            SerialPort1.Write(ch159) 'Establecer el modo de impresión 
+            Cadena = (ChrW(27) + "!"c) + ChrW(8)
+            SerialPort1.Write(Cadena) 'Establecer el modo de impresión 
             SerialPort1.Write(ChrW(27) + "a" & 1) 'Justiificar al centro
-            ch159 = "*Nota de Credito*"
-            SerialPort1.WriteLine(ch159)
+            Cadena = "*Nota de Credito*"
+            SerialPort1.WriteLine(Cadena)
             SerialPort1.WriteLine("")
-            ch159 = ("Caja Nro: " & InicioCarga.NroCaja)
-            SerialPort1.WriteLine(ch159)
-            ch159 = ("Fecha/Hora: " + Format(Now, "dd/MM/yyyy HH:mm:ss"))
-            SerialPort1.WriteLine(ch159)
+            Cadena = ("Caja Nro: " & InicioCarga.NroCaja)
+            SerialPort1.WriteLine(Cadena)
+            Cadena = ("Fecha/Hora: " + Format(Now, "dd/MM/yyyy HH:mm:ss"))
+            SerialPort1.WriteLine(Cadena)
             SerialPort1.WriteLine("")
             SerialPort1.WriteLine(InicioCarga.NOMBREPrograma)
             SerialPort1.WriteLine("* Nota de credito *")
