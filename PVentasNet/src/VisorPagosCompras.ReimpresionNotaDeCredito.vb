@@ -16,7 +16,7 @@ Partial Public Class VisorPagosCompras
         Dim cuadroprint As Integer ''extended variable to know what is the size of the square bordered
         Dim tmpHeight, tmpWidth As Single
         Dim topmargin As Integer
-        Dim coutpage, letrachica, kansmerde, contador, nrodocumentoencontrado, tamletra, alturaencabezado As Integer
+        Dim NumeroPaginas, ReservaInferior, LineasPorPagina, contador, nrodocumentoencontrado, tamletra, alturaencabezado As Integer
         Dim flag As Boolean
         Dim laletradetipodeprecio As Char
         Dim letratipoticket As Char
@@ -45,9 +45,9 @@ Partial Public Class VisorPagosCompras
         '/////////////////inciialiciones/////////////
         flag = False
         nrodocumentoencontrado = 0
-        coutpage = 1
-        letrachica = 15 'letra para logo
-        kansmerde = 0
+        NumeroPaginas = 1
+        ReservaInferior = 15 'letra para logo
+        LineasPorPagina = 0
         tamletra = CInt(My.Settings.TamañoFuente.SizeInPoints)
         ''''''''''''''''''''''''''
         If InicioCarga.Presupuesto = True Or ReImprime = True Then
@@ -56,29 +56,30 @@ Partial Public Class VisorPagosCompras
             nrodocumentoencontrado = HistoricodbDatatable.Rows.Count
         Else : nrodocumentoencontrado = CajaVentas.DataGrid1.RowCount
         End If
-        ' kansmerde caps the rows per page, and letrachica is the space kept free at the bottom. A
-        ' half sheet is used only when the rows fit, for example up to 12 rows with a font of 8.
+        ' LineasPorPagina caps the rows per page, and ReservaInferior is the space kept free at the
+        ' bottom. A half sheet is used only when the rows fit, for example up to 12 rows with a
+        ' font of 8.
         If My.Settings.Apaisada Then
-            kansmerde = 18
-            letrachica = 50
+            LineasPorPagina = 18
+            ReservaInferior = 50
         ElseIf My.Settings.MediaHoja = True Then
             If nrodocumentoencontrado <= (20 - tamletra) Then
-                coutpage = 2
-                kansmerde = 9
-                letrachica = 15
+                NumeroPaginas = 2
+                LineasPorPagina = 9
+                ReservaInferior = 15
             Else
-                kansmerde = 30
-                letrachica = 50 '''' en lugar de 15
+                LineasPorPagina = 30
+                ReservaInferior = 50 '''' en lugar de 15
             End If
         Else
-            kansmerde = 30
-            letrachica = 50
+            LineasPorPagina = 30
+            ReservaInferior = 50
         End If
 
         TamanoRect = e.PageSettings.Bounds.Width - 15
         ' letra is the bottom of the usable area for one copy. Example: height 1100, one copy per
-        ' sheet and letrachica 50 give 1050; a half sheet gives 1100 / 2 - 15 = 535.
-        letra = CInt(e.PageSettings.Bounds.Height / coutpage - letrachica)
+        ' sheet and ReservaInferior 50 give 1050; a half sheet gives 1100 / 2 - 15 = 535.
+        letra = CInt(e.PageSettings.Bounds.Height / NumeroPaginas - ReservaInferior)
 
         ''define Cargo to type on the heading
         Dim printFontheading As New Font("arial", (10), FontStyle.Bold)
@@ -462,9 +463,9 @@ Partial Public Class VisorPagosCompras
 
 
                 ' The page breaks 75 units above the bottom, because the footer boxes start at
-                ' letra - 70, or after kansmerde rows. linea has already been advanced, so the
+                ' letra - 70, or after LineasPorPagina rows. linea has already been advanced, so the
                 ' next page resumes at the following row.
-                If (topmargin >= (letra - 75) Or contador >= kansmerde) And linea < nrodocumentoencontrado Then '2 cuatro filas libres se necesitan 
+                If (topmargin >= (letra - 75) Or contador >= LineasPorPagina) And linea < nrodocumentoencontrado Then '2 cuatro filas libres se necesitan 
                     contador = 0
                     flag = True
                     e.Graphics.DrawString("Sigue en Pagina " & nroPagina + 1 & "...", printFontheading, drawBrush, TamanoRect - 160, letra - 47)
