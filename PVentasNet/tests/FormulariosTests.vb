@@ -6,7 +6,7 @@ Imports PVentasNet
 Imports PVentasNet.My
 
 ''' <summary>
-''' The screens of the Configuración, Ventas and Nube menus that issue 9 joined: the non-fiscal
+''' The screens of the Configuración, Ventas and Nube menus these tests cover: the non-fiscal
 ''' printer settings, grouped sales, articles imported from a master database and the articles and
 ''' prices sent to and fetched from the cloud (a local FTP and HTTP server).
 ''' </summary>
