@@ -27,7 +27,7 @@ namespace PelviZo
             // outlet makes FindConnectionPoint throw a COMException.
             System.Guid tmp = new System.Guid(new byte[] { 0x68, 0x11, 0xD3, 0x4A, 0xFA, 0xE0, 0xE3, 0x42, 0x99, 0xFF, 0x2E, 0x6B, 0xDF, 0x8B, 0x9A, 0x0C });
             m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out pCP);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)pCP;
+            m_ConnectionPoint = pCP;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
