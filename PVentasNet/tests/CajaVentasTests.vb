@@ -67,7 +67,7 @@ Public Class CajaVentasTests
                           f.BeginInvoke(Sub() Tecla(f.CodigoBarras, Keys.Enter))
                       End Sub)
         Pantalla.Esperar(Function() CLng(Sql("select count(*) from Caja")) = 2)
-        Assert.Equal(Agua & ":1.0:100;15:1.0:40", Lineas())
+        Assert.Equal(Agua & ":1.0:100;" & Soda & ":1.0:40", Lineas())
     End Sub
 
     <Fact>
@@ -105,7 +105,7 @@ Public Class CajaVentasTests
         Escanear(Agua)
         Assert.Contains("PROMO 15% de descuento", Pantalla.EnUi(Function() f.JrBtnNet16.Texto))
         Escanear(Soda)
-        Assert.Equal(Agua & ":1.0:85;15:1.0:40", Lineas())
+        Assert.Equal(Agua & ":1.0:85;" & Soda & ":1.0:40", Lineas())
         Assert.Equal(0.85, CDbl(Sql("select Porcentaje from Caja where CodBarras=?", Agua)), 3)
     End Sub
 
@@ -117,7 +117,7 @@ Public Class CajaVentasTests
             Today.AddDays(-1).ToString("yyyy-MM-dd HH:mm:ss"), Today.AddDays(1).ToString("yyyy-MM-dd HH:mm:ss"))
         Dim f = Abrir()
         Escanear(Agua)
-        Assert.Equal(Agua & ":2.0:0;15:1.0:150", Lineas())
+        Assert.Equal(Agua & ":2.0:0;" & Soda & ":1.0:150", Lineas())
         Assert.EndsWith("150,00", Pantalla.EnUi(Function() f.Totalizador.Texto))
     End Sub
 
@@ -152,7 +152,7 @@ Public Class CajaVentasTests
                       End Sub)
         Abrir()
         Escanear(Soda, Agua)
-        Assert.Equal("15:1.0:20;" & Agua & ":2.0:0;16:1.0:150", Lineas())
+        Assert.Equal(Soda & ":1.0:20;" & Agua & ":2.0:0;16:1.0:150", Lineas())
     End Sub
 
     <Fact>
@@ -259,7 +259,7 @@ Public Class CajaVentasTests
         Pantalla.EnUi(Sub() f.DataGrid1.CurrentCell = f.DataGrid1.Rows(0).Cells(0))
         Pulsar(Keys.F5)
         Pantalla.Esperar(Function() CLng(Sql("select count(*) from Caja")) = 2)
-        Assert.Equal("15:1.0:40;" & Agua & ":1.0:100", Lineas())
+        Assert.Equal(Soda & ":1.0:40;" & Agua & ":1.0:100", Lineas())
         Assert.Equal("1:40;2:140", Sql("select group_concat(NroOrden || ':' || SubTotal, ';') from (select * from Caja order by NroOrden)"))
         Assert.EndsWith("140,00", Pantalla.EnUi(Function() f.Totalizador.Texto))
     End Sub
