@@ -4,7 +4,7 @@ Public Class NuevasVersiones
     ReadOnly ArchivoDestino As String = DirLocal & "\PVentasNet.zip"
     Private archivoHTTP As String = "http://updates.example/PVentasNet.zip"
 
-    Private Sub Versiones_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub NuevasVersiones_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LabelVersion.Text = String.Format("Versión Actual: {0}", My.Application.Info.Version.ToString)
         brwWebBrowser.Refresh()
     End Sub
