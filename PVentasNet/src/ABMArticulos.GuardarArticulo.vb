@@ -34,7 +34,7 @@ Partial Class ABMArticulos
                     ' The barcode is trimmed and cut to 13 characters to fit the declared
                     ' parameter size.
                     SQL.Parameters.Add("@CodBarras", OleDbType.WChar, 13).Value = Mid(Trim(CodigoBarras.Text), 1, 13)
-                    SQL.Parameters.Add("@CodSeccion", OleDbType.SmallInt).Value = CodigoSeccion.Text
+                    SQL.Parameters.Add("@CodSeccion", OleDbType.SmallInt).Value = IIf(CodigoSeccion.Text = "", 0, CodigoSeccion.Text)
                     SQL.Parameters.Add("@CodRubro", OleDbType.SmallInt).Value = CodigoRubro.Text
                     SQL.Parameters.Add("@CodMarca", OleDbType.SmallInt).Value = CodigoMarca.Text
                     SQL.Parameters.Add("@Descripcion", OleDbType.WChar, 255).Value = Mid(TextoDescripcion.Text, 1, 255)
@@ -87,7 +87,7 @@ Partial Class ABMArticulos
                     SQL.Parameters.Clear()
 
                     SQL.Parameters.Add("@CodBarras", OleDbType.WChar, 13).Value = Mid(Trim(CodigoBarras.Text), 1, 13)
-                    SQL.Parameters.Add("@CodSeccion", OleDbType.SmallInt).Value = CodigoSeccion.Text
+                    SQL.Parameters.Add("@CodSeccion", OleDbType.SmallInt).Value = IIf(CodigoSeccion.Text = "", 0, CodigoSeccion.Text)
                     SQL.Parameters.Add("@CodRubro", OleDbType.SmallInt).Value = CodigoRubro.Text
                     SQL.Parameters.Add("@CodMarca", OleDbType.SmallInt).Value = CodigoMarca.Text
                     SQL.Parameters.Add("@Descripcion", OleDbType.WChar, 255).Value = Mid(TextoDescripcion.Text, 1, 255)

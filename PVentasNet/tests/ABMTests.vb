@@ -416,6 +416,22 @@ Public Class ABMTests
     End Sub
 
     <Fact>
+    Public Sub ArticuloSinSeccionSeGuardaConSeccionCero()
+        Articulo("7790001", "Aceite girasol")
+        Dim A = AbrirArticulos()
+        Pantalla.EnUi(Sub()
+                          A.Buscar.Text = "7790001"
+                          Evento(A.Buscar, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                          A.cmdAdd.PerformClick()
+                          ' The new article reuses the one on screen, but without a section.
+                          A.CodigoBarras.Text = "7790009"
+                          A.CodigoSeccion.Text = ""
+                          A.cmdUpdate.PerformClick()
+                      End Sub)
+        Assert.Equal("0", Leer("SELECT CodSeccion FROM Articulos WHERE CodBarras='7790009'"))
+    End Sub
+
+    <Fact>
     Public Sub LosBotonesF9AbrenSuCatalogoComoDialogoYSeEligeLoAgregado()
         Dim A = AbrirArticulos()
         Pantalla.EnUi(Sub() A.cmdAdd.PerformClick())
