@@ -128,8 +128,9 @@ Public Class VisorMovimientos
                 myCommand1.Connection = dbConnection
                 Application.DoEvents()
 
-                ' Every row with the same Fecha and NroCaja is deleted, not just the selected one.
-                myCommand1.CommandText = "DELETE CajaDiaria.* FROM CajaDiaria WHERE Fecha=? and NroCaja=? "
+                ' The selected row is matched on all its columns, so other movements of the same
+                ' register and time stay.
+                myCommand1.CommandText = "DELETE CajaDiaria.* FROM CajaDiaria WHERE Fecha=? and NroCaja=? and Motivo=? and CodEmpleado=? and Importe=? and CodMovimiento=? "
 
                 myCommand1.Parameters.Clear()
                 ' The ? placeholders are bound by position, so parameters must be added in the
@@ -137,6 +138,10 @@ Public Class VisorMovimientos
                 ' caught.
                 myCommand1.Parameters.Add("@Fecha", OleDbType.Date).Value = DataGridView1.CurrentRow.Cells("Fecha").Value
                 myCommand1.Parameters.Add("@NroCaja", OleDbType.Integer, 13).Value = DataGridView1.CurrentRow.Cells("NroCaja").Value
+                myCommand1.Parameters.Add("@Motivo", OleDbType.WChar, 100).Value = DataGridView1.CurrentRow.Cells("Motivo").Value
+                myCommand1.Parameters.Add("@CodEmpleado", OleDbType.Integer).Value = DataGridView1.CurrentRow.Cells("CodEmpleado").Value
+                myCommand1.Parameters.Add("@Importe", OleDbType.Currency).Value = DataGridView1.CurrentRow.Cells("Importe").Value
+                myCommand1.Parameters.Add("@CodMovimiento", OleDbType.Integer).Value = DataGridView1.CurrentRow.Cells("CodMovimiento").Value
                 myCommand1.ExecuteNonQuery()
 
                 msgAviso("Se ha Eliminado el movimiento de Caja")

@@ -206,6 +206,25 @@ Public Class CierreDeCajaTests
     End Sub
 
     <Fact>
+    Public Sub BajaDeUnMovimientoQueCompartePuestoYHora()
+        CajaAbierta()
+        ' Two withdrawals saved in the same second: only the one chosen is deleted.
+        Dim Cuando = Now.ToString("yyyy-MM-dd HH:mm:ss")
+        Ejecutar("INSERT INTO CajaDiaria VALUES ('" & Cuando & "', 1, 'Flete', 0, 5, 1)", "INSERT INTO CajaDiaria VALUES ('" & Cuando & "', 1, 'Envases', 0, 7, 1)")
+        Dim C = AbrirCierre()
+        Pantalla.Contestar(Of VisorMovimientos)(Sub(v)
+                                                    v.DataGridView1.CurrentCell = v.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Motivo").Value) = "Flete").Cells.Cast(Of DataGridViewCell)().First(Function(Celda) Celda.Visible)
+                                                    v.BeginInvoke(New MethodInvoker(Sub()
+                                                                                        v.Button2.PerformClick()
+                                                                                        v.Close()
+                                                                                    End Sub))
+                                                End Sub)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub() C.Button6.PerformClick())
+        Assert.Equal("Envases", Leer("SELECT group_concat(Motivo) FROM CajaDiaria WHERE Fecha='" & Cuando & "'"))
+    End Sub
+
+    <Fact>
     Public Sub UnMontoNoNumericoOVacioSeRechaza()
         CajaAbierta()
         Dim C = AbrirCierre()
