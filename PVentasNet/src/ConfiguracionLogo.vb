@@ -1,11 +1,11 @@
 Public Class ConfiguracionLogo
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
-        ' The dialog opens on the current family at 28 pt regular. The dialog result is not
-        ' checked, so Cancel still applies that 28 pt font.
+        ' The dialog opens on the current family at 28 pt regular. Cancel leaves the logo's font
+        ' as it was.
         Dim fnt As New Font(FontDialog1.Font.Name, 28, FontStyle.Regular)
         FontDialog1.Font = fnt
-        FontDialog1.ShowDialog()
+        If FontDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Logo.Font = FontDialog1.Font
         My.Settings.FuenteLogo = Logo.Font
         My.Settings.Save()
@@ -140,15 +140,17 @@ Public Class ConfiguracionLogo
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         MsgBox("Seleccione el color de Frente (Texto) ", MsgBoxStyle.Information)
-        ' Both colours come from one dialog, so the background choice starts on the text colour.
-        ' After Cancel, the dialog's previous colour is kept.
-        Me.ColorDialog1.ShowDialog()
-        My.Settings.ColorLogoFore = Me.ColorDialog1.Color
-        Me.Logo.ForeColor = Me.ColorDialog1.Color
+        ' Both colours come from one dialog, so the background choice starts on the last colour
+        ' picked. Cancel leaves that colour as it was.
+        If Me.ColorDialog1.ShowDialog() = DialogResult.OK Then
+            My.Settings.ColorLogoFore = Me.ColorDialog1.Color
+            Me.Logo.ForeColor = Me.ColorDialog1.Color
+        End If
         MsgBox("Seleccione el color de Fondo ", MsgBoxStyle.Information)
-        Me.ColorDialog1.ShowDialog()
-        My.Settings.ColorLogoBack = Me.ColorDialog1.Color
-        Me.Logo.BackColor = Me.ColorDialog1.Color
+        If Me.ColorDialog1.ShowDialog() = DialogResult.OK Then
+            My.Settings.ColorLogoBack = Me.ColorDialog1.Color
+            Me.Logo.BackColor = Me.ColorDialog1.Color
+        End If
         My.Settings.Save()
     End Sub
 

@@ -137,6 +137,31 @@ Public Class ConfiguracionTests
     End Sub
 
     <Fact>
+    Public Sub FuenteYColoresCanceladosDejanElLogoComoEstaba()
+        Pantalla.Arrancar()
+        Pantalla.EnUi(Sub()
+                          Ajustes.FuenteLogo = New System.Drawing.Font("Liberation Serif", 16, System.Drawing.FontStyle.Bold)
+                          Ajustes.ColorLogoFore = System.Drawing.Color.Red
+                          Ajustes.ColorLogoBack = System.Drawing.Color.Yellow
+                      End Sub)
+        ' Fuente and Colores, with the font dialog and both colour dialogs cancelled.
+        Pantalla.Contestar(Of ConfiguracionLogo)(Sub(f) f.BeginInvoke(New MethodInvoker(Sub()
+                                                                                               f.Button1.PerformClick()
+                                                                                               f.Button5.PerformClick()
+                                                                                               f.cmdClose.PerformClick()
+                                                                                           End Sub)))
+        For i = 1 To 3
+            Pantalla.Contestar(Function(d As Form)
+                                   If d.GetType().Name <> "DialogForm" Then Return False
+                                   d.DialogResult = DialogResult.Cancel
+                                   Return True
+                               End Function)
+        Next
+        Menu(Function(p) p.ConfigLogo)
+        Assert.Equal("16 Bold Red Yellow", Ajustes.FuenteLogo.Size & " " & Ajustes.FuenteLogo.Style.ToString() & " " & Ajustes.ColorLogoFore.Name & " " & Ajustes.ColorLogoBack.Name)
+    End Sub
+
+    <Fact>
     Public Sub BalanzaPorRedYDigitosDeCodigosLocales()
         Dim Carpeta = Pantalla.Arrancar()
         Try
