@@ -13,9 +13,7 @@ Partial Public Class ConfiguracionPreforma
         Cod.Checked = My.MySettings.Default.Codigo
         Detalle.Checked = My.MySettings.Default.Detalle
         Importe.Checked = My.MySettings.Default.Importe
-        ' Precio and SubTotal both read the SubTotal setting, so both boxes open with the same
-        ' state.
-        Precio.Checked = My.MySettings.Default.SubTotal
+        Precio.Checked = My.MySettings.Default.Precio
 
         IVACheck.Checked = My.MySettings.Default.DiscrimIVA
         SubTot.Checked = My.MySettings.Default.Subtot
@@ -69,9 +67,7 @@ Partial Public Class ConfiguracionPreforma
         My.MySettings.Default.Codigo = Cod.Checked
         My.MySettings.Default.Detalle = Detalle.Checked
         My.MySettings.Default.Importe = Importe.Checked
-        ' SubTotal is written again below from the SubTotal box, so that box's state is the one
-        ' saved.
-        My.MySettings.Default.SubTotal = Precio.Checked
+        My.MySettings.Default.Precio = Precio.Checked
 
         My.MySettings.Default.DiscrimIVA = IVACheck.Checked
         My.MySettings.Default.Subtot = SubTot.Checked

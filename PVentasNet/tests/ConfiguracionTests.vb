@@ -162,6 +162,22 @@ Public Class ConfiguracionTests
     End Sub
 
     <Fact>
+    Public Sub PreformaGuardaPrecioYSubTotalCadaUnoConSuEstado()
+        Pantalla.Arrancar()
+        Pantalla.Contestar(Of ConfiguracionImpresora)(Sub(f) f.BeginInvoke(New MethodInvoker(Sub()
+                                                                                                   f.BotonPreforma.PerformClick()
+                                                                                                   f.cmdClose.PerformClick()
+                                                                                               End Sub)))
+        Pantalla.Contestar(Of ConfiguracionPreforma)(Sub(f)
+                                                         f.Precio.Checked = False
+                                                         f.SubTotal.Checked = True
+                                                         f.cmdClose.PerformClick()
+                                                     End Sub)
+        Menu(Function(p) p.MenuConfiguraciónImpresoras)
+        Assert.Equal({False, True}, {Ajustes.Precio, Ajustes.SubTotal})
+    End Sub
+
+    <Fact>
     Public Sub BalanzaPorRedYDigitosDeCodigosLocales()
         Dim Carpeta = Pantalla.Arrancar()
         Try
