@@ -68,7 +68,7 @@ Public Class RanquingVentas
     Private pagina As Integer
     Private copias As Integer = 1
     Private Preciototal As Decimal
-    Private Cantidad As Long
+    Private Cantidad As Decimal
     Private img As Bitmap
 
     Private ReadOnly DocumentosCajadbAdapter As OleDbDataAdapter

@@ -330,6 +330,21 @@ Public Class InformesTests
     End Sub
 
     <Fact>
+    Public Sub RanquingDeVentasImprimeLaCantidadTotalConDecimales()
+        ' Weighed goods: sale 1 took 1.5 of Agua, so the month sold 3 + 1.5.
+        Ejecutar(GetSetting("PVentasNet", "PV", "DIR"), "UPDATE Historico SET Unidades = 1.5 WHERE NroVenta = 1 AND CodBarras = '779002'")
+        Dim f = Abrir(Function(p) p.EstadísticasVentasToolStripMenuItem, Function() MyProject.Forms.RanquingVentas)
+        Pantalla.EnUi(Sub()
+                          f.Fecha1.Value = Marzo
+                          f.Fecha2.Value = #3/31/2026#
+                          f.Button1.PerformClick()
+                      End Sub)
+        Dim Desde = DateTime.Now
+        Assert.Equal(1, Imprimir(f.Button6, f.ImprimirArticulos))
+        Assert.Matches("(?m)^\s*Cantidad: " & Format(4.5, "0.#") & "\s", TextoImpreso(Desde, "SubTotal Cantidad"))
+    End Sub
+
+    <Fact>
     Public Sub RanquingDeCompras()
         Dim f = Abrir(Function(p) p.EstadisticasComprasToolStripMenuItem, Function() MyProject.Forms.RanquingCompras)
         Pantalla.EnUi(Sub()
