@@ -362,6 +362,7 @@ Partial Public Class VisorPagosCompras
                     Else
                         DescrArt = Mid(CajaCompras.DataGrid1.Rows(CInt(i)).Cells("Descripcion").Value.ToString.ToLower, 1, (CantChars + 10))
                     End If
+                    cantidad = CType(CajaCompras.DataGrid1.Rows(CInt(i)).Cells("Cantidad").Value.ToString, Decimal)
 
                     prec = CType(CajadbDatatable.Rows(CInt(i)).Item("PrecioUnitario"), Decimal)
                     iva = CType(CajadbDatatable.Rows(CInt(i)).Item("IVA"), Decimal)
@@ -583,6 +584,8 @@ Partial Public Class VisorPagosCompras
                 copias = copias + 1
                 linea = 0
                 nroPagina = 1
+                TotalNeto = 0
+                TotalIVA = 0
                 e.HasMorePages = True
                 Exit Sub
             Else
