@@ -411,8 +411,9 @@ Partial Public Class VisorPagosVentas
                     Else
                         Descripcion = Mid(Cajaventas.DataGrid1.Rows(j2).Cells("Descripcion").Value.ToString.ToLower, 1, MC + 10)
                     End If
+                    Unidadess = Cajaventas.DataGrid1.Rows(j2).Cells("Cantidad").Value
                     PrecioProducto = Cajaventas.DataGrid1.Rows(j2).Cells("PrecioUnitario").Value
-                    TasaIVAProducto = Cajaventas.DataGrid1.Rows(j2).Cells("IVA").Value
+                    TasaIVAProducto = CajadbDatatable.Rows(j2)("IVA")
                 End If
 
                 e.HasMorePages = False
