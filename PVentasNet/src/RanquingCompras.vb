@@ -43,7 +43,7 @@ Public Class RanquingCompras
     Dim ConfiguracionCajadbDataTable As New DataTable
     Dim ConfiguracionCajadbDataRow As DataRow
     Dim Preciototal As Decimal
-    Dim Cantidad As Long
+    Dim Cantidad As Decimal
     Dim img As Bitmap
     Dim DocumentosCajadbAdapter As OleDbDataAdapter
     Dim DocumentosCajadbDataSet As DataSet
