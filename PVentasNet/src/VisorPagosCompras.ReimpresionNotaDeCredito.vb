@@ -568,6 +568,8 @@ Partial Public Class VisorPagosCompras
                 copias = copias + 1
                 linea = 0
                 nroPagina = 1
+                TotalNeto = 0
+                TotalIVA = 0
                 e.HasMorePages = True
                 Exit Sub
             End If
