@@ -407,7 +407,8 @@ L0:     MsgBox(Err.Description)
         End If
 
         ' When more copies are wanted, pagina is set to 0 and then raised to 1 at the end, so the
-        ' two-page set repeats inside one job. With Copies = 2 the pages come out as 1, 2, 1, 2.
+        ' two-page set repeats inside one job. With Copies = 2 the preview shows 1, 2, 1, 2; a print
+        ' starts with copias at Copies and leaves the copies to the printer.
         If pagina = 2 And copias < ImprimirInforme.PrinterSettings.Copies Then
 
             copias = copias + 1
