@@ -12,7 +12,7 @@ Partial Public Class PagoVentas
 
     ''' <summary>
     ''' Prints the sale as a fiscal document on the Hasar printer and keeps its number in NumTicket.
-    ''' On any exception it returns without a message, and NumTicket keeps its previous value.
+    ''' On any exception it ends the printer session and throws again, so the caller saves no payment.
     ''' </summary>
     Public Sub HasarFactura()
         Dim HASAR As HASAR = Nothing
@@ -157,6 +157,7 @@ Partial Public Class PagoVentas
             NumTicket = RegistroDocImpreso.ToString
         Catch ex As Exception
             CerrarSesion(HASAR)
+            Throw
         End Try
 
     End Sub
