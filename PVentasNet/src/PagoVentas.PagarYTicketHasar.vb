@@ -240,6 +240,7 @@ Partial Public Class PagoVentas
                                         HojaPreimpresaFacturaA.PrinterSettings.DefaultPageSettings.Margins.Top = 0
                                         HojaPreimpresaFacturaA.Print()
                                     Else
+                                        ImprimirFacturaA.PrinterSettings.PrinterName = My.Settings.ImpresoraTickets
                                         ImprimirFacturaA.DefaultPageSettings.Landscape = My.Settings.Apaisada
                                         ImprimirFacturaA.Print()
                                     End If
@@ -419,8 +420,8 @@ Partial Public Class PagoVentas
     End Sub
 
     ''' <summary>
-    ''' Prints a fiscal ticket on the HASAR printer. Any error is swallowed, so the payment is still
-    ''' saved and NumTicket keeps its previous value.
+    ''' Prints a fiscal ticket on the HASAR printer. Any error ends the printer session and is thrown
+    ''' again, so the caller saves no payment.
     ''' </summary>
     Sub TicketHasarOCX()
         Dim TipoMov As Char
@@ -515,6 +516,7 @@ Partial Public Class PagoVentas
 
         Catch ex As Exception
             CerrarSesion(HASAR1)
+            Throw
         End Try
 
     End Sub

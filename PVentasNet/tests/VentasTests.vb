@@ -146,6 +146,44 @@ Public Class VentasTests
     End Sub
 
     <Fact>
+    Public Sub DocumentoHasarQueFallaNoGuardaLaVenta()
+        Arrancar()
+        Sql("INSERT INTO Clientes VALUES (5, 'Juan', 'Calle 2', 'Rosario', 'Santa Fe', '555', 4, '-', '20-2-2', 0, 0, '2024-01-01 00:00:00', '-', 'DNI', '2', 0, 0, '-', '-', 0)")
+        Sql("UPDATE ConfiguracionCaja SET Impresora=2, ImprimeTicket=1 WHERE NroCaja=1")
+        ' The printer fails on closing the ticket, then the invoice (its counter cannot be written): the
+        ' till says so each time and saves nothing.
+        Dim Contador = Path.Combine(Carpeta, "ImpresoraFiscal.nro")
+        Directory.CreateDirectory(Contador)
+        Vender(Agua)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of PagoVentas)()
+                          f.Pago1.Text = "100"
+                          Tecla(f.Pago1, Keys.Enter)
+                          f.CodigoCliente.Text = "5"
+                          Tecla(f.CodigoCliente, Keys.Enter)
+                      End Sub)
+        For Each Documento In {"TICKET_C", "FACTURA_B"}
+            Dim Antes = Pantalla.Mensajes.Count
+            Pantalla.EnUi(Sub()
+                              Dim f = Abierta(Of PagoVentas)()
+                              f.ComboDoc.Text = Documento
+                              f.BeginInvoke(Sub() Tecla(f, Keys.F9))
+                          End Sub)
+            Pantalla.Esperar(Function() Pantalla.Mensajes.Count = Antes + 2)
+            Assert.Equal("Error en configuración de impresora", Pantalla.Mensajes(Antes))
+        Next
+        Assert.Equal(0L, Sql("select count(*) from Pagos"))
+        ' With the printer back, F9 pays the sale with the invoice's number.
+        Directory.Delete(Contador)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of PagoVentas)()
+                          f.BeginInvoke(Sub() Tecla(f, Keys.F9))
+                      End Sub)
+        Pagado()
+        Assert.Equal("1:2:5:1", Sql("select CodVenta || ':' || CodTipoFactura || ':' || CodCliente || ':' || NroTicket from Pagos"))
+    End Sub
+
+    <Fact>
     Public Sub TotalesConCantidadPorcentajeRecargoYBonificacion()
         Arrancar()
         Abrir()
