@@ -327,10 +327,16 @@ Partial Friend Class CajaCompras
 
     Private Sub CargarCompra()
         Dim VerificadoRegCargar As Boolean
+        Dim PrecioAnt, CantidadAnt, OrdenAnt As Object
+        Dim Insertado As Boolean
         ' Repeats the whole pass until it finishes without an exception or the user declines the
         ' retry.
         Do
             Try
+                Insertado = False
+                PrecioAnt = RegPrecioTotalCompras
+                CantidadAnt = RegCantidadTotalCompras
+                OrdenAnt = RegNroOrden
 
                 ' An empty article inserts nothing and still counts as done, so the loop ends
                 ' after the warning.
@@ -417,6 +423,7 @@ Partial Friend Class CajaCompras
                     ' that is already open throws.
                     dbConnection.Open()
                     dbCommand.ExecuteNonQuery()
+                    Insertado = True
                     dbConnection.Close()
 
                     CajadbAdapter.Fill(CajadbDataTable)
@@ -439,6 +446,12 @@ Partial Friend Class CajaCompras
                 VerificadoRegCargar = True
             Catch ex As Exception
                 VerificadoRegCargar = False
+                ' A pass that saved no row gives back its totals and item number.
+                If Not Insertado Then
+                    RegPrecioTotalCompras = PrecioAnt
+                    RegCantidadTotalCompras = CantidadAnt
+                    RegNroOrden = OrdenAnt
+                End If
                 dbConnection.Close()
                 MsgBox(ex.Message)
                 ' Answering No leaves the loop; Yes runs the whole pass again from the top.

@@ -180,6 +180,31 @@ Public Class CajaComprasTests
     End Sub
 
     <Fact>
+    Public Sub ReintentarUnaLineaNoLaSumaDosVeces()
+        Arrancar()
+        Dim Caja = AbrirCompras()
+        ' The first insert of the line fails, as on a locked table; it is free again when the user
+        ' answers to retry.
+        Sql("CREATE TRIGGER Bloqueo BEFORE INSERT ON Compras BEGIN SELECT RAISE(ABORT, 'Tabla bloqueada'); END")
+        Pantalla.ContestarMensaje(DialogResult.OK)
+        Pantalla.Contestar(Function(f)
+                               If f.GetType().Name <> "MessageBoxForm" Then Return False
+                               Sql("DROP TRIGGER Bloqueo")
+                               f.DialogResult = DialogResult.Yes
+                               Return True
+                           End Function)
+        Pantalla.EnUi(Sub()
+                          Caja.CodigoBarras.Text = "1002"
+                          Pulsar(Caja.CodigoBarras, ChrW(13))
+                          Pulsar(Caja.BuffCantidad, ChrW(13))
+                          Pulsar(Caja.BuffPrecio, ChrW(13))
+                      End Sub)
+        Assert.Contains("Tabla bloqueada", String.Join(" | ", Pantalla.Mensajes))
+        Assert.Equal("1|4|4", Sql("select group_concat(NroOrden||'|'||PrecioCompra||'|'||SubTotal) from Compras"))
+        Assert.Equal("Total: " & Format(4, "C2") & " Items: 1", Pantalla.EnUi(Function() Caja.JRBtnNet6.Texto & " " & Caja.Items.Texto))
+    End Sub
+
+    <Fact>
     Public Sub CompraConFacturaAImpresa()
         Arrancar()
         Sql("UPDATE ConfiguracionCaja SET NroCompra=41")
