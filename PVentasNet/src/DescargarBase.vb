@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Public Class DescargarBase
     Private ReadOnly DirLocal As String = My.Application.Info.DirectoryPath
     Private ReadOnly ArchivoDestino As String = DirLocal & "\Ventasbk.mdb"
-    Private archivoHTTP2 As String = "http://descargas.example/ventasVacia.mdb"
+    Private archivoHTTP2 As String = "https://descargas.example/ventasVacia.mdb"
     Private ReadOnly ArchivoLocal As String = InicioCarga.PathArchivo & "\Ventas.mdb"
     Private Sub DescargarBase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
@@ -14,11 +14,11 @@ Public Class DescargarBase
                 Dim base As String = Bases.SelectedItem.ToString
                 Dim archivoHTTP As String
                 If base = "Ferreterias" Then
-                    archivoHTTP = "http://descargas.example/ferreterias.mdb"
+                    archivoHTTP = "https://descargas.example/ferreterias.mdb"
                 ElseIf base = "Importados" Then
-                    archivoHTTP = "http://descargas.example/importados.mdb"
+                    archivoHTTP = "https://descargas.example/importados.mdb"
                 ElseIf base = "Supermercados" Then
-                    archivoHTTP = "http://descargas.example/ventas.mdb"
+                    archivoHTTP = "https://descargas.example/ventas.mdb"
                 Else
                     MsgBox("Error")
                     Exit Sub
