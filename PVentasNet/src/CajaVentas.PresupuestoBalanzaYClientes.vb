@@ -50,33 +50,35 @@ Partial Class CajaVentas
             Dim strHostName As String = My.Settings.IP1.ToString() & "." & My.Settings.IP2.ToString() & "." & My.Settings.IP3.ToString() & "." & My.Settings.IP4.ToString()
 
             Dim LocalEndPoint As New IPEndPoint(IPAddress.Parse(strHostName), My.Settings.PuertoIP)
-            Dim client As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
-            client.Connect(LocalEndPoint)
-            Dim nstream As New NetworkStream(client)
+            Using client As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
+                client.Connect(LocalEndPoint)
+                Using nstream As New NetworkStream(client)
 
 
-            If nstream.CanRead Then
+                    If nstream.CanRead Then
 
-                Dim bytes(1024) As [Byte]  ' Buffer for reading data.
-                Dim builder As New StringBuilder()
-                Dim bytesread As Integer = 0
+                        Dim bytes(1024) As [Byte]  ' Buffer for reading data.
+                        Dim builder As New StringBuilder()
+                        Dim bytesread As Integer = 0
 
-                Do
-                    bytesread = nstream.Read(bytes, 0, bytes.Length)
+                        Do
+                            bytesread = nstream.Read(bytes, 0, bytes.Length)
 
-                    ' Translate data bytes to a ASCII string and append to StringBuilder.
-                    builder.AppendFormat("{0}", System.Text.Encoding.ASCII.GetString(bytes, 0, bytesread))
+                            ' Translate data bytes to a ASCII string and append to StringBuilder.
+                            builder.AppendFormat("{0}", System.Text.Encoding.ASCII.GetString(bytes, 0, bytesread))
 
-                Loop While (nstream.DataAvailable)
+                        Loop While (nstream.DataAvailable)
 
-                BuffCantidad.Text = builder.ToString()
-                Return True
+                        BuffCantidad.Text = builder.ToString()
+                        Return True
 
-            Else
-                MsgBox("No se puede leer desde la Balanza.")
-                BuffCantidad.Focus()
-                Return False
-            End If
+                    Else
+                        MsgBox("No se puede leer desde la Balanza.")
+                        BuffCantidad.Focus()
+                        Return False
+                    End If
+                End Using
+            End Using
 
 
         Catch e As Exception
