@@ -132,8 +132,8 @@ Public Class ExportarImportarPrecios
         MsgBox("última actualización de Stock el: " & My.Settings.FechaStock)
         Try
             ' The interface branch hands the file name to ImportarStock and skips ImportarDatos.
-            ' Both branches then reach ActualizarTodasLasBD, unless the user answers No or an
-            ' exception is thrown.
+            ' Both branches then reach ActualizarTodasLasBD, unless the user answers No, an
+            ' exception is thrown or ImportarDatos reports Errores.
             If AbrirInterface.Checked = True Then 'abre interface de importación
                 ImportarStock.nombrearchdown.Text = nombrearchdown.Text
                 ImportarStock.ShowDialog()
@@ -147,6 +147,7 @@ Public Class ExportarImportarPrecios
                 ' Answering No returns before ActualizarTodasLasBD runs.
                 If result = Microsoft.VisualBasic.MsgBoxResult.No Then Exit Sub
                 ImportarDatos()
+                If Errores Then Exit Sub
             End If
             'Actualiza Todas las bases de datos con los datos de Ventas.mdb
             ActualizarTodasLasBD()
