@@ -171,6 +171,8 @@ Public Class ConfigComercio
         EmailTextBox.ReadOnly = True
 
         SucursalTextBox.ReadOnly = True
+        ' The stored data is shown again, so unsaved edits are dropped.
+        CargarConfigComercio()
 
         Exit Sub
 L0:

@@ -57,6 +57,25 @@ Public Class ConfiguracionTests
     End Sub
 
     <Fact>
+    Public Sub ComercioCanceladoMuestraLoGuardado()
+        Dim Carpeta = Pantalla.Arrancar()
+        Ejecutar(Carpeta, "INSERT INTO ConfigComercio (RazonSocial, Telefono, CondIVA) VALUES ('Almacen Sol', '4112233', 1)")
+        ' The shop opens for editing; two fields are changed and then cancelled (the form keeps its
+        ' button bar hidden, so Cancelar's click is raised directly).
+        Dim Mostrado As String = ""
+        Pantalla.Contestar(Of ConfigComercio)(Sub(f)
+                                                  f.RazonSocialTextBox.Text = "Almacen Luna"
+                                                  f.TelefonoTextBox.Text = "999"
+                                                  GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.cmdRefresh, {EventArgs.Empty})
+                                                  Mostrado = f.RazonSocialTextBox.Text & "|" & f.TelefonoTextBox.Text
+                                                  f.Close()
+                                              End Sub)
+        Menu(Function(p) p.ConfiguraciónComercioToolStripMenuItem)
+        Assert.Equal("Almacen Sol|4112233", Mostrado)
+        Assert.Equal("Almacen Sol", Leer(Carpeta, "SELECT RazonSocial FROM ConfigComercio"))
+    End Sub
+
+    <Fact>
     Public Sub RegionalYGeneralGuardaDenominacionesYOpcionesDeLaCaja()
         Dim Carpeta = Pantalla.Arrancar()
         Try
