@@ -178,8 +178,8 @@ ManejoError:
                 Cantidad += 1
 
                 ' Cantidad is not reset per page, so it carries across PrintPage calls and stops
-                ' drawing once Copias labels exist. Callers must set it to 0 before every Print or
-                ' preview.
+                ' drawing once Copias labels exist. It goes back to 0 after the last page, so a
+                ' print started from the preview draws them all again.
                 If (Cantidad) > (Int(Copias.Value) - 1) Then
                     e.HasMorePages = False
                     Exit For
@@ -197,6 +197,8 @@ ManejoError:
             pagina += 1
             linea_actual = 0
             e.HasMorePages = True
+        Else
+            Cantidad = 0
         End If
 
     End Sub
@@ -439,8 +441,9 @@ ManejoError:
                 If CheckBox2.Checked = True Then
 
                     ' Adds Copias × PrecioTotal / PrecioItem to the stock. For example, stock 10,
-                    ' 80 copies, total 2.50 and item price 5.00 gives 50.000.
-                    Dim vnew As Decimal = CDec(InicioCarga.StockItem) + Val(Copias.Value) * PrecioTotal.Text / InicioCarga.PrecioItem
+                    ' 80 copies, total 2.50 and item price 5.00 gives 50.000. As in the Nuevo Stock
+                    ' label, an empty total adds nothing and a PrecioItem of 0 divides by 1.
+                    Dim vnew As Decimal = CDec(InicioCarga.StockItem) + Val(Copias.Value) * IIf(PrecioTotal.Text = "", 0, PrecioTotal.Text) / IIf(InicioCarga.PrecioItem = 0, 1, InicioCarga.PrecioItem)
                     ' OLE DB parameters bind by position, not by name. The AddWithValue calls must
                     ' stay in the same order as the ? marks.
                     comando.CommandText = "UPDATE Articulos SET Stock= ? WHERE CodBarras = ?"

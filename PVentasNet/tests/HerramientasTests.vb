@@ -769,4 +769,54 @@ Public Class HerramientasTests
                       End Sub)
         Pantalla.Esperar(Function() Hijas().Length = 0)
     End Sub
+
+    <Fact>
+    Public Sub CodigosConElPrecioVacioNoBorranElStock()
+        Arrancar()
+        Articulo("2400001", "Queso", 5, 0, Now)
+        MySettings.Default.Impresora = New Drawing.Printing.PrinterSettings().PrinterName
+        Elegir(Function(p) p.ImprimirCodigosEANToolStripMenuItem)
+        Dim f = Abierta(Of GenerarCodigoEan)()
+        Pantalla.EnUi(Sub() f.CConf.Checked = True)
+        TablasDePrueba.Elegir("2400001")
+        Pantalla.EnUi(Sub() f.Command2.PerformClick())
+        ' Four labels printed with the price box emptied, and the stock update checked.
+        Pantalla.ContestarImpresion()
+        Pantalla.EnUi(Sub()
+                          f.PrecioTotal.Text = ""
+                          f.Copias.Value = 4
+                          f.CheckBox2.Checked = True
+                          f.Button2.PerformClick()
+                      End Sub)
+        Assert.Equal(5.0, CDbl(Valor("SELECT Stock FROM Articulos WHERE CodBarras='2400001'")))
+    End Sub
+
+    <Fact>
+    Public Sub CodigosImpresosDesdeLaVistaPreviaSalenTodos()
+        Arrancar()
+        MySettings.Default.Impresora = New Drawing.Printing.PrinterSettings().PrinterName
+        Elegir(Function(p) p.ImprimirCodigosEANToolStripMenuItem)
+        Dim f = Abierta(Of GenerarCodigoEan)()
+        ' 100 labels, 80 to a sheet: the preview is drawn, then its Print button prints both sheets
+        ' (Mono's button does nothing, so the test prints the document as that button does).
+        Dim Dibujada As Boolean
+        Dim Paginas As Integer
+        Dim Impresas As Integer = -1
+        Pantalla.EnUi(Sub()
+                          AddHandler f.ImprimirCodigo.PrintPage, Sub(s, e) Paginas += 1
+                          AddHandler f.ImprimirCodigo.EndPrint, Sub(s, e) Dibujada = True
+                          f.txtCodigoBarras.Text = "779123456789"
+                          f.Copias.Value = 100
+                      End Sub)
+        Pantalla.Contestar(Function(d)
+                               If TypeOf d IsNot PrintPreviewDialog OrElse Not Dibujada Then Return False
+                               Paginas = 0
+                               DirectCast(d, PrintPreviewDialog).Document.Print()
+                               Impresas = Paginas
+                               d.Close()
+                               Return True
+                           End Function)
+        Pantalla.EnUi(Sub() f.Button5.PerformClick())
+        Assert.Equal(2, Impresas)
+    End Sub
 End Class
