@@ -209,8 +209,8 @@ Public Class GraficoCompras
             e.HasMorePages = False
         End If
         ' After page 2, either another copy starts (pagina is set to 0 and the increment below
-        ' makes it 1) or the copy count returns to 1. Copies are repeated here by printing the two
-        ' pages again.
+        ' makes it 1) or the copy count returns to 1. The preview repeats the two pages for each
+        ' copy; a print starts with copias at Copies and leaves the copies to the printer.
         If pagina = 2 And copias < ImprimirInforme.PrinterSettings.Copies Then
             copias += 1
             linea_actual = 0
