@@ -236,8 +236,8 @@ Partial Public Class PagoVentas
                                     If My.Settings.HojaPreimpresa Then ' Impresión en hoja pre impresa
                                         ' Top and bottom margins are zero so the printed fields
                                         ' fall on the positions of the preprinted sheet.
-                                        HojaPreimpresaFacturaA.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-                                        HojaPreimpresaFacturaA.PrinterSettings.DefaultPageSettings.Margins.Top = 0
+                                        HojaPreimpresaFacturaA.DefaultPageSettings.Margins.Bottom = 0
+                                        HojaPreimpresaFacturaA.DefaultPageSettings.Margins.Top = 0
                                         HojaPreimpresaFacturaA.Print()
                                     Else
                                         ImprimirFacturaA.PrinterSettings.PrinterName = My.Settings.ImpresoraTickets
@@ -248,10 +248,10 @@ Partial Public Class PagoVentas
                                 Case 2, 3, 4
                                     If My.Settings.HojaPreimpresa Then ' Impresion en hoja pre impresa
                                         HojaPreimpresaFacturaBCX.PrinterSettings.PrinterName = My.Settings.ImpresoraTickets
-                                        HojaPreimpresaFacturaBCX.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-                                        HojaPreimpresaFacturaBCX.PrinterSettings.DefaultPageSettings.Margins.Top = 0
-                                        HojaPreimpresaFacturaBCX.PrinterSettings.DefaultPageSettings.Margins.Left = 0
-                                        HojaPreimpresaFacturaBCX.PrinterSettings.DefaultPageSettings.Margins.Right = 0
+                                        HojaPreimpresaFacturaBCX.DefaultPageSettings.Margins.Bottom = 0
+                                        HojaPreimpresaFacturaBCX.DefaultPageSettings.Margins.Top = 0
+                                        HojaPreimpresaFacturaBCX.DefaultPageSettings.Margins.Left = 0
+                                        HojaPreimpresaFacturaBCX.DefaultPageSettings.Margins.Right = 0
                                         HojaPreimpresaFacturaBCX.Print()
                                     Else
                                         ImprimirFacturaABCX.PrinterSettings.PrinterName = My.Settings.ImpresoraTickets

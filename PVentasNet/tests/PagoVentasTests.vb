@@ -180,6 +180,25 @@ Public Class PagoVentasTests
     End Sub
 
     <Fact>
+    Public Sub HojaPreimpresaSinMargenes()
+        Arrancar()
+        MySettings.Default.HojaPreimpresa = True
+        ' The A and the B/C/X layouts print on a page of their own with the margins set to zero.
+        Dim Margenes As New List(Of String)
+        For Each Documento In {"Factura A", "Factura C"}
+            Vender(Agua)
+            Pagar("100", Sub(f)
+                             AddHandler f.HojaPreimpresaFacturaA.PrintPage, Sub(s, e) Margenes.Add(e.PageSettings.Margins.ToString())
+                             AddHandler f.HojaPreimpresaFacturaBCX.PrintPage, Sub(s, e) Margenes.Add(e.PageSettings.Margins.ToString())
+                             f.ComboDoc.Text = Documento
+                             f.CodigoCliente.Text = "5"
+                             Tecla(f.CodigoCliente, Keys.Enter)
+                         End Sub)
+        Next
+        Assert.Equal({"[Margins Left=100 Right=100 Top=0 Bottom=0]", "[Margins Left=0 Right=0 Top=0 Bottom=0]"}, Margenes.Distinct())
+    End Sub
+
+    <Fact>
     Public Sub NotaAbiertaConUnClicSeGuardaConLaVenta()
         Arrancar()
         Vender(Agua)
