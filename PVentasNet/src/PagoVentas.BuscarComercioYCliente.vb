@@ -285,24 +285,23 @@ Partial Public Class PagoVentas
             End With
             ' An unknown client code leaves every ByRef output unchanged and shows no message.
             If Dr IsNot Nothing Then
-                ' Errors here are swallowed. Fields after the first DBNull (not read with ToString)
-                ' or bad value keep the caller's values, and the IVA lookup below then uses
-                ' whatever CondicionIVA holds at that point.
+                ' Errors here are swallowed. The text fields are read with ToString, so an empty
+                ' (null) one gives an empty string and the fields after it are still read.
                 Try
-                    Nombre = Dr.Item("Nombre")
-                    Domicilio = Dr.Item("Domicilio")
-                    Localidad = Dr.Item("Localidad")
-                    Provincia = Dr.Item("Provincia")
-                    Telefono = Dr.Item("Telefono")
-                    CondicionIVA = Dr.Item("CondicionIVA")
-                    NroIngBrutos = Dr.Item("NroIngBrutos")
-                    NroCUIT = Dr.Item("NroCUIT")
+                    Nombre = Dr.Item("Nombre").ToString
+                    Domicilio = Dr.Item("Domicilio").ToString
+                    Localidad = Dr.Item("Localidad").ToString
+                    Provincia = Dr.Item("Provincia").ToString
+                    Telefono = Dr.Item("Telefono").ToString
+                    CondicionIVA = Dr.Item("CondicionIVA").ToString
+                    NroIngBrutos = Dr.Item("NroIngBrutos").ToString
+                    NroCUIT = Dr.Item("NroCUIT").ToString
                     LimiteDeCredito = Dr.Item("LimiteDeCredito").ToString
                     Saldo = Dr.Item("Saldo").ToString
                     FechaSaldo = Dr.Item("FechaSaldo").ToString
-                    DatosDelTitular = Dr.Item("DatosDelTitular")
-                    TipoDocumento = Dr.Item("TipoDocumento")
-                    NroDocumento = Dr.Item("NroDocumento")
+                    DatosDelTitular = Dr.Item("DatosDelTitular").ToString
+                    TipoDocumento = Dr.Item("TipoDocumento").ToString
+                    NroDocumento = Dr.Item("NroDocumento").ToString
                     CuentaCorriente = Dr.Item("CuentaCorriente")
                     Mayorista = Dr.Item("Mayorista")
                     Email = Dr.Item("Email").ToString

@@ -199,6 +199,25 @@ Public Class PagoVentasTests
     End Sub
 
     <Fact>
+    Public Sub FacturaBDeUnClienteSinTelefono()
+        Arrancar()
+        Sql("INSERT INTO Clientes VALUES (6, 'Ana Gomez', 'Calle 4', 'Rosario', 'Santa Fe', NULL, 4, '-', '20-3-3', 0, 0, '2024-01-01 00:00:00', '-', 'DNI', '3', 0, 0, NULL, '-', 0)")
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Vender(Agua)
+        ' A customer with no phone or e-mail: the invoice shows the rest of the customer's data.
+        Pagar("100", Sub(f)
+                         f.ComboDoc.Text = "Factura B"
+                         f.MediaHoja.Checked = True
+                         f.CodigoCliente.Text = "6"
+                         Tecla(f.CodigoCliente, Keys.Enter)
+                     End Sub)
+        Dim Texto = TextoImpreso(Desde, "Cliente: 6 Ana Gomez")
+        Assert.Contains("N°Documento: 3", Texto)
+        Assert.Contains("20-3-3", Texto)
+        Assert.Contains("Consumidor Final", Texto)
+    End Sub
+
+    <Fact>
     Public Sub NotaAbiertaConUnClicSeGuardaConLaVenta()
         Arrancar()
         Vender(Agua)
