@@ -53,27 +53,25 @@ Partial Public Class VisorPagosVentas
             End With
 
             If myDataRow IsNot Nothing Then
-                ' A null in a column assigned directly, with no ToString, throws here and shows
-                ' the "Error en datos Clientes" message. The columns read with ToString give an
-                ' empty string instead.
-                Nombre = myDataRow.Item("Nombre")
-                Domicilio = myDataRow.Item("Domicilio")
-                Localidad = myDataRow.Item("Localidad")
-                Provincia = myDataRow.Item("Provincia")
-                Telefono = myDataRow.Item("Telefono")
-                CondicionIVA = myDataRow.Item("CondicionIVA")
-                NroIngBrutos = myDataRow.Item("NroIngBrutos")
-                NroCUIT = myDataRow.Item("NroCUIT")
+                ' The text columns are read with ToString, so a null one gives an empty string.
+                Nombre = myDataRow.Item("Nombre").ToString
+                Domicilio = myDataRow.Item("Domicilio").ToString
+                Localidad = myDataRow.Item("Localidad").ToString
+                Provincia = myDataRow.Item("Provincia").ToString
+                Telefono = myDataRow.Item("Telefono").ToString
+                CondicionIVA = myDataRow.Item("CondicionIVA").ToString
+                NroIngBrutos = myDataRow.Item("NroIngBrutos").ToString
+                NroCUIT = myDataRow.Item("NroCUIT").ToString
                 LimiteDeCredito = myDataRow.Item("LimiteDeCredito").ToString
                 Saldo = myDataRow.Item("Saldo").ToString
                 FechaSaldo = myDataRow.Item("FechaSaldo").ToString
-                DatosDelTitular = myDataRow.Item("DatosDelTitular")
-                TipoDocumento = myDataRow.Item("TipoDocumento")
-                NroDocumento = myDataRow.Item("NroDocumento")
+                DatosDelTitular = myDataRow.Item("DatosDelTitular").ToString
+                TipoDocumento = myDataRow.Item("TipoDocumento").ToString
+                NroDocumento = myDataRow.Item("NroDocumento").ToString
                 CuentaCorriente = myDataRow.Item("CuentaCorriente")
                 Mayorista = myDataRow.Item("Mayorista")
-                Email = myDataRow.Item("Email")
-                Observaciones = myDataRow.Item("Observaciones")
+                Email = myDataRow.Item("Email").ToString
+                Observaciones = myDataRow.Item("Observaciones").ToString
 
                 Dim IvaDbCommand As OleDb.OleDbDataAdapter
                 IvaDbCommand = New OleDb.OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
