@@ -174,21 +174,27 @@ Partial Public Class BalanceDeStock
 
                 CumpleCondicion = ""
 
-                Select Case Operador2.Text
-                    ' The Boolean result is stored as text ("True"/"False"). If Operador2 is not
-                    ' one of the six operators, CumpleCondicion stays empty.
-                    Case ">" : CumpleCondicion = DataGrid1.Rows(i).Cells("Diferencia").Value > Val(ValorStock2.Text)
-                    Case ">=" : CumpleCondicion = DataGrid1.Rows(i).Cells("Diferencia").Value >= Val(ValorStock2.Text)
-                    Case "<" : CumpleCondicion = DataGrid1.Rows(i).Cells("Diferencia").Value < Val(ValorStock2.Text)
-                    Case "<=" : CumpleCondicion = DataGrid1.Rows(i).Cells("Diferencia").Value <= Val(ValorStock2.Text)
-                    Case "=" : CumpleCondicion = DataGrid1.Rows(i).Cells("Diferencia").Value = Val(ValorStock2.Text)
-                    Case "<>" : CumpleCondicion = DataGrid1.Rows(i).Cells("Diferencia").Value <> Val(ValorStock2.Text)
-                End Select
+                ' The grid shows Diferencia in its Resto column. An article with no movement in the
+                ' range has a null Diferencia, which meets no condition.
+                If IsDBNull(DataGrid1.Rows(i).Cells("Resto").Value) Then
+                    CumpleCondicion = False
+                Else
+                    Select Case Operador2.Text
+                        ' The Boolean result is stored as text ("True"/"False"). If Operador2 is not
+                        ' one of the six operators, CumpleCondicion stays empty.
+                        Case ">" : CumpleCondicion = DataGrid1.Rows(i).Cells("Resto").Value > Val(ValorStock2.Text)
+                        Case ">=" : CumpleCondicion = DataGrid1.Rows(i).Cells("Resto").Value >= Val(ValorStock2.Text)
+                        Case "<" : CumpleCondicion = DataGrid1.Rows(i).Cells("Resto").Value < Val(ValorStock2.Text)
+                        Case "<=" : CumpleCondicion = DataGrid1.Rows(i).Cells("Resto").Value <= Val(ValorStock2.Text)
+                        Case "=" : CumpleCondicion = DataGrid1.Rows(i).Cells("Resto").Value = Val(ValorStock2.Text)
+                        Case "<>" : CumpleCondicion = DataGrid1.Rows(i).Cells("Resto").Value <> Val(ValorStock2.Text)
+                    End Select
+                End If
 
                 ' Stock is replaced by Diferencia only where the comparison holds. With ">" and 0,
                 ' a row with Diferencia 6 gets Stock 6, and a row with -2 is left as is.
                 If RadioButton3.Checked = True Then
-                    If CumpleCondicion = True Then DataGrid1.Rows(i).Cells("Stock").Value = DataGrid1.Rows(i).Cells("Diferencia").Value
+                    If CumpleCondicion = True Then DataGrid1.Rows(i).Cells("Stock").Value = DataGrid1.Rows(i).Cells("Resto").Value
                 End If
 
                 If Totalregistros = 0 Then RegistroActual = -1

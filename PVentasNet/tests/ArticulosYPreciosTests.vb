@@ -248,6 +248,32 @@ Public Class ArticulosYPreciosTests
     End Sub
 
     <Fact>
+    Public Sub BalanceDeStockSumaConOperadorElegidoAArticulosSinMovimiento()
+        Dim Carpeta = Pantalla.Arrancar()
+        Articulos(Carpeta)
+        Menu(Function(p) p.ToolStripMenuItem9)
+        Dim f = Abierta(Of BalanceDeStock)()
+        ' All articles, none sold or bought today, so none has a difference; with an operator
+        ' left chosen, adding 2 to the stock still reaches all three.
+        Pantalla.EnUi(Sub()
+                          f.Articulos.Checked = True
+                          f.Button1.PerformClick()
+                          Assert.Equal(3, f.DataGrid1.RowCount)
+                          f.Operador2.Text = ">"
+                          f.ValorStock2.Text = "0"
+                          f.RadioButton1.Checked = True
+                          f.stock.Checked = True
+                          f.SumaResta.Text = "2"
+                          f.Button2.PerformClick()
+                      End Sub)
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub() f.Button3.PerformClick())
+        Assert.Equal(12.0, CDbl(Leer(Carpeta, "SELECT Stock FROM Articulos WHERE CodBarras='7790001'")))
+        Assert.Equal(6.0, CDbl(Leer(Carpeta, "SELECT Stock FROM Articulos WHERE CodBarras='7790002'")))
+        Assert.Equal(9.0, CDbl(Leer(Carpeta, "SELECT Stock FROM Articulos WHERE CodBarras='7790003'")))
+    End Sub
+
+    <Fact>
     Public Sub ImprimirEtiquetasDeLosArticulosMarcados()
         Dim Carpeta = Pantalla.Arrancar()
         Articulos(Carpeta)
