@@ -93,23 +93,22 @@ Partial Public Class VisorDetallesVentas
             End With
             If Not (IsNothing(clientedbDataRow)) Then
                 With clientedbDataRow
-                    ' A DBNull in any of these columns not read with ToString makes its assignment
-                    ' throw. Outputs assigned before that point keep their new values, and the rest
-                    ' keep their old ones.
-                    Nombre = .Item("Nombre")
-                    Domicilio = .Item("Domicilio")
-                    Localidad = .Item("Localidad")
-                    Provincia = .Item("Provincia")
-                    Telefono = .Item("Telefono")
-                    CondicionIVA = .Item("CondicionIVA")
-                    NroIngBrutos = .Item("NroIngBrutos")
-                    NroCUIT = .Item("NroCUIT")
+                    ' The text columns are read with ToString, so a null one gives an empty string.
+                    ' A DBNull in a column not read with ToString makes its assignment throw.
+                    Nombre = .Item("Nombre").ToString
+                    Domicilio = .Item("Domicilio").ToString
+                    Localidad = .Item("Localidad").ToString
+                    Provincia = .Item("Provincia").ToString
+                    Telefono = .Item("Telefono").ToString
+                    CondicionIVA = .Item("CondicionIVA").ToString
+                    NroIngBrutos = .Item("NroIngBrutos").ToString
+                    NroCUIT = .Item("NroCUIT").ToString
                     LimiteDeCredito = .Item("LimiteDeCredito")
                     Saldo = .Item("Saldo")
                     FechaSaldo = .Item("FechaSaldo").ToString
-                    DatosDelTitular = .Item("DatosDelTitular")
-                    TipoDocumento = .Item("TipoDocumento")
-                    NroDocumento = .Item("NroDocumento")
+                    DatosDelTitular = .Item("DatosDelTitular").ToString
+                    TipoDocumento = .Item("TipoDocumento").ToString
+                    NroDocumento = .Item("NroDocumento").ToString
                     CuentaCorriente = .Item("CuentaCorriente")
                     Mayorista = .Item("Mayorista")
                     Email = .Item("Email").ToString
