@@ -657,26 +657,26 @@ Public Class VisorPagosClientes
             dbAdapter.Fill(dbDatatable)
             dbcolumns(0) = dbDatatable.Columns("Codigo")
             dbDatatable.PrimaryKey = dbcolumns
-            ' An unknown client code leaves every ByRef argument unchanged. A null Email or
-            ' Observaciones reads as an empty string; any other null field throws and is reported
-            ' by the Catch, and fields read before it keep their new values.
+            ' An unknown client code leaves every ByRef argument unchanged. A null text field
+            ' reads as an empty string; a null in another field throws and is reported by the
+            ' Catch, and fields read before it keep their new values.
             dbDataRow = dbDatatable.Rows.Find(Codigo)
             If Not dbDataRow Is Nothing Then
                 With dbDataRow
-                    Nombre = .Item("Nombre")
-                    Domicilio = .Item("Domicilio")
-                    Localidad = .Item("Localidad")
-                    Provincia = .Item("Provincia")
-                    Telefono = .Item("Telefono")
-                    CondicionIVA = .Item("CondicionIVA")
-                    NroIngBrutos = .Item("NroIngBrutos")
-                    NroCUIT = .Item("NroCUIT")
+                    Nombre = .Item("Nombre").ToString
+                    Domicilio = .Item("Domicilio").ToString
+                    Localidad = .Item("Localidad").ToString
+                    Provincia = .Item("Provincia").ToString
+                    Telefono = .Item("Telefono").ToString
+                    CondicionIVA = .Item("CondicionIVA").ToString
+                    NroIngBrutos = .Item("NroIngBrutos").ToString
+                    NroCUIT = .Item("NroCUIT").ToString
                     LimiteDeCredito = .Item("LimiteDeCredito")
                     Saldo = .Item("Saldo")
                     FechaSaldo = .Item("FechaSaldo").ToString()
-                    DatosDelTitular = .Item("DatosDelTitular")
-                    TipoDocumento = .Item("TipoDocumento")
-                    NroDocumento = .Item("NroDocumento")
+                    DatosDelTitular = .Item("DatosDelTitular").ToString
+                    TipoDocumento = .Item("TipoDocumento").ToString
+                    NroDocumento = .Item("NroDocumento").ToString
                     CuentaCorriente = CBool(.Item("CuentaCorriente"))
                     Mayorista = CBool(.Item("Mayorista"))
                     Email = .Item("Email").ToString()
