@@ -902,8 +902,8 @@ Public Class RanquingVentas
 
     ''' <summary>
     ''' Finds the customer by Codigo in Clientes and its IVA condition in IVAComprador. When the
-    ''' code is not found, nothing is assigned. Fields read without ToString throw on DBNull, which
-    ''' stops the assignments at that field and shows the error.
+    ''' code is not found, nothing is assigned. The text fields are read with ToString, so a DBNull
+    ''' there gives an empty string; other fields throw on DBNull and show the error.
     ''' </summary>
     Sub BuscarCliente(Codigo As Integer, ByRef NOMBREprograma As String, ByRef Domicilio As String, ByRef Localidad As String, ByRef Provincia As String, ByRef CodPostal As String, ByRef Telefono As String, ByRef CondicionIVA As String, ByRef NroCUIT As String, ByRef NroIngBrutos As String, ByRef Email As String, ByRef LimiteDeCredito As String, ByRef Saldo As String, ByRef FechaSaldo As String, ByRef DatosDelTitular As String, ByRef TipoDocumento As String, ByRef NroDocumento As String, ByRef CuentaCorriente As Boolean, ByRef Mayorista As Boolean, ByRef Observaciones As String, ByRef Descripcion As String, ByRef CodImp As String)
 
@@ -930,26 +930,26 @@ Public Class RanquingVentas
             End With
 
             If rowQuery IsNot Nothing Then
-                NOMBREprograma = rowQuery.Item("Nombre")
-                Domicilio = rowQuery.Item("Domicilio")
-                Localidad = rowQuery.Item("Localidad")
-                Provincia = rowQuery.Item("Provincia")
-                Telefono = rowQuery.Item("Telefono")
-                CondicionIVA = rowQuery.Item("CondicionIVA")
-                NroIngBrutos = rowQuery.Item("NroIngBrutos")
-                NroCUIT = rowQuery.Item("NroCUIT")
-                ' These three use ToString, so a DBNull there becomes an empty string instead of
-                ' an error.
+                NOMBREprograma = rowQuery.Item("Nombre").ToString
+                Domicilio = rowQuery.Item("Domicilio").ToString
+                Localidad = rowQuery.Item("Localidad").ToString
+                Provincia = rowQuery.Item("Provincia").ToString
+                Telefono = rowQuery.Item("Telefono").ToString
+                CondicionIVA = rowQuery.Item("CondicionIVA").ToString
+                NroIngBrutos = rowQuery.Item("NroIngBrutos").ToString
+                NroCUIT = rowQuery.Item("NroCUIT").ToString
+                ' The text fields use ToString, so a DBNull there becomes an empty string instead
+                ' of an error.
                 LimiteDeCredito = rowQuery.Item("LimiteDeCredito").ToString
                 Saldo = rowQuery.Item("Saldo").ToString
                 FechaSaldo = rowQuery.Item("FechaSaldo").ToString
-                DatosDelTitular = rowQuery.Item("DatosDelTitular")
-                TipoDocumento = rowQuery.Item("TipoDocumento")
-                NroDocumento = rowQuery.Item("NroDocumento")
+                DatosDelTitular = rowQuery.Item("DatosDelTitular").ToString
+                TipoDocumento = rowQuery.Item("TipoDocumento").ToString
+                NroDocumento = rowQuery.Item("NroDocumento").ToString
                 CuentaCorriente = rowQuery.Item("CuentaCorriente")
                 Mayorista = rowQuery.Item("Mayorista")
-                Email = rowQuery.Item("Email")
-                Observaciones = rowQuery.Item("Observaciones")
+                Email = rowQuery.Item("Email").ToString
+                Observaciones = rowQuery.Item("Observaciones").ToString
 
                 dbAdapter2 = New OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
 
