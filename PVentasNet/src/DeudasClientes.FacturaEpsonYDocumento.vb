@@ -378,26 +378,26 @@ Partial Public Class DeudasClientes
             ' An unknown customer code leaves every output unchanged and shows no message.
             If Not DrCliente Is Nothing Then
                 With DrCliente
-                    Nombre = CType(.Item("Nombre"), String)
-                    Domicilio = CType(.Item("Domicilio"), String)
-                    Localidad = CType(.Item("Localidad"), String)
-                    Provincia = CType(.Item("Provincia"), String)
-                    Telefono = CType(.Item("Telefono"), String)
-                    CondicionIVA = CType(.Item("CondicionIVA"), String)
-                    NroIngBrutos = CType(.Item("NroIngBrutos"), String)
-                    NroCUIT = CType(.Item("NroCUIT"), String)
-                    LimiteDeCredito = CType(.Item("LimiteDeCredito"), String)
-                    Saldo = CType(.Item("Saldo"), String)
-                    ' ToString turns a null FechaSaldo into an empty string. The other columns
-                    ' throw on null instead.
+                    Nombre = .Item("Nombre").ToString
+                    Domicilio = .Item("Domicilio").ToString
+                    Localidad = .Item("Localidad").ToString
+                    Provincia = .Item("Provincia").ToString
+                    Telefono = .Item("Telefono").ToString
+                    CondicionIVA = .Item("CondicionIVA").ToString
+                    NroIngBrutos = .Item("NroIngBrutos").ToString
+                    NroCUIT = .Item("NroCUIT").ToString
+                    LimiteDeCredito = .Item("LimiteDeCredito").ToString
+                    Saldo = .Item("Saldo").ToString
+                    ' ToString turns a null column into an empty string. The two flags are never
+                    ' null.
                     FechaSaldo = .Item("FechaSaldo").ToString
-                    DatosDelTitular = CType(.Item("DatosDelTitular"), String)
-                    TipoDocumento = CType(.Item("TipoDocumento"), String)
-                    NroDocumento = CType(.Item("NroDocumento"), String)
+                    DatosDelTitular = .Item("DatosDelTitular").ToString
+                    TipoDocumento = .Item("TipoDocumento").ToString
+                    NroDocumento = .Item("NroDocumento").ToString
                     CuentaCorriente = CType(.Item("CuentaCorriente"), Boolean)
                     Mayorista = CType(.Item("Mayorista"), Boolean)
-                    Email = CType(.Item("Email"), String)
-                    Observaciones = CType(.Item("Observaciones"), String)
+                    Email = .Item("Email").ToString
+                    Observaciones = .Item("Observaciones").ToString
 
                 End With
 

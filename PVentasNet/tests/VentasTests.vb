@@ -271,6 +271,28 @@ Public Class VentasTests
     End Sub
 
     <Fact>
+    Public Sub ReciboDelPagoDeUnClienteSinTelefono()
+        Arrancar()
+        ' Ramona has no phone, notes or e-mail (null): the receipt of her payment still shows her data.
+        Sql("INSERT INTO Clientes (Codigo, Nombre, Domicilio, Localidad, Provincia, CondicionIVA, NroCUIT, CuentaCorriente, Saldo) VALUES (5, 'Ramona', 'Calle 3', 'Rosario', 'Santa Fe', 1, '20-5', 1, 130)")
+        Global.PVentasNet.My.MySettings.Default.ImpresoraTickets = New System.Drawing.Printing.PrinterSettings().PrinterName
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Menu(Function(p) p.DeudasClientesToolStripMenuItem)
+        Pantalla.Esperar(Function() Abierta(Of DeudasClientes)() IsNot Nothing)
+        Pantalla.EnUi(Sub()
+                          Dim f = Abierta(Of DeudasClientes)()
+                          Evento(f.grdDataGrid, "OnCellClick", New DataGridViewCellEventArgs(0, 0))
+                          f.cmdPago.PerformClick()
+                          f.TextBox1.Text = "50"
+                          f.Comprobante.Checked = True
+                          f.cmdUpdate.PerformClick()
+                      End Sub)
+        Dim Recibo = TextoImpreso(Desde, "Cliente: 5 Ramona")
+        Assert.Contains("CUIT: 20-5  Cond. IVA: Responsable Inscripto", Recibo)
+        Assert.DoesNotContain("Error en datos Clientes", Pantalla.Mensajes)
+    End Sub
+
+    <Fact>
     Public Sub RecalcularUnaDeudaNoTocaLasVentasDeOtroCliente()
         Arrancar()
         Sql("INSERT INTO Clientes (Codigo, Nombre, CuentaCorriente, Saldo) VALUES (5, 'Juan', 1, 0);" &
