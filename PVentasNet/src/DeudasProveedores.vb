@@ -650,7 +650,7 @@ Public Class DeudasProveedores
             ' CmdUpdate_Click holds the balance after the payment. The balance line prints only
             ' when both the balance and the code are above zero.
             Cliente = grdDataGrid.CurrentRow.Cells("Codigo").Value.ToString
-            SaldoFinal = Format(grdDataGrid.CurrentRow.Cells("Saldo").Value, "C" & D)
+            SaldoFinal = grdDataGrid.CurrentRow.Cells("Saldo").Value.ToString
             If CDbl(SaldoFinal) > 0 And Cliente > 0 Then
                 SerialPort1.WriteLine("Su Saldo en Cuenta Corriente N° " & Cliente & " es: " & Format(Val(SaldoFinal.Replace(",", ".")), "C" & D))
             End If
@@ -1507,8 +1507,7 @@ Public Class DeudasProveedores
     End Sub
     ''' <summary>
     ''' Loads the whole Proveedores table and finds the row by Codigo; outputs keep their incoming
-    ''' values when no row matches. Fields are copied in order, and a NULL in any of them except
-    ''' FechaSaldo throws, leaving the remaining outputs unchanged and showing the error.
+    ''' values when no row matches. Fields are copied in order, a NULL one as an empty string.
     ''' </summary>
     Sub BuscarProveedor(ByVal Codigo As Integer, ByRef Nombre As String, ByRef NombreContacto As String, ByRef Domicilio As String, ByRef Localidad As String, ByRef Provincia As String, ByRef Telefono As String, ByRef CondicionIVA As String, ByRef NroCUIT As String, ByRef Email As String, ByRef Saldo As String, ByRef FechaSaldo As String, ByRef Observaciones As String, ByRef Descripcion As String, ByRef CodImp As String)
 
@@ -1529,18 +1528,18 @@ Public Class DeudasProveedores
                 Row = .Find(Codigo)
             End With
             If Not Row Is Nothing Then
-                Nombre = Row("Denominacion")
-                NombreContacto = Row("NombreContacto")
-                Domicilio = Row("Domicilio")
-                Localidad = Row("Localidad")
-                Provincia = Row("Provincia")
-                Telefono = Row("Telefono")
-                CondicionIVA = Row("CondIVA")
-                NroCUIT = Row("NroDeCUIT")
-                Saldo = Row("Saldo")
+                Nombre = Row("Denominacion").ToString
+                NombreContacto = Row("NombreContacto").ToString
+                Domicilio = Row("Domicilio").ToString
+                Localidad = Row("Localidad").ToString
+                Provincia = Row("Provincia").ToString
+                Telefono = Row("Telefono").ToString
+                CondicionIVA = Row("CondIVA").ToString
+                NroCUIT = Row("NroDeCUIT").ToString
+                Saldo = Row("Saldo").ToString
                 FechaSaldo = Row("FechaSaldo").ToString
-                Email = Row("Email")
-                Observaciones = Row("Observaciones")
+                Email = Row("Email").ToString
+                Observaciones = Row("Observaciones").ToString
 
                 Dim cmdiva As New OleDbDataAdapter("Select * from IVAComprador order by codigo", dbConnection)
                 Dim Dsiva As New DataSet
@@ -1572,7 +1571,8 @@ Public Class DeudasProveedores
     End Sub
     ''' <summary>
     ''' Finds the store by RazonSocial equal to NOMBRERegistro; without an exact match every output
-    ''' stays as passed in. The same NULL rule as in BuscarProveedor applies.
+    ''' stays as passed in. A NULL in any field but DigitosInicioCodLocal throws, leaving the
+    ''' remaining outputs unchanged and showing the error.
     ''' </summary>
     Sub BuscarConfiguracionComercio(ByRef Razonsocial As String, ByRef Direccion As String, ByRef Localidad As String, ByRef Provincia As String, ByRef CodPostal As String, ByRef Telefono As String, ByRef CondIVA As String, ByRef NroDeCUIT As String, ByRef NroIngresosBrutos As String, ByRef Email As String, ByRef Sucursal As String, ByRef DigitosInicioCodLocal As String, ByRef Descripcion As String, ByRef CodImp As String)
         Dim cmd As New OleDbDataAdapter("Select * from ConfigComercio order by RazonSocial", dbConnection)

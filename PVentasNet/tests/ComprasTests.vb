@@ -291,6 +291,27 @@ Public Class ComprasTests
     End Sub
 
     <Fact>
+    Public Sub ReciboDelPagoDeUnProveedorSinTelefono()
+        ArrancarConArticulos()
+        ' The supplier has no phone or e-mail (null): the receipt of a payment still shows its data.
+        Ejecutar("UPDATE Proveedores SET Denominacion = 'Molinos Sur', Telefono = NULL, Email = NULL")
+        Dim Desde = DateTime.Now.AddSeconds(-1)
+        Pantalla.EnUi(Sub() MyProject.Forms.Principal.DeudasProveedoresToolStripMenuItem.PerformClick())
+        Dim Deudas As DeudasProveedores = Pantalla.EnUi(Function() MyProject.Forms.DeudasProveedores)
+        Pantalla.EnUi(Sub()
+                          Deudas.Proveedores.Text = "7"
+                          Deudas.Button4.PerformClick()
+                          Deudas.cmdPago.PerformClick()
+                          Deudas.TextBox1.Text = "10"
+                          Deudas.Comprobante.Checked = True
+                          Deudas.cmdUpdate.PerformClick()
+                      End Sub)
+        Dim Recibo = TextoImpreso(Desde, "Nombre: Molinos Sur")
+        Assert.Contains("CUIT: 20-1  Cond. IVA: Responsable Inscripto", Recibo)
+        Assert.DoesNotContain("Error en datos Proveedores", Pantalla.Mensajes)
+    End Sub
+
+    <Fact>
     Public Sub DetallesDeUnaCompraYSusFiltros()
         ArrancarConArticulos()
         ' Two purchases as Pago Compras stores them: number 5 today, number 4 the day before.
