@@ -197,8 +197,8 @@ Partial Public Class VisorPagosCompras
                 With Comando2
                     .Parameters.Clear()
                     ' SaldoProveedor is read before Open on the next lines, while the connection
-                    ' is still closed.
-                    .Parameters.Add("@Saldo", OleDb.OleDbType.Currency).Value = (SaldoProveedor(Proveedor) - (Pago))
+                    ' is still closed; a failed read throws into the Catch, which offers a retry.
+                    .Parameters.Add("@Saldo", OleDb.OleDbType.Currency).Value = (SaldoProveedor(Proveedor, True) - (Pago))
                     .Parameters.Add("@Codigo", OleDb.OleDbType.Integer).Value = Proveedor
                 End With
                 Comando2.Connection = dbConnection
@@ -219,9 +219,10 @@ Partial Public Class VisorPagosCompras
 
     ''' <summary>
     ''' Returns 0 when Saldo is null. When the supplier is not found or an exception is caught, the
-    ''' function ends without a Return, so Visual Basic returns the Decimal default, 0.
+    ''' function ends without a Return, so Visual Basic returns the Decimal default, 0; with
+    ''' Relanzar the exception is thrown again, so a caller that stores a balance does not take it for 0.
     ''' </summary>
-    Public Function SaldoProveedor(ByVal CodProveedor As Integer) As Decimal
+    Public Function SaldoProveedor(ByVal CodProveedor As Integer, Optional ByVal Relanzar As Boolean = False) As Decimal
         Try
             ProveedoresdbDatatable.Clear()
             ProveedoresdbAdapter.Fill(ProveedoresdbDatatable)
@@ -246,6 +247,7 @@ Partial Public Class VisorPagosCompras
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            If Relanzar Then Throw
         End Try
     End Function
 
