@@ -512,26 +512,20 @@ Partial Public Class VisorPagosCompras
                     Vuelto = Vuelto + PagoRows(i2)("Vuelto")
                 Next
                 TipoPago2 = 0
-                ' The loop condition holds after the first pass, because TipoPago2 is at least 1
-                ' by then. So only one payment line is printed, and its amount is the document
-                ' total, not Pagos().
+                ' One line for each of slots 0 to 2 whose type is above 0, with that payment's own
+                ' amount, sign flipped like the totals.
                 Do
 
 
                     ' This reads slots 0 to 2 whatever PagoRows.Length is, so Tpago needs at least
                     ' three slots. Slots at or past PagoRows.Length keep whatever they held before
                     ' this page.
-                    If (Tpago(2) = 2 Or Tpago(1) = 2 Or Tpago(0) = 2) And (Proveedores.Text <> "" Or nomcliente <> "") Then
-                        TipoPago2 = 1
-                    End If
-
-
                     If Tpago(TipoPago2) > 0 Then
-                        e.Graphics.DrawString(TpagoCadena(TipoPago2) & " " & Format(-(TotalNeto + TotalIVA), "C" & InicioCarga.D), printFontheading, drawBrush, 380, topmargin)
+                        e.Graphics.DrawString(TpagoCadena(TipoPago2) & " " & Format(-Pagos(TipoPago2), "C" & InicioCarga.D), printFontheading, drawBrush, 380, topmargin)
                         topmargin = CInt(topmargin + (tmpHeight + 5))
                     End If
                     TipoPago2 = CByte(TipoPago2 + 1)
-                Loop Until TipoPago2 > 0 'es para corregir
+                Loop Until TipoPago2 > 2 'es para corregir
 
 
                 topmargin = letra - 10

@@ -348,11 +348,12 @@ Public Class ComprasTests
         Assert.Equal({"Se agregará a la base de datos la caja nº 1", "Este listado puede tardar mucho tiempo dependiendo del las fechas seleccionadas, ¿Continuar?"}, Pantalla.Mensajes.ToArray())
     End Sub
 
-    ' Purchase 5 of today as Pago Compras stores it, one line of 2 x 12 from supplier 7; then the
-    ' reprint from Pagos Compras. Returns the print time.
-    Private Function ReimprimirCompra(ByVal CodTipoPago As Integer, ByVal CodTipoFactura As Integer) As DateTime
+    ' Purchase 5 of today as Pago Compras stores it, one line of 2 x 12 from supplier 7 (Pago of it
+    ' paid in this payment row); then the reprint from Pagos Compras, with the supplier filter
+    ' Proveedor. Returns the print time.
+    Private Function ReimprimirCompra(ByVal CodTipoPago As Integer, ByVal CodTipoFactura As Integer, Optional ByVal Pago As Integer = 24, Optional ByVal Proveedor As String = "") As DateTime
         Dim Hoy = DateTime.Now.AddMinutes(-1).ToString("yyyy-MM-dd HH:mm:ss")
-        Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, Compra, Recargo, Bonificacion, DevEnvases, TotalCompra, CodTipoPago, Pago, Vuelto, CodProveedor, CantArticulos, NroCaja, CodVendedor, CodTipoFactura) VALUES (5, '" & Hoy & "', 24, 0, 0, 0, 24, " & CodTipoPago & ", 24, 0, 7, 2, 1, 0, " & CodTipoFactura & ")")
+        Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, Compra, Recargo, Bonificacion, DevEnvases, TotalCompra, CodTipoPago, Pago, Vuelto, CodProveedor, CantArticulos, NroCaja, CodVendedor, CodTipoFactura) VALUES (5, '" & Hoy & "', 24, 0, 0, 0, 24, " & CodTipoPago & ", " & Pago & ", 0, 7, 2, 1, 0, " & CodTipoFactura & ")")
         Ejecutar("INSERT INTO HistoricoCompras (Fecha, CodBarras, CodSeccion, Descripcion, Porcentaje, Stock, CodUnidad, Costo, PrecioUnitario, Unidades, PrecioCompra, TipoFactura, CodOperacion, TasaIVA, CodVendedor, CodProveedor, NroOrden, NroCompra, NroCaja) VALUES " &
                  "('" & Hoy & "', '1001', 1, 'Yerba', 1, 5, 1, 10, 12, 2, 24, '', '+', 21, 0, 7, 1, 5, 1)")
         Pantalla.EnUi(Sub() MyProject.Forms.Principal.PagosComprasToolStripMenuItem1.PerformClick())
@@ -360,6 +361,7 @@ Public Class ComprasTests
         Dim Desde = DateTime.Now.AddSeconds(-1)
         Pantalla.EnUi(Sub()
                           Documentos.grdDataGrid.CurrentCell = Documentos.grdDataGrid.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+                          Documentos.Proveedores.Text = Proveedor
                           Documentos.Button9.PerformClick()
                       End Sub)
         Return Desde
@@ -400,6 +402,19 @@ Public Class ComprasTests
         Dim Texto = TextoImpreso(ReimprimirCompra(1, 9), "Almacen Del Credito")
         Assert.Contains("Total Neto :-$19,83", Texto)
         Assert.Contains("Total :-$24,00", Texto)
+    End Sub
+
+    <Fact>
+    Public Sub LaNotaDeCreditoDeUnaCompraMuestraCadaPagoConSuImporte()
+        ArrancarConArticulos()
+        Global.PVentasNet.My.MySettings.Default.MediaHoja = True
+        Ejecutar("UPDATE ConfiguracionCaja SET Impresora=1")
+        ' The note of 24 paid 10 in cash and 14 on supplier 7's account, reprinted with the supplier
+        ' chosen: a line for each payment, with its own amount (the second line, below the first
+        ' that shares its height with the article count).
+        Ejecutar("INSERT INTO PagosProveedores (CodCompra, Fecha, Compra, Recargo, Bonificacion, DevEnvases, TotalCompra, CodTipoPago, Pago, Vuelto, CodProveedor, CantArticulos, NroCaja, CodVendedor, CodTipoFactura) VALUES (5, '" & DateTime.Now.AddMinutes(-2).ToString("yyyy-MM-dd HH:mm:ss") & "', 24, 0, 0, 0, 24, 2, 14, 0, 7, 2, 1, 0, 9)")
+        Dim Texto = TextoImpreso(ReimprimirCompra(1, 9, 10, "7"), "Nota de Crédito N°:0000-5")
+        Assert.Contains("Cuenta Corriente -$14,00", Texto)
     End Sub
 
     <Fact>
