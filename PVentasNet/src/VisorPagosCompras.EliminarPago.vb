@@ -20,7 +20,7 @@ Partial Public Class VisorPagosCompras
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         Dim dato As Boolean
         Dim Fech, Fech2 As DateTime
-        Dim NCaja, codcompra As Integer
+        Dim NCaja, codcompra, TipoDoc As Integer
         Dim saldoAplicado As Boolean
         Do
             Try
@@ -44,8 +44,8 @@ Partial Public Class VisorPagosCompras
                         Vendedores.Text = grdDataGrid.CurrentRow.Cells("CodVendedor").Value
 
                         CargarGrilla()
-                        ' The history and payment deletes further down use codcompra, Fech, Fech2
-                        ' and NCaja as left by the last row of this loop.
+                        ' The history and payment deletes further down use codcompra, Fech, Fech2,
+                        ' NCaja and TipoDoc as left by the last row of this loop.
                         For i = 0 To grdDataGrid.Rows.Count - 1
 
                             codcompra = grdDataGrid.Rows(i).Cells("CodCompra").Value
@@ -53,6 +53,8 @@ Partial Public Class VisorPagosCompras
                             Fech2 = DateAdd(DateInterval.Second, 1, CDate(grdDataGrid.Rows(i).Cells("Fecha").Value))
 
                             NCaja = grdDataGrid.Rows(i).Cells("NroCaja").Value ' Valor2
+                            ' The document's own type: a quote (5) changed neither balance nor stock.
+                            TipoDoc = grdDataGrid.Rows(i).Cells("CodTipoFactura").Value
                             Dim NumeroProv As Integer = grdDataGrid.Rows(i).Cells("CodProveedor").Value ' Valor1
 
                             Dim codtpago As Integer
@@ -69,7 +71,7 @@ Partial Public Class VisorPagosCompras
                                 ' This runs while dbConnection is still closed.
                                 ' GuardaSaldoProveedores opens the connection itself, and opening
                                 ' an already open connection throws.
-                                If TipoDocImpreso <> 5 Then GuardaSaldoProveedores(NumeroProv, vpago)
+                                If TipoDoc <> 5 Then GuardaSaldoProveedores(NumeroProv, vpago)
                             End If
 
                         Next
@@ -110,7 +112,7 @@ Partial Public Class VisorPagosCompras
                                     ComprasHistoricodbdataadapter.Fill(CajadbDatatable)
 
                                     For j = 0 To CajadbDatatable.Rows.Count - 1
-                                        If TipoDocImpreso <> 5 Then GuardarStockDeArticulos(j, CInt(StartingCode))
+                                        If TipoDoc <> 5 Then GuardarStockDeArticulos(j, CInt(StartingCode))
                                     Next
                                     dbConnection.Close()
                                 End If

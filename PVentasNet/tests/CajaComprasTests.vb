@@ -241,6 +241,21 @@ Public Class CajaComprasTests
     End Sub
 
     <Fact>
+    Public Sub BorrarUnaCotizacionDeCompraNoTocaStockNiSaldo()
+        Arrancar()
+        ' A quote (document 5) on the account changes neither stock nor balance.
+        Comprar(5)
+        Assert.Equal("5.0|30.0|100", Sql("select group_concat(Stock, '|') || '|' || (select Saldo from Proveedores) from (select Stock from Articulos where CodBarras in ('1001','1002') order by CodBarras)"))
+        ' A later start reads the till's document, the ticket (0); the quote is then deleted.
+        Pantalla.EnUi(Sub() InicioCarga.TipoDocImpreso = 0)
+        Dim Documentos = AbrirDocumentos()
+        Pantalla.ContestarMensaje(DialogResult.Yes)
+        Pantalla.EnUi(Sub() Documentos.Button8.PerformClick())
+        Assert.Equal("5.0|30.0|100", Sql("select group_concat(Stock, '|') || '|' || (select Saldo from Proveedores) from (select Stock from Articulos where CodBarras in ('1001','1002') order by CodBarras)"))
+        Assert.Equal(0L, Sql("select (select count(*) from HistoricoCompras) + (select count(*) from PagosProveedores)"))
+    End Sub
+
+    <Fact>
     Public Sub BorrarUnaCompraDelUltimoSegundoDelDia()
         Arrancar()
         Comprar()
